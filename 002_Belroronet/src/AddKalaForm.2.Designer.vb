@@ -1,0 +1,51 @@
+Partial Class AddKalaForm
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents CancelBtn As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SabtBtn As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents NameBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents FstUnitBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Price1Box As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Price5Box As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Price4Box As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Price3Box As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Price2Box As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents UserPriceBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SecUnitBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents VisitorPerBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DiscountPerBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CommentBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TermBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CodeBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarcodeBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SerialChk As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents OrderPointBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Group1CMB As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents Group2CMB As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents TypeCMb As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents SizeGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColorGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents UnitRateBox As DevExpress.XtraEditors.CalcEdit
+    Friend WithEvents WeightBox As DevExpress.XtraEditors.CalcEdit
+    Friend WithEvents FormCustomiser1 As PelvaVel.FormCustomiser
+    Friend WithEvents StatusLbl As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents MaliatArzeshAfzoodehBOX As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents AvarezBOX As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ExpireCHK As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents AlarmBox As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicBrowserBtn As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CleanImageBTN As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label25 As Label
+    Friend WithEvents MaxBOX As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ColPercent As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents ColMarjo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents TechnicalBox As TextBox
+End Class

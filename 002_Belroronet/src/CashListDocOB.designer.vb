@@ -1,0 +1,429 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CashListDocOB
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.MainLayout = New DevExpress.XtraLayout.LayoutControl()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.CashGrid = New DevExpress.XtraGrid.GridControl()
+        Me.CashView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.AccountCMB = New DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit()
+        Me.GridView4 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.PartnerGrid = New DevExpress.XtraGrid.GridControl()
+        Me.PartnerView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.GridColumn9 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.RepositoryItemTextEdit3 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
+        Me.colPartner = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.PartnerCMB = New DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit()
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.colMoein = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.MoeinPartnerCMB = New DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem4 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()
+        Me.LayoutControlItem3 = New DevExpress.XtraLayout.LayoutControlItem()
+        CType(Me.MainLayout, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainLayout.SuspendLayout()
+        CType(Me.CashGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CashView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AccountCMB, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PartnerGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PartnerView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PartnerCMB, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MoeinPartnerCMB, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SplitterItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MainLayout
+        '
+        Me.MainLayout.Controls.Add(Me.btnSave)
+        Me.MainLayout.Controls.Add(Me.CashGrid)
+        Me.MainLayout.Controls.Add(Me.PartnerGrid)
+        Me.MainLayout.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MainLayout.Location = New System.Drawing.Point(0, 0)
+        Me.MainLayout.Name = "MainLayout"
+        Me.MainLayout.Root = Me.LayoutControlGroup1
+        Me.MainLayout.Size = New System.Drawing.Size(965, 563)
+        Me.MainLayout.TabIndex = 0
+        Me.MainLayout.Text = "LayoutControl1"
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(12, 524)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(941, 27)
+        Me.btnSave.StyleController = Me.MainLayout
+        Me.btnSave.TabIndex = 78
+        Me.btnSave.Text = "ذخیره"
+        '
+        'CashGrid
+        '
+        Me.CashGrid.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(4)
+        Me.CashGrid.Location = New System.Drawing.Point(12, 12)
+        Me.CashGrid.MainView = Me.CashView
+        Me.CashGrid.Margin = New System.Windows.Forms.Padding(4)
+        Me.CashGrid.Name = "CashGrid"
+        Me.CashGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemTextEdit1, Me.AccountCMB})
+        Me.CashGrid.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.CashGrid.Size = New System.Drawing.Size(941, 295)
+        Me.CashGrid.TabIndex = 77
+        Me.CashGrid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.CashView})
+        '
+        'CashView
+        '
+        Me.CashView.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.CashView.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.CashView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn3, Me.GridColumn4})
+        Me.CashView.DetailHeight = 431
+        Me.CashView.FixedLineWidth = 3
+        Me.CashView.GridControl = Me.CashGrid
+        Me.CashView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "mount", Me.GridColumn3, "C")})
+        Me.CashView.Name = "CashView"
+        Me.CashView.OptionsCustomization.AllowFilter = False
+        Me.CashView.OptionsCustomization.AllowGroup = False
+        Me.CashView.OptionsCustomization.AllowSort = False
+        Me.CashView.OptionsFilter.AllowColumnMRUFilterList = False
+        Me.CashView.OptionsFilter.AllowMRUFilterList = False
+        Me.CashView.OptionsMenu.EnableColumnMenu = False
+        Me.CashView.OptionsMenu.EnableFooterMenu = False
+        Me.CashView.OptionsMenu.EnableGroupPanelMenu = False
+        Me.CashView.OptionsNavigation.AutoMoveRowFocus = False
+        Me.CashView.OptionsView.NewItemRowPosition = DevExpress.XtraGrid.Views.Grid.NewItemRowPosition.Bottom
+        Me.CashView.OptionsView.ShowGroupPanel = False
+        Me.CashView.PaintStyleName = "Skin"
+        '
+        'GridColumn1
+        '
+        Me.GridColumn1.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn1.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn1.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn1.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn1.Caption = "شرح"
+        Me.GridColumn1.FieldName = "Comment"
+        Me.GridColumn1.MinWidth = 24
+        Me.GridColumn1.Name = "GridColumn1"
+        Me.GridColumn1.Visible = True
+        Me.GridColumn1.VisibleIndex = 1
+        Me.GridColumn1.Width = 106
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn3.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn3.Caption = "مبلغ"
+        Me.GridColumn3.ColumnEdit = Me.RepositoryItemTextEdit1
+        Me.GridColumn3.DisplayFormat.FormatString = "c"
+        Me.GridColumn3.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn3.FieldName = "Ammount"
+        Me.GridColumn3.MinWidth = 24
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 2
+        Me.GridColumn3.Width = 293
+        '
+        'RepositoryItemTextEdit1
+        '
+        Me.RepositoryItemTextEdit1.AutoHeight = False
+        Me.RepositoryItemTextEdit1.Mask.EditMask = "c"
+        Me.RepositoryItemTextEdit1.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.RepositoryItemTextEdit1.Name = "RepositoryItemTextEdit1"
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn4.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn4.Caption = "صندوق"
+        Me.GridColumn4.ColumnEdit = Me.AccountCMB
+        Me.GridColumn4.FieldName = "AccountSysCode"
+        Me.GridColumn4.MinWidth = 25
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 0
+        Me.GridColumn4.Width = 366
+        '
+        'AccountCMB
+        '
+        Me.AccountCMB.AutoHeight = False
+        Me.AccountCMB.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.AccountCMB.Name = "AccountCMB"
+        Me.AccountCMB.PopupView = Me.GridView4
+        '
+        'GridView4
+        '
+        Me.GridView4.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.GridView4.Name = "GridView4"
+        Me.GridView4.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.GridView4.OptionsView.ShowGroupPanel = False
+        '
+        'PartnerGrid
+        '
+        Me.PartnerGrid.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(4)
+        Me.PartnerGrid.Enabled = False
+        Me.PartnerGrid.Location = New System.Drawing.Point(12, 326)
+        Me.PartnerGrid.MainView = Me.PartnerView
+        Me.PartnerGrid.Margin = New System.Windows.Forms.Padding(4)
+        Me.PartnerGrid.Name = "PartnerGrid"
+        Me.PartnerGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemTextEdit3, Me.PartnerCMB, Me.MoeinPartnerCMB})
+        Me.PartnerGrid.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.PartnerGrid.Size = New System.Drawing.Size(941, 194)
+        Me.PartnerGrid.TabIndex = 76
+        Me.PartnerGrid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.PartnerView})
+        '
+        'PartnerView
+        '
+        Me.PartnerView.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.PartnerView.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.PartnerView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn2, Me.GridColumn9, Me.colPartner, Me.colMoein})
+        Me.PartnerView.DetailHeight = 431
+        Me.PartnerView.FixedLineWidth = 3
+        Me.PartnerView.GridControl = Me.PartnerGrid
+        Me.PartnerView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "mount", Me.GridColumn9, "C")})
+        Me.PartnerView.Name = "PartnerView"
+        Me.PartnerView.OptionsCustomization.AllowFilter = False
+        Me.PartnerView.OptionsCustomization.AllowGroup = False
+        Me.PartnerView.OptionsCustomization.AllowSort = False
+        Me.PartnerView.OptionsFilter.AllowColumnMRUFilterList = False
+        Me.PartnerView.OptionsFilter.AllowMRUFilterList = False
+        Me.PartnerView.OptionsMenu.EnableColumnMenu = False
+        Me.PartnerView.OptionsMenu.EnableFooterMenu = False
+        Me.PartnerView.OptionsMenu.EnableGroupPanelMenu = False
+        Me.PartnerView.OptionsNavigation.AutoMoveRowFocus = False
+        Me.PartnerView.OptionsView.ShowGroupPanel = False
+        Me.PartnerView.PaintStyleName = "Skin"
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn2.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn2.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn2.Caption = "شرح"
+        Me.GridColumn2.FieldName = "Comment"
+        Me.GridColumn2.MinWidth = 24
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 2
+        Me.GridColumn2.Width = 106
+        '
+        'GridColumn9
+        '
+        Me.GridColumn9.AppearanceCell.Options.UseTextOptions = True
+        Me.GridColumn9.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
+        Me.GridColumn9.AppearanceHeader.Options.UseTextOptions = True
+        Me.GridColumn9.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.GridColumn9.Caption = "مبلغ"
+        Me.GridColumn9.ColumnEdit = Me.RepositoryItemTextEdit3
+        Me.GridColumn9.DisplayFormat.FormatString = "c"
+        Me.GridColumn9.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn9.FieldName = "Ammount"
+        Me.GridColumn9.MinWidth = 24
+        Me.GridColumn9.Name = "GridColumn9"
+        Me.GridColumn9.Visible = True
+        Me.GridColumn9.VisibleIndex = 3
+        Me.GridColumn9.Width = 107
+        '
+        'RepositoryItemTextEdit3
+        '
+        Me.RepositoryItemTextEdit3.AutoHeight = False
+        Me.RepositoryItemTextEdit3.Mask.EditMask = "c"
+        Me.RepositoryItemTextEdit3.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.RepositoryItemTextEdit3.Name = "RepositoryItemTextEdit3"
+        '
+        'colPartner
+        '
+        Me.colPartner.AppearanceHeader.Options.UseTextOptions = True
+        Me.colPartner.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.colPartner.Caption = "شرکا(تفصیل)"
+        Me.colPartner.ColumnEdit = Me.PartnerCMB
+        Me.colPartner.FieldName = "AccountSysCode"
+        Me.colPartner.MinWidth = 25
+        Me.colPartner.Name = "colPartner"
+        Me.colPartner.Visible = True
+        Me.colPartner.VisibleIndex = 1
+        Me.colPartner.Width = 94
+        '
+        'PartnerCMB
+        '
+        Me.PartnerCMB.AutoHeight = False
+        Me.PartnerCMB.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.PartnerCMB.Name = "PartnerCMB"
+        Me.PartnerCMB.PopupView = Me.GridView2
+        '
+        'GridView2
+        '
+        Me.GridView2.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.GridView2.OptionsView.ShowGroupPanel = False
+        '
+        'colMoein
+        '
+        Me.colMoein.AppearanceHeader.Options.UseTextOptions = True
+        Me.colMoein.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.colMoein.Caption = "حقوق صاحبان سهام(معین)"
+        Me.colMoein.ColumnEdit = Me.MoeinPartnerCMB
+        Me.colMoein.FieldName = "MoeinAccountID"
+        Me.colMoein.MinWidth = 25
+        Me.colMoein.Name = "colMoein"
+        Me.colMoein.Visible = True
+        Me.colMoein.VisibleIndex = 0
+        Me.colMoein.Width = 94
+        '
+        'MoeinPartnerCMB
+        '
+        Me.MoeinPartnerCMB.AutoHeight = False
+        Me.MoeinPartnerCMB.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.MoeinPartnerCMB.Name = "MoeinPartnerCMB"
+        Me.MoeinPartnerCMB.PopupView = Me.GridView3
+        '
+        'GridView3
+        '
+        Me.GridView3.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.GridView3.Name = "GridView3"
+        Me.GridView3.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.GridView3.OptionsView.ShowGroupPanel = False
+        '
+        'LayoutControlGroup1
+        '
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1, Me.LayoutControlItem4, Me.LayoutControlItem2, Me.SplitterItem1})
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(965, 563)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.PartnerGrid
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 314)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(945, 198)
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'LayoutControlItem4
+        '
+        Me.LayoutControlItem4.Control = Me.btnSave
+        Me.LayoutControlItem4.Location = New System.Drawing.Point(0, 512)
+        Me.LayoutControlItem4.Name = "LayoutControlItem4"
+        Me.LayoutControlItem4.Size = New System.Drawing.Size(945, 31)
+        Me.LayoutControlItem4.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem4.TextVisible = False
+        '
+        'LayoutControlItem2
+        '
+        Me.LayoutControlItem2.Control = Me.CashGrid
+        Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem2.Name = "LayoutControlItem2"
+        Me.LayoutControlItem2.Size = New System.Drawing.Size(945, 299)
+        Me.LayoutControlItem2.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem2.TextVisible = False
+        '
+        'SplitterItem1
+        '
+        Me.SplitterItem1.AllowHotTrack = True
+        Me.SplitterItem1.Location = New System.Drawing.Point(0, 299)
+        Me.SplitterItem1.Name = "SplitterItem1"
+        Me.SplitterItem1.Size = New System.Drawing.Size(945, 15)
+        '
+        'LayoutControlItem3
+        '
+        Me.LayoutControlItem3.Location = New System.Drawing.Point(0, 543)
+        Me.LayoutControlItem3.Name = "LayoutControlItem3"
+        Me.LayoutControlItem3.Size = New System.Drawing.Size(945, 25)
+        Me.LayoutControlItem3.TextSize = New System.Drawing.Size(50, 20)
+        '
+        'CashListDocOB
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.MainLayout)
+        Me.Name = "CashListDocOB"
+        Me.Size = New System.Drawing.Size(965, 563)
+        CType(Me.MainLayout, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainLayout.ResumeLayout(False)
+        CType(Me.CashGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CashView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AccountCMB, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PartnerGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PartnerView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemTextEdit3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PartnerCMB, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MoeinPartnerCMB, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SplitterItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents MainLayout As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents PartnerGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents PartnerView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn9 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents colPartner As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PartnerCMB As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colMoein As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents MoeinPartnerCMB As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents CashGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents CashView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents AccountCMB As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+    Friend WithEvents GridView4 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
+End Class

@@ -1,0 +1,90 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CostDocMenus
+    Inherits System.ComponentModel.Component
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New(ByVal Container As System.ComponentModel.IContainer)
+        MyClass.New()
+
+        'Required for Windows.Forms Class Composition Designer support
+        Container.Add(Me)
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Component Designer.
+        InitializeComponent()
+
+    End Sub
+
+    'Component overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Component Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Component Designer
+    'It can be modified using the Component Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CostDocMenus))
+        Me.MainMenuCtrl = New System.Windows.Forms.MenuStrip()
+        Me.PardakhtNaghd = New Belroro.net.CustomMenu()
+        Me.PardakhtCheck = New Belroro.net.CustomMenu()
+        Me.BankCost = New Belroro.net.CustomMenu()
+        Me.KharjCheck = New Belroro.net.CustomMenu()
+        Me.PersonCost = New Belroro.net.CustomMenu()
+        Me.MainMenuCtrl.SuspendLayout()
+        '
+        'MainMenuCtrl
+        '
+        Me.MainMenuCtrl.ImageScalingSize = New System.Drawing.Size(20, 20)
+        Me.MainMenuCtrl.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PardakhtNaghd, Me.PardakhtCheck, Me.BankCost, Me.KharjCheck, Me.PersonCost})
+        resources.ApplyResources(Me.MainMenuCtrl, "MainMenuCtrl")
+        Me.MainMenuCtrl.Name = "MainMenuCtrl"
+        '
+        'PardakhtNaghd
+        '
+        Me.PardakhtNaghd.Name = "PardakhtNaghd"
+        resources.ApplyResources(Me.PardakhtNaghd, "PardakhtNaghd")
+        '
+        'PardakhtCheck
+        '
+        Me.PardakhtCheck.Name = "PardakhtCheck"
+        resources.ApplyResources(Me.PardakhtCheck, "PardakhtCheck")
+        '
+        'BankCost
+        '
+        Me.BankCost.Name = "BankCost"
+        resources.ApplyResources(Me.BankCost, "BankCost")
+        '
+        'KharjCheck
+        '
+        Me.KharjCheck.Name = "KharjCheck"
+        resources.ApplyResources(Me.KharjCheck, "KharjCheck")
+        '
+        'PersonCost
+        '
+        Me.PersonCost.Name = "PersonCost"
+        resources.ApplyResources(Me.PersonCost, "PersonCost")
+        Me.MainMenuCtrl.ResumeLayout(False)
+        Me.MainMenuCtrl.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents MainMenuCtrl As MenuStrip
+    Friend WithEvents PardakhtNaghd As CustomMenu
+    Friend WithEvents PardakhtCheck As CustomMenu
+    Friend WithEvents BankCost As CustomMenu
+    Friend WithEvents KharjCheck As CustomMenu
+    Friend WithEvents PersonCost As CustomMenu
+End Class

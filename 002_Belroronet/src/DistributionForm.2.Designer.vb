@@ -1,0 +1,57 @@
+Partial Class DistributionForm
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents DateBox As PelvaVel.DateBoxPro
+    Friend WithEvents NumberBox As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents codecmbeditor As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents DefaultTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents PriceCmbEditor As RepositoryComboBox
+    Friend WithEvents PriceTxtEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents DisPerTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents QuantityTextEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents InvoiceCmbEditor As DevExpress.XtraEditors.Repository.RepositoryItemGridLookUpEdit
+    Friend WithEvents RepositoryItemGridLookUpEdit1View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridLayoutManagerCTRL1 As GridLayoutManagerCTRL
+    Friend WithEvents CommentBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents MainRibbon As CustomRibbonControl
+    Friend WithEvents عملیاتToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ردیفجدیدToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents قیمتگذاریمجددToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+    Friend WithEvents بازیابیاطلاعاتفاکتورToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents جدیدکردناطلاعاتToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents چاپفاکتورقبلیToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents چاپقبلیکاملToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents مشاهدهفاکتورقبلیToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents تغییرفاکتورقبلیToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents تغییرفاکتورمشخصToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents حذففاکتورمشخصToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents جدیدکردناطلاعاتردیفToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents مشخصاتکالاToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents گزارشاتToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents گزارشکالاToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents گزارششخصوکالاToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripSeparator
+    Friend WithEvents گزارشاتوماتیکبازشودToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents جستجوودرجآخریناطلاعاتToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents تنظیماتToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PrintActivateM As ToolStripMenuItem
+    Friend WithEvents اطلاعاتکالاToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents تغییرکالاToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+    Friend WithEvents SelectPrintLayoutM As ToolStripMenuItem
+    Friend WithEvents PrintLayoutsManagerM As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents BarHeaderItem1 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents MainRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents SaveRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents OperationRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents SettingRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents OkBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FastPrintBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ViewPrintBTN As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class FactorForm
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents CommentBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents VisitorPerBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PrintActivateChk As System.Windows.Forms.CheckBox
+    Friend WithEvents GridLayoutManagerCTRL1 As GridLayoutManagerCTRL
+    Friend WithEvents GridLayoutManagerCTRLOther As GridLayoutManagerCTRL
+    Friend WithEvents GheimatCMB As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents MainGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents MainGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents OtherGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents OtherGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents NameBox As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents NumberBox As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents VisitorCMB As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents OtherPriceTxtEditor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Private WithEvents FormCustomiser1 As PelvaVel.FormCustomiser
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents بازکردناتوماتیکصندوقToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefaultWareHouseCMB As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents VisitorNamePNL As Panel
+    Friend WithEvents WarehousePNL As Panel
+    Friend WithEvents بازکردنصندوقپولToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GoodInfo As DevExpress.XtraVerticalGrid.VGridControl
+    Friend WithEvents GoodInfoSummary As DevExpress.XtraVerticalGrid.Rows.CategoryRow
+    Friend WithEvents GoodInfoRemain As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoLastFee As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoLastDate As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoLastSeller As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoInfoTitle As DevExpress.XtraVerticalGrid.Rows.CategoryRow
+    Friend WithEvents GoodInfoComment As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoTerm As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoGroup1 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoGroup2 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoUserPrice As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GoodInfoWeight As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents AddvanceFlowPanel As FlowLayoutPanel
+    Friend WithEvents NamePNL As Panel
+    Friend WithEvents PricePNL As Panel
+    Friend WithEvents NumberPNL As Panel
+    Friend WithEvents DatePNL As Panel
+    Friend WithEvents SarresidPNL As Panel
+    Friend WithEvents CommentPNL As Panel
+    Friend WithEvents NameCmbPNL As Panel
+    Friend WithEvents امکاناتToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VisitorRatePNL As Panel
+    Friend WithEvents ExpandedHeaderPanel As FlowLayoutPanel
+    Friend WithEvents PersonCommentTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PersonRemainPNL As Panel
+    Friend WithEvents RemainWithInvoicePNL As Panel
+    Friend WithEvents AccountRemainTXT As Label
+End Class

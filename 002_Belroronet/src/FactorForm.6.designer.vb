@@ -1,0 +1,50 @@
+Partial Class FactorForm
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents HeaderPanelLay As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents InvoiceRibbon As CustomRibbonControl
+    Friend WithEvents InvoiceRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents PersonCommentPNL As Panel
+    Friend WithEvents LastInvoiceMsgLbl As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BeHesabRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ExpandedHeaderPanelLay As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents CalculateCostBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents IncrimentalCostBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents MaliatAmountTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PriceGcLay As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents KalaTotalTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents OtherTotalTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents OtherTotalLay As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents FactorTotalTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TotalWeightTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TotalItemsTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TotalWeightLay As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents CustomeRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BankRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents MovaghatRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AmaniRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PosRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FirstBankRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SecondBankRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents NaghdiRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents NewRowRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepriceRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DiscountRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DiscountPerRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CostRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CostCurRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ImportExelRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RestoreInvoiceRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RefreshDataRbBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PrintLastInvRbBTN As DevExpress.XtraBars.BarButtonItem
+End Class

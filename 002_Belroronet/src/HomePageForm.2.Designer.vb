@@ -1,0 +1,71 @@
+Imports DevExpress.XtraLayout
+
+Partial Class HomePageForm
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents MainLayout As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtLockValidDate As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtLockHID As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LockLayout As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnReguestSupport As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents prgSupportHID As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LockBGWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents VideoSchCtrl As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents VideoGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents VideoTileView As DevExpress.XtraGrid.Views.Tile.TileView
+    Friend WithEvents colRow As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colTitle As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colComment As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colID As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colLink As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colCategory As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colDate As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents colNew As DevExpress.XtraGrid.Columns.TileViewColumn
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents BlogTileControl As DevExpress.XtraEditors.TileControl
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TileGroup2 As DevExpress.XtraEditors.TileGroup
+    Friend WithEvents BlogTileItem As DevExpress.XtraEditors.TileItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents MobileIntroCustomerTxt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents NameIntroCustomerTXT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SaveIntroCustomerBTN As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlGroup5 As LayoutControlGroup
+    Friend WithEvents LayoutControlItem9 As LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As LayoutControlItem
+    Friend WithEvents SimpleLabelItem2 As SimpleLabelItem
+    Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem12 As LayoutControlItem
+    Friend WithEvents CurrencyGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents CurrencyView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents InfoIntoCustomerBtn As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem14 As LayoutControlItem
+    Friend WithEvents SplitterItem1 As SplitterItem
+    Friend WithEvents SplitterItem2 As SplitterItem
+    Friend WithEvents SplitterItem3 As SplitterItem
+    Friend WithEvents SplitterItem4 As SplitterItem
+    Friend WithEvents UpdateGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents UpdateView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colCode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colVersion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colShamsiDate As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colItemTitle As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colItemComment As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents btnUpdate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents UpdatebtnLayout As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup7 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class MainForm
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents CostGroupBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BankAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoodsAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoodsGroupAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents WarehouseAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CostInvoiceAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents UpAccountAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ContactAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TaskAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DefitionRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents PersonDefineRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents CostDefineRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BankDefineRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GoodsDefineRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents OtherDefinRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents ReportRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents GoodsReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents SettingRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents OtherRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents VisitorReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents DocumentReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents InvoiceReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents OtherReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents TaxReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents PrintReportRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GoodsReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents VisitorReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents DocReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents InvoiceReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents OtherReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents TaxReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents TransferReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents PrintReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents PrintChequeSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents AccessSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PassSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ProgramSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AppreanceSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridColorSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PrintSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents UserMenuSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LockInfoSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ActivationCodeSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AndroidSettingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup15 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GridFontBTN As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup13 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+End Class

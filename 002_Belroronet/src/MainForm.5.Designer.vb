@@ -1,0 +1,51 @@
+Partial Class MainForm
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents NewTaskBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ChangeFontBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents GridFontsBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents MapBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents NewPricingBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PricingRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents PricingReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BelroroBastanBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PricingReportGoodSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents GoodsQuotaBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AddCarBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CarDefineRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents DistributionRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents NewDistributionListBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DistributionReportSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents CommandBarGalleryDropDown1 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents CommandBarGalleryDropDown2 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents CommandBarGalleryDropDown3 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents CommandBarGalleryDropDown4 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents CommandBarGalleryDropDown5 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents CommandBarGalleryDropDown6 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents CommandBarGalleryDropDown7 As DevExpress.XtraBars.Commands.CommandBarGalleryDropDown
+    Friend WithEvents BenefitBackStageVC As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
+    Friend WithEvents BenefitBST As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents VisitorBackstageVC As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
+    Friend WithEvents VisitorBST As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents GoodsBackstageVC As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
+    Friend WithEvents GoodsBST As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents PersonBackstageVC As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
+    Friend WithEvents PersonBST As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents SateCityZoneBackstageVC As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
+    Friend WithEvents StateCityZoneBST As DevExpress.XtraBars.Ribbon.BackstageViewTabItem
+    Friend WithEvents DashboardDesignBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoodsCategoryBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents MainDashboardBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bgwFirstBackUp As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwSecondBackUp As System.ComponentModel.BackgroundWorker
+    Friend WithEvents AccountsTreeBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AccountRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents AccountPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnProject As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ProjectRPG As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnPartners As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents InventoryRP As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+End Class

@@ -1,0 +1,5 @@
+Partial Class TransferWareHoseForm
+    Inherits DevExpress.XtraEditors.XtraForm
+
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class TreeListLayoutManagerCTRL
+
+End Class
