@@ -2,3 +2,10 @@
 export MONO_IOMAP=all
 export DOTNET_CLI_TELEMETRY_OPTOUT=1
 export DOTNET_NOLOGO=1
+# The database: PostgreSQL behind the SQL Server stand-in (stubs/SqlServer). The SQL login and its
+# password are settings of this machine; tools/services.sh writes them into LocalSetting.inf.
+export BELRORO_SQL_INSTANCE="${BELRORO_SQL_INSTANCE:-127.0.0.1\\BELRORO}"
+export BELRORO_SQL_DATABASE="${BELRORO_SQL_DATABASE:-Belroro}"
+export BELRORO_SQL_USER="${BELRORO_SQL_USER:-belroro}"
+export BELRORO_SQL_PASSWORD="${BELRORO_SQL_PASSWORD:-belroro-local}"
+export BELRORO_PGPORT="${BELRORO_PGPORT:-5439}"

@@ -1,3 +1,80 @@
 #!/usr/bin/env bash
-# Starts what the program and its tests need from stubs/ (nothing yet).
+# Starts what the program and its tests need: a PostgreSQL 15 cluster holding the program's schema
+# (002_Belroronet/Database), the SQL Server stand-in in front of it (stubs/SqlServer), and the
+# program's connection setting (LocalSetting.inf) beside the built program and the tests.
+# Skips what is already running.
 set -euo pipefail
+cd "$(dirname "$0")/.."
+source tools/env.sh
+root=$PWD
+pgbin=/usr/lib/postgresql/15/bin
+pgdata="${BELRORO_PGDATA:-$root/obj/postgres}"
+asuser() { if [ "$(id -u)" = 0 ]; then runuser -u postgres -- "$@"; else "$@"; fi; }
+
+# PostgreSQL: cluster (trust on loopback and its own socket folder), started on BELRORO_PGPORT.
+if [ "$(id -u)" = 0 ] && ! runuser -u postgres -- test -x "$(dirname "$pgdata")" 2>/dev/null; then
+  mkdir -p "$(dirname "$pgdata")"
+  runuser -u postgres -- test -x "$(dirname "$pgdata")" 2>/dev/null || pgdata=/tmp/belroro-postgres
+fi
+if [ ! -s "$pgdata/PG_VERSION" ]; then
+  mkdir -p "$pgdata"
+  [ "$(id -u)" = 0 ] && chown postgres: "$pgdata"
+  asuser "$pgbin/initdb" -D "$pgdata" -U postgres --auth=trust -E UTF8 --locale=C.UTF-8 >/dev/null
+fi
+if ! asuser "$pgbin/pg_ctl" -D "$pgdata" status >/dev/null 2>&1; then
+  asuser "$pgbin/pg_ctl" -D "$pgdata" -l "$pgdata/server.log" -w \
+    -o "-p $BELRORO_PGPORT -k $pgdata -c listen_addresses=127.0.0.1" start >/dev/null
+fi
+psqlc() { PGOPTIONS='-c client_min_messages=warning' psql -X -q -h 127.0.0.1 -p "$BELRORO_PGPORT" -U postgres -v ON_ERROR_STOP=1 "$@"; }
+db=$(echo "$BELRORO_SQL_DATABASE" | tr '[:upper:]' '[:lower:]')
+newdb=
+if [ -z "$(psqlc -d postgres -tAc "select 1 from pg_database where datname = '$db'")" ]; then
+  psqlc -d postgres -c "create database \"$db\""
+  newdb=1
+fi
+# The schema files are written to be loaded again over an existing database.
+for f in $(ls 002_Belroronet/Database/*.sql 2>/dev/null | sort); do
+  psqlc -d "$db" -f "$f" >/dev/null
+done
+# The databases' data files (sys.database_files); emptydata.mdf, the empty database a new period
+# starts from (NewDatabaseForm), is the new database as the schema made it.
+data=$root/obj/sqldata
+mkdir -p "$data"
+if [ -n "$newdb" ] || [ ! -f "$data/emptydata.mdf" ]; then
+  "$pgbin/pg_dump" -h 127.0.0.1 -p "$BELRORO_PGPORT" -U postgres -Fc -f "$data/emptydata.mdf" "$db"
+fi
+
+# The stand-in: built, copied to its own folder (so later builds don't touch the running copy)
+# and started in the background; restarted when its build changed.
+mkdir -p obj
+dotnet build stubs/SqlServer/SqlServer.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/sqlserver-build.log 2>&1 \
+  || { cat obj/sqlserver-build.log >&2; exit 1; }
+built=stubs/SqlServer/bin/services/Debug/net48
+run=$root/obj/sqlserver
+pidfile=$run.pid
+if [ -f "$pidfile" ] && kill -0 "$(cat "$pidfile")" 2>/dev/null; then
+  if ! diff -q "$built/SqlServer.exe" "$run/SqlServer.exe" >/dev/null 2>&1 || [ -n "$(find 002_Belroronet/Database -newer "$pidfile")" ]; then
+    kill "$(cat "$pidfile")"; sleep 1; rm -f "$pidfile"
+  fi
+fi
+if ! { [ -f "$pidfile" ] && kill -0 "$(cat "$pidfile")" 2>/dev/null; }; then
+  rm -rf "$run"; mkdir -p "$run"; cp "$built"/* "$run"/
+  SQLSTUB_USER="$BELRORO_SQL_USER" SQLSTUB_PASSWORD="$BELRORO_SQL_PASSWORD" SQLSTUB_DATABASE="$BELRORO_SQL_DATABASE" \
+  SQLSTUB_POSTGRES="Host=127.0.0.1;Port=$BELRORO_PGPORT;Username=postgres;Pooling=false" \
+  SQLSTUB_SCHEMA="$root/002_Belroronet/Database" SQLSTUB_DATA="$data" SQLSTUB_PGBIN="$pgbin" SQLSTUB_TRACE="${SQLSTUB_TRACE:-0}" \
+    setsid nohup mono "$run/SqlServer.exe" >"$run.log" 2>&1 </dev/null &
+  echo $! >"$pidfile"
+  for _ in $(seq 1 50); do (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
+  (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null || { cat "$run.log" >&2; exit 1; }
+fi
+
+# The program's connection setting, beside the program and the tests.
+for dir in 002_Belroronet/src/bin/Debug/net48 tests/Belroronet.Tests/bin/Debug/net48; do
+  mkdir -p "$dir"
+  f="$dir/LocalSetting.inf"
+  touch "$f"
+  grep -v -i -E '^0\*/(cnnstring00|mehruser|mehruserpass)/\*' "$f" >"$f.new" || true
+  printf '0*/cnnstring00/*Data Source=%s;Initial Catalog=%s;Connect Timeout=15\n0*/mehruser/*%s\n0*/mehruserpass/*%s\n' \
+    "$BELRORO_SQL_INSTANCE" "$BELRORO_SQL_DATABASE" "$BELRORO_SQL_USER" "$BELRORO_SQL_PASSWORD" >>"$f.new"
+  mv "$f.new" "$f"
+done

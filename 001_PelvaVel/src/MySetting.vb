@@ -14,6 +14,34 @@ Public Class MySetting
     Public Enum SettingType
         User = 0
         Program = 1
+        ' The other names the callers use; each is stored under user id 0 like Program.
+        Value = 2
+        Software = 3
+        General = 4
+        Combine = 5
+        UserSetting = 6
+        Common = 7
+        LongTerm = 8
+        Server = 9
+        Normal = 10
+        [System] = 11
+        [Global] = 12
+        ShortTerm = 13
+        CompanySetting = 14
+        [String] = 15
+        Others = 16
+        MainSetting = 17
+        Local = 18
+        Company = 19
+        ApplicationUser = 20
+        [Style] = 21
+        Sql = 22
+        SharedReg = 23
+        Nw = 24
+        NormalSetting = 25
+        [Interface] = 26
+        Custom = 27
+        ConnectionString = 28
 
     End Enum
 

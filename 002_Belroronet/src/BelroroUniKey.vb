@@ -766,7 +766,7 @@ Public Class BelroroUniKey
             Throw New Exception("Lock read error." & vbCrLf & "Err Code: " & Err)
         End If
 
-        Dim provider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", True)
+        Dim provider As IFormatProvider = New System.Globalization.CultureInfo("en-US", True)
         ' The lock stores the year as an offset from 2000. Year 25, Month 3, Day 7 and time
         ' 14:05:09 become "2025-3-7 14:5:9", parsed with en-US rules.
         dt = Convert.ToDateTime((Year + 2000).ToString + "-" + Month.ToString + "-" + Day.ToString + " " + Hour.ToString + ":" + Minute.ToString + ":" + Second.ToString, provider)
@@ -892,7 +892,7 @@ Public Class BelroroUniKey
     ''' </summary>
     Public Shared Function GetValidDateUnikey_Pro() As DateTime
         Dim val As String = ReadFromMem(160, 24)
-        Dim provider As System.Globalization.IFormatProvider = New System.Globalization.CultureInfo("en-US", True)
+        Dim provider As IFormatProvider = New System.Globalization.CultureInfo("en-US", True)
         Return Convert.ToDateTime(val, provider)
 
     End Function

@@ -213,7 +213,7 @@ Public Class LockCls
     Public Sub FillFromLock(Optional FillAll As Boolean = False, Optional DecreaseExpCounter As Boolean = False)
         Try
 
-            HID = BelroroUniKey.HID()
+            HID = BelroroUniKey.HID
             DateStatus = BelroroUniKey.GetLockDateStatus()
             Status = BelroroUniKey.GetLockStatus()
             LockDate = BelroroUniKey.GetDateTime()

@@ -41,7 +41,7 @@ Public Class PracticalFunction
 
         Dim command = New PelvaVel.MySqlServer.CustomCommand("select isnull(dbo.FunUserId(),0) as UserId")
         Dim dt As DataTable = command.Fill()
-        Dim ii As Integer = dt(0)("UserId")
+        Dim ii As Integer = dt.Rows(0)("UserId")
         command.Dispose()
     End Sub
 

@@ -240,6 +240,43 @@ Partial Public Class ShowLockInfoForm
         Return True
     End Function
 
+    ''' <summary>
+    ''' Activates the software lock of the 7-digit user name on the server computer. The activation
+    ''' service answers with a status and, when it grants the lock, the encrypted lock record, which
+    ''' is stored as the database's lock and read again; any other status shows its reason.
+    ''' </summary>
+    Private Sub SoftwareActivateBTN_Click(sender As Object, e As EventArgs) Handles SoftwareActivateBTN.Click
+        If Not IsValid() Then Exit Sub
+        Dim sh = Loading.Show(Me)
+        Try
+            Dim request = Newtonsoft.Json.JsonConvert.SerializeObject(New With {.userName = userNameBox.EditValue.ToString, .computerName = Environment.MachineName})
+            Dim answer = Newtonsoft.Json.Linq.JObject.Parse(New HTTP_Helper_Request().get_Response(AppVar.WebSiteUrl & "SoftwareLock/Activate", request))
+            Select Case CInt(answer("status"))
+                Case 200
+                    If String.IsNullOrEmpty(answer("lockInfo")?.ToString) Then
+                        myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_LockInfoNotFound, Nothing, "")
+                        Exit Sub
+                    End If
+                    MySetting.SqlSaveSetting("program.lockinfo", answer("lockInfo").ToString, MySetting.SettingType.Program)
+                    MySetting.SqlSaveSetting("program.lockiv", answer("lockIv").ToString, MySetting.SettingType.Program)
+                    My.Application.CheckUniLock()
+                    If LockCls.IsSoftwareLock Then FillFormSoftwareLock()
+                    myMsg.MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
+                Case 201 : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_NetWorkError201, Nothing, "")
+                Case 202 : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_NetWorkError202, Nothing, "")
+                Case 203 : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_NetWorkError203, Nothing, "")
+                Case 401 : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_TokenIsNotValid, Nothing, "")
+                Case 403 : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_UserNotHaveSoftwareLock, Nothing, "")
+                Case 404 : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_UserNameIsWrong, Nothing, "")
+                Case Else : myMsg.MyErrorMsgBox(My.Resources.SoftwareLock_ExceptionError500, Nothing, "")
+            End Select
+        Catch ex As Exception
+            mymsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod(), ""))
+        Finally
+            Loading.Close(sh)
+        End Try
+    End Sub
+
     Private Sub DeActiveSoftwareLockBtn_Click(sender As Object, e As EventArgs) Handles DeActiveSoftwareLockBtn.Click
         Dim sh = Loading.Show(Me)
         Try

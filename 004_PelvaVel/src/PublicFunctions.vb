@@ -16,7 +16,8 @@ Module PublicFunctions
         EmailErrMsg &= vbCrLf & "App Version: " & My.Application.Info.Version.ToString
         EmailErrMsg &= vbCrLf & "Exe Path: " & Application.ExecutablePath
         ' Identifying names and the number are swapped out before the text goes into the e-mail.
-        EmailErrMsg &= vbCrLf & "ConnectionString: " & MainForm.CurrentCNN.ConnectionString().
+        ' The connection is the program's current one, which it hands to CustomCommand at start-up.
+        EmailErrMsg &= vbCrLf & "ConnectionString: " & MySqlServer.CustomCommand.R_DefaultConnection.ConnectionString().
                  Replace("elnotec", "belroro").
                  Replace("bastanuser", "belroro").
                  Replace(7943.ToString, "2000")

@@ -3,6 +3,9 @@ Namespace My
     ''' <summary>
     ''' The library's settings (My.Settings): backup file extentions and the last-resort SQL login
     ''' password, which the machine's settings file gives (it is empty until a setting names it).
+    ''' The program's own backups are "name.MBK.Bak" (plain); a zipped backup is "name.HBK.Bak".
+    ''' The restore list shows every "*.Bak" file (the case the program writes, for case-sensitive
+    ''' file systems) and tells the two apart by their last 8 characters.
     ''' </summary>
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
@@ -16,7 +19,7 @@ Namespace My
         End Property
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute(".blr")>
+         Global.System.Configuration.DefaultSettingValueAttribute(".Bak")>
         Public ReadOnly Property BackupFileExtentionPublic() As String
             Get
                 Return CType(Me("BackupFileExtentionPublic"), String)
@@ -24,7 +27,7 @@ Namespace My
         End Property
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute(".zip.blr")>
+         Global.System.Configuration.DefaultSettingValueAttribute(".HBK.Bak")>
         Public ReadOnly Property BackupFileExtentionZiped() As String
             Get
                 Return CType(Me("BackupFileExtentionZiped"), String)
@@ -32,7 +35,7 @@ Namespace My
         End Property
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute(".bak.blr")>
+         Global.System.Configuration.DefaultSettingValueAttribute(".MBK.Bak")>
         Public ReadOnly Property BackupFileExtentionUnZiped() As String
             Get
                 Return CType(Me("BackupFileExtentionUnZiped"), String)

@@ -22,7 +22,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateSplashScreen()
-            Me.SplashScreen = Global.Belroro.net.SplashScreen
+            Me.SplashScreen = Global.Belroro.net.StarterSplash
         End Sub
     End Class
 End Namespace

@@ -50,5 +50,54 @@ Namespace My
                 Me("Pelvavel_UserOfSMS_Users") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/BelroroService.svc")>
+        Public Property Pelvavel_VisitorAndroidService_BelroroService() As String
+            Get
+                Return CType(Me("Pelvavel_VisitorAndroidService_BelroroService"), String)
+            End Get
+            Set
+                Me("Pelvavel_VisitorAndroidService_BelroroService") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("6001")>
+        Public Property LockNetPort() As String
+            Get
+                Return CType(Me("LockNetPort"), String)
+            End Get
+            Set
+                Me("LockNetPort") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("5")>
+        Public Property LockNetTimeOut() As String
+            Get
+                Return CType(Me("LockNetTimeOut"), String)
+            End Get
+            Set
+                Me("LockNetTimeOut") = value
+            End Set
+        End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>
+        Friend ReadOnly Property Settings() As Global.Belroro.net.My.MySettings
+            Get
+                Return Global.Belroro.net.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

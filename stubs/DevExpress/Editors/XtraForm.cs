@@ -1,7 +1,61 @@
-// Stand-in for DevExpress (XtraEditors): a plain Windows Forms form.
+// Stand-in for DevExpress (XtraEditors): forms, user controls, the message box and global settings,
+// on plain Windows Forms.
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+using DevExpress.Utils;
+
 namespace DevExpress.XtraEditors
 {
-    public class XtraForm : System.Windows.Forms.Form
+    /// <summary>A form; Appearance sets its font and colours.</summary>
+    public class XtraForm : Form
     {
+        public XtraForm()
+        {
+            Appearance.Changed += (s, e) => Appearance.ApplyTo(this);
+            if (WindowsFormsSettings.DefaultFont != null) Font = WindowsFormsSettings.DefaultFont;
+        }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
+        public bool AllowFormSkin { get; set; } = true;
+        public string HtmlText { get => Text; set => Text = value; }
+        public object IconOptions { get; } = new object();
+    }
+
+    /// <summary>A user control; Appearance sets its font and colours.</summary>
+    public class XtraUserControl : UserControl
+    {
+        public XtraUserControl() { Appearance.Changed += (s, e) => Appearance.ApplyTo(this); }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
+    }
+
+    /// <summary>The suite's message box: the Windows Forms MessageBox.</summary>
+    public static class XtraMessageBox
+    {
+        public static DialogResult Show(string text) => MessageBox.Show(text);
+        public static DialogResult Show(string text, string caption) => MessageBox.Show(text, caption);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(text, caption, buttons);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton defaultButton) => MessageBox.Show(text, caption, buttons, icon, defaultButton);
+        public static DialogResult Show(IWin32Window owner, string text) => MessageBox.Show(owner, text);
+        public static DialogResult Show(IWin32Window owner, string text, string caption) => MessageBox.Show(owner, text, caption);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(owner, text, caption, buttons);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(owner, text, caption, buttons, icon);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton defaultButton) => MessageBox.Show(owner, text, caption, buttons, icon, defaultButton);
+    }
+
+    /// <summary>Settings for every control of the suite.</summary>
+    public static class WindowsFormsSettings
+    {
+        /// <summary>The font new forms of the suite start with.</summary>
+        public static Font DefaultFont { get; set; }
+        public static Font DefaultMenuFont { get; set; }
+        public static bool GDIPlusPaint { get; private set; }
+        /// <summary>Painting here is always done by GDI+ (Windows Forms on Mono).</summary>
+        public static void ForceGDIPlusPaint() => GDIPlusPaint = true;
+        public static void EnableFormSkins() { }
+        public static DefaultBoolean AllowRoundedWindowCorners { get; set; }
     }
 }

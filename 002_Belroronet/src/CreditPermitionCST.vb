@@ -1,0 +1,5 @@
+Public Enum CreditPermitionCST
+    AskPerMit
+    AlwaysPermit
+    NeverPermit
+End Enum

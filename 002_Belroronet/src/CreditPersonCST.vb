@@ -1,0 +1,5 @@
+Public Enum CreditPersonCST
+    AskPerMit
+    AlwaysPermit
+    NeverPermit
+End Enum

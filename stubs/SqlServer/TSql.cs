@@ -1,0 +1,173 @@
+// Stands in for SQL Server's T-SQL dialect: turns the program's statements into PostgreSQL ones
+// in the mechanical ways its own SQL needs (TOP, ISNULL, GETDATE, LEN, [brackets], N'..', dbo.,
+// DELETE without FROM, statements without ';', IF [NOT] EXISTS (...) statement).
+using System;
+using System.Collections.Generic;
+using System.Text;
+using System.Text.RegularExpressions;
+
+namespace SqlServer
+{
+    static class TSql
+    {
+        enum K { Word, Str, QIdent, Num, Sym, Space, Param }
+        struct Tok { public K Kind; public string Text; public Tok(K k, string t) { Kind = k; Text = t; } }
+
+        static List<Tok> Lex(string s)
+        {
+            var r = new List<Tok>(); int i = 0;
+            while (i < s.Length)
+            {
+                char c = s[i]; int st = i;
+                if (char.IsWhiteSpace(c)) { while (i < s.Length && char.IsWhiteSpace(s[i])) i++; r.Add(new Tok(K.Space, s.Substring(st, i - st))); }
+                else if (c == '-' && i + 1 < s.Length && s[i + 1] == '-') { while (i < s.Length && s[i] != '\n') i++; r.Add(new Tok(K.Space, " ")); }
+                else if (c == '/' && i + 1 < s.Length && s[i + 1] == '*') { int e = s.IndexOf("*/", i + 2); i = e < 0 ? s.Length : e + 2; r.Add(new Tok(K.Space, " ")); }
+                else if (c == '\'' || ((c == 'N' || c == 'n') && i + 1 < s.Length && s[i + 1] == '\''))
+                {
+                    if (c != '\'') i++;
+                    i++;
+                    while (i < s.Length) { if (s[i] == '\'') { if (i + 1 < s.Length && s[i + 1] == '\'') i += 2; else { i++; break; } } else i++; }
+                    string body = s.Substring(st, i - st); if (body[0] != '\'') body = body.Substring(1);
+                    r.Add(new Tok(K.Str, body));
+                }
+                else if (c == '[') { int e = s.IndexOf(']', i); if (e < 0) e = s.Length - 1; r.Add(new Tok(K.QIdent, s.Substring(i + 1, e - i - 1))); i = e + 1; }
+                else if (c == '"') { int e = s.IndexOf('"', i + 1); if (e < 0) e = s.Length - 1; r.Add(new Tok(K.QIdent, s.Substring(i + 1, e - i - 1))); i = e + 1; }
+                else if (c == '@') { i++; while (i < s.Length && (char.IsLetterOrDigit(s[i]) || s[i] == '_' || s[i] == '@')) i++; r.Add(new Tok(K.Param, s.Substring(st, i - st))); }
+                else if (char.IsLetter(c) || c == '_' || c == '#') { while (i < s.Length && (char.IsLetterOrDigit(s[i]) || s[i] == '_' || s[i] == '$' || s[i] == '#')) i++; r.Add(new Tok(K.Word, s.Substring(st, i - st))); }
+                else if (char.IsDigit(c)) { while (i < s.Length && (char.IsLetterOrDigit(s[i]) || s[i] == '.')) i++; r.Add(new Tok(K.Num, s.Substring(st, i - st))); }
+                else { i++; r.Add(new Tok(K.Sym, c.ToString())); }
+            }
+            return r;
+        }
+
+        static bool Is(Tok t, string w) => t.Kind == K.Word && t.Text.Equals(w, StringComparison.OrdinalIgnoreCase);
+
+        /// <summary>PostgreSQL text of a T-SQL batch.</summary>
+        public static string Translate(string sql)
+        {
+            var toks = Lex(sql);
+            // Drop the "dbo." owner prefix.
+            for (int i = 0; i + 1 < toks.Count; i++)
+                if ((Is(toks[i], "dbo") || (toks[i].Kind == K.QIdent && toks[i].Text.Equals("dbo", StringComparison.OrdinalIgnoreCase))) && toks[i + 1].Text == ".")
+                { toks.RemoveAt(i); toks.RemoveAt(i); i--; }
+
+            var sb = new StringBuilder();
+            var sig = new List<Tok>();          // significant tokens written so far in this statement
+            var limits = new Dictionary<int, string>();   // paren depth -> pending LIMIT
+            int depth = 0;
+            bool pendingIfExists = false; int ifDepth = -1;
+
+            Action<int> flushLimit = d => { if (limits.TryGetValue(d, out var n)) { sb.Append(" LIMIT ").Append(n); limits.Remove(d); } };
+            Action endStatement = () =>
+            {
+                flushLimit(0);
+                if (pendingIfExists) { sb.Append("; END IF; END $IF$"); pendingIfExists = false; }
+            };
+
+            for (int i = 0; i < toks.Count; i++)
+            {
+                var t = toks[i];
+                if (t.Kind == K.Space) { sb.Append(t.Text); continue; }
+                Tok prev = sig.Count > 0 ? sig[sig.Count - 1] : new Tok(K.Space, "");
+                Func<int, Tok> next = k => { int j = i; int c = 0; while (++j < toks.Count) { if (toks[j].Kind == K.Space) continue; if (++c == k) return toks[j]; } return new Tok(K.Space, ""); };
+
+                if (t.Kind == K.Sym && t.Text == ";" && depth == 0) { endStatement(); sb.Append(';'); sig.Clear(); continue; }
+
+                // A new statement that follows another without ';'.
+                if (depth == 0 && sig.Count > 0 && prev.Text != "(" && (Is(t, "update") || Is(t, "insert") || Is(t, "delete"))
+                    && !(pendingIfExists && prev.Text == "then"))
+                { endStatement(); sb.Append(';'); sig.Clear(); }
+
+                if (Is(t, "if") && sig.Count == 0)
+                {
+                    // IF [NOT] EXISTS (query) statement  ->  DO block
+                    sb.Append("DO $IF$ BEGIN IF ");
+                    pendingIfExists = true; ifDepth = -1;
+                    sig.Add(t); continue;
+                }
+                if (pendingIfExists && ifDepth == -1 && Is(t, "exists")) { sb.Append("EXISTS"); ifDepth = depth; sig.Add(t); continue; }
+                if (t.Kind == K.Sym && t.Text == "(") { depth++; sb.Append('('); sig.Add(t); continue; }
+                if (t.Kind == K.Sym && t.Text == ")")
+                {
+                    flushLimit(depth);
+                    depth--; sb.Append(')'); sig.Add(t);
+                    if (pendingIfExists && ifDepth == depth) { sb.Append(" THEN "); ifDepth = -2; sig.Clear(); sig.Add(new Tok(K.Sym, "then")); }
+                    continue;
+                }
+
+                switch (t.Kind)
+                {
+                    case K.Str: sb.Append(t.Text); break;
+                    case K.QIdent: sb.Append('"').Append(t.Text.ToLowerInvariant().Replace("\"", "")).Append('"'); break;
+                    case K.Param:
+                        if (t.Text.Equals("@@identity", StringComparison.OrdinalIgnoreCase)) sb.Append("lastval()");
+                        else sb.Append(t.Text);
+                        break;
+                    case K.Word:
+                        if (Is(t, "top") && (Is(prev, "select") || Is(prev, "distinct")))
+                        {
+                            var n1 = next(1); string count; int skip;
+                            if (n1.Text == "(") { count = next(2).Text; skip = 3; }
+                            else { count = n1.Text; skip = 1; }
+                            // skip the count tokens
+                            int c = 0; while (c < skip) { i++; if (toks[i].Kind != K.Space) c++; }
+                            limits[depth] = count;
+                            continue;
+                        }
+                        if (Is(t, "isnull") && next(1).Text == "(") { sb.Append("COALESCE"); break; }
+                        if (Is(t, "len") && next(1).Text == "(") { sb.Append("LENGTH"); break; }
+                        if ((Is(t, "getdate") || Is(t, "sysdatetime")) && next(1).Text == "(" && next(2).Text == ")")
+                        { sb.Append("LOCALTIMESTAMP(3)"); int c = 0; while (c < 2) { i++; if (toks[i].Kind != K.Space) c++; } sig.Add(t); continue; }
+                        if (Is(t, "newid") && next(1).Text == "(") { sb.Append("gen_random_uuid"); break; }
+                        sb.Append(t.Text);
+                        if (Is(t, "delete") && !Is(next(1), "from")) sb.Append(" FROM");
+                        break;
+                    default: sb.Append(t.Text); break;
+                }
+                sig.Add(t);
+            }
+            endStatement();
+            return sb.ToString();
+        }
+
+        static readonly Regex SetOption = new Regex(@"^\s*SET\s+(FMTONLY|NO_BROWSETABLE|NOCOUNT|ANSI_\w+|ARITHABORT|TEXTSIZE|QUOTED_IDENTIFIER|CONCAT_NULL_YIELDS_NULL|DATEFORMAT|XACT_ABORT|IMPLICIT_TRANSACTIONS|TRANSACTION\s+ISOLATION\s+LEVEL)\s+([\w ]+?|-?\d+)\s*(;|$)",
+            RegexOptions.IgnoreCase);
+
+        /// <summary>Takes leading SET option statements off a batch, reporting FMTONLY and NO_BROWSETABLE.</summary>
+        public static string StripSetOptions(string sql, Action<string, bool> option)
+        {
+            while (true)
+            {
+                var m = SetOption.Match(sql);
+                if (!m.Success) break;
+                option(m.Groups[1].Value.ToUpperInvariant(), m.Groups[2].Value.Trim().Equals("ON", StringComparison.OrdinalIgnoreCase));
+                sql = sql.Substring(m.Length);
+            }
+            return sql;
+        }
+
+        static readonly Regex TrailingSet = new Regex(@"\s*;?\s*SET\s+(FMTONLY|NO_BROWSETABLE)\s+(ON|OFF)\s*;?\s*$", RegexOptions.IgnoreCase);
+
+        /// <summary>Takes trailing SET FMTONLY/NO_BROWSETABLE statements off a batch.</summary>
+        public static string StripTrailingSets(string sql, List<KeyValuePair<string, bool>> after)
+        {
+            while (true)
+            {
+                var m = TrailingSet.Match(sql);
+                if (!m.Success) break;
+                after.Insert(0, new KeyValuePair<string, bool>(m.Groups[1].Value.ToUpperInvariant(), m.Groups[2].Value.Equals("ON", StringComparison.OrdinalIgnoreCase)));
+                sql = sql.Substring(0, m.Index);
+            }
+            return sql;
+        }
+
+        /// <summary>A procedure name as PostgreSQL keeps it: no brackets, no owner, lower case.</summary>
+        public static string ProcName(string name)
+        {
+            name = name.Trim();
+            var parts = name.Split('.');
+            name = parts[parts.Length - 1].Trim().Trim('[', ']', '"');
+            return name.ToLowerInvariant();
+        }
+    }
+}

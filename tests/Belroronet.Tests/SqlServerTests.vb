@@ -1,0 +1,102 @@
+Imports System.Data.SqlClient
+Imports PelvaVel
+Imports PelvaVel.MySqlServer
+
+''' <summary>
+''' The database through the program's own CustomCommand and MySetting, on the connection that
+''' LocalSetting.inf names (the SQL Server stand-in in front of PostgreSQL, started by tools/services.sh).
+''' </summary>
+Public Class SqlServerTests
+
+    Public Sub New()
+        CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
+    End Sub
+
+    <Fact>
+    Public Sub SavedSettingIsReadBack()
+        Dim Key As String = "Test.Setting" & Guid.NewGuid.ToString("N")
+        MySetting.SqlSaveSetting(Key, "1405/01/01", MySetting.SettingType.LongTerm)
+        ' Another type of user id 0 is not in the cache under this key, so it is read from the database.
+        Assert.Equal("1405/01/01", MySetting.SqlGetSetting(Key, "", MySetting.SettingType.Value))
+    End Sub
+
+    <Fact>
+    Public Sub MissingSettingGivesTheDefault()
+        Assert.Equal("none", MySetting.SqlGetSetting("Test.Missing" & Guid.NewGuid.ToString("N"), "none", MySetting.SettingType.Value))
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseDateComesBackAsOutputParameter()
+        Using Cmd As New CustomCommand("[STPGetDBDate]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+            Cmd.Parameter("@DBDate", New Date, ParameterDirection.Output)
+            Cmd.Execute(False)
+            Dim DBDate As Date = Cmd.Parameter("@DBDate")
+            Assert.InRange(DBDate, Now.AddMinutes(-5), Now.AddMinutes(5))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReturnValueIsTheLastUsedGroupCode()
+        Dim Last As Integer
+        Using Cmd As New CustomCommand("select max(AccountSysCode0) as Code0 from CodeMNGUPTbl", Nothing, CommandType.Text)
+            Assert.True(Cmd.Read)
+            Last = Cmd.Field("Code0", 0)
+        End Using
+        Using Cmd As New CustomCommand("[STPLastUsedCode0]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+            Cmd.Parameter("RV", 0, ParameterDirection.ReturnValue)
+            Cmd.Execute(False)
+            Assert.Equal(Last, CInt(Cmd.Parameter("RV")))
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(6, 1)>
+    <InlineData(-1, 0)>
+    Public Sub ReturnValueTellsWhetherAGroupHoldsAccounts(Code0 As Integer, Expected As Integer)
+        Using Cmd As New CustomCommand("[STPHasUpAccountChild]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+            Cmd.Parameters("@Code0", Code0)
+            Cmd.Parameter("RV", False, ParameterDirection.ReturnValue)
+            Cmd.Execute(False)
+            Assert.Equal(Expected, CInt(Cmd.Parameter("RV")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TableValuedParameterReachesTheProcedure()
+        Dim Ids(1) As Integer
+        For I As Integer = 0 To 1
+            Using Cmd As New CustomCommand("insert into ChangeDocDetailTbl (Fk_AccountSyscode) values (@Account)", Nothing, CommandType.Text)
+                Cmd.Parameters("@Account", 1)
+                Cmd.Execute()
+            End Using
+            Using Cmd As New CustomCommand("select max(Syscode) as Id from ChangeDocDetailTbl", Nothing, CommandType.Text)
+                Ids(I) = Cmd.ExecuteScalar
+            End Using
+        Next
+        Dim Input As New DataTable
+        Input.Columns.Add("Id", GetType(Integer))
+        Input.Rows.Add(Ids(0))
+        Using Cmd As New CustomCommand("[STPUpdatePersonDocRowIsupdate]", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@Input", Input)
+            Cmd.Execute(False)
+        End Using
+        Using Cmd As New CustomCommand("select Syscode, IsUpDated from ChangeDocDetailTbl where Syscode in (@First, @Second) order by Syscode", Nothing, CommandType.Text)
+            Cmd.Parameters("@First", Ids(0), "@Second", Ids(1))
+            Dim DT As DataTable = Cmd.Fill
+            Assert.Equal(2, DT.Rows.Count)
+            Assert.True(CBool(DT.Rows(0)("IsUpDated")))
+            Assert.False(CBool(DT.Rows(1)("IsUpDated")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ForeignKeyErrorReachesTheCaller()
+        ' Group 6 (received cheques) holds an account, so it cannot be deleted.
+        Using Cmd As New CustomCommand("delete CodeMNGUPTbl where AccountSysCode0 = @Code0", Nothing, CommandType.Text)
+            Cmd.Parameters("@Code0", 6)
+            Dim Ex As SqlException = Assert.Throws(Of SqlException)(Sub() Cmd.Execute())
+            Assert.Equal(547, Ex.Number)
+            Assert.StartsWith("The DELETE statement conflicted with the REFERENCE constraint", Ex.Message)
+        End Using
+    End Sub
+End Class
