@@ -52,20 +52,24 @@ dotnet build stubs/SqlServer/SqlServer.csproj -nologo -v:q -p:BaseIntermediateOu
 built=stubs/SqlServer/bin/services/Debug/net48
 run=$root/obj/sqlserver
 pidfile=$run.pid
-if [ -f "$pidfile" ] && kill -0 "$(cat "$pidfile")" 2>/dev/null; then
+# Running: the process the pid file names is this stand-in (a pid left from an ended session may be another's).
+running() { [ -f "$pidfile" ] && grep -q SqlServer.exe "/proc/$(cat "$pidfile")/cmdline" 2>/dev/null; }
+if running; then
   if ! diff -q "$built/SqlServer.exe" "$run/SqlServer.exe" >/dev/null 2>&1 || [ -n "$(find 002_Belroronet/Database -newer "$pidfile")" ]; then
-    kill "$(cat "$pidfile")"; sleep 1; rm -f "$pidfile"
+    pid=$(cat "$pidfile"); kill "$pid"
+    for _ in $(seq 1 50); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
+    rm -f "$pidfile"
   fi
 fi
-if ! { [ -f "$pidfile" ] && kill -0 "$(cat "$pidfile")" 2>/dev/null; }; then
+if ! running; then
   rm -rf "$run"; mkdir -p "$run"; cp "$built"/* "$run"/
   SQLSTUB_USER="$BELRORO_SQL_USER" SQLSTUB_PASSWORD="$BELRORO_SQL_PASSWORD" SQLSTUB_DATABASE="$BELRORO_SQL_DATABASE" \
   SQLSTUB_POSTGRES="Host=127.0.0.1;Port=$BELRORO_PGPORT;Username=postgres;Pooling=false" \
   SQLSTUB_SCHEMA="$root/002_Belroronet/Database" SQLSTUB_DATA="$data" SQLSTUB_PGBIN="$pgbin" SQLSTUB_TRACE="${SQLSTUB_TRACE:-0}" \
     setsid nohup mono "$run/SqlServer.exe" >"$run.log" 2>&1 </dev/null &
   echo $! >"$pidfile"
-  for _ in $(seq 1 50); do (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
-  (echo >/dev/tcp/127.0.0.1/1433) 2>/dev/null || { cat "$run.log" >&2; exit 1; }
+  for _ in $(seq 1 50); do grep -q listening "$run.log" 2>/dev/null && break; kill -0 "$(cat "$pidfile")" 2>/dev/null || break; sleep 0.2; done
+  running && grep -q listening "$run.log" || { cat "$run.log" >&2; exit 1; }
 fi
 
 # The program's connection setting, beside the program and the tests.

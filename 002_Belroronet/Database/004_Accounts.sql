@@ -1,5 +1,6 @@
 -- The chart of accounts a new database starts with, and the account settings start-up requires
--- (AppVar.SetAccounts). Account groups (CodeMNGUPTbl, AccountCls.CSTAcountCode0) hold the
+-- (AppVar.SetAccounts). Account groups (CodeMNGUPTbl, AccountCls.CSTAcountCode0: 1 persons, 3 costs,
+-- 4 banks and 5 cash as ChartsProvider and DataProvider query them) hold the
 -- accounts (CodeMNGDWNTbl, AccountCls.AccountCode); the ledger (Accounts) holds the main (Type 1)
 -- and the moein (Type 2) accounts, whose AccountId is their Code. The eleven accounts that the
 -- /firsttime switch makes (DataBaseSetting.CreateAccounts) are left to it.
@@ -48,17 +49,17 @@ CREATE TABLE IF NOT EXISTS Accounts (
 
 INSERT INTO CodeMNGUPTbl (AccountSysCode0, Title) VALUES
     (1, 'اشخاص'),
-    (2, 'صندوق'),
-    (3, 'بانک'),
-    (4, 'هزینه ها'),
-    (5, 'کالا'),
+    (2, 'کالا'),
+    (3, 'هزینه ها'),
+    (4, 'بانک'),
+    (5, 'صندوق'),
     (6, 'اسناد دریافتنی'),
-    (7, 'فروش'),
-    (8, 'خرید'),
-    (9, 'برگشت از خرید'),
-    (10, 'برگشت از فروش'),
-    (11, 'اسناد پرداختنی'),
-    (12, 'اقساط دریافتنی'),
+    (7, 'اسناد پرداختنی'),
+    (8, 'اقساط دریافتنی'),
+    (9, 'فروش'),
+    (10, 'خرید'),
+    (11, 'برگشت از فروش'),
+    (12, 'برگشت از خرید'),
     (13, 'جاری شرکا'),
     (14, 'درآمدها'),
     (15, 'سایر')
@@ -127,15 +128,15 @@ INSERT INTO CodeMNGDWNTbl (AccountSysCode, FK_AccountSysCode0, Title) VALUES
     (6, 14, 'تخفیفات فروش'),
     (7, 15, 'تخفیفات خرید'),
     (8, 13, 'خلاصه سود و زیان'),
-    (9, 5, 'موجودی کالا'),
+    (9, 2, 'موجودی کالا'),
     (10, 14, 'درآمد فروش خدمات'),
     (11, 14, 'درآمد برگشت از خرید خدمات'),
     (12, 14, 'اضافات کالا'),
     (13, 14, 'درآمد حمل کالا'),
     (14, 14, 'درآمد افزایش نرخ ارز'),
-    (15, 4, 'کسورات کالا'),
-    (16, 4, 'هزینه افزایش نرخ ارز'),
-    (17, 4, 'کارمزد بانکی'),
+    (15, 3, 'کسورات کالا'),
+    (16, 3, 'هزینه افزایش نرخ ارز'),
+    (17, 3, 'کارمزد بانکی'),
     (18, 13, 'سود و زیان انباشته')
 ON CONFLICT (AccountSysCode) DO NOTHING;
 
@@ -205,3 +206,96 @@ INSERT INTO DataBaseSetting (UserId, KeyName, KeyValue) VALUES
     (0, lower('Program.ProfitAndLossSaveAccountCode'), '18'),
     (0, lower('Program.OtherTafsilGroupCode'), '15')
 ON CONFLICT (UserId, KeyName) DO NOTHING;
+
+-- Cost (expense) accounts (CostAccount): their record beside the account, in up to two groups.
+CREATE TABLE IF NOT EXISTS CostGroup1Tbl (
+    ID    serial       PRIMARY KEY,
+    Title varchar(200) NOT NULL
+);
+CREATE TABLE IF NOT EXISTS CostGroup2Tbl (
+    ID    serial       PRIMARY KEY,
+    Title varchar(200) NOT NULL
+);
+CREATE TABLE IF NOT EXISTS CostTbl (
+    FK_AccountSysCode integer       PRIMARY KEY REFERENCES CodeMNGDWNTbl (AccountSysCode) ON DELETE CASCADE,
+    GroupId1          integer       NOT NULL DEFAULT 0,
+    GroupId2          integer       NOT NULL DEFAULT 0,
+    Comment           varchar(4000) NOT NULL DEFAULT ''
+);
+
+CREATE OR REPLACE FUNCTION STPCreateCost(AccountCode integer, GroupId1 integer, GroupId2 integer, Comment varchar) RETURNS void AS $$
+    INSERT INTO CostTbl (FK_AccountSysCode, GroupId1, GroupId2, Comment) VALUES ($1, coalesce($2, 0), coalesce($3, 0), coalesce($4, ''))
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION STPEditCost(AccountCode integer, GroupId1 integer, GroupId2 integer, Comment varchar) RETURNS void AS $$
+    INSERT INTO CostTbl (FK_AccountSysCode, GroupId1, GroupId2, Comment) VALUES ($1, coalesce($2, 0), coalesce($3, 0), coalesce($4, ''))
+    ON CONFLICT (FK_AccountSysCode) DO UPDATE SET GroupId1 = excluded.GroupId1, GroupId2 = excluded.GroupId2, Comment = excluded.Comment
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION STPGetCost(AccountCode integer)
+RETURNS TABLE (FK_AccountSysCode integer, Comment varchar, GroupId1 integer, GroupName1 varchar, GroupId2 integer, GroupName2 varchar) AS $$
+    SELECT c.FK_AccountSysCode, c.Comment, c.GroupId1, coalesce(g1.Title, ''), c.GroupId2, coalesce(g2.Title, '')
+    FROM CostTbl c LEFT JOIN CostGroup1Tbl g1 ON g1.ID = c.GroupId1 LEFT JOIN CostGroup2Tbl g2 ON g2.ID = c.GroupId2
+    WHERE c.FK_AccountSysCode = $1
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION StpListCostGroup1() RETURNS SETOF CostGroup1Tbl AS $$
+    SELECT * FROM CostGroup1Tbl ORDER BY Title
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION StpListCostGroup2() RETURNS SETOF CostGroup2Tbl AS $$
+    SELECT * FROM CostGroup2Tbl ORDER BY Title
+$$ LANGUAGE sql;
+
+-- The chart of accounts tree (LeadAccountsCls, LeadAccountsTree, AddLeadAccountFrm): main (1),
+-- moein (2) and detail (3) accounts; a detail account is tied to an account of CodeMNGDWNTbl.
+CREATE OR REPLACE VIEW VW_LeadAccountsTreeList AS
+    SELECT a.AccountId, a.ParentAccountRef, a.Type, t.Title AS TypeTitle, a.Code::varchar AS Code, a.Title,
+           a.IsActive, a.lock AS Lock, a.Balance, a.SecurLevel, a.SecurLevel::varchar AS SecurLevelTitle,
+           a.Has_MNGDWN, coalesce(a.Fk_AccoutnSysCode, 0) AS Fk_AccoutnSysCode,
+           coalesce(a.Fk_AccoutnSysCode0, 0) AS Fk_AccoutnSysCode0, coalesce(a.Fk_AccoutnSysCode0, 0) AS AccountSysCode0,
+           a.IsTemp
+    FROM Accounts a JOIN AccountType t ON t.ID = a.Type;
+
+CREATE OR REPLACE FUNCTION StpGetLeadAccount(AccountId integer) RETURNS SETOF VW_LeadAccountsTreeList AS $$
+    SELECT * FROM VW_LeadAccountsTreeList v WHERE v.AccountId = $1
+$$ LANGUAGE sql;
+
+-- The accounts from type Level down that the security level UserSecurityLevel may see.
+CREATE OR REPLACE FUNCTION STPGetLeadAccountTreeList(Level integer, UserSecurityLevel integer) RETURNS SETOF VW_LeadAccountsTreeList AS $$
+    SELECT * FROM VW_LeadAccountsTreeList v WHERE v.Type >= $1 AND v.SecurLevel <= coalesce($2, 0) ORDER BY v.Code, v.AccountId
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION STPListMoeinAccounts(UserSecurityLevel integer) RETURNS SETOF VW_LeadAccountsTreeList AS $$
+    SELECT * FROM VW_LeadAccountsTreeList v WHERE v.Type = 2 AND v.SecurLevel <= coalesce($1, 0) ORDER BY v.Code
+$$ LANGUAGE sql;
+
+-- The moein accounts under the main account Level0ID.
+CREATE OR REPLACE FUNCTION STPListMoeinAccountsByIdLevel0(Level0ID integer) RETURNS SETOF VW_LeadAccountsTreeList AS $$
+    SELECT * FROM VW_LeadAccountsTreeList v WHERE v.Type = 2 AND v.ParentAccountRef = $1 ORDER BY v.Code
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION STPListMoeinAccountsByIdLevel0_NotLock(Level0ID integer) RETURNS SETOF VW_LeadAccountsTreeList AS $$
+    SELECT * FROM VW_LeadAccountsTreeList v WHERE v.Type = 2 AND v.ParentAccountRef = $1 AND NOT v.Lock ORDER BY v.Code
+$$ LANGUAGE sql;
+
+-- RETURN: the new account's AccountId.
+CREATE OR REPLACE FUNCTION STPCreateLeadAccount(AccountId integer, ParentAccountRef integer, Type integer, Code varchar,
+    Title varchar, IsActive boolean, Lock boolean, Balance numeric, SecurLevel integer, Has_MNGDWN boolean,
+    Fk_AccoutnSysCode integer, Fk_AccoutnSysCode0 integer, IsTemp boolean) RETURNS integer AS $$
+    INSERT INTO Accounts (ParentAccountRef, Type, Code, Title, IsActive, lock, Balance, SecurLevel, Has_MNGDWN,
+                          Fk_AccoutnSysCode, Fk_AccoutnSysCode0, IsTemp)
+    VALUES (coalesce($2, 0), coalesce($3, 3), $4::integer, $5, coalesce($6, true), coalesce($7, false), coalesce($8, 0),
+            coalesce($9, 0), coalesce($10, false), nullif($11, 0), nullif($12, 0), coalesce($13, false))
+    RETURNING AccountId
+$$ LANGUAGE sql;
+
+CREATE OR REPLACE FUNCTION STPEditLeadAccount(AccountId integer, ParentAccountRef integer, Type integer, Code varchar,
+    Title varchar, IsActive boolean, Lock boolean, Balance numeric, SecurLevel integer, Has_MNGDWN boolean,
+    Fk_AccoutnSysCode integer, Fk_AccoutnSysCode0 integer, IsTemp boolean) RETURNS void AS $$
+    UPDATE Accounts SET ParentAccountRef = coalesce($2, 0), Type = coalesce($3, 3), Code = $4::integer, Title = $5,
+           IsActive = coalesce($6, true), lock = coalesce($7, false), Balance = coalesce($8, 0), SecurLevel = coalesce($9, 0),
+           Has_MNGDWN = coalesce($10, false), Fk_AccoutnSysCode = nullif($11, 0), Fk_AccoutnSysCode0 = nullif($12, 0),
+           IsTemp = coalesce($13, false)
+    WHERE Accounts.AccountId = $1
+$$ LANGUAGE sql;

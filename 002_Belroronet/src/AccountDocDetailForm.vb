@@ -152,7 +152,7 @@ Public Class AccountDocDetailForm
             End If
 
         End If
-        If Program.SaveFormOnExit Then SaveFormSetting()
+        If ProgramSetting.Program.SaveFormOnExit Then SaveFormSetting()
     End Sub
     Private Sub LoadFormSetting()
         Try

@@ -77,7 +77,7 @@ Public Class AddGoodToTempGroupForm
                 GetList()
             End If
         Catch ex As Exception
-            MyErrorMsgBox(ex, err:=EmailErrMsg(ex, GetCurrentMethod))
+            MyErrorMsgBox(ex, email:=EmailErrMsg(ex, GetCurrentMethod))
         Finally
             Loading.Close(ovs)
         End Try
@@ -102,7 +102,7 @@ Public Class AddGoodToTempGroupForm
                 GetList()
             End If
         Catch ex As Exception
-            MyErrorMsgBox(ex, err:=EmailErrMsg(ex, GetCurrentMethod))
+            MyErrorMsgBox(ex, email:=EmailErrMsg(ex, GetCurrentMethod))
         Finally
             Loading.Close(ovs)
         End Try

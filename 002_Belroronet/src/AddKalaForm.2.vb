@@ -17,7 +17,7 @@ Partial Public Class AddKalaForm
     ''' </summary>
     ReadOnly Property CmdClose As SimpleButton
         Get
-            Return UserBar.Items("CMDClose")
+            Return CancelBtn
         End Get
     End Property
     WithEvents ColorAU As New AutoUpdateTable

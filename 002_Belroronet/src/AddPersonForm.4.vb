@@ -511,6 +511,24 @@ Partial Public Class AddPersonForm
         PelvaVel.myTools.VisualTools.NextFocus(Me, SabtBtn)
 
     End Sub
+    Private Sub ContactAU_Beforeupdate(ByRef DT As DataTable) Handles ContactAU.Beforeupdate
+        DT = DirectCast(BranchGrid.DataSource, DataTable)
+    End Sub
+    Private Sub CreditAU_Beforeupdate(ByRef DT As DataTable) Handles CreditAU.Beforeupdate
+        DT = DirectCast(CreditsGrid.DataSource, DataTable)
+    End Sub
+
+    Private Sub BranchView_KeyUp(sender As Object, e As KeyEventArgs) Handles BranchView.KeyUp, CreditsView.KeyUp
+        ' Delete removes the focused branch or credit row; the list is saved with the person.
+        If e.KeyCode = Keys.Delete Then
+            Try
+                sender.DeleteRow(sender.FocusedRowHandle)
+                sender.GridControl.RefreshDataSource()
+            Catch ex As Exception
+
+            End Try
+        End If
+    End Sub
 #End Region
 
 End Class

@@ -225,8 +225,8 @@ Partial Public Class AllProgramSettingForm
     If AppVar.LockInfo.CheckFeature(LockCls.Feature.Tarazoo) Then
       ProgramSetting.Invoice.BarcodeMode = GetBarcodeMode()
       ProgramSetting.Invoice.TarazooBarcodeCodeType =
-        CType(CInt(IIf(TarazooUseSystemCodeOPT.Checked, CInt(ProgramSetting.Invoice.TarazooCodeType.SystemCode),
-                   CInt(ProgramSetting.Invoice.TarazooCodeType.Name))), ProgramSetting.Invoice.TarazooCodeType)
+        CType(CInt(IIf(TarazooUseSystemCodeOPT.Checked, CInt(ProgramSetting.Invoice.TarazooCodeType.CodeSystem),
+                   CInt(ProgramSetting.Invoice.TarazooCodeType.Barcode))), ProgramSetting.Invoice.TarazooCodeType)
     End If
 
     ProgramSetting.Invoice.SaresidEndDay = CInt(FactorSaresidDayBox.EditValue)
@@ -343,6 +343,7 @@ Partial Public Class AllProgramSettingForm
 
   End Sub
 
+#If False Then ' repeat of AllProgramSettingForm.7.vb's UserGridObject, whose properties the grid binds
   ''' <summary>
   ''' This is a value type, so the For Each in SaveUserCash reads unboxed copies. UserName and
   ''' UserID are read-only views of the held user.
@@ -365,4 +366,5 @@ Partial Public Class AllProgramSettingForm
     Public User As UsermanagerCls.Users
     Public CashAcc As Integer
   End Structure
+#End If
 End Class

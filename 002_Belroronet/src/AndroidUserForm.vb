@@ -6,6 +6,7 @@ Imports PelvaVel.ConstAndTypes
 Imports PelvaVel.myTools
 Imports System.Security.Cryptography
 Imports PelvaVel.Licensing
+Imports Belroro.net.UsermanagerCls
 
 Public Class AndroidUserForm
     Public CurrentUser As Users
@@ -168,7 +169,7 @@ Public Class AndroidUserForm
             Next
         End With
 
-        Dim Tbl = VisitorsList(False)
+        Dim Tbl = InvoiceCls.VisitorsList(False)
         If Tbl.Rows.Count Then
             VisitorCMB.Properties.DataSource = Tbl
 

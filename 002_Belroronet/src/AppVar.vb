@@ -1,7 +1,7 @@
 Option Compare Text
 
 Imports System.Globalization
-Imports AccountCls
+Imports Belroro.net.AccountCls
 Imports PelvaVel
 Imports PelvaVel.LocalSets
 Imports PelvaVel.MySetting

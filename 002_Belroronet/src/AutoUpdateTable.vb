@@ -265,9 +265,9 @@ Public Class AutoUpdateTable
                 With GCol
                     .OptionsColumn.AllowFocus = True
                     .OptionsColumn.AllowEdit = True
-                    .AppearanceHeader.Font = New Drawing.Font(.AppearanceHeader.Font, Drawing.FontStyle.Bold Or Drawing.FontStyle.Italic)
+                    .AppearanceHeader.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold Or FontStyle.Italic)
                     ' The cell font is built from the header font, in italic only.
-                    .AppearanceCell.Font = New Drawing.Font(.AppearanceHeader.Font, Drawing.FontStyle.Italic)
+                    .AppearanceCell.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Italic)
                     .AppearanceCell.ForeColor = ProgramSetting.Appearance.EditableGridForColor
                     .AppearanceCell.BackColor = ProgramSetting.Appearance.EditableGridBackColor
                 End With
@@ -278,8 +278,8 @@ Public Class AutoUpdateTable
                     With GCol
                         .OptionsColumn.AllowFocus = True
                         .OptionsColumn.AllowEdit = True
-                        .AppearanceHeader.Font = New Drawing.Font(.AppearanceHeader.Font, Drawing.FontStyle.Bold Or Drawing.FontStyle.Italic)
-                        .AppearanceCell.Font = New Drawing.Font(.AppearanceHeader.Font, Drawing.FontStyle.Italic)
+                        .AppearanceHeader.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold Or FontStyle.Italic)
+                        .AppearanceCell.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Italic)
                         .AppearanceCell.ForeColor = ProgramSetting.Appearance.EditableGridForColor
                         .AppearanceCell.BackColor = ProgramSetting.Appearance.EditableGridBackColor
                     End With

@@ -1,6 +1,5 @@
 Option Compare Text
 Imports System.ComponentModel
-Imports Belroro.net.DocControl
 Imports PelvaVel
 Imports PelvaVel.myTools
 Imports DevExpress.XtraBars.Docking2010
@@ -49,11 +48,11 @@ Public Class BankDocRowCTRL
         End Set
     End Property
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return BanksNameCMB.Text
     End Function
 
-    Public Sub SaveValues()
+    Public Sub SaveValues() Implements DocControl.SaveValues
         With CType(_DocumentRow, BankDocRow)
             .AccountCode = AccountCode
             .AmountStatus = RowAmountStatus
@@ -66,7 +65,7 @@ Public Class BankDocRowCTRL
         End With
     End Sub
 
-    Public Sub LoadValues()
+    Public Sub LoadValues() Implements DocControl.LoadValues
         With CType(_DocumentRow, BankDocRow)
             AccountCode = .AccountCode
             NumberBox.EditValue = .Number
@@ -75,7 +74,7 @@ Public Class BankDocRowCTRL
             AmountBox.EditValue = .Amount
         End With
     End Sub
-    Public Function IsItValidate() As Boolean
+    Public Function IsItValidate() As Boolean Implements DocControl.IsItValidate
         If Not (AccountCode > 0) Then
             ' Expands first so the combo is visible when it gets focus.
             Me.IsExpanded = True
@@ -94,7 +93,7 @@ Public Class BankDocRowCTRL
         AccountCode = 0
     End Sub
 
-    Public WriteOnly Property ViewMode As Boolean
+    Public WriteOnly Property ViewMode As Boolean Implements DocControl.ViewMode
         Set(value As Boolean)
             _ViewMode = value
             If value Then
@@ -125,7 +124,7 @@ Public Class BankDocRowCTRL
             e.KeyChar = Chr(0)
         End If
     End Sub
-    Public Property AmountValue As Decimal
+    Public Property AmountValue As Decimal Implements DocControl.AmountValue
         Get
             Return AmountBox.EditValue
         End Get
@@ -134,7 +133,7 @@ Public Class BankDocRowCTRL
         End Set
     End Property
 
-    Public Property DocumentRow() As DocRowCls
+    Public Property DocumentRow() As DocRowCls Implements DocControl.DocumentRow
         Get
             Return _DocumentRow
         End Get
@@ -144,7 +143,7 @@ Public Class BankDocRowCTRL
         End Set
     End Property
 
-    Public Property IsExpanded As Boolean
+    Public Property IsExpanded As Boolean Implements DocControl.IsExpanded
         Get
             Return DocPanel.Expanded
         End Get
@@ -153,7 +152,7 @@ Public Class BankDocRowCTRL
         End Set
     End Property
 
-    Public Property RowAmountStatus As DocRowCls.AmountStatusEnum
+    Public Property RowAmountStatus As DocRowCls.AmountStatusEnum Implements DocControl.RowAmountStatus
         Get
             ' Index 0 means money in; any other index, including -1 for no selection, means money
             ' out.
@@ -164,7 +163,7 @@ Public Class BankDocRowCTRL
         End Set
     End Property
 
-    Public Property RowComment As String
+    Public Property RowComment As String Implements DocControl.RowComment
         Get
             Return CommentBox.EditValue
         End Get
@@ -187,7 +186,7 @@ Public Class BankDocRowCTRL
         RaiseEvent CtrlSizeChanged(Me)
 
     End Sub
-    Public Property RowNumber As Integer
+    Public Property RowNumber As Integer Implements DocControl.RowNumber
         Get
             Return RowNo
         End Get
@@ -211,7 +210,7 @@ Public Class BankDocRowCTRL
     Private Sub AmountBox_Modified(sender As Object, e As EventArgs) Handles AmountBox.EditValueChanged
         RaiseEvent AmountChanged(Me)
     End Sub
-    Public Property Removable As Boolean
+    Public Property Removable As Boolean Implements DocControl.Removable
         Get
             Return DocPanel.Visible
         End Get
@@ -224,7 +223,7 @@ Public Class BankDocRowCTRL
     ''' Order matters. ViewMode comes first so SetDataSources sees it. LoadValues runs before
     ''' SetDataSources so a saved account is not replaced by the first bank.
     ''' </summary>
-    Public Sub Initialize(DocRow As DocRowCls, ViewModeVar As Boolean, RowNo As Integer)
+    Public Sub Initialize(DocRow As DocRowCls, ViewModeVar As Boolean, RowNo As Integer) Implements DocControl.Initialize
         Me.ViewMode = ViewModeVar
         Me.RowNumber = RowNo
         Me.DocumentRow = DocRow
@@ -286,7 +285,7 @@ Public Class BankDocRowCTRL
         End Get
     End Property
 
-    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl
+    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl Implements DocControl.CurrencyControl
         Set(value As CurrencyRateEditCtrl)
             Me.CurrencyChangeBottonCtrl1.CurrencyRateControl = value
         End Set

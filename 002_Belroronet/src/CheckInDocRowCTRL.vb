@@ -65,11 +65,11 @@ Public Class CheckInDocRowCTRL
         End Try
     End Sub
 
-Public Overrides Function ToString() As String
+Public Overrides Function ToString() As String Implements DocControl.ToString
         Return _DocumentRow.Account.Title
     End Function
 
-    Sub SaveValues()
+    Sub SaveValues() Implements DocControl.SaveValues
         Dim v = CType(_DocumentRow, CheckInDocRow)
         v.Amount = AmountValue
         v.Comment = CommentBox.EditValue
@@ -87,7 +87,7 @@ Public Overrides Function ToString() As String
         v.Cur3Amount = CurrencyChangeBottonCtrl1.Cur3RepBox.EditValue
     End Sub
 
-    Sub LoadValues()
+    Sub LoadValues() Implements DocControl.LoadValues
         Dim v = CType(_DocumentRow, CheckInDocRow)
         CommentBox.EditValue = v.Comment
         ' Index 0 is AmountIn and 1 is AmountOut, matching RowAmountStatus.
@@ -121,7 +121,7 @@ Public Overrides Function ToString() As String
         BelongtoAccountCode = 0
     End Sub
 
-    Function IsItValidate() As Boolean
+    Function IsItValidate() As Boolean Implements DocControl.IsItValidate
 
         ' A missing owner can be accepted with Yes. The default button is No, which returns focus
         ' to the owner field.
@@ -135,7 +135,7 @@ Public Overrides Function ToString() As String
         Return True
     End Function
 
-    WriteOnly Property ViewMode As Boolean
+    WriteOnly Property ViewMode As Boolean Implements DocControl.ViewMode
         Set(value As Boolean)
             _ViewMode = value
             If value Then

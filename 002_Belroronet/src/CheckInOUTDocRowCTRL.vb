@@ -87,7 +87,7 @@ Public Class CheckInOUTDocRowCTRL
     End Property
 
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return CheckCmb.Text
     End Function
 

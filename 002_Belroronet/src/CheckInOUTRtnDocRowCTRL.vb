@@ -65,10 +65,10 @@ Public Class CheckInOUTRtnDocRowCTRL
             CheckCmb.EditValue = IIf(value = 0, DBNull.Value, value)
         End Set
     End Property
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return CheckCmb.Text
     End Function
-    Public Sub SaveValues()
+    Public Sub SaveValues() Implements DocControl.SaveValues
         ' The cast fails unless DocumentRow is a CheckInOutBackDocRow. A new CheckInDocRow is
         ' built from the current code each time the row is saved.
         With CType(_DocumentRow, CheckInOutBackDocRow)
@@ -79,7 +79,7 @@ Public Class CheckInOUTRtnDocRowCTRL
             .Cur3Amount = CurrencyChangeBottonCtrl1.Cur3RepBox.EditValue
         End With
     End Sub
-    Public Sub LoadValues()
+    Public Sub LoadValues() Implements DocControl.LoadValues
         With CType(_DocumentRow, CheckInOutBackDocRow)
             ' Setting CheckCode fires CheckCmb_EditValueChanged, which fills the amount.
             CheckCode = .LinkRtnMain
@@ -89,7 +89,7 @@ Public Class CheckInOUTRtnDocRowCTRL
             StatCMB.SelectedIndex = IIf(.AmountStatus = DocRowCls.AmountStatusEnum.AmountIn, 0, 1)
         End With
     End Sub
-    Public Function IsItValidate() As Boolean
+    Public Function IsItValidate() As Boolean Implements DocControl.IsItValidate
         ' A row with no cheque reads as 0 here, so it fails this check.
         If CheckCode <= 0 Then
             Me.IsExpanded = True
@@ -104,7 +104,7 @@ Public Class CheckInOUTRtnDocRowCTRL
         CheckCode = 0
     End Sub
     Dim _ViewMode As Boolean
-    Public WriteOnly Property ViewMode As Boolean
+    Public WriteOnly Property ViewMode As Boolean Implements DocControl.ViewMode
         Set(ByVal value As Boolean)
             _ViewMode = value
             ' A false value changes nothing, so an earlier view-mode setting stays in place.
@@ -132,7 +132,7 @@ Public Class CheckInOUTRtnDocRowCTRL
         End If
     End Sub
 
-    Public Property AmountValue As Decimal
+    Public Property AmountValue As Decimal Implements DocControl.AmountValue
         Get
             Return CDec(AmountBox.Text)
         End Get
@@ -142,7 +142,7 @@ Public Class CheckInOUTRtnDocRowCTRL
     End Property
 
     Private _DocumentRow As DocRowCls
-    Public Property DocumentRow() As DocRowCls
+    Public Property DocumentRow() As DocRowCls Implements DocControl.DocumentRow
         Get
             Return _DocumentRow
         End Get
@@ -150,7 +150,7 @@ Public Class CheckInOUTRtnDocRowCTRL
             _DocumentRow = value
         End Set
     End Property
-    Public Property IsExpanded As Boolean
+    Public Property IsExpanded As Boolean Implements DocControl.IsExpanded
         Get
             Return DocPanel.Expanded
         End Get
@@ -158,7 +158,7 @@ Public Class CheckInOUTRtnDocRowCTRL
             DocPanel.Expanded = value
         End Set
     End Property
-    Public Property RowAmountStatus As DocRowCls.AmountStatusEnum
+    Public Property RowAmountStatus As DocRowCls.AmountStatusEnum Implements DocControl.RowAmountStatus
         Get
             ' Index 0 is AmountIn. Any other index, including -1 when nothing is selected, is
             ' AmountOut.
@@ -168,7 +168,7 @@ Public Class CheckInOUTRtnDocRowCTRL
             If Not StatCMB.Properties.ReadOnly Then StatCMB.SelectedIndex = IIf(value = DocRowCls.AmountStatusEnum.AmountIn, 0, 1)
         End Set
     End Property
-    Public Property RowComment As String
+    Public Property RowComment As String Implements DocControl.RowComment
         Get
             Return CommentBox.EditValue
         End Get
@@ -191,7 +191,7 @@ Public Class CheckInOUTRtnDocRowCTRL
         RaiseEvent CtrlSizeChanged(Me)
     End Sub
 
-    Public Property RowNumber As Integer
+    Public Property RowNumber As Integer Implements DocControl.RowNumber
         Set(value As Integer)
             RowNo = value
             DocPanel.Text = Format(value, "##")
@@ -272,7 +272,7 @@ Public Class CheckInOUTRtnDocRowCTRL
         RaiseEvent FocusLost(Me)
     End Sub
 
-    Public ReadOnly Property ExpandedHeight As Integer
+    Public ReadOnly Property ExpandedHeight As Integer Implements DocControl.ExpandedHeight
         Get
             Return DocPanel.Height
         End Get
@@ -285,7 +285,7 @@ Public Class CheckInOUTRtnDocRowCTRL
 
     End Sub
 
-    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl
+    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl Implements DocControl.CurrencyControl
         Set(ByVal value As CurrencyRateEditCtrl)
             Me.CurrencyChangeBottonCtrl1.CurrencyRateControl = value
         End Set

@@ -72,7 +72,7 @@ Public Class CheckOUTDocRowCTRL
         End Set
     End Property
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return BanksNameCMB.Text
     End Function
 

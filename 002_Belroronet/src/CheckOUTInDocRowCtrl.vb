@@ -82,7 +82,7 @@ Public Class CheckOUTInDocRowCTRL
 
 #End Region
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return Me.CheckCmb.Text
     End Function
     Public Sub SaveValues() Implements DocControl.SaveValues
@@ -346,7 +346,7 @@ Public Class CheckOUTInDocRowCTRL
 
 #End Region
 
-    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl
+    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl Implements DocControl.CurrencyControl
         Set(value As CurrencyRateEditCtrl)
             Me.CurrencyChangeBottonCtrl1.CurrencyRateControl = value
         End Set

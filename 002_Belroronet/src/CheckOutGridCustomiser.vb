@@ -42,7 +42,7 @@ Public Class CheckOutGridCustomiser
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        components = New ComponentModel.Container
+        components = New System.ComponentModel.Container
     End Sub
 
     Private WithEvents _Grid As DevExpress.XtraGrid.Views.Grid.GridView

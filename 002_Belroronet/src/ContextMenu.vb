@@ -353,7 +353,7 @@ Friend Class CheckInContextMenu
             ' When the date box returns "0", nothing is marked or saved.
             If CheckInDocR.RejectDate = "0" Then Exit Sub
             CheckInDocR.IsReject = True
-            CheckInDocR.SaveReject(CheckInDocR.RejectDate)
+            CheckInDocR.SaveReject(CheckInDocR.RejectDate, True)
 
         Catch ex As Exception
             MyErrorMsgBox(ex, email:=PublicTools.EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod(), ""))

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraGrid.Menu
-Imports GridInfosManager
+Imports Belroro.net.GridInfosManager
 Imports PelvaVel
 
 Class GhestInContextMenu

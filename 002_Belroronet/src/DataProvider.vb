@@ -7,6 +7,21 @@ Imports PelvaVel.MySqlServer
 ''' </summary>
 Public Class DataProvider
 
+    ' Names of the tables sent to the visitors' service (the sender sets them as each table's TableName).
+    Public Const CodeMNGDWN As String = "CodeMNGDWN"
+    Public Const DeletedCodeMNGDWN As String = "DeletedCodeMNGDWN"
+    Public Const Person As String = "Person"
+    Public Const Zone As String = "Zone"
+    Public Const Stock As String = "Stock"
+    Public Const StockRemain As String = "StockRemain"
+    Public Const StockDelete As String = "StockDelete"
+    Public Const StockGroup3 As String = "StockGroup3"
+    Public Const GoodColod As String = "GoodColod"
+    Public Const GoodSize As String = "GoodSize"
+    Public Const WareHouse As String = "WareHouse"
+    Public Const GoodsPromotion As String = "GoodsPromotion"
+    Public Const ShopWareHouse As String = "ShopWareHouse"
+
     Public Shared Function CodeMNGDWN_GetAll() As DataTable
         ' Only accounts flagged IsUpdate=1 are read. CodeMNGDWN_UpdateConfirm sets the flag back
         ' to 0 for the rows it is given, so it should get the rows that were actually received.
@@ -428,7 +443,7 @@ Public Class DataProvider
         ' deletion and listed in StockTbl appears once.
         Dim cmnd As New CustomCommand("select GoodSysCode From StockDeletedTbl where DeletedOnServer=0" _
                                     & " union " _
-                                    & "Select GoodSysCode From StockTbl where StockTbl.Type = 3 Or SendToServer=0", Nothing)
+                                    & "Select GoodSysCode From StockTbl where StockTbl.Type = 3 Or SendToServer=0")
         cmnd.Parameters("@GoodSysCode", 0)
         Dim DT As New DataTable
         Try
@@ -460,7 +475,7 @@ Public Class DataProvider
         ' Only StockDeletedTbl is marked here. Codes that Stock_Deleted took from StockTbl (Type 3
         ' or SendToServer=0) are not changed by this update, so they are listed again by the next
         ' Stock_Deleted call.
-        Dim cmnd As New CustomCommand(String.Format("update StockDeletedTbl  set DeletedOnServer = 1  where GoodSysCode in({0})", ObjectList), Nothing)
+        Dim cmnd As New CustomCommand(String.Format("update StockDeletedTbl  set DeletedOnServer = 1  where GoodSysCode in({0})", ObjectList))
 
         Try
             cmnd.Execute(False)
@@ -481,7 +496,7 @@ Public Class DataProvider
     ''' </summary>
     Public Shared Function Stock_GetRemain() As DataTable
         ' A null Remain is sent as 0, so the receiver never gets a null remain.
-        Dim cmnd As New CustomCommand("SELECT GoodSyscode, ISNULL(VWGoodSimpleRemain.Remain, 0) AS Remains FROM VWGoodSimpleRemain", Nothing)
+        Dim cmnd As New CustomCommand("SELECT GoodSyscode, ISNULL(VWGoodSimpleRemain.Remain, 0) AS Remains FROM VWGoodSimpleRemain")
         Dim DT As New DataTable
         Try
             DT = cmnd.Fill
@@ -515,7 +530,7 @@ Public Class DataProvider
             End If
         Next
 
-        Dim cmnd As New CustomCommand(String.Format("Update StockTbl set IsUpdate=0  where GoodSyscode in({0})", ObjectList), Nothing)
+        Dim cmnd As New CustomCommand(String.Format("Update StockTbl set IsUpdate=0  where GoodSyscode in({0})", ObjectList))
         Try
             cmnd.Execute(False)
         Catch ex As Exception
@@ -528,7 +543,7 @@ Public Class DataProvider
     Public Shared Sub Stock_SetAsUpdateAllGoods()
         ' Marks every good as pending. Stock_UpdateConfirm is what clears the flag again, good by
         ' good.
-        Dim cmnd As New CustomCommand("Update StockTbl set IsUpdate=1", Nothing)
+        Dim cmnd As New CustomCommand("Update StockTbl set IsUpdate=1")
         Try
             cmnd.Execute(False)
         Catch ex As Exception

@@ -40,7 +40,7 @@ Public Class DistributionCls
             If Silent Then
 
             Else
-                MyErrorMsgBox(ex, mailMessage:=EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod()))
+                MyErrorMsgBox(ex, email:=EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod()))
             End If
         End Try
     End Function
@@ -377,7 +377,7 @@ Public Class DistributionCls
 
             Catch ex As Exception
                 .RollBack()
-                MyErrorMsgBox(ex, mailMessage:=EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod()))
+                MyErrorMsgBox(ex, email:=EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod()))
 
             Finally
                 .Dispose()

@@ -19,8 +19,8 @@ Partial Public Class DistributionForm
     Inherits DevExpress.XtraEditors.XtraForm
     Implements IMDIChildWithDefaultRibbonPageWhenMerged
 
-    Private Delegate Sub InvoiceChangedEventHandler()
-    Private Delegate Sub InvoiceChangedNotNullEventHandler()
+    Public Delegate Sub InvoiceChangedEventHandler()
+    Public Delegate Sub InvoiceChangedNotNullEventHandler()
 
     Private Sub GridSetting()
         '-----------------------------------

@@ -600,7 +600,7 @@ Public Class DocPassGhestIn
         Try
             ' A positive code is passed as the first constructor argument, a negative one negated
             ' as the second, and zero leaves the empty document below.
-            If DocCodeInput <> 0 Then Doc = New DocumentCls(IIf(DocCodeInput > 0, DocCodeInput, 0), IIf(DocCodeInput > 0, 0, -DocCodeInput))
+            If DocCodeInput <> 0 Then Doc = New DocumentCls(CInt(IIf(DocCodeInput > 0, DocCodeInput, 0)), CInt(IIf(DocCodeInput > 0, 0, -DocCodeInput)))
 
         Catch ex As Exception
 

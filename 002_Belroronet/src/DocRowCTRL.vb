@@ -34,11 +34,11 @@ Public Class DocRowCTRL
     End Property
 
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return (String.Format("{0} : {1}", Title0, AccountsCMB.Text))
     End Function
 
-    Public Sub SaveValues()
+    Public Sub SaveValues() Implements DocControl.SaveValues
         With _DocumentRow
             .AccountCode = AccountCode
             .AmountStatus = RowAmountStatus
@@ -50,7 +50,7 @@ Public Class DocRowCTRL
         End With
     End Sub
 
-    Public Sub LoadValues()
+    Public Sub LoadValues() Implements DocControl.LoadValues
         With _DocumentRow
             AccountCode = .AccountCode
 
@@ -90,7 +90,7 @@ Public Class DocRowCTRL
         End If
     End Sub
 
-    Public Function IsItValidate() As Boolean
+    Public Function IsItValidate() As Boolean Implements DocControl.IsItValidate
         If AccountCode <= 0 Then
             ' Expanding first makes the account box visible before it takes focus.
             IsExpanded = True
@@ -110,7 +110,7 @@ Public Class DocRowCTRL
     End Sub
 
     Dim _ViewMode As Boolean
-    Public WriteOnly Property ViewMode() As Boolean
+    Public WriteOnly Property ViewMode() As Boolean Implements DocControl.ViewMode
         Set(value As Boolean)
             _ViewMode = value
             If value Then
@@ -173,7 +173,7 @@ Public Class DocRowCTRL
         End If
     End Sub
 
-    Public Property AmountValue As Decimal
+    Public Property AmountValue As Decimal Implements DocControl.AmountValue
         Get
             Return AmountBox.EditValue
         End Get
@@ -185,7 +185,7 @@ Public Class DocRowCTRL
         End Set
     End Property
 
-    Public Property DocumentRow As DocRowCls
+    Public Property DocumentRow As DocRowCls Implements DocControl.DocumentRow
         Get
             Return _DocumentRow
         End Get
@@ -203,7 +203,7 @@ Public Class DocRowCTRL
         End Set
     End Property
 
-    Public Property RowAmountStatus As DocRowCls.AmountStatusEnum
+    Public Property RowAmountStatus As DocRowCls.AmountStatusEnum Implements DocControl.RowAmountStatus
         Get
             ' Index 0 is incoming. Any other index, including -1 with nothing selected, reads as
             ' outgoing.
@@ -219,7 +219,7 @@ Public Class DocRowCTRL
         End Set
     End Property
 
-    Public Property RowComment As String
+    Public Property RowComment As String Implements DocControl.RowComment
         Get
             Return CommentBox.EditValue
         End Get
@@ -279,7 +279,7 @@ Public Class DocRowCTRL
         RaiseEvent AmountChanged(Me)
     End Sub
 
-    Public Property Removable As Boolean
+    Public Property Removable As Boolean Implements DocControl.Removable
         Get
             Return DocPanel.Visible
         End Get
@@ -364,7 +364,7 @@ Public Class DocRowCTRL
         End Get
     End Property
 
-    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl
+    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl Implements DocControl.CurrencyControl
         Set(value As CurrencyRateEditCtrl)
             CurrencyChangeBottonCtrl1.CurrencyRateControl = value
         End Set

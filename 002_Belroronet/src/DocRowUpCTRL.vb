@@ -26,7 +26,7 @@ Public Class DocRowUpCTRL
         DownAccCmb.EditValue = DBNull.Value
     End Sub
 
-    Public Property AccountCode As Integer Implements DocControl.AccountCode
+    Public Property AccountCode As Integer
         Get
             Return NullFilter(DownAccCmb.EditValue, 0)
         End Get
@@ -37,7 +37,7 @@ Public Class DocRowUpCTRL
         End Set
     End Property
 
-    Public Property MoeinCode As Integer Implements DocControl.MoeinCode
+    Public Property MoeinCode As Integer
         Get
             Return NullFilter(SarFaslCmb.EditValue, 0)
         End Get
@@ -53,7 +53,7 @@ Public Class DocRowUpCTRL
     ''' <summary>
     ''' IsMoeinRow is always set to True for rows saved from this control.
     ''' </summary>
-    Public Sub SaveValues()
+    Public Sub SaveValues() Implements DocControl.SaveValues
         With _DocumentRow
             .AccountCode = AccountCode
             .AmountStatus = RowAmountStatus

@@ -356,7 +356,7 @@ Public Class DocSimpleCashPersonForm
 			' A positive code is passed as the first argument and a negative one as the second,
 			' made positive. For example, -15 gives New DocumentCls(0, 15). Zero or a failed load
 			' falls back to an empty DocumentCls.
-			If DocCode <> 0 Then Doc = New DocumentCls(IIf(DocCode > 0, DocCode, 0), IIf(DocCode > 0, 0, -DocCode))
+			If DocCode <> 0 Then Doc = New DocumentCls(CInt(IIf(DocCode > 0, DocCode, 0)), CInt(IIf(DocCode > 0, 0, -DocCode)))
 		Catch ex As Exception
 			MyErrorMsgBox(ex, , , EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
 

@@ -561,7 +561,7 @@ Public Class DocSimpleCheckOUTForm
         Dim D As DocumentCls = Nothing
         Try
             If DocCode <> 0 Then
-                D = New DocumentCls(IIf(DocCode > 0, DocCode, 0), IIf(DocCode > 0, 0, -DocCode))
+                D = New DocumentCls(CInt(IIf(DocCode > 0, DocCode, 0)), CInt(IIf(DocCode > 0, 0, -DocCode)))
             End If
         Catch ex As Exception
 

@@ -574,7 +574,7 @@ Public Class DocSimpleCheckinForm
             ' with its sign flipped: -12 gives (0, 12). A 0 or a failed load uses an empty
             ' document.
             If DF <> 0 Then
-                DV = New DocumentCls(IIf(DF > 0, DF, 0), IIf(DF > 0, 0, -DF))
+                DV = New DocumentCls(CInt(IIf(DF > 0, DF, 0)), CInt(IIf(DF > 0, 0, -DF)))
             End If
         Catch ex As Exception
             MyErrorMsgBox(ex, , , PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))

@@ -347,7 +347,7 @@ Public Class DocSimpleGhestinForm
             ' Set before printing and sending the SMS, so a modal caller still gets OK if one of
             ' those fails after the save.
             Me.DialogResult = DialogResult.OK
-            If PrintActivateChk.Checked Then Call PrintDocumentSystem.PrintDocument(Document, noProgress:=False)
+            If PrintActivateChk.Checked Then Call PrintDocumentSystem.PrintDocument(Document, Nothing, False)
             If SMSActivatedCHK.Checked Then Call Document.SendSMS()
             Me.Close()
         Catch ex As System.Exception
@@ -455,7 +455,7 @@ Public Class DocSimpleGhestinForm
         If DocCode Is Nothing Then Throw New NullException
         Dim DocOriginal As DocumentCls = Nothing
         Try
-            If DocCode <> 0 Then DocOriginal = New DocumentCls(IIf(DocCode > 0, DocCode, 0), IIf(DocCode > 0, 0, -DocCode))
+            If DocCode <> 0 Then DocOriginal = New DocumentCls(CInt(IIf(DocCode > 0, DocCode, 0)), CInt(IIf(DocCode > 0, 0, -DocCode)))
         Catch ex As System.Exception
             MyErrorMsgBox(ex, email:=EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod))
         End Try
@@ -504,7 +504,7 @@ Public Class DocSimpleGhestinForm
             SaveDocumentData()
             If Not SaveDocument() Then Return
             Me.DialogResult = DialogResult.OK
-            If PrintActivateChk.Checked Then Call PrintDocumentSystem.PrintDocument(Document, noProgress:=False)
+            If PrintActivateChk.Checked Then Call PrintDocumentSystem.PrintDocument(Document, Nothing, False)
             If SMSActivatedCHK.Checked Then Call Document.SendSMS()
             Me.Close()
         Catch ex As System.Exception

@@ -14,7 +14,7 @@ Public Class DocTemplate
     ''' linked vouchers. True is returned only once Doc.DeleteDoc has run. Every earlier exit
     ''' returns the Boolean default, False. Errors are shown to the user here, not rethrown.
     ''' </summary>
-    Shared Function DeleteDoc(ByVal DocCode As Integer, ByVal DetailCode As Integer, Optional ByVal LinkErrMsg As String = "", Optional ByVal CheckForViewDoc As Boolean = True) As Boolean
+    Shared Function DeleteDoc(ByVal DocCode As Integer, Optional ByVal DetailCode As Integer = 0, Optional ByVal LinkErrMsg As String = "", Optional ByVal CheckForViewDoc As Boolean = True) As Boolean
         'CheckForViewDoc :: if doc more than 2 row in doc case for checking when user want delete doc that more than 2 row for view line by line by user
 
         If DetailCode = 0 AndAlso DocCode = 0 Then Exit Function
@@ -451,7 +451,7 @@ Public Class DocTemplate
         If Code > 0 Then
             acc = New AccountCls(Code, 0, False)
         Else
-            acc = New AccountCls(Code0, "", False)
+            acc = New AccountCls(CType(Code0, AccountCls.CSTAcountCode0), "", False)
         End If
         CreateDocRow = New DocRowCls(acc)
         CreateDocRow.AmountStatus = AmountStatus
@@ -2198,7 +2198,7 @@ Public Class DocTemplate
     ''' Locked vouchers are refused with e50204. On any error the method shows it and returns the
     ''' default False.
     ''' </summary>
-    Shared Function EditDoc(ByVal DocCode As Integer, ByVal DetailCode As Integer, ByVal NonShowModal As Boolean) As Boolean
+    Shared Function EditDoc(ByVal DocCode As Integer, Optional ByVal DetailCode As Integer = 0, Optional ByVal NonShowModal As Boolean = False) As Boolean
         Try
             Dim doc As New DocumentCls(DocCode, DetailCode)
 

@@ -332,7 +332,7 @@ Public Class DocumentCls
     ''' Allowed when the document's level is at or below the current user's level, when the user
     ''' created it, or for an administrator. Silent returns False instead of throwing.
     ''' </summary>
-    Public Function CheckModifyPersmisionForSecurityLevel(ByVal Silent As Boolean) As Boolean
+    Public Function CheckModifyPersmisionForSecurityLevel(Optional ByVal Silent As Boolean = True) As Boolean
         Dim ret As Boolean
         ret = (UserSecLevel <= AppVar.CurrentUser.SecureLevel) Or UserID = AppVar.CurrentUser.UID Or UserLoginManager.IsAdmin()
         If Not ret And Not Silent Then

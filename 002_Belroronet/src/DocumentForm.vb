@@ -460,7 +460,7 @@ Public Class DocumentForm
         ' The random number is the Collection key and is kept in Tag so CtrlRemoved can remove the
         ' row by Tag.ToString. Collection.Add throws if a key repeats.
         Dim i As Single = Rnd()
-        Ctrl.Tag = i
+        CType(Ctrl, Control).Tag = i
         Me.DocRowCTRLs.Add(Ctrl, i)
     End Sub
     Private Function AddDocRow(DocRow As DocRowCls) As DocControl
@@ -789,7 +789,7 @@ Public Class DocumentForm
     End Sub
     Private Sub OtherAccountClick(sender As Object, e As EventArgs)
         Try
-            AddDocRow(New DocRowCls(New AccountCls(CInt(sender.tag), "", False)))
+            AddDocRow(New DocRowCls(New AccountCls(CType(CInt(sender.tag), AccountCls.CSTAcountCode0), "", False)))
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
@@ -824,7 +824,7 @@ Public Class DocumentForm
             ' Positive input goes in the first argument, and negative input goes negated in the
             ' second; -12 gives DocumentCls(0, 12). Zero or a failed load falls back to an empty
             ' DocumentCls.
-            If DocCode <> 0 Then Doc = New DocumentCls(IIf(DocCode > 0, DocCode, 0), IIf(DocCode > 0, 0, -DocCode))
+            If DocCode <> 0 Then Doc = New DocumentCls(CInt(IIf(DocCode > 0, DocCode, 0)), CInt(IIf(DocCode > 0, 0, -DocCode)))
 
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))

@@ -104,7 +104,7 @@ Partial Public Class EShopApi : Implements IEShopApi
     ''' The HTTP status is not checked here. The body is parsed as a list either way, and parse
     ''' errors are logged and rethrown.
     ''' </summary>
-    Public Async Function GetCategoryGalleryById(categoryId As Integer) As Task(Of List(Of CategoryGalleryViewModel))
+    Public Async Function GetCategoryGalleryById(categoryId As Integer) As Task(Of List(Of CategoryGalleryViewModel)) Implements IEShopApi.GetCategoryGalleryById
         Dim data As New List(Of CategoryGalleryViewModel)
         Try
             Using httpClient As New HttpClient()

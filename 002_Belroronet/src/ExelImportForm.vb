@@ -86,29 +86,39 @@ Public Class ExelImportForm
     End Function
 
     Public Function ReadExcelFile(ByVal StrPath As String)
-        Dim oleda As New System.Data.OleDb.OleDbDataAdapter
         Dim Ds As New DataTable
-        Dim oleCmd As New System.Data.OleDb.OleDbCommand
-        Dim oleConn As System.Data.OleDb.OleDbConnection
-        Dim strConn As String = String.Empty
-
-        ' HDR=Yes makes the first sheet row the column headers, so it is never imported as data.
-        strConn = String.Format("Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Extended Properties='Excel 8.0;HDR={1}'", StrPath, "Yes")
-        oleConn = New System.Data.OleDb.OleDbConnection(strConn)
-
+        ' The sheet is read with ExcelDataReader, since OleDb's Excel driver cannot be had here.
         Try
-            oleConn.Open()
-            oleCmd.Connection = oleConn
-            oleCmd.CommandType = CommandType.Text
-            ' Only a worksheet named Sheet1 is read.
-            oleCmd.CommandText = "select * from [" & "Sheet1" & "$]"
-            oleda.SelectCommand = oleCmd
-            oleda.Fill(Ds)
+            Using stream = IO.File.Open(StrPath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                Using reader = ExcelDataReader.ExcelReaderFactory.CreateReader(stream)
+                    ' Only a worksheet named Sheet1 is read.
+                    Do
+                        If reader.Name = "Sheet1" Then
+                            ' The first sheet row holds the column headers, so it is never imported as data.
+                            Dim HasHeader As Boolean = False
+                            While reader.Read()
+                                If Not HasHeader Then
+                                    For c As Integer = 0 To reader.FieldCount - 1
+                                        Dim ColName As String = If(reader.GetValue(c) Is Nothing, "F" & (c + 1), reader.GetValue(c).ToString)
+                                        If Ds.Columns.Contains(ColName) Then ColName = "F" & (c + 1)
+                                        Ds.Columns.Add(ColName, GetType(Object))
+                                    Next
+                                    HasHeader = True
+                                Else
+                                    Dim Row As DataRow = Ds.NewRow
+                                    For c As Integer = 0 To Math.Min(reader.FieldCount, Ds.Columns.Count) - 1
+                                        Row(c) = If(reader.GetValue(c), DBNull.Value)
+                                    Next
+                                    Ds.Rows.Add(Row)
+                                End If
+                            End While
+                            Exit Do
+                        End If
+                    Loop While reader.NextResult()
+                End Using
+            End Using
         Catch
             MsgBox(ErrorToString)
-        Finally
-            oleConn.Close()
-            oleConn = Nothing
         End Try
         Return Ds
     End Function

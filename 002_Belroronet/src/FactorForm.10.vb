@@ -34,23 +34,6 @@ Partial Public Class FactorForm
         Public Tabstop As Boolean
     End Class
 
-    Private Property CurrentGooodCode As Integer
-
-    ''' <summary>
-    ''' The code is kept in step with the good, and is 0 when there is none.
-    ''' </summary>
-    Private Property CurrentGood As GoodCls
-        Get
-            Return _CurrentGood
-        End Get
-        Set(value As GoodCls)
-            _CurrentGood = value
-            CurrentGooodCode = If(value Is Nothing, 0, value.SysCode)
-        End Set
-    End Property
-
-    Public WithEvents Invoice As InvoiceCls
-    Public Property AccountCode As Integer
 
 #Region "Header section"
 
@@ -386,7 +369,7 @@ Partial Public Class FactorForm
 
 #Region "Save"
 
-    Private Async Sub Invoice_SaveCompleted(Sender As InvoiceCls) Handles Invoice.SaveCompleted
+    Private Async Sub Invoice_SaveCompleted(Sender As InvoiceCls) Handles _Invoice.SaveCompleted
         ' The serial is kept before CrateNewInvoice resets the form. NewInvoice then loads the
         ' saved invoice by that serial, and the prints, SMS and barcodes below all use that copy,
         ' not Me.Invoice.
@@ -410,7 +393,7 @@ Partial Public Class FactorForm
         CrateNewInvoice()
         Dim NewInvoice As New InvoiceCls(OldInvoiceNo, 0)
         If PrintActivateChk.Checked Then
-            PrintFactor(NewInvoice, False, Nothing)
+            PrintFactorSystem.PrintFactor(NewInvoice, False, Nothing)
         End If
 
         If Me.EditMode Then
@@ -441,7 +424,7 @@ Partial Public Class FactorForm
             If Me.DocPrintRbTS.Checked And NewInvoice.FK_DocsysCode <> 0 Then
                 Dim Ricevingdoc = New InvoiceDocRow(NewInvoice.FK_DocsysCode)
                 Dim Doc As New DocumentCls(Ricevingdoc.DocCode, 0)
-                PrintDocument(Doc, Nothing, False)
+                PrintDocumentSystem.PrintDocument(Doc, Nothing, False)
             End If
 
             ' Barcodes also need the Kala_Barcode feature in the lock.

@@ -2,7 +2,7 @@ Imports System.Net.Mail
 Imports DevExpress.XtraCharts.Native
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraTreeList.Nodes.Operations
-Imports FormTools
+Imports PelvaVel.FormTools
 Imports Belroro.net.InvoiceCls
 Imports Newtonsoft.Json.Linq
 Imports System.Data.SqlClient

@@ -1,6 +1,6 @@
 Partial Class FactorForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
-    Implements Belroro.net.IMDIChildWithDefaultRibbonPageWhenMerged
+    Implements PelvaVel.IMDIChildWithDefaultRibbonPageWhenMerged
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  

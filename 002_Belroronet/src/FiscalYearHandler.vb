@@ -5,7 +5,7 @@ Public MustInherit Class FiscalYearHandler
 
     Protected successor As IHnadler
 
-    Public MustOverride Sub Execute(ByVal fiscalYearObj As FiscalYearCls, ByVal CMD As CustomCommand)
+    Public MustOverride Sub Execute(ByVal fiscalYearObj As FiscalYearCls, ByVal CMD As CustomCommand) Implements IHnadler.Execute
 
     ''' <summary>
     ''' Returns the handler passed in, so calls chain, as a.SetSuccessor(b).SetSuccessor(c).

@@ -54,7 +54,7 @@ Public Class GhestInDocRowCTRL
     Private _DocumentRow As DocRowCls
     Private _ViewMode As Boolean
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return _DocumentRow.Account.Title
     End Function
 
@@ -340,7 +340,7 @@ Public Class GhestInDocRowCTRL
         End Get
     End Property
 
-    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl
+    Public WriteOnly Property CurrencyControl As CurrencyRateEditCtrl Implements DocControl.CurrencyControl
         Set(value As CurrencyRateEditCtrl)
             CurrencyChangeBottonCtrl1.CurrencyRateControl = value
 

@@ -80,11 +80,11 @@ Public Class GhestInOUTDocRowCTRL
         End Set
     End Property
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return GhestCmb.Text
     End Function
 
-    Public Sub SaveValues()
+    Public Sub SaveValues() Implements DocControl.SaveValues
         ' This cast throws if DocumentRow is not a GhestInOutDocRow.
         With CType(_DocumentRow, GhestInOutDocRow)
             .GhestIn = New GhestInDocRow(GhestCode)
@@ -96,7 +96,7 @@ Public Class GhestInOUTDocRowCTRL
 
     End Sub
 
-    Public Sub LoadValues()
+    Public Sub LoadValues() Implements DocControl.LoadValues
         With CType(_DocumentRow, GhestInOutDocRow)
             ' LinkFrom holds the installment code.
             Me.GhestCode = .LinkFrom
@@ -125,7 +125,7 @@ Public Class GhestInOUTDocRowCTRL
 
     End Sub
 
-    WriteOnly Property ViewMode As Boolean
+    WriteOnly Property ViewMode As Boolean Implements DocControl.ViewMode
         Set(value As Boolean)
             _ViewMode = value
             If value Then
@@ -254,7 +254,7 @@ Public Class GhestInOUTDocRowCTRL
 
     End Sub
 
-    Public Property Removable As Boolean
+    Public Property Removable As Boolean Implements DocControl.Removable
         Get
             Return DocPanel.Visible
         End Get

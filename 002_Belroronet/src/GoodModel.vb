@@ -1,4 +1,4 @@
-Imports Belroro.net.PelvaVel.MySqlServer
+Imports PelvaVel.MySqlServer
 
 Public Class GoodModel
     Public Property goodSysCode As Integer

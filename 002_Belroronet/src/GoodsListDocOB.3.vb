@@ -12,8 +12,6 @@ Partial Public Class GoodsListDocOB
 
     Private WithEvents Look As LookUpEdit
 
-    Private Property _Invoice As InvoiceCls
-
     Private Event GoodChangedNotNull As GoodChangedNotNullEventHandler
 
     ''' <summary>

@@ -11,7 +11,6 @@ Imports PelvaVel.ReportMaker
 Partial Public Class GoodsListDocOB
     Inherits DevExpress.XtraEditors.XtraUserControl
 
-    Private WithEvents Invoice As InvoiceCls
 
     Private Sub GridSetting()
         ' GridSetting runs again on every layout change, so these handlers are detached first;

@@ -34,9 +34,9 @@ Partial Public Class InventoryForm
     Public ChildFormProperties As New FormTools.ChildFormProperties(Me, FormTools.FormTypeEnum.MdiSizeable, Nothing)
 
 
-    Private Property _Inventory As InventoryCls = Nothing
-    Private Property DistributorContMenu As New PersonDocMenus
-    Private Property DriversContMenu As New PersonDocMenus
+    Private WithEvents _Inventory As InventoryCls = Nothing
+    Private WithEvents DistributorContMenu As New PersonDocMenus
+    Private WithEvents DriversContMenu As New PersonDocMenus
     Private GoodField As String = ""
     Private GoodPartCodeField As String = ""
     Private SerialNoField As String = ""

@@ -6,9 +6,6 @@ Partial Public Class InventoryForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
     Implements IMDIChildWithDefaultRibbonPageWhenMerged
 
-    Private WithEvents _Inventory As InventoryCls
-    Private WithEvents DistributorContMenu As PersonDocMenus
-    Private WithEvents DriversContMenu As PersonDocMenus
     Private WithEvents Look As DevExpress.XtraEditors.LookUpEdit
     ''' <summary>
     ''' Setting this, even to zero, enables the four last-inventory buttons. Nothing in this class

@@ -7,7 +7,7 @@ Imports DevExpress.Utils
 Imports PelvaVel
 Imports PelvaVel.myTools.DataTools
 Imports Belroro.net.myTools
-Imports UsermanagerCls
+Imports Belroro.net.UsermanagerCls
 
 Partial Public Class InventoryForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm

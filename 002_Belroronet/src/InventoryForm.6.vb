@@ -1,8 +1,8 @@
 Partial Public Class InventoryForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Delegate Sub GoodChangedEventHandler()
-    Private Delegate Sub GoodChangedNotNullEventHandler()
+    Public Delegate Sub GoodChangedEventHandler()
+    Public Delegate Sub GoodChangedNotNullEventHandler()
 
     Private Sub PrintInvoiceBTN_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) _
         Handles PrintInvoiceBTN.ItemClick
@@ -19,5 +19,11 @@ Partial Public Class InventoryForm
         End If
     End Sub
 
+
+    Public Function DefaultRibbonPage() As DevExpress.XtraBars.Ribbon.RibbonPage Implements IMDIChildWithDefaultRibbonPageWhenMerged.DefaultRibbonPage
+        ' The page caption is updated to the form text each time it is requested.
+        InventoryRP.Text = Me.Text
+        Return InventoryRP
+    End Function
 
 End Class

@@ -109,7 +109,7 @@ Public Class LayoutPrintingSetting
                 _PrintOrderCollection.Add(PO)
             Next
         Else
-            Dim dt As DataTable = New ReportPrint(GIM).PrintLayoutsList
+            Dim dt As DataTable = New ReportPrint(GIM, Nothing).PrintLayoutsList
             Dim PO As New Belroro.net.LayoutPrintingSetting.PrintingOrder With {
                   .PrinterName = "",
                   .LayOutId = If(dt.Rows.Count > 0, NullFilter(dt.Rows(0)("ID"), 0), 0),
@@ -146,7 +146,7 @@ Public Class LayoutPrintingSetting
 
         Else
 
-            Dim dtist = New ReportPrint(GIM).PrintLayoutsList
+            Dim dtist = New ReportPrint(GIM, Nothing).PrintLayoutsList
 
             Dim PO As New Belroro.net.LayoutPrintingSetting.PrintingOrder With {
                   .PrinterName = "",

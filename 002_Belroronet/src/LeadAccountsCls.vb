@@ -165,7 +165,7 @@ Public Class LeadAccountsCls
             ta = New CostAccount
             ta.Title = Title
         Else
-            ta = New AccountCls(groupCode, Title, False)
+            ta = New AccountCls(CType(groupCode, AccountCls.CSTAcountCode0), Title, False)
         End If
         ta.SecureLevel = SecureLevel
         ta.Create()

@@ -16,18 +16,18 @@ Partial Public Class MainForm
     ''' does not start it. Elapsed runs on a thread-pool thread unless SynchronizingObject is set,
     ''' so handlers that touch ribbon or status-bar items must marshal to the UI thread.
     ''' </summary>
-    Private AppTimer As New Timers.Timer(60000)
+    Private WithEvents AppTimer As New Timers.Timer(60000)
     ''' <summary>
     ''' 180000 ms is three minutes between ticks. The same threading rule as AppTimer applies.
     ''' </summary>
-    Private SchaduleTimer As New Timers.Timer(180000)
+    Private WithEvents SchaduleTimer As New Timers.Timer(180000)
 
     ''' <summary>
     ''' Field initializers run before the constructor body, so this instance exists before
     ''' InitializeComponent and any handler it wires.
     ''' </summary>
-    Public AccountMonitor As New AccountCls(0, "", False)
-    Public ScaduleMonitor As New Scadule
+    Public WithEvents AccountMonitor As New AccountCls(0, "", False)
+    Public WithEvents ScaduleMonitor As New Scadule
     Public isFrist As Boolean = True
     ''' <summary>
     ''' InitializeComponent sits outside the Try, so a designer failure reaches the caller instead

@@ -23,31 +23,6 @@ Imports DevExpress.XtraEditors.Controls
 Partial Public Class MainForm
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private WithEvents MapGIM As GridInfosManager
-    Private WithEvents CashGIM As GridInfosManager
-    Private WithEvents CheckinGIM As GridInfosManager
-    Private WithEvents CheckOutGIM As GridInfosManager
-    Private WithEvents GhestinGIM As GridInfosManager
-    Private WithEvents BankGIM As GridInfosManager
-    Private WithEvents RoozNamGim As GridInfosManager
-    Private WithEvents GoodsGim As GridInfosManager
-    Private WithEvents MaliatGim As GridInfosManager
-    Private WithEvents FactorListGim As GridInfosManager
-    Private WithEvents CostListGim As GridInfosManager
-    Private WithEvents GoodReportsGim As GridInfosManager
-    Private WithEvents SalesReportsGim As GridInfosManager
-    Private WithEvents VisitorsReportsGim As GridInfosManager
-    Private WithEvents DocumentsReportsGim As GridInfosManager
-    Private WithEvents DocumentsListGim As GridInfosManager
-    Private WithEvents OtherReportGim As GridInfosManager
-    Private WithEvents PrintReportGim As GridInfosManager
-    Private WithEvents TransferWareHouseListGim As GridInfosManager
-    Private WithEvents WareHouseCountingListGim As GridInfosManager
-    Private WithEvents PricingListGim As GridInfosManager
-    Private WithEvents PricingReportGoodGim As GridInfosManager
-    Private WithEvents InventoryListGim As GridInfosManager
-    Private WithEvents InventoryGoodListGim As GridInfosManager
-    Private WithEvents DistributionListGim As GridInfosManager
     ''' <summary>
     ''' Builds every saved-view ribbon menu at once. A menu entry's click reaches the matching
     ''' handler below only if its manager was assigned to its WithEvents field first.

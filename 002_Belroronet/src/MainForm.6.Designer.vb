@@ -43,7 +43,4 @@ Partial Class MainForm
     Friend WithEvents ClearCacheBtn As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DefaultAccSettingBtn As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents RibbonPageGroup12 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Private WithEvents AppTimer As System.Timers.Timer
-    Private WithEvents SchaduleTimer As System.Timers.Timer
-    Private WithEvents AccountMonitor As AccountCls
 End Class

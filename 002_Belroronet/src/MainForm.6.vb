@@ -23,7 +23,7 @@ Imports PelvaVel
 Imports System.ServiceModel
 Imports PosInterface
 Imports System.IO
-Imports PrinterCommand
+Imports Elnotec.Net.PrinterCommand
 Imports Newtonsoft.Json
 Imports System.Media
 Imports System.Xml.Serialization

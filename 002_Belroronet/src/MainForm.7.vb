@@ -1,17 +1,17 @@
 Option Compare Text
-Imports PublicTools
+Imports Belroro.net.PublicTools
 Imports PelvaVel
 Imports PelvaVel.LocalSets
 Imports PelvaVel.MySqlServer
-Imports LockCls
+Imports Belroro.net.LockCls
 Imports PelvaVel.MySetting
 Imports PosInterface
 Imports SmsIrRestful
 Imports SSP1126.PcPos
-Imports MyTools
+Imports PelvaVel.myTools
 Imports POS_PC_v3
 Imports System.Timers
-Imports PluginCommand
+Imports Elnotec.Net.PluginCommand
 Imports QuaneRel
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraBars

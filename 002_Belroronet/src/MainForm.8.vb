@@ -219,7 +219,7 @@ Partial Public Class MainForm
             Dim child As IMDIChildWithDefaultRibbonPageWhenMerged = TryCast(XtraTabbedMdiManager1.SelectedPage.MdiChild, IMDIChildWithDefaultRibbonPageWhenMerged)
             ' Children that do not implement the interface leave the ribbon on its current page.
             If child IsNot Nothing Then
-                Dim rp As RibbonPage = child.DefaultRibbonPage()
+                Dim rp As DevExpress.XtraBars.Ribbon.RibbonPage = child.DefaultRibbonPage()
                 MainRibbon.SelectPage(rp)
             End If
         Catch ex As Exception

@@ -27,8 +27,8 @@ Imports Microsoft.VisualBasic.Devices
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 Imports NLog
-Imports PluginCommand
-Imports PrinterCommand
+Imports Elnotec.Net.PluginCommand
+Imports Elnotec.Net.PrinterCommand
 Imports SSP1126.PcPos
 Imports SSP1126.PcPos.Models
 Imports SSP1126.PcPos.Tools

@@ -79,6 +79,7 @@ Partial Public Class MainForm
     Friend WithEvents ZoneAddBTN As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ActivityAddBTN As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents CostAddBTN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ValsaZoBTN As DevExpress.XtraBars.BarButtonItem
 
     ''' <summary>
     ''' Public and Nothing until something assigns it. Any code in the assembly or outside it can
@@ -94,12 +95,6 @@ Partial Public Class MainForm
     ''' Same rules as CheckInDT: starts as Nothing and can be swapped by any caller.
     ''' </summary>
     Public GhestDT As DataTable
-    ''' <summary>
-    ''' Same WithEvents rule as AccountMonitor: replacing the instance rewires its handlers, and
-    ''' while it is Nothing no handler runs.
-    ''' </summary>
-    Dim WithEvents ScaduleMonitor As Scadule
-
     ''' <summary>
     ''' In a VB declaration with several names, the single As clause and the WithEvents modifier
     ''' apply to every name listed. All of these are GridInfosManager fields that start as Nothing,

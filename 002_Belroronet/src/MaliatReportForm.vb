@@ -94,11 +94,11 @@ Public Class MaliatReportForm
         If ProgramSetting.Program.SaveFormOnExit Then Me.SaveFormSetting()
     End Sub
 
-    Private Sub GridLayoutManagerCTRL1_DataSourceChange(ByVal Cmd As PelvaVel.MySqlServer.CustomCommand, ByRef Cancel As Boolean)
+    Private Sub GridLayoutManagerCTRL1_DataSourceChange(ByVal Cmd As PelvaVel.MySqlServer.CustomCommand, ByRef Cancel As Boolean) Handles GridLayoutManagerCTRL1.DataSourceChange
         If Me.DefaultParameterVals IsNot Nothing Then Cmd.Parameters(Me.DefaultParameterVals)
     End Sub
 
-    Private Sub GridLayoutManagerCTRL1_OutputParameterChanged(ByVal ParamName As String, ByVal Value As Object)
+    Private Sub GridLayoutManagerCTRL1_OutputParameterChanged(ByVal ParamName As String, ByVal Value As Object) Handles GridLayoutManagerCTRL1.OutputParameterChanged
         ' The name is matched without regard to case. For example, DisplayName "Report" and Value
         ' "X" give the caption "Report  -  X".
         If LCase(ParamName) = "formcaption" Then
@@ -152,7 +152,7 @@ Public Class MaliatReportForm
     ''' All four handlers are removed first so that rebinding never registers one twice. If a step
     ''' fails, no handler is left attached.
     ''' </summary>
-    Private Sub GridControl1_DataSourceChanged(sender As Object, e As EventArgs)
+    Private Sub GridControl1_DataSourceChanged(sender As Object, e As EventArgs) Handles GridControl1.DataSourceChanged
         Try
             RemoveHandler FLxContext.GetDetailCode, AddressOf FLxContext_GetDetailCode
             RemoveHandler FLxContext.GetFactorCode, AddressOf FLxContext_GetFactorCode

@@ -13,7 +13,6 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraSplashScreen
 
 Imports PelvaVel
-Imports PelvaVel
 Imports PelvaVel.LocalSets
 Imports PelvaVel.myTools
 Imports PelvaVel.MyMsg

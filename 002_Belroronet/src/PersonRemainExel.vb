@@ -34,13 +34,13 @@ Public Class PersonRemainExel
     End Get
   End Property
   Private _IdTypes As List(Of IdType)
-  Public ReadOnly Property IdTypes As List(Of IdType)
+  Public ReadOnly Property IdTypes As List(Of IdType) Implements IImportExel.IdTypes
     Get
       Return _IdTypes
     End Get
   End Property
 
-  Public Property SelectedTypeId As Integer
+  Public Property SelectedTypeId As Integer Implements IImportExel.SelectedTypeId
   Public Sub New()
 
     FillTypes()

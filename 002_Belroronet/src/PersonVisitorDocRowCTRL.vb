@@ -82,11 +82,11 @@ Public Class PersonVisitorDocRowCTRL
         End Set
     End Property
 
-    Public Overrides Function ToString() As String
+    Public Overrides Function ToString() As String Implements DocControl.ToString
         Return AccountsCMB.Text
     End Function
 
-    Public Sub SaveValues()
+    Public Sub SaveValues() Implements DocControl.SaveValues
         With DirectCast(_DocumentRow, PersonVisitorDocRow)
             .AccountCode = AccountCode
             .AmountStatus = RowAmountStatus
@@ -106,7 +106,7 @@ Public Class PersonVisitorDocRowCTRL
     ''' The account is set before the other fields. A Person row with no account may take one from
     ''' an invoice already in the document.
     ''' </summary>
-    Public Sub LoadValues()
+    Public Sub LoadValues() Implements DocControl.LoadValues
         With DirectCast(_DocumentRow, PersonVisitorDocRow)
             AccountCode = .AccountCode
             If AccountCode = 0 Then
@@ -157,7 +157,7 @@ Public Class PersonVisitorDocRowCTRL
     ''' The panel is expanded before the message so the editor that gets focus is visible. The
     ''' account is checked before the visitor.
     ''' </summary>
-    Public Function IsItValidate() As Boolean
+    Public Function IsItValidate() As Boolean Implements DocControl.IsItValidate
         If Not (AccountCode > 0) Then
             IsExpanded = True
             MyMsg.MyMsgBox(My.Resources.NotValidAccount, MsgBoxStyle.Critical, "", Nothing, "")

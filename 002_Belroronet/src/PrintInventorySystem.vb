@@ -19,9 +19,9 @@ Public Class PrintInventorySystem
         ' Only Buy and Sell2 are checked. Other types print with no policy check, and the check
         ' runs outside the Try.
         Select Case _Inventory.Type
-            Case InventoryTypeCST.Buy
+            Case InventoryTypeCST.TransferIn
                 CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Buy, False)
-            Case InventoryTypeCST.Sell2
+            Case InventoryTypeCST.TransferOut
                 CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Sell, False)
         End Select
 

@@ -6,6 +6,10 @@ Imports PelvaVel.MySetting
 ''' their type defaults: False, 0 or Nothing.
 ''' </summary>
 Public Class ProgramSetting
+    ''' <summary>
+    ''' The group name the Interface.ProgSetting.* setting keys carry.
+    ''' </summary>
+    Private Const ProgSetting As String = "ProgSetting"
 #Region "Events"
     ''' <summary>
     ''' Raised at the end of LoadUserSetting and SaveUserSetting. Handlers bind to this exact

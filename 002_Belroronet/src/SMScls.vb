@@ -25,7 +25,7 @@ Public Class SMSCls
     ''' failed message in list order. An empty list sends nothing, writes no log rows and reports 0
     ''' and 0.
     ''' </summary>
-    Public Shared Function SendSMS(ByVal MessageList As List(Of SMSmessages), ByVal SaveErrToLog As Boolean, Optional ByVal IsAuto As Boolean = False) As List(Of String)
+    Public Shared Function SendSMS(ByVal MessageList As List(Of SMSmessages), Optional ByVal SaveErrToLog As Boolean = False, Optional ByVal IsAuto As Boolean = False) As List(Of String)
 
 
         ' Checked before any token request, so without the SMS feature nothing is sent or logged

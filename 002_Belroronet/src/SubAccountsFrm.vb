@@ -1,4 +1,4 @@
-Imports PelvaVel.UsermanagerCls
+Imports Belroro.net.UsermanagerCls
 Imports PelvaVel
 Imports BelroroSetting
 Imports DevExpress.XtraBars
@@ -78,7 +78,7 @@ Public Class SubAccountsFrm
                     e.Cancel = True
             End Select
         End If
-        If Program.SaveFormOnExit Then SaveFormSetting()
+        If ProgramSetting.Program.SaveFormOnExit Then SaveFormSetting()
     End Sub
     Private Sub LoadFormSetting()
         Try

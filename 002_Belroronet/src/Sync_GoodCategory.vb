@@ -7,7 +7,7 @@ Public Class Sync_GoodCategory
 
 
     Public Event ProgressChanged() Implements ISyncEngine.ProgressChanged
-    Public Async Function Sync(dataService As AutoSyncDataService, syncData As List(Of AutoSyncViewModel), api As IEShopApi) As Task(Of List(Of Integer))
+    Public Async Function Sync(dataService As AutoSyncDataService, syncData As List(Of AutoSyncViewModel), api As IEShopApi) As Task(Of List(Of Integer)) Implements ISyncEngine.Sync
         Dim resualt As New List(Of Integer)
         Try
             ' Option Compare Text makes these name and action matches case-insensitive.

@@ -1,14 +1,13 @@
 Option Compare Text
 
 Imports System.ServiceModel
-Imports Belroro.net.ISyncEngine
 
 Public Class Sync_StockGroup2
     Implements ISyncEngine
 
     Public Event ProgressChanged() Implements ISyncEngine.ProgressChanged
 
-    Public Async Function Sync(dataService As AutoSyncDataService, syncData As List(Of AutoSyncViewModel), api As IEShopApi) As Task(Of List(Of Integer))
+    Public Async Function Sync(dataService As AutoSyncDataService, syncData As List(Of AutoSyncViewModel), api As IEShopApi) As Task(Of List(Of Integer)) Implements ISyncEngine.Sync
         Dim SucessSysIds As New List(Of Integer)
         Try
             ' Option Compare Text makes these comparisons case-insensitive.

@@ -31,7 +31,7 @@ Public Class TaxInvoiceEditForm
             modal.Dispose()
             Return True
         Catch ex As Exception
-            MyMsg.MyErrorMsgBox(ex, "", PubEmailErrMsg:=PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
+            MyMsg.MyErrorMsgBox(ex, "", email:=PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
         End Try
     End Function
 
@@ -252,7 +252,7 @@ Public Class TaxInvoiceEditForm
             End If
 
         Catch ex As Exception
-            MyMsg.MyErrorMsgBox(ex, PubEmailErrMsg:=PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
+            MyMsg.MyErrorMsgBox(ex, email:=PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
         End Try
     End Sub
 

@@ -1,4 +1,3 @@
-Imports Belroro.net.ITaxInvoiceRepository
 Imports PelvaVel.MySqlServer
 
 ''' <summary>
@@ -228,7 +227,7 @@ Public Class TaxInvoiceRepository
             Cmd.Dispose()
         End Try
     End Function
-    Public Function GetRangeByInvoiceSerial(listOfInvoiceSerial As List(Of Integer)) As List(Of TaxInvoiceModel)
+    Public Function GetRangeByInvoiceSerial(listOfInvoiceSerial As List(Of Integer)) As List(Of TaxInvoiceModel) Implements ITaxInvoiceRepository.GetRangeByInvoiceSerial
         Dim text = ConvertListToString(listOfInvoiceSerial)
         ' The serial numbers are spliced into the query text rather than passed as parameters. The
         ' result is every invoice whose serial is in the list, in no guaranteed order.
@@ -283,7 +282,7 @@ Public Class TaxInvoiceRepository
         End If
         Return result
     End Function
-    Public Function GetInvoiceDetail(listOfInvoiceSerial As List(Of Integer)) As List(Of TaxInvoiceDetailModel)
+    Public Function GetInvoiceDetail(listOfInvoiceSerial As List(Of Integer)) As List(Of TaxInvoiceDetailModel) Implements ITaxInvoiceRepository.GetInvoiceDetail
         Dim text = ConvertListToString(listOfInvoiceSerial)
         ' FK_InvoiceSysCode is aliased to InvoiceSerialNo, so detail lines link back to invoices
         ' by serial number. Lines for all requested serials come back in one flat list.
@@ -387,7 +386,7 @@ Public Class TaxInvoiceRepository
 
     End Function
 
-    Public Function DeleteInvoiceDoc(invoiceUid As String) As Boolean
+    Public Function DeleteInvoiceDoc(invoiceUid As String) As Boolean Implements ITaxInvoiceRepository.DeleteInvoiceDoc
 
         ' Each nested "=" subquery must yield at most one row, or SQL Server raises an error. If
         ' any step finds no row, nothing is deleted and the method still returns True. The
@@ -501,7 +500,7 @@ Public Class TaxInvoiceRepository
     ''' <summary>
     ''' Has no ORDER BY. If several rows share a TaxId, which one comes first is up to SQL Server.
     ''' </summary>
-    Public Function GetByTaxId(taxId As String) As TaxInvoiceModel
+    Public Function GetByTaxId(taxId As String) As TaxInvoiceModel Implements ITaxInvoiceRepository.GetByTaxId
         Dim cmd As New PelvaVel.MySqlServer.CustomCommand("SELECT Id,InvoiceSerialNo,TaxId,Fk_TaxInvoiceTypeId,InNo,IrTaxId,Fk_TaxInvoicePatternId
         ,Fk_TaxInvoiceIssueId,Fk_TaxInvoiceSettlementId,InvoiceUid,RefrenceId,
         Fk_TaxSettingId,Fk_TaxInvoiceStatus,Fk_UserId,CashAmount
@@ -535,7 +534,7 @@ Public Class TaxInvoiceRepository
         End Try
     End Function
 
-    Public Function GetLastTaxId(invoiceSerial As Integer) As String
+    Public Function GetLastTaxId(invoiceSerial As Integer) As String Implements ITaxInvoiceRepository.GetLastTaxId
 
         ' Among invoices with this serial, the row with the highest Id wins.
         Dim query As String = "select top(1) TaxId from TaxInvoices where InvoiceSerialNo = @invoiceSerial order by Id desc"

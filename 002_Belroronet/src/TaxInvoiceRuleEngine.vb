@@ -17,7 +17,7 @@ Public Class TaxInvoiceRuleEngine
     End Sub
     Public Sub AddError(dr As DataRow, errorList As List(Of String))
         Dim sb As New Text.StringBuilder
-        For Each err In errorList
+        For Each err As String In errorList
             ' Two messages A and B are stored as "<A><B>".
             sb.Append("<").Append(err).Append(">")
         Next

@@ -77,7 +77,7 @@ Public Class TaxInvoiceService
                     MyMsg.MyErrorMsgBox(My.Resources.Tax_DeleteTaxInvoice_ErrorStatus, Nothing, "")
                     Return False
                 End If
-                Dim invoice As InvoiceCls = New InvoiceCls(model.InvoiceSerialNo)
+                Dim invoice As InvoiceCls = New InvoiceCls(model.InvoiceSerialNo, 0)
                 ' The dialog defaults to No, so pressing Enter does not delete.
                 If MyMsg.MyMsgBox(My.Resources.Tax_DeleteTaxInvoice_Msg & vbNewLine & invoice.ToString(), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "", Nothing, "") = MsgBoxResult.Yes Then
                     If repository.Delete(id) Then
@@ -521,7 +521,7 @@ Public Class TaxInvoiceService
         For Each dr As DataRow In selectedRows
             Dim errlst As List(Of InquiryErrorModel) = Nothing
             If errors.TryGetValue(CStr(dr("InvoiceUid")), errlst) AndAlso errlst.Any Then
-                For Each err In errlst
+                For Each err As InquiryErrorModel In errlst
                     ' A missing error type is treated as ERROR.
                     err.errorType = IIf(err.errorType Is Nothing, "ERROR", err.errorType)
                     Dim row As DataRow = dt.NewRow
@@ -550,7 +550,7 @@ Public Class TaxInvoiceService
         If errors.Any Then
             ' Throws KeyNotFoundException if the dictionary is not empty but has no entry for this
             ' invoice's UID.
-            For Each err In errors(deatil.infoModel.InvoiceUid)
+            For Each err As InquiryErrorModel In errors(deatil.infoModel.InvoiceUid)
                 err.errorType = IIf(err.errorType Is Nothing, "ERROR", err.errorType)
                 Dim row As DataRow = dt.NewRow
                 row("taxInvoiceId") = deatil.infoModel.Id

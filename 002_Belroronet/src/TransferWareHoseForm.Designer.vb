@@ -139,8 +139,8 @@ Partial Class TransferWareHoseForm
     Dim NotFocusNextCol As Boolean
     Dim MustShowEditor As Boolean
     Dim EditMode As Boolean
-    Public Event GoodChanged As GoodChangedEventHandler
-    Public Event GoodChangedNotNull As GoodChangedNotNullEventHandler
+    Public Event GoodChanged()
+    Public Event GoodChangedNotNull()
 
     Dim LastGoodCode As Integer
     Private GoodCmbLoockUpEdit As LookUpEdit

@@ -53,4 +53,10 @@ Partial Public Class TransferWareHoseForm
         End Try
     End Sub
 
+    Public Function DefaultRibbonPage() As DevExpress.XtraBars.Ribbon.RibbonPage Implements IMDIChildWithDefaultRibbonPageWhenMerged.DefaultRibbonPage
+        ' The page caption is updated to the form text each time it is requested.
+        MainRP.Text = Me.Text
+        Return MainRP
+    End Function
+
 End Class

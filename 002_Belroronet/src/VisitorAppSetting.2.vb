@@ -12,11 +12,6 @@ Partial Public Class VisitorAppSetting
     ''' </summary>
     Public Shared DongleCode As String = Encryption.Encrypt(CStr(IIf(LockCls.SoftwareLockInfo.Id > 0, LockCls.SoftwareLockInfo.Id.ToString(), BelroroUniKey.HID.ToString())), Encryption.EncryptionKey)
 
-    Private Property InvoiceTimer As New System.Timers.Timer
-    Private Property GPSTimer As New System.Timers.Timer
-    Private Property LocationTimer As New System.Timers.Timer
-    Private Property StockTimer As New System.Timers.Timer
-    Private Property PersonTimer As New System.Timers.Timer
     Public Longitude As Double = 0
     Public Latitude As Double = 0
     Public Overlay As New GMap.NET.WindowsForms.GMapOverlay("1")

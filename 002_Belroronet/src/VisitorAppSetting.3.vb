@@ -6,7 +6,7 @@ Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraEditors.Controls
 
 Imports DevExpress.XtraVerticalGrid.Rows
-Imports LockCls
+Imports Belroro.net.LockCls
 Imports CoreLogic
 Partial Public Class VisitorAppSetting
     Inherits DevExpress.XtraEditors.XtraForm
@@ -15,15 +15,15 @@ Partial Public Class VisitorAppSetting
     ''' System.Timers.Timer raises Elapsed on a thread-pool thread, so handlers for these timers
     ''' must marshal to the UI thread before touching any control.
     ''' </summary>
-    Private WithEvents InvoiceTimer As Timers.Timer
+    Private WithEvents InvoiceTimer As New Timers.Timer
 
-    Private WithEvents GPSTimer As Timers.Timer
+    Private WithEvents GPSTimer As New Timers.Timer
 
-    Private WithEvents LocationTimer As Timers.Timer
+    Private WithEvents LocationTimer As New Timers.Timer
 
-    Private WithEvents StockTimer As Timers.Timer
+    Private WithEvents StockTimer As New Timers.Timer
 
-    Private WithEvents PersonTimer As Timers.Timer
+    Private WithEvents PersonTimer As New Timers.Timer
 
 
 
@@ -53,7 +53,7 @@ Partial Public Class VisitorAppSetting
                 Exit Sub
             End If
             ' Only a first element of "-1" rejects the code; any other value lets the window open.
-            If DongleCode_Validate(DongleCode)(0) = "-1" Then
+            If MS.DongleCode_Validate(DongleCode)(0) = "-1" Then
                 MyMsgBox(My.Resources.Resources.NotValidDongleCode)
                 Exit Sub
             End If

@@ -1,6 +1,7 @@
 Option Compare Text
 
 Imports PreviewManager
+Imports Belroro.net.DataProvider
 
 Imports PelvaVel
 

@@ -1,3 +1,4 @@
+Imports Belroro.net.DataProvider
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraBars.ToastNotifications

@@ -21,10 +21,6 @@ Partial Public Class WarehouseCountingFrm
 
 
     ''' <summary>
-    ''' WithEvents rewires Handles clauses to whatever instance is assigned later.
-    ''' </summary>
-    Private WithEvents _Instance As WarehouseCountingCls = Nothing
-    ''' <summary>
     ''' Me with MdiSizeable makes this open as a resizable MDI child.
     ''' </summary>
     Public ChildFormProperties As New FormTools.ChildFormProperties(Me, FormTools.FormTypeEnum.MdiSizeable, Nothing)

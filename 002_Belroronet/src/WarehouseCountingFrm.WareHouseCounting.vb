@@ -11,8 +11,8 @@ Partial Public Class WarehouseCountingFrm
 
     Public Property Instance As WarehouseCountingCls
 
-    Private Delegate Sub GoodChangedEventHandler()
-    Private Delegate Sub GoodChangedNotNullEventHandler()
+    Public Delegate Sub GoodChangedEventHandler()
+    Public Delegate Sub GoodChangedNotNullEventHandler()
 
     Private Sub SetZeroRemainBtn_ItemClick(sender As Object, e As ItemClickEventArgs) Handles SetZeroRemainBtn.ItemClick
 
@@ -83,5 +83,11 @@ Partial Public Class WarehouseCountingFrm
             Loading.Close(loadingClass)
         End Try
     End Sub
+
+    Public Function DefaultRibbonPage() As DevExpress.XtraBars.Ribbon.RibbonPage Implements IMDIChildWithDefaultRibbonPageWhenMerged.DefaultRibbonPage
+        ' The page caption is updated to the form text each time it is requested.
+        InventoryRP.Text = Me.Text
+        Return InventoryRP
+    End Function
 
 End Class

@@ -52,7 +52,7 @@ Public Class eShopImageCategoryGalleryForm
     Private Function GetAddModelData() As AddCategoryGalleryViewModel
         Dim model = New AddCategoryGalleryViewModel With {
             .AccountingId = category.ID,
-            .Image = ImageToBase64String(ImageBox.Image),
+            .Image = Convertors.ImageToBase64String(ImageBox.Image),
             .ImageAlt = ImageAltTxt.Text,
             .IsActive = IsActiveChk.Checked
         }
@@ -62,7 +62,7 @@ Public Class eShopImageCategoryGalleryForm
     Private Function GetUpdateModelData() As UpdateCategoryGalleryViewModel
         Dim model = New UpdateCategoryGalleryViewModel With {
             .Id = selectedItem.id,
-            .Image = ImageToBase64String(ImageBox.Image),
+            .Image = Convertors.ImageToBase64String(ImageBox.Image),
             .ImageAlt = ImageAltTxt.Text,
             .IsActive = IsActiveChk.Checked
         }
@@ -70,10 +70,10 @@ Public Class eShopImageCategoryGalleryForm
     End Function
 
     Private Function Validation() As Boolean
-        If ForceSelectImage(ImageBox.Image) = False Then Return False
+        If Validations.ForceSelectImage(ImageBox.Image) = False Then Return False
         ' The 1600 and 800 arguments and the Width2_Height1 ratio match the ImageBox tooltip's 2:1
         ' rule and 1600 x 800 limit, such as 1600 x 800 or 1200 x 600.
-        If ValidImageSize(ImageBox.Image, 1600, 800, Validations.ImageSize.Width2_Height1) = False Then Return False
+        If Validations.ValidImageSize(ImageBox.Image, 1600, 800, Validations.ImageSize.Width2_Height1) = False Then Return False
         Return True
     End Function
 

@@ -23,7 +23,7 @@ Public Class eShopImageService
       ' The stored image link is replaced by embedded Base64 data here; the other fields are
       ' copied unchanged, so the image is the only value Update may receive in a different form
       ' than it was loaded.
-      dto.Image = Await New Helpers.Convertors() _
+      dto.Image = Await New Convertors() _
                                    .ConvertImageLinkToBase64String(result.Image)
 
       Return dto

@@ -218,7 +218,7 @@ Public Class RestWebService
         MainRequest.Parameters.Amount = Convert.ToInt64(x)
         Dim jsonString As String = String.Empty
         If CheckForInternetConnection() = True Then
-            jsonString = Http_M.Response("https://startoff.net/api/", Belroro.net.Serialize.ToJson(MainRequest))
+            jsonString = Http_M.get_Response("https://startoff.net/api/", Belroro.net.Serialize.ToJson(MainRequest))
         Else
             ' With no connection, nothing is sent or stored, and the caller gets no error.
             Return

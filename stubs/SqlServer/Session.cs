@@ -175,7 +175,7 @@ namespace SqlServer
         void Batch(byte[] m, TdsWriter w)
         {
             int start = SkipHeaders(m);
-            string text = Encoding.Unicode.GetString(m, start, m.Length - start);
+            string text = TdsReader.Pg(Encoding.Unicode.GetString(m, start, m.Length - start));
             if (cfg.Trace) Console.WriteLine("batch: " + text);
             var after = new List<KeyValuePair<string, bool>>();
             text = TSql.StripSetOptions(text, SetOption);

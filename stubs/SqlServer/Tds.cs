@@ -48,6 +48,8 @@ namespace SqlServer
         public uint UInt() { var v = BitConverter.ToUInt32(b, Pos); Pos += 4; return v; }
         public long Long() { var v = BitConverter.ToInt64(b, Pos); Pos += 8; return v; }
         public byte[] Bytes(int n) { var r = new byte[n]; Buffer.BlockCopy(b, Pos, r, 0, n); Pos += n; return r; }
+        /// <summary>Text as PostgreSQL keeps it: U+0000, which its text cannot hold, travels as U+E000 (TdsWriter.Value turns it back).</summary>
+        public static string Pg(string s) => s.Replace('\0', '\uE000');
         public string Unicode(int chars) { var s = Encoding.Unicode.GetString(b, Pos, chars * 2); Pos += chars * 2; return s; }
         public string BVarChar() => Unicode(Byte());
         public string UsVarChar() => Unicode(UShort());
@@ -110,8 +112,8 @@ namespace SqlServer
                 if (t.Plp) data = ReadPlp();
                 else { int n = UShort(); data = n == 0xFFFF ? null : Bytes(n); }
                 if (data == null) return DBNull.Value;
-                if (t.Type == TdsType.NVarChar || t.Type == TdsType.NChar || t.Type == TdsType.Xml) return Encoding.Unicode.GetString(data);
-                if (t.Type == TdsType.BigVarChar || t.Type == TdsType.BigChar) return Encoding.Default.GetString(data);
+                if (t.Type == TdsType.NVarChar || t.Type == TdsType.NChar || t.Type == TdsType.Xml) return Pg(Encoding.Unicode.GetString(data));
+                if (t.Type == TdsType.BigVarChar || t.Type == TdsType.BigChar) return Pg(Encoding.Default.GetString(data));
                 return data;
             }
             if (t.Type == TdsType.Image || t.Type == TdsType.Text || t.Type == TdsType.NText)
@@ -120,7 +122,7 @@ namespace SqlServer
                 if (n == -1) return DBNull.Value;
                 var data = Bytes(n);
                 if (t.Type == TdsType.Image) return data;
-                return t.Type == TdsType.NText ? Encoding.Unicode.GetString(data) : Encoding.Default.GetString(data);
+                return Pg(t.Type == TdsType.NText ? Encoding.Unicode.GetString(data) : Encoding.Default.GetString(data));
             }
             int len = Byte();
             if (len == 0) return DBNull.Value;
@@ -260,8 +262,8 @@ namespace SqlServer
                         if (!isNull)
                         {
                             if (t.Type == TdsType.BigVarBinary || t.Type == TdsType.BigBinary) data = v as byte[] ?? Encoding.UTF8.GetBytes(Text(v));
-                            else if (t.Type == TdsType.BigVarChar || t.Type == TdsType.BigChar) data = Encoding.Default.GetBytes(Text(v));
-                            else data = Encoding.Unicode.GetBytes(Text(v));
+                            else if (t.Type == TdsType.BigVarChar || t.Type == TdsType.BigChar) data = Encoding.Default.GetBytes(Text(v).Replace('\uE000', '\0'));
+                            else data = Encoding.Unicode.GetBytes(Text(v).Replace('\uE000', '\0'));
                         }
                         if (t.Plp) { Plp(data); return; }
                         if (data == null) { UShort(0xFFFF); return; }

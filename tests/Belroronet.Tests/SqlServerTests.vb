@@ -99,4 +99,38 @@ Public Class SqlServerTests
             Assert.StartsWith("The DELETE statement conflicted with the REFERENCE constraint", Ex.Message)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TextHoldingNulIsReadBackUnchanged()
+        ' The stored form of an empty password (UserLoginManager.CreateUser): its MD5 read as ASCII holds U+0000.
+        Dim Hash As String = System.Text.Encoding.ASCII.GetString(System.Security.Cryptography.MD5.Create().ComputeHash(New Byte() {}))
+        Assert.Contains(ChrW(0).ToString, Hash)
+        Dim Key As String = "Test.Password" & Guid.NewGuid.ToString("N")
+        MySetting.SqlSaveSetting(Key, Hash, MySetting.SettingType.LongTerm)
+        Assert.Equal(Hash, MySetting.SqlGetSetting(Key, "", MySetting.SettingType.Value))
+        ' Compared in SQL, the value still finds its row.
+        Using Cmd As New CustomCommand("select KeyValue from DataBaseSetting where KeyName = @Key and KeyValue = @Value", Nothing, CommandType.Text)
+            Cmd.Parameters("@Key", LCase(Key), "@Value", Hash)
+            Assert.Equal(Hash, Cmd.ExecuteScalar)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LayoutFilesAreAddedAndReplaced()
+        ' /addlayouts and /replacelayouts: the file "Name.NNN" is a layout of grid NNN.
+        Dim Name As String = "Test" & Guid.NewGuid.ToString("N")
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath, Name)
+        IO.Directory.CreateDirectory(Folder)
+        Try
+            IO.File.WriteAllBytes(IO.Path.Combine(Folder, Name & ".999"), New Byte() {1, 2, 3})
+            PackageUpdatesform.GridLayout.UpdateGridLays(Folder, Nothing, True, False, False)
+            Dim Added = PackageUpdatesform.GridLayout.LayoutsList(999).Select("LayoutName = '" & Name & "'")
+            Assert.Single(Added)
+            PackageUpdatesform.GridLayout.UpdateGridLays(Folder, Nothing, False, False, True)
+            Dim Replaced = PackageUpdatesform.GridLayout.LayoutsList(999).Select("LayoutName = '" & Name & "'")
+            Assert.Equal(Added(0)("id"), Assert.Single(Replaced)("id"))
+        Finally
+            IO.Directory.Delete(Folder, True)
+        End Try
+    End Sub
 End Class

@@ -341,7 +341,7 @@ Namespace My
                        "Setting=<Setting form>" & vbNewLine & _
                        "MiladiDate=True | False" & vbNewLine)
             End If
-            Dim Args() As String = LCase(Environment.CommandLine).Split("/")
+            Dim Args() As String = LCase(String.Join(" ", My.Application.CommandLineArgs)).Split("/")
             Dim SqlServerName As String = FindInArray(Args, "sqlserver=")
             Dim DataBaseName As String = FindInArray(Args, "catalogname=")
             Dim dataBasePath As String = FindInArray(Args, "datapath=")
@@ -664,9 +664,9 @@ Namespace My
 
             DevExpress.XtraEditors.WindowsFormsSettings.ForceGDIPlusPaint()
 
-            ' Any "/" in the command line puts the program in maintenance mode. The Finally always
-            ' ends the process, so ProgramLogin is never reached in this mode.
-            If Environment.CommandLine.Contains("/") Then
+            ' Any "/" in the switches puts the program in maintenance mode (the program path is left out:
+            ' on Linux it holds "/" too). The Finally always ends the process, so ProgramLogin is never reached in this mode.
+            If String.Join(" ", My.Application.CommandLineArgs).Contains("/") Then
                 Try
                     InitializeProgram()
                 Catch ex As Exception

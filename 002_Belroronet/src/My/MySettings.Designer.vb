@@ -63,6 +63,17 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("LocalKey")>
+        Public Property EncryptionKey() As String
+            Get
+                Return CType(Me("EncryptionKey"), String)
+            End Get
+            Set
+                Me("EncryptionKey") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("6001")>
         Public Property LockNetPort() As String
             Get

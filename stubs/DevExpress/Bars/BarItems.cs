@@ -135,9 +135,10 @@ namespace DevExpress.XtraBars
             foreach (var l in list)
             {
                 var t = l.GetToolStripItem(inMenu);
-                if ((l.BeginGroup && !first) || (first && separatorFirst)) target.Add(new ToolStripSeparator());
+                if ((l.BeginGroup && !first) || (first && separatorFirst)) { var sep = new ToolStripSeparator(); target.Add(sep); sep.Alignment = BarItem.StripAlignment(sep.Owner, false); }
                 if (t.Owner != null && !target.Contains(t)) t.Owner.Items.Remove(t);
                 target.Add(t);
+                l.Item.UpdateStripItem(t, inMenu);
                 first = false;
             }
         }
@@ -257,7 +258,7 @@ namespace DevExpress.XtraBars
             t.ImageScaling = ToolStripItemImageScaling.None;
             t.DisplayStyle = img == null ? ToolStripItemDisplayStyle.Text : string.IsNullOrEmpty(caption) ? ToolStripItemDisplayStyle.Image : ToolStripItemDisplayStyle.ImageAndText;
             t.TextImageRelation = large ? TextImageRelation.ImageAboveText : TextImageRelation.ImageBeforeText;
-            t.Alignment = alignment == BarItemLinkAlignment.Right ? ToolStripItemAlignment.Right : ToolStripItemAlignment.Left;
+            t.Alignment = StripAlignment(t.Owner, alignment == BarItemLinkAlignment.Right);
             string keyText = shortcut.IsExist ? shortcut.ToString() : "";
             string tip = superTip != null ? superTip.ToString() : hint;
             if (string.IsNullOrEmpty(tip)) tip = caption;
@@ -268,6 +269,16 @@ namespace DevExpress.XtraBars
             if (normal.Options.UseBackColor) t.BackColor = normal.BackColor;
             var menuNormal = ItemInMenuAppearance.Normal;
             if (inMenu && menuNormal.Options.UseFont) t.Font = menuNormal.Font;
+        }
+
+        static readonly bool isMono = Type.GetType("Mono.Runtime") != null;
+
+        /// <summary>Mono's tool strips do not lay items out right to left; there, items of a
+        /// right-to-left strip are aligned to the right, so they run from the right edge.</summary>
+        internal static ToolStripItemAlignment StripAlignment(ToolStrip owner, bool right)
+        {
+            if (isMono && owner != null && !(owner is ToolStripDropDown) && owner.RightToLeft == RightToLeft.Yes) right = !right;
+            return right ? ToolStripItemAlignment.Right : ToolStripItemAlignment.Left;
         }
 
         /// <summary>Shows a changed setting on every link.</summary>
@@ -413,40 +424,12 @@ namespace DevExpress.XtraBars
         }
     }
 
-    /// <summary>A list of strings; a click on one sets ItemIndex and raises ListItemClick.</summary>
-    public class BarListItem : BarSubItem
-    {
-        public BarListItem() { Strings.ListChanged += (s, e) => FillFromStrings(); }
-        public BindingList<string> Strings { get; } = new BindingList<string>();
-        public int ItemIndex { get; set; } = -1;
-        public bool ShowChecks { get; set; }
-        public event ListItemClickEventHandler ListItemClick;
-
-        void FillFromStrings()
-        {
-            ItemLinks.Clear();
-            for (int i = 0; i < Strings.Count; i++)
-            {
-                int index = i;
-                var b = new BarButtonItem { Caption = Strings[i] };
-                b.ItemClick += (s, e) => { ItemIndex = index; ListItemClick?.Invoke(this, new ListItemClickEventArgs(index)); };
-                ItemLinks.Add(b);
-            }
-        }
-    }
-
-    public delegate void ListItemClickEventHandler(object sender, ListItemClickEventArgs e);
-    public class ListItemClickEventArgs : EventArgs
-    {
-        public ListItemClickEventArgs(int index) { Index = index; }
-        public int Index { get; }
-    }
+    /// <summary>A list of strings shown as a sub-menu.</summary>
+    public class BarListItem : BarSubItem { }
 
     /// <summary>A group of links shown in place of the item (here: as a sub-menu).</summary>
     public class BarLinkContainerItem : BarSubItem { }
 
-    /// <summary>A group of buttons shown side by side (here: as a sub-menu).</summary>
-    public class BarButtonGroup : BarLinkContainerItem { }
 
     /// <summary>An editor shown in a bar: the editor of its repository item (Edit), holding EditValue.</summary>
     public class BarEditItem : BarItem
@@ -465,7 +448,7 @@ namespace DevExpress.XtraBars
             get => edit;
             set { edit = value; foreach (var h in hosts) SetEditor(h); }
         }
-        public int EditWidth { get => editWidth; set { editWidth = value; foreach (var h in hosts) h.Width = value; } }
+        public int EditWidth { get => editWidth; set { editWidth = value; Update(); } }
         public int EditHeight { get; set; }
         public HorzAlignment CaptionAlignment { get; set; }
         public bool CanOpenEdit { get; set; } = true;
@@ -493,15 +476,22 @@ namespace DevExpress.XtraBars
         internal override void UpdateStripItem(ToolStripItem t, bool inMenu)
         {
             t.Name = Name; t.Enabled = Enabled; t.Available = IsShown; t.Tag = this;
-            t.Alignment = Alignment == BarItemLinkAlignment.Right ? ToolStripItemAlignment.Right : ToolStripItemAlignment.Left;
+            t.Alignment = StripAlignment(t.Owner, Alignment == BarItemLinkAlignment.Right);
             t.ToolTipText = Caption;
             // The caption shows beside the editor, as a label in the host panel.
             var panel = (Panel)((ToolStripControlHost)t).Control;
             var label = panel.Controls.OfType<Label>().FirstOrDefault();
-            if (string.IsNullOrEmpty(Caption)) { label?.Dispose(); t.Width = editWidth; return; }
-            if (label == null) { label = new Label { AutoSize = true, Dock = DockStyle.Left, TextAlign = ContentAlignment.MiddleLeft }; panel.Controls.Add(label); }
-            label.Text = Caption;
-            t.Width = editWidth + label.PreferredWidth + 4;
+            int width = editWidth;
+            if (string.IsNullOrEmpty(Caption)) label?.Dispose();
+            else
+            {
+                if (label == null) { label = new Label { AutoSize = true, TextAlign = ContentAlignment.MiddleLeft }; panel.Controls.Add(label); }
+                label.Dock = t.Owner?.RightToLeft == RightToLeft.Yes ? DockStyle.Right : DockStyle.Left;
+                label.Text = Caption;
+                width += label.PreferredWidth + 4;
+            }
+            panel.MinimumSize = panel.MaximumSize = new Size(width, 22);
+            t.Size = new Size(width, 22);
         }
 
         /// <summary>Builds the editor for the repository item, the way a grid cell does.</summary>
@@ -548,5 +538,4 @@ namespace DevExpress.XtraBars
     /// <summary>The skin gallery of a ribbon; this stand-in has a single look, so it lists nothing.</summary>
     public class SkinRibbonGalleryBarItem : BarSubItem { }
     public class SkinPaletteRibbonGalleryBarItem : BarSubItem { }
-    public class SkinDropDownButtonItem : BarSubItem { }
 }

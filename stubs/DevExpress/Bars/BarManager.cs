@@ -28,7 +28,7 @@ namespace DevExpress.XtraBars
         public new void AddRange(IEnumerable<LinkPersistInfo> infos) { foreach (var i in infos) Add(i); }
     }
 
-    /// <summary>Keeps the bar items of a form (bars, popup menus) and raises ItemClick for them all.</summary>
+    /// <summary>Keeps the bar items of a form (its popup menus) and raises ItemClick for them all.</summary>
     public class BarManager : Component, ISupportInitialize
     {
         public BarManager() { Items.Added = i => { if (i.Manager == null) i.Manager = this; if (i.Id >= MaxItemId) MaxItemId = i.Id + 1; }; }
@@ -38,7 +38,6 @@ namespace DevExpress.XtraBars
 
         public BarItems Items { get; } = new BarItems();
         public RepositoryItemList RepositoryItems { get; } = new RepositoryItemList();
-        public List<Bar> Bars { get; } = new List<Bar>();
         public Control Form { get; set; }
         public int MaxItemId { get; set; }
         public bool AllowCustomization { get; set; } = true;
@@ -49,62 +48,9 @@ namespace DevExpress.XtraBars
         public bool ShowFullMenus { get; set; }
         public object Images { get; set; }
         public object LargeImages { get; set; }
-        public Bar MainMenu { get; set; }
-        public Bar StatusBar { get; set; }
-        public List<BarDockControl> DockControls { get; } = new List<BarDockControl>();
 
         public void BeginInit() { }
-        public void EndInit() { foreach (var b in Bars) b.Attach(this); }
-
-        protected override void Dispose(bool disposing) { base.Dispose(disposing); }
-    }
-
-    public enum BarDockStyle { None, Left, Top, Right, Bottom, Standalone }
-
-    /// <summary>A toolbar of a bar manager: a ToolStrip docked on the manager's form.</summary>
-    public class Bar : IDisposable
-    {
-        readonly ToolStrip strip = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden };
-        public Bar() { ItemLinks.Changed += (s, e) => Refill(); }
-        public Bar(BarManager manager, string name) : this() { BarName = name; Text = name; Manager = manager; manager?.Bars.Add(this); }
-        public string BarName { get; set; } = "";
-        public string Text { get => strip.Text; set => strip.Text = value; }
-        public BarManager Manager { get; set; }
-        public BarDockStyle DockStyle { get; set; } = BarDockStyle.Top;
-        public int DockCol { get; set; }
-        public int DockRow { get; set; }
-        public bool Visible { get => strip.Visible; set => strip.Visible = value; }
-        public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
-        public LinkPersistInfoCollection LinksPersistInfo => persist ?? (persist = new LinkPersistInfoCollection(ItemLinks));
-        LinkPersistInfoCollection persist;
-        public BarOptions OptionsBar { get; } = new BarOptions();
-        public void AddItem(BarItem item) => ItemLinks.Add(item);
-        public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
-
-        internal void Attach(BarManager m)
-        {
-            Manager = m;
-            if (m.Form == null || strip.Parent != null) return;
-            strip.Dock = DockStyle == BarDockStyle.Bottom ? System.Windows.Forms.DockStyle.Bottom : DockStyle == BarDockStyle.Left ? System.Windows.Forms.DockStyle.Left : DockStyle == BarDockStyle.Right ? System.Windows.Forms.DockStyle.Right : System.Windows.Forms.DockStyle.Top;
-            m.Form.Controls.Add(strip);
-            Refill();
-        }
-        void Refill() { strip.Items.Clear(); ItemLinks.FillStrip(strip.Items, false, false); }
-        public void Dispose() => strip.Dispose();
-    }
-
-    public class BarOptions
-    {
-        public bool DrawDragBorder { get; set; } = true;
-        public bool UseWholeRow { get; set; }
-        public bool MultiLine { get; set; }
-        public bool AllowQuickCustomization { get; set; } = true;
-    }
-
-    public class BarDockControl : Control
-    {
-        public BarManager Manager { get; set; }
-        public bool CausesValidation2 { get; set; }
+        public void EndInit() { }
     }
 
     /// <summary>A context menu of bar items (a ContextMenuStrip), shown by ShowPopup.</summary>
@@ -197,10 +143,6 @@ namespace DevExpress.XtraBars.Docking
 {
     /// <summary>The container of auto-hidden dock panels; a plain panel here.</summary>
     public class AutoHideContainer : Panel { }
-    public class DockPanel : Panel
-    {
-        public string Text2 { get; set; }
-    }
 }
 
 namespace DevExpress.XtraBars.Commands

@@ -80,10 +80,8 @@ namespace DevExpress.XtraLayout
         public int ImageIndex { get; set; } = -1;
         public Size SvgImageSize { get; set; }
         public object Images { get; set; }
-        public ImageAlignToText ImageToTextDistance { get; set; }
     }
 
-    public enum ImageAlignToText { None, LeftCenter, RightCenter, TopCenter, BottomCenter }
 
     public class BaseLayoutItemOptionsPrint
     {
@@ -162,6 +160,18 @@ namespace DevExpress.XtraLayout
 
         /// <summary>The item's rectangle in the layout control, from the last layout pass.</summary>
         internal Rectangle screenBounds;
+
+        /// <summary>Scales the designed rectangle and sizes (form auto-scaling).</summary>
+        internal void Scale(SizeF f)
+        {
+            int S(int v, float k) => (int)Math.Round(v * k);
+            int x = S(location.X, f.Width), y = S(location.Y, f.Height);
+            size = new Size(S(location.X + size.Width, f.Width) - x, S(location.Y + size.Height, f.Height) - y);
+            location = new Point(x, y);
+            textSize = new Size(S(textSize.Width, f.Width), S(textSize.Height, f.Height));
+            MinSize = new Size(S(MinSize.Width, f.Width), S(MinSize.Height, f.Height));
+            MaxSize = new Size(S(MaxSize.Width, f.Width), S(MaxSize.Height, f.Height));
+        }
 
         public virtual void BeginInit() { }
         public virtual void EndInit() { Changed(); }
@@ -600,8 +610,85 @@ namespace DevExpress.XtraLayout
         public void EndUpdate() { if (updateCount > 0) updateCount--; if (updateCount == 0) Arrange(); }
         public void Refresh(bool a, bool b) => Arrange();
         public void BestFit() => Arrange();
-        public void ShowCustomizationForm() => ShowCustomization?.Invoke(this, EventArgs.Empty);
-        public void HideCustomizationForm() => HideCustomization?.Invoke(this, EventArgs.Empty);
+        Form customizationForm;
+        public bool IsCustomizationMode => customizationForm != null;
+
+        /// <summary>A window listing the layout's items: a check shows or hides each one. Closing it
+        /// raises HideCustomization.</summary>
+        public void ShowCustomizationForm()
+        {
+            if (customizationForm != null) { customizationForm.Activate(); return; }
+            var list = new CheckedListBox { Dock = DockStyle.Fill, CheckOnClick = true, IntegralHeight = false };
+            var items = Items.Where(i => i != root && !(i is EmptySpaceItem)).ToList();
+            foreach (var i in items) list.Items.Add(new ItemEntry(i), i.IsShownSelf);
+            list.ItemCheck += (s, e) =>
+            {
+                var item = ((ItemEntry)list.Items[e.Index]).Item;
+                if (e.NewValue == CheckState.Checked) { HiddenItems.Remove(item); item.Visibility = LayoutVisibility.Always; }
+                else item.Visibility = LayoutVisibility.Never;
+            };
+            customizationForm = new Form { Text = "Customization", FormBorderStyle = FormBorderStyle.SizableToolWindow, ShowInTaskbar = false, StartPosition = FormStartPosition.CenterParent, Size = new Size(260, 420), RightToLeft = RightToLeft, Owner = FindForm() };
+            customizationForm.Controls.Add(list);
+            customizationForm.FormClosed += (s, e) => { customizationForm = null; HideCustomization?.Invoke(this, EventArgs.Empty); };
+            ShowCustomization?.Invoke(this, EventArgs.Empty);
+            customizationForm.Show();
+        }
+
+        public void HideCustomizationForm() => customizationForm?.Close();
+
+        class ItemEntry
+        {
+            public ItemEntry(BaseLayoutItem item) { Item = item; }
+            public BaseLayoutItem Item { get; }
+            public override string ToString() => string.IsNullOrEmpty(Item.Text) ? Item.Name : Item.Text;
+        }
+
+        /// <summary>Writes each item's place, size, visibility, expanded state and selected tab.</summary>
+        public void SaveLayoutToStream(System.IO.Stream stream)
+        {
+            var doc = new System.Xml.XmlDocument();
+            var top = doc.AppendChild(doc.CreateElement("Layout"));
+            foreach (var i in Items)
+            {
+                if (string.IsNullOrEmpty(i.Name)) continue;
+                var e = (System.Xml.XmlElement)top.AppendChild(doc.CreateElement("Item"));
+                e.SetAttribute("Name", i.Name);
+                e.SetAttribute("X", i.Location.X.ToString()); e.SetAttribute("Y", i.Location.Y.ToString());
+                e.SetAttribute("Width", i.Size.Width.ToString()); e.SetAttribute("Height", i.Size.Height.ToString());
+                e.SetAttribute("Visibility", i.Visibility.ToString());
+                e.SetAttribute("Hidden", HiddenItems.Contains(i).ToString());
+                if (i is LayoutGroup g) e.SetAttribute("Expanded", g.Expanded.ToString());
+                if (i is TabbedGroup t) e.SetAttribute("SelectedTabPageIndex", t.SelectedTabPageIndex.ToString());
+            }
+            doc.Save(stream);
+        }
+
+        /// <summary>Puts back what SaveLayoutToStream wrote; items are found by name.</summary>
+        public void RestoreLayoutFromStream(System.IO.Stream stream)
+        {
+            var doc = new System.Xml.XmlDocument();
+            try { doc.Load(stream); } catch (System.Xml.XmlException) { return; }
+            var byName = Items.Where(i => !string.IsNullOrEmpty(i.Name)).GroupBy(i => i.Name).ToDictionary(g => g.Key, g => g.First());
+            BeginUpdate();
+            try
+            {
+                foreach (System.Xml.XmlElement e in doc.SelectNodes("/Layout/Item"))
+                {
+                    if (!byName.TryGetValue(e.GetAttribute("Name"), out var i)) continue;
+                    int.TryParse(e.GetAttribute("X"), out int x); int.TryParse(e.GetAttribute("Y"), out int y);
+                    int.TryParse(e.GetAttribute("Width"), out int w); int.TryParse(e.GetAttribute("Height"), out int h);
+                    if (w > 0 && h > 0) { i.Location = new Point(x, y); i.Size = new Size(w, h); }
+                    if (Enum.TryParse(e.GetAttribute("Visibility"), out LayoutVisibility v)) i.Visibility = v;
+                    if (bool.TryParse(e.GetAttribute("Hidden"), out bool hidden)) { if (hidden) HiddenItems.Add(i); else HiddenItems.Remove(i); }
+                    if (i is LayoutGroup g && bool.TryParse(e.GetAttribute("Expanded"), out bool ex)) g.Expanded = ex;
+                    if (i is TabbedGroup t && int.TryParse(e.GetAttribute("SelectedTabPageIndex"), out int ti)) t.SelectedTabPageIndex = ti;
+                }
+            }
+            finally { EndUpdate(); }
+        }
+
+        public void SaveLayoutToXml(string path) { using (var f = System.IO.File.Create(path)) SaveLayoutToStream(f); }
+        public void RestoreLayoutFromXml(string path) { using (var f = System.IO.File.OpenRead(path)) RestoreLayoutFromStream(f); }
         public LayoutControlItem GetItemByControl(Control control) => Items.OfType<LayoutControlItem>().FirstOrDefault(i => i.Control == control);
 
         internal void OnItemChanged()
@@ -786,15 +873,23 @@ namespace DevExpress.XtraLayout
         /// designed sizes (children's rectangles centred horizontally in the group, what is left at
         /// the top is the header).</summary>
         static Rectangle ClientOf(Rectangle r, Size designed, IEnumerable<BaseLayoutItem> children, bool hasHeader, out int headerHeight)
+            => ClientOf(r, designed, children, hasHeader, Locations.Top, out headerHeight);
+
+        /// <summary>As above, with the header on the given side of the group.</summary>
+        static Rectangle ClientOf(Rectangle r, Size designed, IEnumerable<BaseLayoutItem> children, bool hasHeader, Locations side, out int headerHeight)
         {
             int w = 0, h = 0;
             foreach (var c in children) { w = Math.Max(w, c.Location.X + c.Size.Width); h = Math.Max(h, c.Location.Y + c.Size.Height); }
             if (designed.IsEmpty) designed = r.Size;
-            int insetX = w > 0 ? Math.Max(0, (designed.Width - w) / 2) : (hasHeader ? 7 : 0);
-            int insetBottom = insetX;
-            int insetTop = !hasHeader ? insetX : h > 0 ? Math.Max(0, designed.Height - h - insetBottom) : 24;
-            headerHeight = insetTop;
-            return new Rectangle(r.X + insetX, r.Y + insetTop, Math.Max(0, r.Width - 2 * insetX), Math.Max(0, r.Height - insetTop - insetBottom));
+            bool across = side == Locations.Left || side == Locations.Right;
+            // the inset on the sides without header; the header takes what is left on its side
+            int inset = across ? (h > 0 ? Math.Max(0, (designed.Height - h) / 2) : (hasHeader ? 7 : 0))
+                               : (w > 0 ? Math.Max(0, (designed.Width - w) / 2) : (hasHeader ? 7 : 0));
+            int head = !hasHeader ? inset : across ? (w > 0 ? Math.Max(0, designed.Width - w - inset) : 24) : (h > 0 ? Math.Max(0, designed.Height - h - inset) : 24);
+            headerHeight = head;
+            int left = side == Locations.Left ? head : inset, right = side == Locations.Right ? head : inset;
+            int top = !across && side != Locations.Bottom ? head : inset, bottom = side == Locations.Bottom ? head : inset;
+            return new Rectangle(r.X + left, r.Y + top, Math.Max(0, r.Width - left - right), Math.Max(0, r.Height - top - bottom));
         }
 
         /// <summary>Whether an item may grow along an axis when its group gets more room.</summary>
@@ -868,7 +963,8 @@ namespace DevExpress.XtraLayout
         void ArrangeGroup(LayoutGroup g, Rectangle r, bool enabled, HashSet<Control> placed)
         {
             shownGroups.Add(g);
-            var client = ClientOf(r, g.Size, g.Items, g.ShowsHeader, out int header);
+            var side = g.TextLocation == Locations.Default ? Locations.Top : g.TextLocation;
+            var client = ClientOf(r, g.Size, g.Items, g.ShowsHeader, side, out int header);
             bool showHeader = g.ShowsHeader;
             g.headerHeight = showHeader ? Math.Max(header, 20) : 0;
             g.buttonRects.Clear();
@@ -878,7 +974,11 @@ namespace DevExpress.XtraLayout
             {
                 if (showHeader)
                 {
-                    var hr = new Rectangle(r.X, r.Y, r.Width, Math.Max(Math.Min(header, 32), 20));
+                    int hh = Math.Max(Math.Min(header, 32), 20);
+                    var hr = side == Locations.Left ? new Rectangle(r.X, r.Y, header, r.Height)
+                           : side == Locations.Right ? new Rectangle(r.Right - header, r.Y, header, r.Height)
+                           : side == Locations.Bottom ? new Rectangle(r.X, r.Bottom - hh, r.Width, hh)
+                           : new Rectangle(r.X, r.Y, r.Width, hh);
                     g.headerRect = hr;
                     PaintHeader(g, hr, enabled);
                 }
@@ -978,6 +1078,16 @@ namespace DevExpress.XtraLayout
             foreach (var p in painters.ToList()) p(e.Graphics);
         }
 
+        /// <summary>Form auto-scaling (font or DPI) scales the items as it scales controls.</summary>
+        protected override void ScaleControl(SizeF factor, BoundsSpecified specified)
+        {
+            base.ScaleControl(factor, specified);
+            if (Math.Abs(factor.Width - 1) < 0.001 && Math.Abs(factor.Height - 1) < 0.001) return;
+            BeginUpdate();
+            try { foreach (var item in Items) item.Scale(factor); }
+            finally { EndUpdate(); }
+        }
+
         protected override void OnScroll(ScrollEventArgs se) { base.OnScroll(se); Arrange(); }
         protected override void OnMouseWheel(MouseEventArgs e) { base.OnMouseWheel(e); Arrange(); }
 
@@ -1016,6 +1126,12 @@ namespace DevExpress.XtraLayout
         protected override void OnMouseUp(MouseEventArgs e)
         {
             base.OnMouseUp(e);
+            if (e.Button == MouseButtons.Right && AllowCustomization && AllowCustomizationMenu && customizationForm == null)
+            {
+                var menu = new ContextMenuStrip { RightToLeft = RightToLeft };
+                menu.Items.Add("Customize Layout", null, (s, a) => ShowCustomizationForm());
+                menu.Show(this, e.Location);
+            }
             var g = Enumerable.Reverse(shownGroups).FirstOrDefault(x => x.headerRect.Contains(e.Location) || x.screenBounds.Contains(e.Location));
             g?.RaiseMouseUp(e);
         }
@@ -1027,9 +1143,4 @@ namespace DevExpress.XtraLayout
             if (g != null && g.ExpandOnDoubleClick) g.Expanded = !g.Expanded;
         }
     }
-}
-
-namespace DevExpress.XtraLayout.Customization
-{
-    public class CustomizationModes { }
 }

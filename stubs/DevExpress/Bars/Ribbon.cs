@@ -136,9 +136,30 @@ namespace DevExpress.XtraBars.Ribbon
     /// <summary>The quick access toolbar: links shown next to the page tabs.</summary>
     public class RibbonQuickAccessToolbar
     {
-        internal RibbonQuickAccessToolbar() { }
+        readonly RibbonControl ribbon;
+        internal RibbonQuickAccessToolbar(RibbonControl ribbon) { this.ribbon = ribbon; }
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public bool ShowCustomizeItem { get; set; } = true;
+
+        /// <summary>Writes the names of the items on the toolbar, one a line.</summary>
+        public void SaveLayoutToStream(System.IO.Stream stream)
+        {
+            var w = new System.IO.StreamWriter(stream, System.Text.Encoding.UTF8);
+            foreach (var l in ItemLinks) w.WriteLine(l.Item.Name);
+            w.Flush();
+        }
+
+        /// <summary>Puts the named items of the ribbon back on the toolbar, in the saved order.</summary>
+        public void RestoreLayoutFromStream(System.IO.Stream stream)
+        {
+            var names = new List<string>();
+            using (var r = new System.IO.StreamReader(stream, System.Text.Encoding.UTF8))
+                for (string line; (line = r.ReadLine()) != null;) if (line.Length > 0) names.Add(line);
+            var items = names.Select(n => ribbon.Items.FirstOrDefault(i => i.Name == n)).Where(i => i != null).ToList();
+            if (items.Count == 0 && names.Count > 0) return;
+            ItemLinks.Clear();
+            foreach (var i in items) ItemLinks.Add(i);
+        }
     }
 
     /// <summary>The ribbon: a strip of page tabs (with the application button and quick access
@@ -158,6 +179,7 @@ namespace DevExpress.XtraBars.Ribbon
 
         public RibbonControl()
         {
+            Toolbar = new RibbonQuickAccessToolbar(this);
             ExpandCollapseItem = new BarButtonItem { Name = "ExpandCollapseItem", Caption = "\u25B4" };
             ExpandCollapseItem.ItemClick += (s, e) => Minimized = !Minimized;
             Items.Added = i => { i.Ribbon = this; if (i.Id >= MaxItemId) MaxItemId = i.Id + 1; };
@@ -171,6 +193,8 @@ namespace DevExpress.XtraBars.Ribbon
             Controls.Add(pageStrip);
             Controls.Add(headerStrip);
             headerStrip.SizeChanged += (s, e) => PerformLayout();
+            pageStrip.MouseUp += (s, e) => { if (e.Button == MouseButtons.Right) ShowToolbarMenu(pageStrip, e.Location, true); };
+            headerStrip.MouseUp += (s, e) => { if (e.Button == MouseButtons.Right) ShowToolbarMenu(headerStrip, e.Location, false); };
             pageStrip.SizeChanged += (s, e) => PerformLayout();
             RefreshTabs();
         }
@@ -188,7 +212,7 @@ namespace DevExpress.XtraBars.Ribbon
         public BarButtonItem ExpandCollapseItem { get; }
         public int MaxItemId { get; set; }
         public RibbonStatusBar StatusBar { get; set; }
-        public RibbonQuickAccessToolbar Toolbar { get; } = new RibbonQuickAccessToolbar();
+        public RibbonQuickAccessToolbar Toolbar { get; }
         public BarItemLinkCollection QuickToolbarItemLinks => Toolbar.ItemLinks;
         public RibbonQuickAccessToolbarLocation ToolbarLocation { get => toolbarLocation; set { toolbarLocation = value; RefreshTabs(); } }
         public DefaultBoolean ShowApplicationButton { get => showAppButton; set { showAppButton = value; RefreshTabs(); } }
@@ -302,11 +326,12 @@ namespace DevExpress.XtraBars.Ribbon
                 var tab = new ToolStripButton(p.Text) { Name = "Tab" + p.Name, Checked = p == selectedPage, Tag = p, Font = new Font(headerStrip.Font, p == selectedPage ? FontStyle.Bold : FontStyle.Regular) };
                 tab.Click += (s, e) => { SelectPage(page); if (Minimized) Minimized = false; };
                 headerStrip.Items.Add(tab);
+                tab.Alignment = BarItem.StripAlignment(headerStrip, false);
             }
-            var ec = ExpandCollapseItem.Links.Count > 0 ? null : ExpandCollapseItem;
-            var collapse = new ToolStripButton(minimized ? "\u25BE" : "\u25B4") { Alignment = ToolStripItemAlignment.Right, Name = "ExpandCollapse" };
+            var collapse = new ToolStripButton(minimized ? "\u25BE" : "\u25B4") { Name = "ExpandCollapse" };
             collapse.Click += (s, e) => Minimized = !Minimized;
-            if (ShowExpandCollapseButton != DefaultBoolean.False) headerStrip.Items.Add(collapse);
+            if (ShowExpandCollapseButton != DefaultBoolean.False) { headerStrip.Items.Add(collapse); collapse.Alignment = BarItem.StripAlignment(headerStrip, true); }
+            if (showApp) appButton.Alignment = BarItem.StripAlignment(headerStrip, false);
             headerStrip.ResumeLayout();
         }
 
@@ -322,7 +347,7 @@ namespace DevExpress.XtraBars.Ribbon
                 foreach (var g in selectedPage.Groups)
                 {
                     if (!g.Visible) continue;
-                    if (!first) pageStrip.Items.Add(new ToolStripSeparator());
+                    if (!first) { var sep = new ToolStripSeparator(); pageStrip.Items.Add(sep); sep.Alignment = BarItem.StripAlignment(pageStrip, false); }
                     int before = pageStrip.Items.Count;
                     g.ItemLinks.FillStrip(pageStrip.Items, false, false);
                     for (int i = before; i < pageStrip.Items.Count; i++)
@@ -339,6 +364,21 @@ namespace DevExpress.XtraBars.Ribbon
             PerformLayout();
         }
 
+        /// <summary>Right-click on a button: add it to the quick access toolbar, or remove it from there.</summary>
+        void ShowToolbarMenu(ToolStrip strip, Point p, bool add)
+        {
+            var item = strip.GetItemAt(p)?.Tag as BarItem;
+            if (item == null || !ShowToolbarCustomizeItem || toolbarLocation == RibbonQuickAccessToolbarLocation.Hidden) return;
+            bool onToolbar = Toolbar.ItemLinks.Contains(item);
+            if (add == onToolbar) return;
+            var menu = new ContextMenuStrip { RightToLeft = RightToLeft };
+            menu.Items.Add(add ? "Add to Quick Access Toolbar" : "Remove from Quick Access Toolbar", null, (s, e) =>
+            {
+                if (add) Toolbar.ItemLinks.Add(item); else Toolbar.ItemLinks.Remove(item);
+            });
+            menu.Show(strip, p);
+        }
+
         /// <summary>Opens what the application button shows: a backstage view or a popup menu.</summary>
         public void ShowApplicationMenu()
         {
@@ -353,13 +393,16 @@ namespace DevExpress.XtraBars.Ribbon
             int h = headerStrip.Height;
             if (pageStrip.Visible)
             {
-                pageStrip.SetBounds(0, h, ClientSize.Width, Math.Max(pageStrip.PreferredSize.Height, 40));
+                int ph = 40;
+                foreach (ToolStripItem t in pageStrip.Items) if (t.Available) ph = Math.Max(ph, t.GetPreferredSize(Size.Empty).Height + pageStrip.Padding.Vertical + 6);
+                pageStrip.SetBounds(0, h, ClientSize.Width, Math.Max(pageStrip.PreferredSize.Height, ph));
                 h += pageStrip.Height;
             }
             if (Height != h && Dock != DockStyle.Fill) Height = h;
         }
 
-        protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); PerformLayout(); }
+        protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); RefreshTabs(); ShowPage(); }
+        protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); RefreshTabs(); ShowPage(); }
 
         /// <summary>Runs the item whose shortcut is this key; true when one ran.</summary>
         internal bool ProcessShortcut(Keys keyData)
@@ -390,6 +433,9 @@ namespace DevExpress.XtraBars.Ribbon
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public RibbonControl Ribbon { get; set; }
         public bool ShowSizeGrip { get; set; }
+
+        protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); Refill(); }
+        protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); Refill(); }
 
         void Refill()
         {
@@ -499,7 +545,7 @@ namespace DevExpress.XtraBars.Ribbon
         BackstageViewClientControl content;
         public BackstageViewClientControl ContentControl { get => content; set { content = value; Owner?.PerformLayout(); } }
         public bool Selected { get => Owner != null ? Owner.SelectedTab == this : selected; set { selected = value; if (value && Owner != null) Owner.SelectedTab = this; } }
-        bool selected;
+        internal bool selected;
         public event BackstageViewItemEventHandler SelectedChanged;
         internal void RaiseSelectedChanged() => SelectedChanged?.Invoke(this, new BackstageViewItemEventArgs(this));
         internal override void Press() { if (Owner != null) Owner.SelectedTab = this; base.Press(); }
@@ -526,8 +572,7 @@ namespace DevExpress.XtraBars.Ribbon
         internal BackstageViewItemCollection(BackstageViewControl owner) { this.owner = owner; }
         public int Count => list.Count;
         public BackstageViewItemBase this[int index] => list[index];
-        public void Add(BackstageViewItemBase item) { list.Add(item); item.Owner = owner; if (item is BackstageViewTabItem t && GetSelected(t)) owner.SelectedTab = t; owner.RefreshItems(); }
-        static bool GetSelected(BackstageViewTabItem t) { t.Owner = null; bool s = t.Selected; return s; }
+        public void Add(BackstageViewItemBase item) { list.Add(item); item.Owner = owner; if (item is BackstageViewTabItem t && t.selected) owner.SelectedTab = t; owner.RefreshItems(); }
         public void AddRange(BackstageViewItemBase[] items) { foreach (var i in items) Add(i); }
         public void Remove(BackstageViewItemBase item) { if (list.Remove(item)) { item.Owner = null; owner.RefreshItems(); } }
         public int IndexOf(BackstageViewItemBase item) => list.IndexOf(item);
@@ -590,9 +635,9 @@ namespace DevExpress.XtraBars.Ribbon
             Dock = DockStyle.Fill;
             BringToFront();
             Visible = true;
-            if (selectedTab == null) SelectedTab = Items.OfType<BackstageViewTabItem>().FirstOrDefault(t => t.Visible);
-            else selectedTab.Press();
-            Focus();
+            if (!ContainsFocus) { Focus(); OnEnter(EventArgs.Empty); }
+            if (selectedTab == null || !selectedTab.Visible) SelectedTab = Items.OfType<BackstageViewTabItem>().FirstOrDefault(t => t.Visible);
+            selectedTab?.Press();
             Shown?.Invoke(this, EventArgs.Empty);
         }
 
@@ -669,8 +714,8 @@ namespace DevExpress.XtraBars.Ribbon.Gallery
         public GalleryItemGroupCollection Groups { get; } = new GalleryItemGroupCollection();
         public DevExpress.Utils.Drawing.ImageLayoutMode ItemImageLayout { get; set; }
         public DevExpress.Utils.Locations ItemImageLocation { get; set; }
-        public int ItemImagePadding { get; set; }
-        public int ItemTextPadding { get; set; }
+        public DevExpress.Skins.SkinPaddingEdges ItemImagePadding { get; set; }
+        public DevExpress.Skins.SkinPaddingEdges ItemTextPadding { get; set; }
         public bool ShowGroupCaption { get; set; } = true;
         public bool ShowItemText { get; set; }
         public event GalleryItemClickEventHandler ItemClick;
@@ -741,10 +786,30 @@ namespace DevExpress.XtraBars.Ribbon
         public new void AddRange(IEnumerable<GalleryItemGroup> items) => base.AddRange(items);
     }
 
-    /// <summary>A gallery in a ribbon; here a drop-down listing its items.</summary>
+
+    /// <summary>A gallery in a ribbon: a drop-down listing its gallery's items.</summary>
     public class RibbonGalleryBarItem : BarSubItem
     {
         public InDropDownGallery Gallery { get; } = new InDropDownGallery();
         public event GalleryItemClickEventHandler GalleryItemClick;
+        public RibbonGalleryBarItem() { Gallery.ItemClick += (s, e) => GalleryItemClick?.Invoke(this, e); }
+
+        internal override ToolStripItem CreateToolStripItem(BarItemLink link, bool inMenu)
+        {
+            var t = (ToolStripDropDownItem)base.CreateToolStripItem(link, inMenu);
+            t.DropDownOpening += (s, e) =>
+            {
+                t.DropDownItems.Clear();
+                foreach (var g in Gallery.Groups)
+                    foreach (var i in g.Items)
+                    {
+                        var item = i;
+                        var m = new ToolStripMenuItem(string.IsNullOrEmpty(i.Caption) ? i.Hint : i.Caption, i.ImageOptions.Image) { Available = i.Visible, Enabled = i.Enabled, Checked = i.Checked };
+                        m.Click += (s2, e2) => Gallery.PerformItemClick(item);
+                        t.DropDownItems.Add(m);
+                    }
+            };
+            return t;
+        }
     }
 }

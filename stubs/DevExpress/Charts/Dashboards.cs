@@ -11,6 +11,7 @@ using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 using System.Xml.Linq;
+using DevExpress.XtraPrinting.Native;
 
 namespace DevExpress.DataAccess.ConnectionParameters
 {
@@ -55,7 +56,7 @@ namespace DevExpress.DashboardCommon
     public class DashboardTitle { public string Text { get; set; } = ""; }
 
     /// <summary>A SQL data source of a dashboard: its connection and its named queries.</summary>
-    public class DashboardSqlDataSource
+    internal class DashboardSqlDataSource
     {
         public string Name { get; set; } = "";
         public string ConnectionName { get; set; } = "";
@@ -66,7 +67,7 @@ namespace DevExpress.DashboardCommon
     public class Dashboard : IDisposable
     {
         public DashboardTitle Title { get; } = new DashboardTitle();
-        public List<DashboardSqlDataSource> DataSources { get; } = new List<DashboardSqlDataSource>();
+        internal List<DashboardSqlDataSource> DataSources { get; } = new List<DashboardSqlDataSource>();
 
         public void SaveToXml(Stream stream)
         {
@@ -87,9 +88,9 @@ namespace DevExpress.DashboardCommon
         static XElement Param(string name, string value) => new XElement("Parameter", new XAttribute("Name", name), new XAttribute("Value", value ?? ""));
 
         /// <summary>Reads the title and the SQL data sources (connection parameters and query texts).</summary>
-        public void LoadFromXml(Stream stream)
+        internal void LoadFromXml(Stream stream)
         {
-            var root = XDocument.Load(stream).Root;
+            var root = Xml.Load(stream).Root;
             Title.Text = (string)root.Element("Title")?.Attribute("Text") ?? "";
             DataSources.Clear();
             foreach (var x in root.Descendants("SqlDataSource"))
@@ -106,11 +107,23 @@ namespace DevExpress.DashboardCommon
                 ds.ConnectionParameters = cp;
                 foreach (var q in x.Descendants("Query"))
                 {
-                    string sql = (string)q.Element("Sql");
+                    string sql = (string)q.Element("Sql") ?? SelectText(q);
                     if (!string.IsNullOrWhiteSpace(sql)) ds.Queries.Add(new KeyValuePair<string, string>((string)q.Attribute("Name") ?? "Query", sql));
                 }
                 DataSources.Add(ds);
             }
+        }
+
+        /// <summary>A query kept as a table and its columns reads those columns of that table.</summary>
+        static string SelectText(XElement q)
+        {
+            Func<string, string> id = n => "[" + (n ?? "").Replace("]", "]]") + "]";
+            var t = q.Descendants("Table").FirstOrDefault();
+            string table = (string)t?.Attribute("Name"), alias = (string)t?.Attribute("Alias") ?? table;
+            if (string.IsNullOrEmpty(table)) return null;
+            var cols = q.Descendants("Column").Where(c => (string)c.Attribute("Table") == null || (string)c.Attribute("Table") == alias)
+                        .Select(c => (string)c.Attribute("Name")).Where(n => !string.IsNullOrEmpty(n)).ToList();
+            return "select " + (cols.Count == 0 ? "*" : string.Join(", ", cols.Select(id))) + " from " + id(table);
         }
 
         public void Dispose() { }
@@ -154,7 +167,6 @@ namespace DevExpress.DashboardWin
 
         public void LoadDashboard(Stream stream)
         {
-            stream.Seek(0, SeekOrigin.Begin);
             var d = new Dashboard();
             d.LoadFromXml(stream);
             Dashboard = d;

@@ -67,6 +67,21 @@ namespace DevExpress.XtraPrinting.Native
         }
     }
 
+    internal static class Xml
+    {
+        /// <summary>Loads a whole XML layout from a stream (from its start when it can seek), ignoring
+        /// the zero bytes a MemoryStream.GetBuffer copy leaves after the document.</summary>
+        public static System.Xml.Linq.XDocument Load(Stream stream)
+        {
+            if (stream.CanSeek) stream.Seek(0, SeekOrigin.Begin);
+            var ms = new MemoryStream();
+            stream.CopyTo(ms);
+            byte[] b = ms.ToArray(); int n = b.Length;
+            while (n > 0 && b[n - 1] == 0) n--;
+            return System.Xml.Linq.XDocument.Load(new MemoryStream(b, 0, n));
+        }
+    }
+
     /// <summary>A document of free lines and tables, paged on demand.</summary>
     internal class PlainDocument
     {

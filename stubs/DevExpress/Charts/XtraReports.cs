@@ -105,10 +105,10 @@ namespace DevExpress.XtraReports.UI
 
         public string Name { get; set; } = "";
         public object DataSource { get; set; }
-        public string DataMember { get; set; } = "";
+        internal string DataMember { get; set; } = "";
         public BandCollection Bands { get; } = new BandCollection();
         public PrintingSystemBase PrintingSystem { get; } = new PrintingSystem();
-        public bool Landscape { get => PrintingSystem.PageSettings.Landscape; set => PrintingSystem.PageSettings.Landscape = value; }
+        internal bool Landscape { get => PrintingSystem.PageSettings.Landscape; set => PrintingSystem.PageSettings.Landscape = value; }
 
         public PaperKind PaperKind
         {
@@ -135,7 +135,7 @@ namespace DevExpress.XtraReports.UI
         }
 
         /// <summary>Paper size in hundredths of an inch (portrait).</summary>
-        public Size PageSize { get => pageSize; set { pageSize = value; paperKind = PaperKind.Custom; } }
+        public Size PageSize { get => pageSize; set => pageSize = value; }
 
         public XRControl FindControl(string name, bool ignoreCase) =>
             Bands.SelectMany(b => new XRControl[] { b }.Concat(b.AllControls()))
@@ -152,9 +152,9 @@ namespace DevExpress.XtraReports.UI
 
         /// <summary>Reads an XML layout: bands are elements whose ControlType ends with "Band", their
         /// controls the elements below them with a ControlType.</summary>
-        public void LoadLayout(Stream stream)
+        internal void LoadLayout(Stream stream)
         {
-            var root = XDocument.Load(stream).Root;
+            var root = Xml.Load(stream).Root;
             Name = (string)root.Attribute("Name") ?? Name;
             DataMember = (string)root.Attribute("DataMember") ?? "";
             if (Enum.TryParse((string)root.Attribute("PaperKind"), out PaperKind pk)) PaperKind = pk;
@@ -293,13 +293,37 @@ namespace DevExpress.XtraReports.UI
             {
                 var tree = new TreeView { Dock = DockStyle.Left, Width = 280, HideSelection = false };
                 var grid = new PropertyGrid { Dock = DockStyle.Fill };
+                var bar = new ToolStrip();
                 Action<TreeNodeCollection, XRControl> add = null;
                 add = (nodes, c) => { var n = nodes.Add(c.ToString()); n.Tag = c; foreach (var k in c.Controls) add(n.Nodes, k); };
-                var root = tree.Nodes.Add("Report " + Name); root.Tag = this;
-                foreach (var b in Bands) add(root.Nodes, b);
-                tree.ExpandAll();
+                Action fill = () =>
+                {
+                    tree.Nodes.Clear();
+                    var root = tree.Nodes.Add("Report " + Name); root.Tag = this;
+                    foreach (var b in Bands) add(root.Nodes, b);
+                    tree.ExpandAll();
+                };
+                fill();
                 tree.AfterSelect += (s, e) => grid.SelectedObject = e.Node.Tag;
-                form.Controls.Add(grid); form.Controls.Add(tree);
+                grid.PropertyValueChanged += (s, e) => { if (tree.SelectedNode != null) tree.SelectedNode.Text = tree.SelectedNode.Tag.ToString(); };
+                // Labels go into the selected band (or the one holding the selected control); a Detail band is made when there is none.
+                bar.Items.Add("Add label", null, (s, e) =>
+                {
+                    var target = tree.SelectedNode?.Tag as XRControl;
+                    while (target != null && !(target is Band)) target = target.Parent;
+                    if (target == null) { target = Bands["Detail"]; if (target == null) { target = new DetailBand(); Bands.Add((Band)target); } }
+                    target.Controls.Add(new XRLabel { Name = "label" + (target.Controls.Count + 1), Text = "label" });
+                    fill();
+                });
+                bar.Items.Add("Remove", null, (s, e) =>
+                {
+                    if (tree.SelectedNode?.Tag is XRControl c)
+                    {
+                        if (c is Band b) Bands.Remove(b); else c.Parent?.Controls.Remove(c);
+                        grid.SelectedObject = null; fill();
+                    }
+                });
+                form.Controls.Add(grid); form.Controls.Add(tree); form.Controls.Add(bar);
                 form.ShowDialog();
             }
             document = null;

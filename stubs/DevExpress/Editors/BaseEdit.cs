@@ -61,6 +61,9 @@ namespace DevExpress.XtraEditors
             properties = CreateRepositoryItem();
             properties.OwnerEdit = this;
             Size = new Size(100, 20);
+            // Tab moves straight between hosted controls (the tab stop is kept there); Focus() on the
+            // editor hands the focus in.
+            base.TabStop = false;
             Inner = CreateInnerControl();
             if (Inner != null)
             {
@@ -69,8 +72,8 @@ namespace DevExpress.XtraEditors
                 Inner.KeyDown += (s, e) => OnKeyDown(e);
                 Inner.KeyUp += (s, e) => OnKeyUp(e);
                 Inner.KeyPress += (s, e) => OnKeyPress(e);
-                Inner.GotFocus += (s, e) => { innerFocused = true; OnInnerGotFocus(); OnGotFocus(e); };
-                Inner.LostFocus += (s, e) => { innerFocused = false; OnInnerLostFocus(); OnLostFocus(e); };
+                Inner.GotFocus += (s, e) => { innerFocused = true; if (Uses(properties.AppearanceFocused)) OnPropertiesChanged(); OnInnerGotFocus(); OnGotFocus(e); };
+                Inner.LostFocus += (s, e) => { innerFocused = false; if (Uses(properties.AppearanceFocused)) OnPropertiesChanged(); OnInnerLostFocus(); OnLostFocus(e); };
                 Inner.Click += (s, e) => OnClick(e);
                 Inner.DoubleClick += (s, e) => OnDoubleClick(e);
                 Inner.MouseDown += (s, e) => OnMouseDown(e);
@@ -86,11 +89,14 @@ namespace DevExpress.XtraEditors
         public virtual string EditorTypeName => GetType().Name;
 
         public object EditValue { get => editValue; set => SetEditValue(value, false); }
+
+        bool tabStop = true;
+        /// <summary>Whether Tab stops in the editor: kept on the hosted control.</summary>
+        public new bool TabStop { get => tabStop; set { tabStop = value; if (Inner != null) Inner.TabStop = value && properties.AllowFocused; } }
         public object OldEditValue { get; private set; }
         public bool IsModified { get; set; }
         public bool EnterMoveNextControl { get; set; }
         public bool ReadOnly { get => properties.ReadOnly; set => properties.ReadOnly = value; }
-        public bool EditorContainsFocus => ContainsFocus;
         public string ErrorText { get; set; } = "";
 
         public event EventHandler EditValueChanged;
@@ -128,22 +134,29 @@ namespace DevExpress.XtraEditors
         /// <summary>Shows EditValue in the hosted control.</summary>
         protected virtual void UpdateDisplay() { }
 
-        /// <summary>Shows the current settings of Properties.</summary>
+        /// <summary>Shows the current settings of Properties: the appearance of the editor's state
+        /// (disabled, read-only, focused, else normal) on the hosted control.</summary>
         protected internal virtual void OnPropertiesChanged()
         {
             if (Inner == null) return;
-            var a = !Enabled && properties.AppearanceDisabled.Options.UseBackColor ? properties.AppearanceDisabled
-                : properties.ReadOnly && (properties.AppearanceReadOnly.Options.UseBackColor || properties.AppearanceReadOnly.Options.UseForeColor) ? properties.AppearanceReadOnly
-                : properties.Appearance;
-            Inner.Font = properties.Appearance.GetFont(Font);
-            if (a.Options.UseForeColor && !a.ForeColor.IsEmpty) Inner.ForeColor = a.ForeColor;
-            if (a.Options.UseBackColor && !a.BackColor.IsEmpty) Inner.BackColor = a.BackColor;
-            else if (BackColorSet) Inner.BackColor = BackColor;
+            var normal = properties.Appearance;
+            var a = !Enabled && Uses(properties.AppearanceDisabled) ? properties.AppearanceDisabled
+                : properties.ReadOnly && Uses(properties.AppearanceReadOnly) ? properties.AppearanceReadOnly
+                : innerFocused && Uses(properties.AppearanceFocused) ? properties.AppearanceFocused
+                : normal;
+            Inner.Font = (a.Options.UseFont ? a : normal).GetFont(Font);
+            var fore = a.Options.UseForeColor && !a.ForeColor.IsEmpty ? a.ForeColor : normal.Options.UseForeColor && !normal.ForeColor.IsEmpty ? normal.ForeColor : Color.Empty;
+            var back = a.Options.UseBackColor && !a.BackColor.IsEmpty ? a.BackColor : normal.Options.UseBackColor && !normal.BackColor.IsEmpty ? normal.BackColor : Color.Empty;
+            if (!fore.IsEmpty) Inner.ForeColor = fore; else if (ForeColorSet) Inner.ForeColor = ForeColor;
+            if (!back.IsEmpty) Inner.BackColor = back; else if (BackColorSet) Inner.BackColor = BackColor;
         }
 
-        bool BackColorSet;
+        static bool Uses(AppearanceObject a) => a.Options.UseBackColor || a.Options.UseForeColor || a.Options.UseFont;
+
+        bool BackColorSet, ForeColorSet;
         protected override void OnBackColorChanged(EventArgs e) { base.OnBackColorChanged(e); BackColorSet = true; if (Inner != null) Inner.BackColor = BackColor; }
-        protected override void OnForeColorChanged(EventArgs e) { base.OnForeColorChanged(e); if (Inner != null) Inner.ForeColor = ForeColor; }
+        protected override void OnForeColorChanged(EventArgs e) { base.OnForeColorChanged(e); ForeColorSet = true; if (Inner != null) Inner.ForeColor = ForeColor; }
+        protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); if (Uses(properties.AppearanceDisabled)) OnPropertiesChanged(); }
         protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); OnPropertiesChanged(); }
         protected override void OnCreateControl() { base.OnCreateControl(); OnPropertiesChanged(); UpdateDisplay(); }
 
@@ -159,17 +172,27 @@ namespace DevExpress.XtraEditors
         /// <summary>The text shown for the current value.</summary>
         public virtual string GetDisplayText() => properties.GetDisplayText(editValue);
 
+        bool forwardingFocus;
         protected override void OnGotFocus(EventArgs e)
         {
-            if (!innerFocused && Inner != null && Inner.CanFocus) { Inner.Focus(); return; }
+            if (!innerFocused && Inner != null && Inner.CanFocus)
+            {
+                forwardingFocus = true;
+                try { Inner.Focus(); } finally { forwardingFocus = false; }
+                return;
+            }
             base.OnGotFocus(e);
         }
+        /// <summary>LostFocus is raised when the hosted control loses the focus, not when the editor hands it over.</summary>
+        protected override void OnLostFocus(EventArgs e) { if (!forwardingFocus && !(Inner != null && Inner.Focused && !innerFocused)) base.OnLostFocus(e); }
 
         protected virtual void OnInnerGotFocus() { }
         protected virtual void OnInnerLostFocus() { }
 
-        protected override void OnEnter(EventArgs e) { base.OnEnter(e); properties.RaiseEnter(this, e); }
-        protected override void OnLeave(EventArgs e) { base.OnLeave(e); properties.RaiseLeave(this, e); }
+        // Focus passes from the editor to its hosted control; Enter and Leave are raised once for both.
+        bool entered;
+        protected override void OnEnter(EventArgs e) { if (entered) return; entered = true; base.OnEnter(e); properties.RaiseEnter(this, e); }
+        protected override void OnLeave(EventArgs e) { if (!entered) return; entered = false; base.OnLeave(e); properties.RaiseLeave(this, e); }
         protected override void OnClick(EventArgs e) { base.OnClick(e); properties.RaiseClick(this, e); }
         protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); properties.RaiseDoubleClick(this, e); }
         protected override void OnKeyPress(KeyPressEventArgs e) { base.OnKeyPress(e); if (!e.Handled) properties.RaiseKeyPress(this, e); }
@@ -193,6 +216,9 @@ namespace DevExpress.XtraEditors
             if (!e.Cancel) e.Cancel = !DoValidateCore();
         }
 
+        /// <summary>A validated value counts as saved: the next change by the user raises Modified again.</summary>
+        protected override void OnValidated(EventArgs e) { base.OnValidated(e); IsModified = false; }
+
         /// <summary>Checks the typed text; on failure raises InvalidValue and shows the error.</summary>
         protected virtual bool DoValidateCore() => true;
 
@@ -206,8 +232,6 @@ namespace DevExpress.XtraEditors
             return args.ExceptionMode == ExceptionMode.Ignore || args.ExceptionMode == ExceptionMode.NoAction;
         }
         static readonly ToolTip errorTip = new ToolTip { IsBalloon = true };
-
-        public bool DoValidate() { var e = new CancelEventArgs(); OnValidating(e); if (!e.Cancel) OnValidated(EventArgs.Empty); return !e.Cancel; }
 
         /// <summary>Forwards a key to the editor as if typed.</summary>
         public void SendKey(object message, KeyPressEventArgs e)
@@ -293,6 +317,8 @@ namespace DevExpress.XtraEditors
                 tb.CharacterCasing = Properties.CharacterCasing;
                 if (Properties.Appearance.Options.UseTextOptions) tb.TextAlign = Properties.Appearance.TextOptions.ToHorizontalAlignment();
                 tb.TabStop = Properties.AllowFocused && TabStop;
+                // AutoHeight off: the text box fills the editor's height the designer gave.
+                if (!tb.Multiline) tb.AutoSize = Properties.AutoHeight;
             }
         }
 

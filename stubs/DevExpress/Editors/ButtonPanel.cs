@@ -99,8 +99,10 @@ namespace DevExpress.XtraEditors
     using DevExpress.XtraEditors.ButtonsPanelControl;
 
     /// <summary>A captioned group box; its header buttons raise CustomButtonClick.</summary>
-    public class GroupControl : GroupBox
+    public class GroupControl : GroupBox, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly FlowLayoutPanel header = new FlowLayoutPanel { AutoSize = true, AutoSizeMode = AutoSizeMode.GrowAndShrink, WrapContents = false, Padding = Padding.Empty, Margin = Padding.Empty };
         bool showCaption = true; string caption = "";
 
@@ -119,7 +121,6 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public object StyleController { get; set; }
-        public Locations CaptionLocation { get; set; }
         public DevExpress.XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
         public event DevExpress.XtraBars.Docking2010.BaseButtonEventHandler CustomButtonClick;
         public event DevExpress.XtraBars.Docking2010.BaseButtonEventHandler CustomButtonChecked;

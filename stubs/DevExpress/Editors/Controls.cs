@@ -95,17 +95,24 @@ namespace DevExpress.XtraEditors.Controls
     public class EditorButtonCollection : Collection<EditorButton>
     {
         internal Action Changed;
+        /// <summary>Set while the owner's designer code runs (BeginInit..EndInit): that code lists every
+        /// button, so the button the owner starts with gives way to the first one it adds.</summary>
+        internal Func<bool> Loading;
+        internal bool HasDefaultButton;
         public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
-        protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); Renumber(); }
+        protected override void InsertItem(int index, EditorButton item)
+        {
+            if (HasDefaultButton && Loading != null && Loading()) { HasDefaultButton = false; base.ClearItems(); index = 0; }
+            base.InsertItem(index, item); Renumber();
+        }
         protected override void SetItem(int index, EditorButton item) { base.SetItem(index, item); Renumber(); }
         protected override void RemoveItem(int index) { base.RemoveItem(index); Renumber(); }
-        protected override void ClearItems() { base.ClearItems(); Renumber(); }
+        protected override void ClearItems() { HasDefaultButton = false; base.ClearItems(); Renumber(); }
         void Renumber()
         {
             for (int i = 0; i < Count; i++) { this[i].Index = i; this[i].Changed = () => Changed?.Invoke(); }
             Changed?.Invoke();
         }
-        public int VisibleCount { get { int n = 0; foreach (var b in this) if (b.Visible) n++; return n; } }
     }
 
     public class ButtonPressedEventArgs : EventArgs
@@ -121,9 +128,7 @@ namespace DevExpress.XtraEditors.Controls
         public CloseUpEventArgs(object value, bool acceptValue) { Value = value; AcceptValue = acceptValue; }
         public object Value { get; set; }
         public bool AcceptValue { get; set; }
-        public PopupCloseMode CloseMode { get; set; }
     }
-    public enum PopupCloseMode { Normal, Cancel, Immediate, ButtonClick, CloseUpKey }
     public delegate void CloseUpEventHandler(object sender, CloseUpEventArgs e);
 
     public class ChangingEventArgs : CancelEventArgs
@@ -142,7 +147,6 @@ namespace DevExpress.XtraEditors.Controls
         public string ErrorText { get; set; }
         public Exception Exception { get; }
         public ExceptionMode ExceptionMode { get; set; } = ExceptionMode.DisplayError;
-        public string WindowCaption { get; set; } = "";
     }
 
     public class InvalidValueExceptionEventArgs : ExceptionEventArgs
@@ -177,7 +181,7 @@ namespace DevExpress.XtraEditors.Controls
         public LookUpColumnInfo(string fieldName, string caption) { FieldName = fieldName; Caption = caption; }
         public LookUpColumnInfo(string fieldName, int width) { FieldName = fieldName; Width = width; }
         public LookUpColumnInfo(string fieldName, string caption, int width) : this(fieldName, caption) { Width = width; }
-        public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType, string formatString, bool visible, HorzAlignment alignment)
+        public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType = FormatType.None, string formatString = "", bool visible = true, HorzAlignment alignment = HorzAlignment.Default)
             : this(fieldName, caption, width) { FormatType = formatType; FormatString = formatString; Visible = visible; Alignment = alignment; }
         public LookUpColumnInfo(string fieldName, string caption, int width, FormatType formatType, string formatString, bool visible, HorzAlignment alignment, DevExpress.Data.ColumnSortOrder sortOrder)
             : this(fieldName, caption, width, formatType, formatString, visible, alignment) { SortOrder = sortOrder; }
@@ -222,15 +226,17 @@ namespace DevExpress.XtraEditors.Controls
     public class ComboBoxItemCollection : Collection<object>
     {
         internal Action Changed;
+        /// <summary>Counts changes, so editors know when to refill their lists.</summary>
+        internal int Version;
         int updates;
         public void AddRange(object[] items) { BeginUpdate(); foreach (var i in items) Add(i); EndUpdate(); }
         public void AddRange(System.Collections.ICollection items) { BeginUpdate(); foreach (var i in items) Add(i); EndUpdate(); }
         public void BeginUpdate() => updates++;
         public void EndUpdate() { if (--updates <= 0) { updates = 0; Changed?.Invoke(); } }
-        protected override void InsertItem(int index, object item) { base.InsertItem(index, item); if (updates == 0) Changed?.Invoke(); }
-        protected override void SetItem(int index, object item) { base.SetItem(index, item); if (updates == 0) Changed?.Invoke(); }
-        protected override void RemoveItem(int index) { base.RemoveItem(index); if (updates == 0) Changed?.Invoke(); }
-        protected override void ClearItems() { base.ClearItems(); if (updates == 0) Changed?.Invoke(); }
+        protected override void InsertItem(int index, object item) { base.InsertItem(index, item); Version++; if (updates == 0) Changed?.Invoke(); }
+        protected override void SetItem(int index, object item) { base.SetItem(index, item); Version++; if (updates == 0) Changed?.Invoke(); }
+        protected override void RemoveItem(int index) { base.RemoveItem(index); Version++; if (updates == 0) Changed?.Invoke(); }
+        protected override void ClearItems() { base.ClearItems(); Version++; if (updates == 0) Changed?.Invoke(); }
     }
 
     public class ImageComboBoxItem : ListBoxItem

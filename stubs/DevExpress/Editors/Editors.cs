@@ -20,7 +20,9 @@ namespace DevExpress.XtraEditors
         protected override Control CreateInnerControl()
         {
             var cb = new CheckBox { AutoCheck = true };
-            cb.CheckStateChanged += (s, e) => { if (!Updating) SetEditValue(Properties.ValueFor(cb.CheckState), true); };
+            EventHandler changed = (s, e) => { if (!Updating) SetEditValue(Properties.ValueFor(cb.CheckState), true); };
+            cb.CheckStateChanged += changed;
+            cb.CheckedChanged += changed;
             return cb;
         }
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Content)]
@@ -61,8 +63,6 @@ namespace DevExpress.XtraEditors
             if (Properties.Appearance.Options.UseTextOptions) Box.TextAlign = Properties.Appearance.TextOptions.ToContentAlignment();
             UpdateDisplay();
         }
-
-        public void Toggle() { if (!Properties.ReadOnly) Checked = !Checked; }
     }
 
     /// <summary>A number editor with up/down arrows; EditValue and Value are decimals.</summary>
@@ -340,7 +340,6 @@ namespace DevExpress.XtraEditors
         protected override void OnEditValueChanged() { base.OnEditValueChanged(); PositionChanged?.Invoke(this, EventArgs.Empty); }
         public void PerformStep() => Position += Properties.Step;
         public void Increment(int value) => Position += value;
-        public void ResetProgress() => Position = Properties.Minimum;
 
         protected override void UpdateDisplay() { Bar.Value = Math.Max(Bar.Minimum, Math.Min(Bar.Maximum, Position)); }
         protected internal override void OnPropertiesChanged()

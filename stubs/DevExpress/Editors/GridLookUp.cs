@@ -73,7 +73,7 @@ namespace DevExpress.XtraEditors.Repository
 
         protected override void OnDataSourceChanged() { if (grid != null || DataSource != null) EnsureGrid().DataSource = DataSource; }
 
-        public override BaseEdit CreateEditor() => new GridLookUpEdit();
+        protected override BaseEdit CreateEditorInstance() => new GridLookUpEdit();
 
         /// <summary>Makes the view's focused row the row of a key value.</summary>
         internal void FocusRowOf(object keyValue)
@@ -93,8 +93,9 @@ namespace DevExpress.XtraEditors.Repository
 
         public override void Assign(RepositoryItem item)
         {
-            base.Assign(item);
+            // The drop-down grid and view are shared with the item (set first, so the data goes to them).
             if (item is RepositoryItemGridLookUpEdit g) { popupView = g.PopupView; grid = g.grid; }
+            base.Assign(item);
         }
     }
 }
@@ -132,8 +133,8 @@ namespace DevExpress.XtraEditors
 
         protected override void UpdateDisplay()
         {
-            if (Inner == null) return;
-            string text = Properties.GetDisplayText(EditValue);
+            if (Inner == null || IsPopupOpen && Inner.Focused) return;
+            string text = Inner.Focused && IsNull(EditValue) ? "" : Properties.GetDisplayText(EditValue);
             if (Inner.Text == text) return;
             Updating = true;
             try { Inner.Text = text; } finally { Updating = false; }
@@ -193,7 +194,7 @@ namespace DevExpress.XtraEditors
             FocusKeyValue(EditValue);
             if (!Inner.Focused) ApplyTextFilter("");
             if (!RaisePopupEvents()) return;
-            popup.Show(FindForm());
+            popup.Show(TopLevelControl as Form);
             popup.Location = at;
             if (!(Inner is TextBox tb) || tb.ReadOnly) content.Focus();
             else Inner.Focus();
@@ -205,7 +206,9 @@ namespace DevExpress.XtraEditors
         public void ClosePopup(bool accept)
         {
             if (!IsPopupOpen) return;
-            object value = accept ? FocusedKeyValue() : EditValue;
+            object key = accept ? FocusedKeyValue() : null;
+            accept = accept && key != null;
+            object value = accept ? key : EditValue;
             popup.Hide();
             ApplyTextFilter("");
             RaiseCloseEvents(value, accept);
@@ -233,6 +236,11 @@ namespace DevExpress.XtraEditors
         {
             if (IsPopupOpen) CloseWhenFocusLeft();
             else UpdateDisplay();
+        }
+
+        protected override void OnInnerGotFocus()
+        {
+            if (IsNull(EditValue) && Inner.Text == Properties.GetDisplayText(EditValue)) { Updating = true; try { Inner.Text = ""; } finally { Updating = false; } }
         }
 
         /// <summary>Closes the drop-down once the focus is neither in it nor in the editor.</summary>

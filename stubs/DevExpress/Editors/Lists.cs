@@ -13,8 +13,10 @@ using DevExpress.XtraEditors.Repository;
 namespace DevExpress.XtraEditors
 {
     /// <summary>A list box of any objects, shown by their text.</summary>
-    public class ListBoxControl : ListBox
+    public class ListBoxControl : ListBox, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public ListBoxControl() { IntegralHeight = false; Appearance.Changed += (s, e) => Appearance.ApplyTo(this); }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public object StyleController { get; set; }
@@ -32,15 +34,16 @@ namespace DevExpress.XtraEditors
 
     /// <summary>A list of check boxes; items are CheckedListBoxItems (or rows of DataSource) whose
     /// CheckState follows the user's clicks.</summary>
-    public class CheckedListBoxControl : CheckedListBox
+    public class CheckedListBoxControl : CheckedListBox, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public CheckedListBoxControl() { CheckOnClick = true; IntegralHeight = false; Items = new CheckedListBoxItemCollection(this); }
         public new CheckedListBoxItemCollection Items { get; }
         public object StyleController { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public int ItemCount => base.Items.Count;
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
-        public bool CheckOnClickEnabled { get => CheckOnClick; set => CheckOnClick = value; }
 
         protected override void OnItemCheck(ItemCheckEventArgs ice)
         {
@@ -58,7 +61,6 @@ namespace DevExpress.XtraEditors
         }
         public object GetItem(int index) => index >= 0 && index < base.Items.Count ? base.Items[index] : null;
         public string GetItemText(int index) => GetItemText(GetItem(index));
-        public bool GetItemChecked(int index) => GetItemCheckState(index) == CheckState.Checked;
         public new CheckState GetItemCheckState(int index) => base.GetItemCheckState(index);
         public new void SetItemChecked(int index, bool value) => SetItemCheckState(index, value ? CheckState.Checked : CheckState.Unchecked);
         public new void SetItemCheckState(int index, CheckState value)
@@ -66,8 +68,6 @@ namespace DevExpress.XtraEditors
             base.SetItemCheckState(index, value);
             if (base.Items[index] is CheckedListBoxItem item) item.CheckState = value;
         }
-        public void CheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemCheckState(i, CheckState.Checked); }
-        public void UnCheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemCheckState(i, CheckState.Unchecked); }
         public int FindItem(object value) => FindItem(0, true, item => RepositoryItem.SameValue(item is ListBoxItem li ? li.Value : item, value));
         public int FindItem(int startIndex, bool upDown, Predicate<object> match)
         {
@@ -105,21 +105,12 @@ namespace DevExpress.XtraEditors
         public void BeginUpdate() => owner.BeginUpdate();
         public void EndUpdate() => owner.EndUpdate();
         public IEnumerator GetEnumerator() => Base.GetEnumerator();
-        public IList GetCheckedValues()
-        {
-            var list = new ArrayList();
-            for (int i = 0; i < Count; i++) if (owner.GetItemCheckState(i) == CheckState.Checked) list.Add(owner.GetItemValue(i));
-            return list;
-        }
     }
 
     public class RepositoryItemSearchControl : RepositoryItemButtonEdit
     {
         public object Client { get; set; }
         public bool ShowClearButton { get; set; } = true;
-        public bool ShowSearchButton { get; set; } = true;
-        public bool ShowMRUButton { get; set; }
-        public int FindDelay { get; set; } = 1000;
     }
 
     /// <summary>A search box: what the user types becomes the find text of its Client's view.</summary>
@@ -179,9 +170,7 @@ namespace DevExpress.XtraTab
         public XtraTabPage() { UseVisualStyleBackColor = true; }
         public XtraTabPage(string text) : this() { Text = text; }
         public DevExpress.Utils.AppearanceObject Appearance { get; } = new DevExpress.Utils.AppearanceObject();
-        public bool PageEnabled { get => Enabled; set => Enabled = value; }
         public Image Image { get; set; }
-        public bool ShowCloseButton { get; set; }
         public DevExpress.Utils.SuperToolTip SuperTip { get; set; }
         public string Tooltip { get => ToolTipText; set => ToolTipText = value; }
 
@@ -200,8 +189,10 @@ namespace DevExpress.XtraTab
     }
 
     /// <summary>A tab control of XtraTabPages.</summary>
-    public class XtraTabControl : TabControl
+    public class XtraTabControl : TabControl, System.ComponentModel.ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly List<XtraTabPage> allPages = new List<XtraTabPage>();
         public event TabPageChangedEventHandler SelectedPageChanged;
         public event TabPageChangingEventHandler SelectedPageChanging;
@@ -320,8 +311,10 @@ namespace DevExpress.XtraEditors.DXErrorProvider
     }
 
     /// <summary>Checks controls against their rules and shows an error icon beside the failing ones.</summary>
-    public class DXValidationProvider : Component
+    public class DXValidationProvider : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly Dictionary<Control, ValidationRuleBase> rules = new Dictionary<Control, ValidationRuleBase>();
         readonly ErrorProvider errors = new ErrorProvider { BlinkStyle = ErrorBlinkStyle.NeverBlink };
         public DXValidationProvider() { }
@@ -335,7 +328,6 @@ namespace DevExpress.XtraEditors.DXErrorProvider
             rules[control] = rule;
             if (ValidationMode == ValidationMode.Auto) control.Validating += (s, e) => Validate(control);
         }
-        public ValidationRuleBase GetValidationRule(Control control) => control != null && rules.TryGetValue(control, out var r) ? r : null;
 
         static object ValueOf(Control c) => c is BaseEdit be ? be.EditValue : c.Text;
 
@@ -354,14 +346,6 @@ namespace DevExpress.XtraEditors.DXErrorProvider
             return ok;
         }
 
-        public IList<Control> GetInvalidControls()
-        {
-            var list = new List<Control>();
-            foreach (var kv in rules) if (!string.IsNullOrEmpty(errors.GetError(kv.Key))) list.Add(kv.Key);
-            return list;
-        }
-
-        public void RemoveControlError(Control control) => errors.SetError(control, "");
         protected override void Dispose(bool disposing) { if (disposing) errors.Dispose(); base.Dispose(disposing); }
     }
 }

@@ -73,7 +73,6 @@ namespace DevExpress.XtraEditors
 
         public virtual void ShowPopup() { if (Combo != null && !Properties.ReadOnly) { Combo.Focus(); Combo.DroppedDown = true; } }
         public virtual void ClosePopup() { if (Combo != null) Combo.DroppedDown = false; }
-        public void CancelPopup() => ClosePopup();
 
         /// <summary>Raises QueryPopUp and Popup; false when a handler cancelled the popup.</summary>
         protected bool RaisePopupEvents()
@@ -120,6 +119,7 @@ namespace DevExpress.XtraEditors
         protected internal override void OnPropertiesChanged()
         {
             base.OnPropertiesChanged();
+            if (Inner != null) Inner.Visible = true;
             if (Combo != null)
             {
                 var style = Properties.TextEditStyle == TextEditStyles.Standard && !Properties.ReadOnly ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
@@ -189,7 +189,7 @@ namespace DevExpress.XtraEditors
         }
 
         IList filled;
-        int filledCount = -1;
+        int filledVersion = -1;
         /// <summary>Puts the items into the ComboBox.</summary>
         protected void FillList()
         {
@@ -205,7 +205,7 @@ namespace DevExpress.XtraEditors
                 Combo.MaxDropDownItems = Math.Max(1, Properties.DropDownRows);
             }
             finally { Updating = false; }
-            filled = items; filledCount = items.Count;
+            filled = items; filledVersion = (items as ComboBoxItemCollection)?.Version ?? -1;
             UpdateDisplay();
         }
 
@@ -214,7 +214,9 @@ namespace DevExpress.XtraEditors
         protected internal override void OnPropertiesChanged()
         {
             base.OnPropertiesChanged();
-            FillList();
+            var items = ListItems;
+            if (!ReferenceEquals(items, filled) || !(items is ComboBoxItemCollection c) || c.Version != filledVersion) FillList();
+            else UpdateDisplay();
         }
 
         protected override void UpdateDisplay()
@@ -224,7 +226,7 @@ namespace DevExpress.XtraEditors
             Updating = true;
             try
             {
-                if (Combo.Items.Count != ListItems.Count) { Updating = false; FillList(); return; }
+                if (Combo.Items.Count != ListItems.Count || ListItems is ComboBoxItemCollection c && c.Version != filledVersion) { Updating = false; FillList(); return; }
                 if (i >= 0) { if (Combo.SelectedIndex != i) Combo.SelectedIndex = i; }
                 else
                 {
@@ -335,11 +337,6 @@ namespace DevExpress.XtraEditors.Repository
         }
 
         public object GetRowByKeyValue(object keyValue) { int i = GetIndexByKeyValue(keyValue); return i >= 0 ? GetRows()[i] : null; }
-        public object GetDisplayValueByKeyValue(object keyValue)
-        {
-            var row = GetRowByKeyValue(keyValue);
-            return row == null ? null : DevExpress.XtraEditors.DataSourceReader.GetField(row, string.IsNullOrEmpty(displayMember) ? valueMember : displayMember);
-        }
         public object GetKeyValueByDisplayText(string displayText)
         {
             foreach (var row in GetRows()) if (string.Equals(GetRowDisplayText(row), displayText, StringComparison.CurrentCultureIgnoreCase)) return GetKeyValue(row);
@@ -367,7 +364,6 @@ namespace DevExpress.XtraEditors.Repository
         public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
         public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
-        public bool ShowLines { get; set; } = true;
         public AppearanceObject AppearanceDropDownHeader { get; } = new AppearanceObject();
         public int AutoSearchColumnIndex { get; set; }
         public HeaderClickMode HeaderClickMode { get; set; }
@@ -375,24 +371,14 @@ namespace DevExpress.XtraEditors.Repository
         public string KeyMember { get; set; } = "";
         public SearchMode SearchMode { get; set; }
         public bool CaseSensitiveSearch { get; set; }
-        public bool AllowNullInputLookUp { get; set; }
 
-        public override BaseEdit CreateEditor() => new LookUpEdit();
+        protected override BaseEdit CreateEditorInstance() => new LookUpEdit();
 
         /// <summary>Adds a column for every field of the data source.</summary>
         public void PopulateColumns()
         {
             Columns.Clear();
             foreach (var f in DevExpress.XtraEditors.DataSourceReader.GetFieldNames(GetRows())) Columns.Add(new LookUpColumnInfo(f, f));
-        }
-
-        public object GetDataSourceRowByKeyValue(object keyValue) => GetRowByKeyValue(keyValue);
-        public object GetDataSourceValue(string fieldName, int rowIndex) { var rows = GetRows(); return rowIndex >= 0 && rowIndex < rows.Count ? DevExpress.XtraEditors.DataSourceReader.GetField(rows[rowIndex], fieldName) : null; }
-        public int GetDataSourceRowIndex(string fieldName, object value)
-        {
-            var rows = GetRows();
-            for (int i = 0; i < rows.Count; i++) if (SameValue(DevExpress.XtraEditors.DataSourceReader.GetField(rows[i], fieldName), value)) return i;
-            return -1;
         }
 
         public override void Assign(RepositoryItem item)
@@ -461,10 +447,18 @@ namespace DevExpress.XtraEditors
                 else
                 {
                     Combo.SelectedIndex = -1;
-                    if (Combo.DropDownStyle == ComboBoxStyle.DropDown) Combo.Text = Properties.GetDisplayText(EditValue);
+                    if (Combo.DropDownStyle == ComboBoxStyle.DropDown) Combo.Text = Combo.Focused && IsNull(EditValue) ? "" : Properties.GetDisplayText(EditValue);
                 }
             }
             finally { Updating = false; }
+        }
+
+        internal static bool IsNull(object v) => v == null || v is DBNull;
+
+        /// <summary>NullText is shown only while the editor is not being edited.</summary>
+        protected override void OnInnerGotFocus()
+        {
+            if (IsNull(EditValue) && Combo != null && Combo.DropDownStyle == ComboBoxStyle.DropDown && Combo.Text == Properties.GetDisplayText(EditValue)) UpdateDisplay();
         }
 
         protected override void InnerSelectionCommitted()
@@ -493,6 +487,13 @@ namespace DevExpress.XtraEditors
             EditValue = key ?? (Properties.AcceptEditorTextAsNewValue ? value : null);
         }
         public override string GetDisplayText() => Properties.GetDisplayText(EditValue);
+
+        /// <summary>The shown text; empty while there is no value (NullText is only shown).</summary>
+        public override string Text
+        {
+            get => EditValue == null || EditValue is DBNull ? "" : base.Text;
+            set => base.Text = value;
+        }
     }
 
     public class LookUpEdit : LookUpEditBase

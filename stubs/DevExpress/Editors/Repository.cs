@@ -87,7 +87,13 @@ namespace DevExpress.XtraEditors.Repository
         public virtual string GetDisplayText(FormatInfo format, object editValue) => (format ?? DisplayFormat).GetDisplayText(editValue);
 
         /// <summary>A new editor that uses a copy of these settings and raises these events.</summary>
-        public virtual BaseEdit CreateEditor() => new TextEdit();
+        public BaseEdit CreateEditor()
+        {
+            var editor = CreateEditorInstance();
+            editor.Properties.Assign(this);
+            return editor;
+        }
+        protected virtual BaseEdit CreateEditorInstance() => new TextEdit();
 
         /// <summary>Copies the settings of another item of the same kind.</summary>
         public virtual void Assign(RepositoryItem item)
@@ -129,7 +135,7 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean AllowNullInput { get; set; } = DefaultBoolean.Default;
         public bool HideSelection { get; set; } = true;
 
-        public override BaseEdit CreateEditor() => new TextEdit();
+        protected override BaseEdit CreateEditorInstance() => new TextEdit();
 
         public override string GetDisplayText(FormatInfo format, object editValue)
         {
@@ -209,7 +215,7 @@ namespace DevExpress.XtraEditors.Repository
         public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
         public bool AcceptsReturn { get; set; } = true;
         public bool AcceptsTab { get; set; }
-        public override BaseEdit CreateEditor() => new MemoEdit();
+        protected override BaseEdit CreateEditorInstance() => new MemoEdit();
     }
 
     public class ContextImageOptions
@@ -225,6 +231,8 @@ namespace DevExpress.XtraEditors.Repository
         {
             Buttons.Changed = OnPropertiesChanged;
             Buttons.Add(new EditorButton());
+            Buttons.HasDefaultButton = true;
+            Buttons.Loading = () => IsLoading;
         }
         public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
         public TextEditStyles TextEditStyle { get => textEditStyle; set { textEditStyle = value; OnPropertiesChanged(); } }
@@ -236,15 +244,16 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseButtonClick(object sender, ButtonPressedEventArgs e) => ButtonClick?.Invoke(sender, e);
         internal void RaiseButtonPressed(object sender, ButtonPressedEventArgs e) => ButtonPressed?.Invoke(sender, e);
 
-        public override BaseEdit CreateEditor() => new ButtonEdit();
+        protected override BaseEdit CreateEditorInstance() => new ButtonEdit();
 
         public override void Assign(RepositoryItem item)
         {
             base.Assign(item);
             if (item is RepositoryItemButtonEdit b)
             {
+                // The same buttons: a click hands the handlers the button they know.
                 Buttons.Clear();
-                foreach (var x in b.Buttons) Buttons.Add(new EditorButton(x.Kind, x.Caption, x.Width, x.Enabled, x.Visible, x.IsLeft, x.CaptionAlignment, x.Image) { Tag = x.Tag });
+                foreach (var x in b.Buttons) Buttons.Add(x);
                 textEditStyle = b.textEditStyle; ButtonClick = b.ButtonClick; ButtonPressed = b.ButtonPressed;
             }
         }
@@ -259,7 +268,6 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean ImmediatePopup { get; set; }
         public Size PopupFormMinSize { get; set; }
         public Size PopupFormSize { get; set; }
-        public bool ShowPopupCloseButton { get; set; } = true;
         public AppearanceObject AppearanceDropDown { get; } = new AppearanceObject();
 
         public event EventHandler Popup;
@@ -286,7 +294,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool AutoComplete { get; set; } = true;
         public bool CaseSensitiveSearch { get; set; }
         public bool UseCtrlScroll { get; set; }
-        public override BaseEdit CreateEditor() => new ComboBoxEdit();
+        protected override BaseEdit CreateEditorInstance() => new ComboBoxEdit();
         public override void Assign(RepositoryItem item)
         {
             base.Assign(item);
@@ -300,7 +308,12 @@ namespace DevExpress.XtraEditors.Repository
         public RepositoryItemImageComboBox() { Items.Changed = OnPropertiesChanged; }
         public object SmallImages { get; set; }
         public object LargeImages { get; set; }
-        public override BaseEdit CreateEditor() => new ImageComboBoxEdit();
+        protected override BaseEdit CreateEditorInstance() => new ImageComboBoxEdit();
+        public override void Assign(RepositoryItem item)
+        {
+            base.Assign(item);
+            if (item is RepositoryItemImageComboBox c) { Items.BeginUpdate(); Items.Clear(); foreach (var i in c.Items) Items.Add(i); Items.EndUpdate(); }
+        }
         public override string GetDisplayText(FormatInfo format, object editValue)
         {
             foreach (ImageComboBoxItem i in Items) if (SameValue(i.Value, editValue)) return i.Description ?? "";
@@ -316,8 +329,7 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueUnchecked { get; set; } = false;
         public object ValueGrayed { get; set; }
         public bool AllowGrayed { get; set; }
-        public HorzAlignment GlyphAlignment { get; set; }
-        public override BaseEdit CreateEditor() => new CheckEdit();
+        protected override BaseEdit CreateEditorInstance() => new CheckEdit();
 
         /// <summary>The check state a value stands for.</summary>
         public CheckState CheckStateFor(object value)
@@ -348,7 +360,7 @@ namespace DevExpress.XtraEditors.Repository
         public decimal Increment { get => increment; set { increment = value; OnPropertiesChanged(); } }
         public bool IsFloatValue { get => isFloatValue; set { isFloatValue = value; OnPropertiesChanged(); } }
         public SpinStyles SpinStyle { get; set; }
-        public override BaseEdit CreateEditor() => new SpinEdit();
+        protected override BaseEdit CreateEditorInstance() => new SpinEdit();
         public override void Assign(RepositoryItem item)
         {
             base.Assign(item);
@@ -359,7 +371,7 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItemTimeEdit : RepositoryItemButtonEdit
     {
         public RepositoryItemTimeEdit() { Buttons[0].Kind = ButtonPredefines.SpinUp; }
-        public override BaseEdit CreateEditor() => new TimeEdit();
+        protected override BaseEdit CreateEditorInstance() => new TimeEdit();
     }
 
     public class RepositoryItemDateEdit : RepositoryItemPopupBase
@@ -367,16 +379,14 @@ namespace DevExpress.XtraEditors.Repository
         public RepositoryItemTimeEdit CalendarTimeProperties { get; } = new RepositoryItemTimeEdit();
         public DateTime MinValue { get; set; } = DateTime.MinValue;
         public DateTime MaxValue { get; set; } = DateTime.MinValue;
-        public DefaultBoolean CalendarTimeEditing { get; set; }
-        public override BaseEdit CreateEditor() => new DateEdit();
+        protected override BaseEdit CreateEditorInstance() => new DateEdit();
         public override void BeginInit() { base.BeginInit(); CalendarTimeProperties.BeginInit(); }
         public override void EndInit() { CalendarTimeProperties.EndInit(); base.EndInit(); }
     }
 
     public class RepositoryItemCalcEdit : RepositoryItemPopupBase
     {
-        public int Precision { get; set; } = 6;
-        public override BaseEdit CreateEditor() => new CalcEdit();
+        protected override BaseEdit CreateEditorInstance() => new CalcEdit();
         public override object ParseEditText(string text, object oldValue)
         {
             if (string.IsNullOrWhiteSpace(text)) return null;
@@ -389,7 +399,7 @@ namespace DevExpress.XtraEditors.Repository
     {
         public bool ShowCustomColors { get; set; } = true;
         public bool StoreColorAsInteger { get; set; }
-        public override BaseEdit CreateEditor() => new ColorEdit();
+        protected override BaseEdit CreateEditorInstance() => new ColorEdit();
         public override string GetDisplayText(FormatInfo format, object editValue) => editValue is Color c ? (c.IsNamedColor ? c.Name : $"{c.R}, {c.G}, {c.B}") : base.GetDisplayText(format, editValue);
     }
 
@@ -401,7 +411,8 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean ShowZoomSubMenu { get; set; }
         public bool AllowDisposeImage { get; set; }
         public bool ShowMenu { get; set; } = true;
-        public override BaseEdit CreateEditor() => new PictureEdit();
+        protected override BaseEdit CreateEditorInstance() => new PictureEdit();
+        public override void Assign(RepositoryItem item) { base.Assign(item); if (item is RepositoryItemPictureEdit p) sizeMode = p.sizeMode; }
         public override string GetDisplayText(FormatInfo format, object editValue) => "";
     }
 
@@ -419,14 +430,15 @@ namespace DevExpress.XtraEditors.Repository
         public int Minimum { get => minimum; set { minimum = value; OnPropertiesChanged(); } }
         public int Maximum { get => maximum; set { maximum = value; OnPropertiesChanged(); } }
         public int Step { get => step; set { step = value; OnPropertiesChanged(); } }
-        public override BaseEdit CreateEditor() => new ProgressBarControl();
+        protected override BaseEdit CreateEditorInstance() => new ProgressBarControl();
+        public override void Assign(RepositoryItem item) { base.Assign(item); if (item is RepositoryItemProgressBar p) { minimum = p.minimum; maximum = p.maximum; step = p.step; } }
     }
 
     public class RepositoryItemMarqueeProgressBar : RepositoryItemBaseProgressBar
     {
         public int MarqueeAnimationSpeed { get; set; } = 100;
         public bool Stopped { get; set; }
-        public override BaseEdit CreateEditor() => new MarqueeProgressBarControl();
+        protected override BaseEdit CreateEditorInstance() => new MarqueeProgressBarControl();
     }
 
     public class RepositoryItemRadioGroup : RepositoryItem
@@ -436,7 +448,12 @@ namespace DevExpress.XtraEditors.Repository
         public RadioGroupItemCollection Items { get; } = new RadioGroupItemCollection();
         public int Columns { get => columns; set { columns = value; OnPropertiesChanged(); } }
         public RadioGroupItemsLayout ItemsLayout { get; set; }
-        public override BaseEdit CreateEditor() => new RadioGroup();
+        protected override BaseEdit CreateEditorInstance() => new RadioGroup();
+        public override void Assign(RepositoryItem item)
+        {
+            base.Assign(item);
+            if (item is RepositoryItemRadioGroup r) { Items.Clear(); foreach (var i in r.Items) Items.Add(i); columns = r.columns; ItemsLayout = r.ItemsLayout; }
+        }
         public override string GetDisplayText(FormatInfo format, object editValue)
         {
             int i = Items.GetItemIndexByValue(editValue);
@@ -453,17 +470,17 @@ namespace DevExpress.XtraEditors.Repository
         public int LargeChange { get; set; } = 5;
         public bool ShowValueToolTip { get; set; }
         public TickStyle TickStyle { get; set; } = TickStyle.BottomRight;
-        public override BaseEdit CreateEditor() => new TrackBarControl();
+        protected override BaseEdit CreateEditorInstance() => new TrackBarControl();
     }
 
     public class RepositoryItemHypertextLabel : RepositoryItem
     {
-        public override BaseEdit CreateEditor() => new HyperLabelEdit();
+        protected override BaseEdit CreateEditorInstance() => new HyperLabelEdit();
     }
 
     public class RepositoryItemRichTextEdit : RepositoryItem
     {
         public bool ShowCaretInReadOnly { get; set; } = true;
-        public override BaseEdit CreateEditor() => new RichTextEdit();
+        protected override BaseEdit CreateEditorInstance() => new RichTextEdit();
     }
 }

@@ -54,7 +54,6 @@ namespace DevExpress.XtraEditors
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
         public bool AllowGlyphSkinning { get; set; }
-        public DefaultBoolean AllowHtmlDraw { get; set; }
         public SuperToolTip SuperTip { get => superTip; set { superTip = value; tips.SetToolTip(this, value?.ToString()); } }
         public string ToolTip { get => tips.GetToolTip(this); set => tips.SetToolTip(this, value); }
         public new Image Image { get => ImageOptions.Image; set => ImageOptions.Image = value; }
@@ -129,7 +128,6 @@ namespace DevExpress.XtraEditors
             var show = DropDownControl.GetType().GetMethod("ShowPopup", new[] { typeof(Point) });
             show?.Invoke(DropDownControl, new object[] { PointToScreen(at) });
         }
-        public void HideDropDown() { if (DropDownControl is ContextMenuStrip cms) cms.Close(); }
     }
 
     /// <summary>A label; Appearance sets font, colours and alignment.</summary>
@@ -146,9 +144,6 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public object StyleController { get; set; }
-        public bool AllowHtmlString { get; set; }
-        public LabelLineStyle LineStyle { get; set; }
-        public bool LineVisible { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
         public ImageAlignToText ImageAlignToText { get; set; }
@@ -180,11 +175,12 @@ namespace DevExpress.XtraEditors
             if (Appearance.Image != null) Image = Appearance.Image;
         }
     }
-    public enum LabelLineStyle { Default, Solid, Dashed, Dotted, Double }
 
     /// <summary>A panel; BorderStyle uses the suite's border styles.</summary>
-    public class PanelControl : Panel
+    public class PanelControl : Panel, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         BorderStyles borderStyle = BorderStyles.Default;
         public PanelControl() { base.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle; Appearance.Changed += (s, e) => Appearance.ApplyTo(this); }
         public new BorderStyles BorderStyle
@@ -203,6 +199,5 @@ namespace DevExpress.XtraEditors
         public bool FireScrollEventOnMouseWheel { get; set; }
         public bool InvertTouchScroll { get; set; }
         public object StyleController { get; set; }
-        public bool ContentImage { get; set; }
     }
 }

@@ -61,7 +61,6 @@ namespace DevExpress.XtraEditors
         public TileItemElementCollection Elements { get; } = new TileItemElementCollection();
         public int Interval { get; set; } = 3000;
         public object Animation { get; set; }
-        public bool UseText { get; set; } = true;
         public bool UseImage { get; set; } = true;
     }
 
@@ -188,7 +187,6 @@ namespace DevExpress.XtraEditors
         public TileGroupCollection Groups { get; } = new TileGroupCollection();
         TileControlProperties ITileControl.Properties => properties;
         public TileItemAppearances AppearanceItem { get; } = new TileItemAppearances();
-        public AppearanceObject AppearanceText { get; } = new AppearanceObject();
         public ContextButtonOptions ContextButtonOptions { get; } = new ContextButtonOptions();
         public ContextItemCollection ContextButtons { get; } = new ContextItemCollection();
         public TileControlAdaptiveLayoutOptions OptionsAdaptiveLayout { get; } = new TileControlAdaptiveLayoutOptions();
@@ -204,11 +202,11 @@ namespace DevExpress.XtraEditors
         public bool AllowGlyphSkinning { get; set; }
         public bool AllowSelectedItem { get; set; }
         public HorzAlignment HorizontalContentAlignment { get; set; }
-        public VertAlignment VerticalContentAlignment { get; set; }
         public Orientation Orientation { get; set; }
         public TileItem SelectedItem { get => selected; set { selected = value; Rebuild(); } }
         public event TileItemClickEventHandler ItemClick;
         public event TileItemClickEventHandler ItemDoubleClick;
+        public event ContextItemClickEventHandler ContextButtonClick;
 
         void Rebuild()
         {
@@ -240,10 +238,12 @@ namespace DevExpress.XtraEditors
                 if (el.Image != null) { lbl.Image = el.Image; lbl.ImageAlign = ToContent(el.ImageOptions.ImageAlignment); }
                 lbl.Click += (s, e) => OnTileClick(item);
                 lbl.DoubleClick += (s, e) => OnTileDoubleClick(item);
+                lbl.MouseUp += (s, e) => OnTileMouseUp(item, (Control)s, e);
                 tile.Controls.Add(lbl);
             }
             tile.Click += (s, e) => OnTileClick(item);
             tile.DoubleClick += (s, e) => OnTileDoubleClick(item);
+            tile.MouseUp += (s, e) => OnTileMouseUp(item, tile, e);
             item.Changed = () => { if (!IsDisposed) Rebuild(); };
             return tile;
         }
@@ -262,6 +262,11 @@ namespace DevExpress.XtraEditors
                 case TileItemContentAlignment.BottomRight: return ContentAlignment.BottomRight;
                 default: return ContentAlignment.MiddleCenter;
             }
+        }
+
+        void OnTileMouseUp(TileItem item, Control c, MouseEventArgs e)
+        {
+            if (e.Button == MouseButtons.Right) ContextButtonsMenu.Show(ContextButtons, item, c, e.Location, a => ContextButtonClick?.Invoke(this, a));
         }
 
         void OnTileClick(TileItem item)
@@ -350,7 +355,7 @@ namespace DevExpress.XtraEditors
         public List<FormatConditionIconSetIcon> Icons { get; } = new List<FormatConditionIconSetIcon>();
 
         /// <summary>The icon whose threshold a value passes (icons are listed from the highest threshold).</summary>
-        public FormatConditionIconSetIcon GetIcon(decimal value)
+        internal FormatConditionIconSetIcon GetIcon(decimal value)
         {
             foreach (var i in Icons)
                 if (i.ValueComparison == FormatConditionComparisonType.Greater ? value > i.Value : value >= i.Value) return i;
@@ -379,7 +384,6 @@ namespace DevExpress.XtraEditors.TableLayout
     public class TableColumnDefinition
     {
         public TableDefinitionLength Length { get; } = new TableDefinitionLength();
-        public Padding PaddingLeft { get; set; }
     }
 
     public class TableRowDefinition

@@ -20,7 +20,14 @@ namespace DevExpress.XtraEditors.Repository
             set { treeList = value; if (value != null && DataSource != null) value.DataSource = DataSource; }
         }
         protected override void OnDataSourceChanged() { if (DataSource != null || treeList != null) TreeList.DataSource = DataSource; }
-        public override BaseEdit CreateEditor() => new TreeListLookUpEdit();
+
+        public override void Assign(RepositoryItem item)
+        {
+            // The drop-down tree is shared with the item (set first, so the data goes to it).
+            if (item is RepositoryItemTreeListLookUpEdit t) treeList = t.treeList;
+            base.Assign(item);
+        }
+        protected override BaseEdit CreateEditorInstance() => new TreeListLookUpEdit();
     }
 }
 

@@ -125,7 +125,6 @@ namespace DevExpress.Utils
         public AppearanceObject Normal { get; } = new AppearanceObject();
         public AppearanceObject Hovered { get; } = new AppearanceObject();
         public AppearanceObject Pressed { get; } = new AppearanceObject();
-        public AppearanceObject Disabled { get; } = new AppearanceObject();
         public AppearanceObject Selected { get; } = new AppearanceObject();
     }
 
@@ -204,7 +203,6 @@ namespace DevExpress.Utils
         readonly ToolTip tip = new ToolTip();
         public ToolTipController() { }
         public ToolTipController(IContainer container) { container?.Add(this); }
-        public static ToolTipController DefaultController { get; } = new ToolTipController();
 
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceTitle { get; } = new AppearanceObject();
@@ -212,12 +210,8 @@ namespace DevExpress.Utils
         public int InitialDelay { get => tip.InitialDelay; set => tip.InitialDelay = value; }
         public int RoundRadius { get; set; }
         public ToolTipLocation ToolTipLocation { get; set; }
-        public ToolTipIconType IconType { get; set; }
-        public bool Rounded { get; set; }
-        public bool ShowBeak { get; set; }
 
         public void SetToolTip(Control c, string text) => tip.SetToolTip(c, text);
-        public void SetSuperTip(Control c, SuperToolTip superTip) => tip.SetToolTip(c, superTip?.ToString());
         public void ShowHint(string text, Point location) => ShowHint(text, "", location);
         public void ShowHint(string text, string title, Point location)
         {
@@ -225,10 +219,18 @@ namespace DevExpress.Utils
             var owner = Form.ActiveForm;
             if (owner != null) tip.Show(text ?? "", owner, owner.PointToClient(location), Math.Max(1000, AutoPopDelay));
         }
-        public void ShowHint(string text, Control control, ToolTipLocation location) =>
-            tip.Show(text ?? "", control, 0, control.Height, Math.Max(1000, AutoPopDelay));
+        public void ShowHint(string text, Control control, ToolTipLocation location) => ShowHint(text, "", control, location);
+        /// <summary>Shows a hint beside a control, on the side the location names.</summary>
+        public void ShowHint(string text, string title, Control control, ToolTipLocation location)
+        {
+            if (control == null) return;
+            tip.ToolTipTitle = title ?? "";
+            string name = location.ToString();
+            int x = name.EndsWith("Right") || name.StartsWith("Right") ? control.Width : name.EndsWith("Center") && !name.StartsWith("Left") ? control.Width / 2 : 0;
+            int y = name.StartsWith("Bottom") || name.EndsWith("Bottom") ? control.Height : name.StartsWith("Top") ? -control.Height : 0;
+            tip.Show(text ?? "", control, x, y, Math.Max(1000, AutoPopDelay));
+        }
         public void ShowHint(string text) { var c = Form.ActiveForm; if (c != null) tip.Show(text ?? "", c, c.PointToClient(Cursor.Position), Math.Max(1000, AutoPopDelay)); }
-        public void HideHint() { var c = Form.ActiveForm; if (c != null) tip.Hide(c); }
 
         protected override void Dispose(bool disposing) { if (disposing) tip.Dispose(); base.Dispose(disposing); }
     }
@@ -242,8 +244,24 @@ namespace DevExpress.Utils
     public class ContextItemClickEventArgs : EventArgs
     {
         public ContextItemClickEventArgs(object item) { Item = item; }
+        public ContextItemClickEventArgs(object item, object dataItem) { Item = item; DataItem = dataItem; }
         public object Item { get; }
+        /// <summary>The tile item, or the row handle of a tile view, whose context button was clicked.</summary>
+        public object DataItem { get; }
         public override string ToString() => Convert.ToString(Item);
+    }
+    public delegate void ContextItemClickEventHandler(object sender, ContextItemClickEventArgs e);
+
+    /// <summary>A menu of the visible context buttons; choosing one raises the owner's ContextButtonClick.</summary>
+    internal static class ContextButtonsMenu
+    {
+        internal static void Show(ContextItemCollection buttons, object dataItem, Control owner, System.Drawing.Point at, Action<ContextItemClickEventArgs> raise)
+        {
+            var menu = new ContextMenuStrip();
+            foreach (var b in buttons)
+                if (b.Visible) { var item = b; menu.Items.Add(item.ToString(), item.ImageOptions.Image, (s, e) => raise(new ContextItemClickEventArgs(item, dataItem))); }
+            if (menu.Items.Count > 0) menu.Show(owner, at);
+        }
     }
 }
 

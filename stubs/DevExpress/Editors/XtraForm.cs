@@ -18,9 +18,6 @@ namespace DevExpress.XtraEditors
         }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
-        public bool AllowFormSkin { get; set; } = true;
-        public string HtmlText { get => Text; set => Text = value; }
-        public object IconOptions { get; } = new object();
     }
 
     /// <summary>A user control; Appearance sets its font and colours.</summary>
@@ -49,13 +46,21 @@ namespace DevExpress.XtraEditors
     /// <summary>Settings for every control of the suite.</summary>
     public static class WindowsFormsSettings
     {
-        /// <summary>The font new forms of the suite start with.</summary>
-        public static Font DefaultFont { get; set; }
+        static Font defaultFont;
+        /// <summary>The font forms of the suite use: new forms start with it, open ones take it.</summary>
+        public static Font DefaultFont
+        {
+            get => defaultFont;
+            set
+            {
+                defaultFont = value;
+                if (value == null) return;
+                foreach (Form f in Application.OpenForms) if (f is XtraForm) f.Font = value;
+            }
+        }
         public static Font DefaultMenuFont { get; set; }
         public static bool GDIPlusPaint { get; private set; }
         /// <summary>Painting here is always done by GDI+ (Windows Forms on Mono).</summary>
         public static void ForceGDIPlusPaint() => GDIPlusPaint = true;
-        public static void EnableFormSkins() { }
-        public static DefaultBoolean AllowRoundedWindowCorners { get; set; }
     }
 }

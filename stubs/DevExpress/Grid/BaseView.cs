@@ -17,7 +17,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         public string Name { get; set; } = "";
         public object Tag { get; set; }
-        public string ViewCaption { get; set; } = "";
+        internal string ViewCaption { get; set; } = "";
         public string PaintStyleName { get; set; } = "";
         public XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
         public int DetailHeight { get; set; } = 350;
@@ -39,10 +39,8 @@ namespace DevExpress.XtraGrid.Views.Base
         }
 
         /// <summary>Whether the grid control shows this view now.</summary>
-        public bool IsMainView => control != null && control.MainView == this;
+        internal bool IsMainView => control != null && control.MainView == this;
         public bool IsLoading => initCount > 0;
-        public bool IsVisible => IsMainView && control.Visible;
-        public virtual bool IsEditing => false;
 
         public virtual void BeginInit() => initCount++;
         public virtual void EndInit()
@@ -52,8 +50,6 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public virtual void BeginUpdate() => BeginInit();
         public virtual void EndUpdate() => EndInit();
-        public virtual void BeginDataUpdate() => BeginInit();
-        public virtual void EndDataUpdate() => EndInit();
 
         internal virtual void OnGridControlChanged() { }
         internal virtual void OnLoaded() { }
@@ -62,12 +58,7 @@ namespace DevExpress.XtraGrid.Views.Base
         internal virtual void OnActivated() { }
         internal virtual void OnDeactivated() { }
 
-        public virtual void LayoutChanged() { }
-        public virtual void Invalidate() => control?.Grid.Invalidate();
         public virtual void RefreshData() { }
-        public virtual void Focus() => control?.Grid.Focus();
-        public virtual void ShowPrintPreview() { }
-        public virtual void Print() { }
 
         public event EventHandler DataSourceChanged;
         public event KeyEventHandler KeyDown;

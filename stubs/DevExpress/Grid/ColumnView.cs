@@ -30,7 +30,6 @@ namespace DevExpress.XtraGrid.Views.Base
         internal ViewFilter(ColumnView view) { this.view = view; }
         public bool IsEmpty => string.IsNullOrEmpty(Expression);
         public string Expression => view.BuildFilter(false);
-        public string NonColumnFilter { get => view.nonColumnFilter; set { view.nonColumnFilter = value ?? ""; view.OnFilterChanged(); } }
         public int Count => view.Columns.Count(c => !c.FilterInfo.IsEmpty);
         public void Remove(GridColumn column) { if (column != null) column.FilterInfo = new ColumnFilterInfo(); }
         public void Add(GridColumn column, ColumnFilterInfo filter) { if (column != null) column.FilterInfo = filter; }
@@ -43,6 +42,7 @@ namespace DevExpress.XtraGrid.Views.Base
         // data
         object source;
         IList list;
+        IList gridList;
         DataView ownView;
         string baseFilter = "";
         PropertyDescriptorCollection props;
@@ -82,7 +82,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public StyleFormatConditionCollection FormatConditions { get; } = new StyleFormatConditionCollection();
         public GridFormatRuleCollection FormatRules { get; } = new GridFormatRuleCollection();
         public ScrollVisibility VertScrollVisibility { get; set; } = ScrollVisibility.Auto;
-        public ScrollVisibility HorzScrollVisibility { get; set; } = ScrollVisibility.Auto;
 
         internal virtual ColumnViewOptionsBehavior Behavior => null;
         internal virtual ColumnViewOptionsSelection Selection => null;
@@ -92,8 +91,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         /// <summary>The list the rows come from (for a DataTable or DataView: the view's own DataView).</summary>
         public object DataSource => (object)ownView ?? list;
-        public IList DataList => list;
-        public DataController DataController => new DataController(this);
+        internal IList DataList => list;
 
         internal override void OnGridControlChanged() { if (IsMainView) Bind(); }
         internal override void OnLoaded() { if (IsMainView) Bind(); else SyncColumns(); }
@@ -110,22 +108,25 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 UnhookList();
                 source = src;
+                var oldView = ownView;
                 ResolveList(src, control.DataMember);
                 if (list != null && Columns.Count == 0) PopulateColumns();
                 HookList();
                 if (IsMainView) AttachToGrid();
+                if (oldView != null && oldView != ownView) oldView.Dispose();
                 ApplyFilterAndSort();
                 RaiseDataSourceChanged();
             }
-            else if (IsMainView && !ReferenceEquals(control.Grid.DataSource, list)) AttachToGrid();
+            else if (IsMainView && !ReferenceEquals(control.Grid.DataSource, gridList)) AttachToGrid();
             SyncColumns();
             UpdateSummaries();
             CheckFocusedRowChanged();
+            if (IsMainView) control.UpdateDetail();
         }
 
         void ResolveList(object src, string member)
         {
-            ownView = null; list = null; baseFilter = "";
+            ownView = null; list = null; gridList = null; baseFilter = "";
             if (src is DataSet ds && ds.Tables.Count > 0) src = string.IsNullOrEmpty(member) || !ds.Tables.Contains(member) ? ds.Tables[0] : ds.Tables[member];
             if (src is DataTable t)
             {
@@ -144,6 +145,7 @@ namespace DevExpress.XtraGrid.Views.Base
             else if (src is IList il) list = il;
             else if (src is IEnumerable en && !(src is string)) list = en.Cast<object>().ToList();
             props = list == null ? null : ListProperties(list);
+            gridList = ownView != null ? new GridBindingList(ownView, a => control?.BeginInvokeIfCreated(a)) : list;
         }
 
         static PropertyDescriptorCollection ListProperties(IList list)
@@ -160,7 +162,7 @@ namespace DevExpress.XtraGrid.Views.Base
             if (list is IBindingList bl) bl.ListChanged += List_ListChanged;
             if (control != null && list != null)
             {
-                cm = (CurrencyManager)control.BindingContext[list];
+                cm = (CurrencyManager)control.BindingContext[gridList];
                 cm.PositionChanged += Cm_PositionChanged;
             }
         }
@@ -176,11 +178,20 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged)
             { props = ListProperties(list); SyncColumns(); }
-            UpdateSummaries();
-            if (e.ListChangedType == ListChangedType.Reset || e.ListChangedType == ListChangedType.ItemAdded || e.ListChangedType == ListChangedType.ItemDeleted)
-                control?.BeginInvokeIfCreated(() => { EnsureGridRows(); CheckFocusedRowChanged(); });
+            ScheduleSummaries();
+            if (e.ListChangedType != ListChangedType.ItemChanged)
+            {
+                // Checked once after a run of changes (rows added one by one), or when the grid is first shown.
+                if (control != null && control.IsHandleCreated && !rowsCheckPending)
+                {
+                    rowsCheckPending = true;
+                    control.BeginInvokeIfCreated(() => { rowsCheckPending = false; EnsureGridRows(); CheckFocusedRowChanged(); });
+                }
+                else if (control != null && !control.IsHandleCreated) CheckFocusedRowChanged();
+            }
         }
 
+        bool rowsCheckPending;
         void Cm_PositionChanged(object sender, EventArgs e) => CheckFocusedRowChanged();
 
         void AttachToGrid()
@@ -197,7 +208,7 @@ namespace DevExpress.XtraGrid.Views.Base
             finally { suppressEvents = false; }
             SyncColumns();
             suppressEvents = true;
-            try { g.DataSource = list; }
+            try { g.DataSource = gridList; }
             finally { suppressEvents = false; }
             ApplyViewOptions();
         }
@@ -268,14 +279,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 return n;
             }
         }
-        public int DataRowCount => RowCount;
 
-        public bool IsValidRowHandle(int rowHandle) => rowHandle >= 0 && rowHandle < RowCount || rowHandle == GridControl.NewItemRowHandle && NewItemRow() != null;
-        public bool IsDataRow(int rowHandle) => rowHandle >= 0;
-        public bool IsNewItemRow(int rowHandle) => rowHandle == GridControl.NewItemRowHandle;
-        public bool IsGroupRow(int rowHandle) => false;
-        public bool IsFilterRow(int rowHandle) => rowHandle == GridControl.AutoFilterRowHandle;
-        public bool IsRowVisible(int rowHandle) => IsValidRowHandle(rowHandle);
 
         object NewItemRow()
         {
@@ -294,16 +298,12 @@ namespace DevExpress.XtraGrid.Views.Base
         }
 
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row;
-        public object GetFocusedRow() => GetRow(FocusedRowHandle);
         public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
 
         /// <summary>The row handle of a list index (the index the DataSource list gives a row).</summary>
         public int GetRowHandle(int dataSourceIndex) => list != null && dataSourceIndex >= 0 && dataSourceIndex < list.Count ? dataSourceIndex : GridControl.InvalidRowHandle;
-        public int GetDataSourceRowIndex(int rowHandle) => rowHandle == GridControl.NewItemRowHandle && NewItemRow() != null ? list.Count - 1 : IsValidRowHandle(rowHandle) ? rowHandle : GridControl.InvalidRowHandle;
-        public int GetVisibleIndex(int rowHandle) => rowHandle;
+        public int GetDataSourceRowIndex(int rowHandle) => rowHandle == GridControl.NewItemRowHandle && NewItemRow() != null ? list.Count - 1 : rowHandle >= 0 && rowHandle < RowCount ? rowHandle : GridControl.InvalidRowHandle;
         public int GetVisibleRowHandle(int visibleIndex) => visibleIndex;
-        public int GetNextVisibleRow(int rowIndex) => rowIndex + 1 < RowCount ? rowIndex + 1 : GridControl.InvalidRowHandle;
-        public int GetPrevVisibleRow(int rowIndex) => rowIndex - 1 >= 0 ? rowIndex - 1 : GridControl.InvalidRowHandle;
 
         GridColumn ResolveColumn(object column)
         {
@@ -319,8 +319,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public object GetRowCellValue(int rowHandle, string fieldName) => GetCellValue(rowHandle, Columns.ColumnByFieldName(fieldName), fieldName);
         public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
         public object GetFocusedRowCellValue(string fieldName) => GetRowCellValue(FocusedRowHandle, fieldName);
-        public object GetListSourceRowCellValue(int listSourceRowIndex, string fieldName) => GetRowCellValue(listSourceRowIndex, fieldName);
-        public object GetListSourceRowCellValue(int listSourceRowIndex, GridColumn column) => GetRowCellValue(listSourceRowIndex, column);
 
         object GetCellValue(int rowHandle, GridColumn column, string field)
         {
@@ -353,11 +351,15 @@ namespace DevExpress.XtraGrid.Views.Base
         /// <summary>Sets a cell's value in the data and raises CellValueChanged.</summary>
         public void SetRowCellValue(int rowHandle, GridColumn column, object value) => SetCellValue(rowHandle, column, column?.FieldName, value);
         public void SetRowCellValue(int rowHandle, string fieldName, object value) => SetCellValue(rowHandle, Columns.ColumnByFieldName(fieldName), fieldName, value);
-        public void SetFocusedRowCellValue(GridColumn column, object value) => SetRowCellValue(FocusedRowHandle, column, value);
-        public void SetFocusedRowCellValue(string fieldName, object value) => SetRowCellValue(FocusedRowHandle, fieldName, value);
-        public void SetFocusedValue(object value) => SetRowCellValue(FocusedRowHandle, FocusedColumn, value);
-        public object GetFocusedValue() => GetRowCellValue(FocusedRowHandle, FocusedColumn);
-        public object FocusedValue => GetFocusedValue();
+
+        /// <summary>Writes a value to a row (a list item) and tells CellValueChanged, wherever the row now stands.</summary>
+        internal void SetItemValue(object item, GridColumn column, object value)
+        {
+            int h = list?.IndexOf(item) ?? -1;
+            if (h < 0) return;
+            if (!SameValue(column.IsUnbound ? GetUnboundValue(column, h, item) : ReadField(item, column.FieldName), value))
+                SetCellValue(IsPendingNew(item) ? GridControl.NewItemRowHandle : h, column, column.FieldName, value);
+        }
 
         void SetCellValue(int rowHandle, GridColumn column, string field, object value)
         {
@@ -427,9 +429,11 @@ namespace DevExpress.XtraGrid.Views.Base
             }
             set
             {
+                if (value == GridControl.AutoFilterRowHandle) { control?.FocusFilterRow(); return; }
                 if (value == GridControl.NewItemRowHandle) { var n = NewItemRow(); if (n != null) value = list.Count - 1; else { FocusNewItemPlaceholder(); return; } }
                 if (list == null || value < 0 || value >= list.Count) return;
                 var g = Grid;
+                if (g != null && g.IsCurrentCellInEditMode) control.Grid.PreCommit();
                 if (g != null && g.ColumnCount > 0 && value < g.Rows.Count)
                 {
                     int col = g.CurrentCell?.ColumnIndex ?? FirstVisibleGridColumn(g);
@@ -453,8 +457,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         static int FirstVisibleGridColumn(DataGridView g)
         {
-            var c = g.Columns.GetFirstColumn(DataGridViewElementStates.Visible);
-            return c?.Index ?? -1;
+            return g.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).OrderBy(c => c.DisplayIndex).Select(c => c.Index).DefaultIfEmpty(-1).First();
         }
 
         internal void CheckFocusedRowChanged()
@@ -464,6 +467,7 @@ namespace DevExpress.XtraGrid.Views.Base
             if (h == lastFocusedHandle) return;
             int prev = lastFocusedHandle;
             lastFocusedHandle = h;
+            if (IsMainView) control.UpdateDetail();
             FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, h));
         }
 
@@ -498,17 +502,8 @@ namespace DevExpress.XtraGrid.Views.Base
             }
         }
 
-        public void MoveFirst() => FocusedRowHandle = 0;
-        public void MoveLast() => FocusedRowHandle = RowCount - 1;
-        public void MoveNext() { if (FocusedRowHandle + 1 < RowCount) FocusedRowHandle = FocusedRowHandle + 1; }
-        public void MovePrev() { if (FocusedRowHandle > 0) FocusedRowHandle = FocusedRowHandle - 1; }
+
         public void MoveBy(int delta) { int h = Math.Max(0, Math.Min(RowCount - 1, FocusedRowHandle + delta)); FocusedRowHandle = h; }
-        public int TopRowIndex
-        {
-            get => Grid?.FirstDisplayedScrollingRowIndex ?? 0;
-            set { var g = Grid; if (g != null && value >= 0 && value < g.Rows.Count) try { g.FirstDisplayedScrollingRowIndex = value; } catch (InvalidOperationException) { } }
-        }
-        public void MakeRowVisible(int rowHandle) => TopRowIndex = rowHandle;
 
         /// <summary>The handles of the selected rows, in row order; the focused row when none is selected.</summary>
         public int[] GetSelectedRows()
@@ -526,7 +521,7 @@ namespace DevExpress.XtraGrid.Views.Base
             return result.ToArray();
         }
         public int SelectedRowsCount => GetSelectedRows().Length;
-        public bool IsRowSelected(int rowHandle) => Array.IndexOf(GetSelectedRows(), rowHandle) >= 0;
+        bool IsRowSelected(int rowHandle) => Array.IndexOf(GetSelectedRows(), rowHandle) >= 0;
 
         public void SelectRow(int rowHandle)
         {
@@ -534,17 +529,14 @@ namespace DevExpress.XtraGrid.Views.Base
             var g = Grid;
             if (g != null && rowHandle < g.Rows.Count) g.Rows[rowHandle].Selected = true; else selectedNoGrid.Add(rowHandle);
         }
-        public void UnselectRow(int rowHandle)
+        void UnselectRow(int rowHandle)
         {
             var g = Grid;
             if (g != null && rowHandle >= 0 && rowHandle < g.Rows.Count) g.Rows[rowHandle].Selected = false; else selectedNoGrid.Remove(rowHandle);
         }
-        public void InvertRowSelection(int rowHandle) { if (IsRowSelected(rowHandle) && SelectedRowsCount > 1 || Grid != null && rowHandle >= 0 && rowHandle < Grid.Rows.Count && Grid.Rows[rowHandle].Selected) UnselectRow(rowHandle); else SelectRow(rowHandle); }
-        public void SelectRows(int startRowHandle, int endRowHandle) { for (int i = Math.Min(startRowHandle, endRowHandle); i <= Math.Max(startRowHandle, endRowHandle); i++) SelectRow(i); }
+        public void InvertRowSelection(int rowHandle) { if (Grid != null && rowHandle >= 0 && rowHandle < Grid.Rows.Count ? Grid.Rows[rowHandle].Selected : selectedNoGrid.Contains(rowHandle)) UnselectRow(rowHandle); else SelectRow(rowHandle); }
         public void SelectAll() { if (Grid != null) Grid.SelectAll(); else for (int i = 0; i < RowCount; i++) selectedNoGrid.Add(i); }
         public void ClearSelection() { Grid?.ClearSelection(); selectedNoGrid.Clear(); }
-        public void BeginSelection() { }
-        public void EndSelection() { }
 
         // ------------------------------------------------------------------ locating
 
@@ -557,12 +549,6 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         public int LocateByValue(string fieldName, object val) => LocateByValue(0, Columns.ColumnByFieldName(fieldName) ?? new GridColumn { FieldName = fieldName }, val);
         public int LocateByValue(int startRowHandle, string fieldName, object val) => LocateByValue(startRowHandle, Columns.ColumnByFieldName(fieldName) ?? new GridColumn { FieldName = fieldName }, val);
-        public int LocateByDisplayText(int startRowHandle, GridColumn column, string text)
-        {
-            for (int h = Math.Max(0, startRowHandle); h < RowCount; h++)
-                if (string.Equals(GetRowCellDisplayText(h, column), text, StringComparison.CurrentCultureIgnoreCase)) return h;
-            return GridControl.InvalidRowHandle;
-        }
 
         internal static bool SameValue(object a, object b)
         {
@@ -579,11 +565,7 @@ namespace DevExpress.XtraGrid.Views.Base
         static bool IsNumber(object v) => v is byte || v is short || v is int || v is long || v is float || v is double || v is decimal || v is sbyte || v is ushort || v is uint || v is ulong;
 
         /// <summary>The text a cell shows: the column's display format, else its editor's.</summary>
-        public string GetRowCellDisplayText(int rowHandle, GridColumn column) => GetDisplayText(column, GetRowCellValue(rowHandle, column), rowHandle);
-        public string GetRowCellDisplayText(int rowHandle, string fieldName) => GetRowCellDisplayText(rowHandle, Columns.ColumnByFieldName(fieldName));
-        public string GetFocusedDisplayText() => GetRowCellDisplayText(FocusedRowHandle, FocusedColumn);
-        public string GetFocusedRowCellDisplayText(GridColumn column) => GetRowCellDisplayText(FocusedRowHandle, column);
-        public string GetFocusedRowCellDisplayText(string fieldName) => GetRowCellDisplayText(FocusedRowHandle, fieldName);
+        internal string GetRowCellDisplayText(int rowHandle, GridColumn column) => GetDisplayText(column, GetRowCellValue(rowHandle, column), rowHandle);
 
         internal string GetDisplayText(GridColumn column, object value, int rowHandle)
         {
@@ -593,12 +575,6 @@ namespace DevExpress.XtraGrid.Views.Base
             else if (column.ColumnEdit != null) text = column.ColumnEdit.GetDisplayText(value);
             else if (value is bool b) text = b ? "Checked" : "Unchecked";
             else text = value == null || value is DBNull ? "" : Convert.ToString(value, CultureInfo.CurrentCulture);
-            if (CustomColumnDisplayText != null && column != null)
-            {
-                var e = new CustomColumnDisplayTextEventArgs(column, GetDataSourceRowIndex(rowHandle), value, text);
-                CustomColumnDisplayText(this, e);
-                text = e.DisplayText;
-            }
             return text;
         }
 
@@ -606,28 +582,9 @@ namespace DevExpress.XtraGrid.Views.Base
 
         bool Editable => Behavior == null || Behavior.Editable && !Behavior.ReadOnly;
 
-        public bool IsEditorFocused => Grid?.IsCurrentCellInEditMode ?? false;
-        public override bool IsEditing => IsEditorFocused;
 
         /// <summary>The editor open in the focused cell, when the column edits with an editor of its own.</summary>
         public BaseEdit ActiveEditor => (Grid?.EditingControl as RepositoryEditingControl)?.Editor;
-        public object EditingValue
-        {
-            get
-            {
-                var g = Grid;
-                if (g?.EditingControl is RepositoryEditingControl rc) return rc.Editor?.EditValue;
-                if (g?.EditingControl is IDataGridViewEditingControl ec) return ec.EditingControlFormattedValue;
-                return GetFocusedValue();
-            }
-            set
-            {
-                var g = Grid;
-                if (g?.EditingControl is RepositoryEditingControl rc && rc.Editor != null) rc.Editor.EditValue = value;
-                else if (g?.EditingControl != null) g.EditingControl.Text = Convert.ToString(value);
-            }
-        }
-        public bool EditingValueModified => Grid?.IsCurrentCellDirty ?? false;
 
         public void ShowEditor()
         {
@@ -645,7 +602,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public void CloseEditor()
         {
             var g = Grid;
-            if (g == null || !g.IsCurrentCellInEditMode) return;
+            if (g == null || !g.IsCurrentCellInEditMode || !control.Grid.PreCommit()) return;
             try { g.EndEdit(); } catch (Exception ex) when (!(ex is OutOfMemoryException)) { }
         }
         /// <summary>Hands the editor's value to the cell, leaving the editor open.</summary>
@@ -653,6 +610,8 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var g = Grid;
             if (g == null || !g.IsCurrentCellInEditMode) return true;
+            if (!control.Grid.PreCommit()) return false;
+            if (!g.IsCurrentCellInEditMode) return true;
             try { return g.CommitEdit(DataGridViewDataErrorContexts.Commit); } catch (Exception ex) when (!(ex is OutOfMemoryException)) { return false; }
         }
 
@@ -666,7 +625,7 @@ namespace DevExpress.XtraGrid.Views.Base
             try { cm?.EndCurrentEdit(); }
             catch (Exception ex) when (ex is ConstraintException || ex is NoNullAllowedException || ex is ArgumentException || ex is InvalidConstraintException)
             {
-                ShowRowError(h, item, ex.Message, ex);
+                if (!ShowRowError(h, item, ex.Message, ex)) { if (item != null) modifiedRows.Remove(item); CancelUpdateCurrentRow(); }
                 return false;
             }
             if (item != null) modifiedRows.Remove(item);
@@ -676,7 +635,7 @@ namespace DevExpress.XtraGrid.Views.Base
             CheckFocusedRowChanged();
             return true;
         }
-        public void CancelUpdateCurrentRow()
+        void CancelUpdateCurrentRow()
         {
             Grid?.CancelEdit();
             cm?.CancelCurrentEdit();
@@ -685,23 +644,24 @@ namespace DevExpress.XtraGrid.Views.Base
         internal bool ValidateRowCore(int handle, object item)
         {
             if (item == null) return true;
-            bool modified = modifiedRows.Contains(item) || item is DataRowView drv && (drv.IsNew || drv.IsEdit);
+            bool modified = modifiedRows.Contains(item) || item is DataRowView drv && drv.IsNew;
             if (!modified) return true;
             var e = new ValidateRowEventArgs(handle, item);
             ValidateRow?.Invoke(this, e);
             if (e.Valid) { modifiedRows.Remove(item); return true; }
-            ShowRowError(handle, item, e.ErrorText, null);
-            return false;
+            if (ShowRowError(handle, item, e.ErrorText, null)) return false;
+            // The user chose not to correct the row: its changes are undone (a row just added is dropped).
+            modifiedRows.Remove(item);
+            if (cm != null && cm.Position >= 0 && cm.Position < list.Count && ReferenceEquals(list[cm.Position], item)) CancelUpdateCurrentRow();
+            else if (item is DataRowView d && d.Row.RowState == DataRowState.Added) d.Delete();
+            return true;
         }
 
-        void ShowRowError(int handle, object item, string text, Exception ex)
-        {
-            var ie = new InvalidRowExceptionEventArgs(string.IsNullOrEmpty(text) ? "Invalid row" : text, ex, handle, item);
-            InvalidRowException?.Invoke(this, ie);
-            if (ie.ExceptionMode == ExceptionMode.DisplayError || ie.ExceptionMode == ExceptionMode.Default)
-                MessageBox.Show(control?.FindForm(), ie.ErrorText + Environment.NewLine + "Do you want to correct the value?", ie.WindowCaption.Length > 0 ? ie.WindowCaption : "Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
-            else if (ie.ExceptionMode == ExceptionMode.ThrowException && ex != null) throw ex;
-        }
+        /// <summary>Tells the user why the row cannot be kept; true when they will correct it, false
+        /// when its changes are to be dropped.</summary>
+        bool ShowRowError(int handle, object item, string text, Exception ex) =>
+            MessageBox.Show(control?.FindForm(), (string.IsNullOrEmpty(text) ? "Invalid row" : text) + Environment.NewLine + Environment.NewLine + "Do you want to correct the value?",
+                "Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error) != DialogResult.No;
 
         /// <summary>Starts a new row (the new item row) and focuses it.</summary>
         public void AddNewRow()
@@ -720,7 +680,6 @@ namespace DevExpress.XtraGrid.Views.Base
                     if (col >= 0) try { g.CurrentCell = g[col, h]; } catch (InvalidOperationException) { }
                 }
                 CheckFocusedRowChanged();
-                InitNewRow?.Invoke(this, new InitNewRowEventArgs(GridControl.NewItemRowHandle));
             }
             else if (list is IBindingList bl && bl.AllowNew) bl.AddNew();
         }
@@ -771,9 +730,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public override void EndUpdate() { EndUpdateInternal(); base.EndUpdate(); }
 
         /// <summary>The visible columns in their order.</summary>
-        public IList<GridColumn> VisibleColumns { get { OrderVisible(); return visibleOrder.AsReadOnly(); } }
+        internal IList<GridColumn> VisibleColumns { get { OrderVisible(); return visibleOrder.AsReadOnly(); } }
         public GridColumn GetVisibleColumn(int visibleIndex) { OrderVisible(); return visibleIndex >= 0 && visibleIndex < visibleOrder.Count ? visibleOrder[visibleIndex] : null; }
-        public GridColumn GetNearestCanFocusedColumn(GridColumn column) => column;
 
         bool orderPending;
         int assignCounter;
@@ -885,12 +843,22 @@ namespace DevExpress.XtraGrid.Views.Base
                     if (ConfigureGridColumn(c, dc)) changed = true;
                 }
                 for (int i = 0; i < visibleOrder.Count; i++)
-                    if (map.TryGetValue(visibleOrder[i], out var dc) && dc.DisplayIndex != i && i < g.Columns.Count) dc.DisplayIndex = i;
+                {
+                    int di = DisplayIndexOf(i);
+                    if (map.TryGetValue(visibleOrder[i], out var dc) && dc.DisplayIndex != di && di < g.Columns.Count) dc.DisplayIndex = di;
+                }
             }
             finally { suppressEvents = false; }
             if (changed) RebindGrid();
             ApplyViewOptions();
+            control?.UpdateFilterRow();
         }
+
+        /// <summary>Right to left, the first column stands at the right: the DataGridView here does not
+        /// mirror itself, so the columns are shown in reverse order.</summary>
+        internal bool Mirrored => control != null && control.RightToLeft == RightToLeft.Yes;
+        internal int DisplayIndexOf(int visibleIndex) => Mirrored ? visibleOrder.Count - 1 - visibleIndex : visibleIndex;
+        internal int VisibleIndexOfDisplay(int displayIndex) => Mirrored ? visibleOrder.Count - 1 - displayIndex : displayIndex;
 
         enum Kind { Text, Check, Image, Editor }
 
@@ -952,10 +920,12 @@ namespace DevExpress.XtraGrid.Views.Base
             dc.ReadOnly = readOnly;
             dc.Frozen = false;
             var style = new DataGridViewCellStyle();
+            if (Mirrored) style.Alignment = DataGridViewContentAlignment.MiddleRight;
             ApplyAppearance(c.AppearanceCell, style);
             if (dc is DataGridViewCheckBoxColumn) style.Alignment = DataGridViewContentAlignment.MiddleCenter;
             dc.DefaultCellStyle = style;
             var hs = new DataGridViewCellStyle();
+            if (Mirrored) hs.Alignment = DataGridViewContentAlignment.MiddleRight;
             ApplyAppearance(c.AppearanceHeader, hs);
             dc.HeaderCell.Style = hs;
             if (c.sortOrder != ColumnSortOrder.None && dc.SortMode != DataGridViewColumnSortMode.NotSortable)
@@ -975,7 +945,7 @@ namespace DevExpress.XtraGrid.Views.Base
             try
             {
                 g.DataSource = null;
-                g.DataSource = list;
+                g.DataSource = gridList;
                 if (cm != null && pos >= 0 && pos < cm.Count) cm.Position = pos;
                 if (pos >= 0 && pos < g.Rows.Count && col >= 0 && col < g.Columns.Count && g.Columns[col].Visible)
                     try { g.CurrentCell = g[col, pos]; } catch (InvalidOperationException) { }
@@ -1022,7 +992,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         internal override void OnAppearanceChanged() { if (!Deferred) ApplyViewOptions(); }
 
-        public void BestFitColumns() { foreach (var c in visibleOrder) BestFitColumn(c); }
+        internal void BestFitColumns() { foreach (var c in visibleOrder) BestFitColumn(c); }
         internal void BestFitColumn(GridColumn c)
         {
             var g = Grid;
@@ -1054,7 +1024,7 @@ namespace DevExpress.XtraGrid.Views.Base
             EndUpdateInternal();
             ApplyFilterAndSort();
         }
-        public void ClearSorting()
+        internal void ClearSorting()
         {
             foreach (var c in Columns) { c.sortOrder = ColumnSortOrder.None; c.sortIndex = -1; }
             OnSortChanged();
@@ -1083,8 +1053,6 @@ namespace DevExpress.XtraGrid.Views.Base
             get => CriteriaOperator.Parse(ActiveFilterString);
             set => ActiveFilterString = CriteriaOperator.ToString(value);
         }
-        public bool ActiveFilterEnabled { get => activeFilterEnabled; set { activeFilterEnabled = value; ApplyFilterAndSort(); } }
-        public string FilterPanelText => ActiveFilter.Expression;
 
         /// <summary>Applies the filter and the columns' sort to the view's DataView.</summary>
         internal void ApplyFilterAndSort()
@@ -1122,9 +1090,21 @@ namespace DevExpress.XtraGrid.Views.Base
 
         internal virtual void OnSummaryChanged() => UpdateSummaries();
 
+        bool summariesPending;
+        /// <summary>Works out the summaries once after a run of data changes (rows added one by one).</summary>
+        void ScheduleSummaries()
+        {
+            if (summariesPending) return;
+            if (control == null || !control.IsHandleCreated) { summariesPending = true; return; }
+            summariesPending = true;
+            control.BeginInvokeIfCreated(() => { if (summariesPending) UpdateSummaries(); });
+        }
+        internal void EnsureSummaries() { if (summariesPending) UpdateSummaries(); }
+
         /// <summary>Works out every column's footer summaries over the rows shown.</summary>
         internal void UpdateSummaries()
         {
+            summariesPending = false;
             if (list == null) return;
             foreach (var c in Columns)
                 foreach (var s in c.Summary)
@@ -1139,7 +1119,6 @@ namespace DevExpress.XtraGrid.Views.Base
 
         // ------------------------------------------------------------------ layout
 
-        public ColumnViewOptionsLayout OptionsLayoutBase => OptionsLayoutCore;
         internal virtual ColumnViewOptionsLayout OptionsLayoutCore => null;
 
         public void SaveLayoutToStream(Stream stream) => SaveLayoutToStream(stream, null);
@@ -1308,7 +1287,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (copyEvents)
                 {
                     FocusedRowChanged = src.FocusedRowChanged; CellValueChanged = src.CellValueChanged; ValidateRow = src.ValidateRow;
-                    CustomUnboundColumnData = src.CustomUnboundColumnData; RowCellStyle = src.RowCellStyle;
+                    CustomUnboundColumnData = src.CustomUnboundColumnData;
                 }
             }
             finally { EndUpdateInternal(); }
@@ -1322,28 +1301,17 @@ namespace DevExpress.XtraGrid.Views.Base
         public event CellValueChangedEventHandler CellValueChanged;
         public event CellValueChangedEventHandler CellValueChanging;
         public event ValidateRowEventHandler ValidateRow;
-        public event InvalidRowExceptionEventHandler InvalidRowException;
-        public event BaseContainerValidateEditorEventHandler ValidatingEditor;
-        public event InvalidValueExceptionEventHandler InvalidValueException;
+            public event BaseContainerValidateEditorEventHandler ValidatingEditor;
         public event CustomColumnDataEventHandler CustomUnboundColumnData;
-        public event CustomColumnDisplayTextEventHandler CustomColumnDisplayText;
         public event CancelEventHandler ShowingEditor;
         public event EventHandler ShownEditor;
         public event EventHandler HiddenEditor;
         public event EventHandler EndSorting;
-        public event EventHandler StartSorting;
         public event EventHandler ColumnFilterChanged;
-        public event EventHandler SelectionChanged;
-        public event InitNewRowEventHandler InitNewRow;
-        public event Grid.RowCellStyleEventHandler RowCellStyle;
 
-        internal bool HasCellStyleHandlers => RowCellStyle != null;
-        internal void RaiseRowCellStyle(Grid.RowCellStyleEventArgs e) => RowCellStyle?.Invoke(this, e);
         internal bool RaiseShowingEditor() { var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e); return !e.Cancel; }
         internal void RaiseShownEditor() => ShownEditor?.Invoke(this, EventArgs.Empty);
         internal void RaiseHiddenEditor() => HiddenEditor?.Invoke(this, EventArgs.Empty);
-        internal void RaiseSelectionChanged() => SelectionChanged?.Invoke(this, EventArgs.Empty);
-        internal void RaiseStartSorting() => StartSorting?.Invoke(this, EventArgs.Empty);
 
         internal bool RaiseValidatingEditor(ref object value, out string error)
         {
@@ -1354,12 +1322,7 @@ namespace DevExpress.XtraGrid.Views.Base
             value = e.Value;
             error = e.ErrorText;
             if (!e.Valid)
-            {
-                var ie = new InvalidValueExceptionEventArgs(string.IsNullOrEmpty(e.ErrorText) ? "Invalid value" : e.ErrorText, null, e.Value);
-                InvalidValueException?.Invoke(this, ie);
-                if (ie.ExceptionMode == ExceptionMode.DisplayError || ie.ExceptionMode == ExceptionMode.Default)
-                    MessageBox.Show(control?.FindForm(), ie.ErrorText, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
-            }
+                MessageBox.Show(control?.FindForm(), string.IsNullOrEmpty(e.ErrorText) ? "Invalid value" : e.ErrorText, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
             return e.Valid;
         }
 
@@ -1393,29 +1356,108 @@ namespace DevExpress.XtraGrid.Views.Base
             return item == null ? null : GetUnboundValue(column, rowIndex, item);
         }
 
-        internal bool RowNeedsValidation(int rowIndex)
+        object currentRowItem;
+        bool refocusing;
+
+        /// <summary>When the user leaves a row whose values changed, ValidateRow decides whether it is
+        /// kept; a row that is not valid gets the focus back (or loses its changes, as the user chooses).</summary>
+        internal void OnGridCurrentRowChanged()
         {
-            object item = GetRow(rowIndex);
-            return item != null && (modifiedRows.Contains(item) || IsPendingNew(item));
+            var g = Grid;
+            if (g == null || suppressEvents || refocusing) return;
+            int r = g.CurrentCell?.RowIndex ?? -1;
+            object item = r >= 0 && list != null && r < list.Count ? list[r] : null;
+            object left = currentRowItem;
+            currentRowItem = item;
+            if (left == null || ReferenceEquals(left, item) || !modifiedRows.Contains(left)) return;
+            int handle = list.IndexOf(left);
+            if (handle < 0) { modifiedRows.Remove(left); return; }
+            if (ValidateRowCore(handle, left)) return;
+            currentRowItem = left;
+            control.BeginInvokeIfCreated(() =>
+            {
+                int i = list.IndexOf(left);
+                if (i < 0 || i >= g.Rows.Count) return;
+                refocusing = true;
+                try { FocusedRowHandle = i; } finally { refocusing = false; }
+            });
         }
-        internal bool ValidateGridRow(int rowIndex) => ValidateRowCore(IsPendingNew(GetRow(rowIndex)) ? GridControl.NewItemRowHandle : rowIndex, GetRow(rowIndex));
-        internal void ClearRowModified(int rowIndex) { var item = GetRow(rowIndex); if (item != null) modifiedRows.Remove(item); }
 
         internal bool SuppressEvents => suppressEvents;
     }
 
-    public delegate void InitNewRowEventHandler(object sender, InitNewRowEventArgs e);
-    public class InitNewRowEventArgs : RowEventArgs { public InitNewRowEventArgs(int rowHandle) : base(rowHandle) { } }
 
-    /// <summary>The rows of a view as a data controller sees them.</summary>
-    public class DataController
+
+    /// <summary>The rows of a view's DataView as the DataGridView binds them. A row that moves (its sort value
+    /// changed) or is added amid the rows is told, once the change is over, as a reset of the list, which
+    /// the DataGridView here follows reliably; several such changes in a row make one reset.</summary>
+    internal sealed class GridBindingList : IBindingList, ITypedList
     {
-        readonly ColumnView view;
-        internal DataController(ColumnView view) { this.view = view; }
-        public int RowCount => view.RowCount;
-        public int ListSourceRowCount => view.DataList?.Count ?? 0;
-        public object GetRow(int rowHandle) => view.GetRow(rowHandle);
-        public object GetRowValue(int rowHandle, string fieldName) => view.GetRowCellValue(rowHandle, fieldName);
-        public void RefreshData() => view.RefreshData();
+        readonly DataView view;
+        readonly Action<Action> post;
+        bool resetPending;
+
+        public GridBindingList(DataView view, Action<Action> post)
+        {
+            this.view = view;
+            this.post = post;
+            view.ListChanged += View_ListChanged;
+        }
+
+        public event ListChangedEventHandler ListChanged;
+
+        void View_ListChanged(object sender, ListChangedEventArgs e)
+        {
+            switch (e.ListChangedType)
+            {
+                case ListChangedType.ItemMoved:
+                case ListChangedType.ItemAdded when e.NewIndex != view.Count - 1:
+                    // Told after the change that caused it is over (a cell edit may still be ending).
+                    if (resetPending) return;
+                    resetPending = true;
+                    post(() => { resetPending = false; Raise(new ListChangedEventArgs(ListChangedType.Reset, -1)); });
+                    return;
+                default:
+                    Raise(e);
+                    return;
+            }
+        }
+
+        void Raise(ListChangedEventArgs e) => ListChanged?.Invoke(this, e);
+
+        public object this[int index] { get => view[index]; set => throw new NotSupportedException(); }
+        public int Count => view.Count;
+        public bool IsReadOnly => false;
+        public bool IsFixedSize => false;
+        public object SyncRoot => this;
+        public bool IsSynchronized => false;
+        public int Add(object value) => throw new NotSupportedException();
+        public void Clear() => throw new NotSupportedException();
+        public bool Contains(object value) => ((IList)view).Contains(value);
+        public int IndexOf(object value) => ((IList)view).IndexOf(value);
+        public void Insert(int index, object value) => throw new NotSupportedException();
+        public void Remove(object value) => ((IList)view).Remove(value);
+        public void RemoveAt(int index) => ((IList)view).RemoveAt(index);
+        public void CopyTo(Array array, int index) => ((ICollection)view).CopyTo(array, index);
+        public IEnumerator GetEnumerator() => view.GetEnumerator();
+
+        IBindingList Inner => view;
+        public bool AllowNew => Inner.AllowNew;
+        public bool AllowEdit => Inner.AllowEdit;
+        public bool AllowRemove => Inner.AllowRemove;
+        public bool SupportsChangeNotification => true;
+        public bool SupportsSearching => Inner.SupportsSearching;
+        public bool SupportsSorting => Inner.SupportsSorting;
+        public bool IsSorted => Inner.IsSorted;
+        public PropertyDescriptor SortProperty => Inner.SortProperty;
+        public ListSortDirection SortDirection => Inner.SortDirection;
+        public object AddNew() => Inner.AddNew();
+        public void AddIndex(PropertyDescriptor property) => Inner.AddIndex(property);
+        public void ApplySort(PropertyDescriptor property, ListSortDirection direction) => Inner.ApplySort(property, direction);
+        public int Find(PropertyDescriptor property, object key) => Inner.Find(property, key);
+        public void RemoveIndex(PropertyDescriptor property) => Inner.RemoveIndex(property);
+        public void RemoveSort() => Inner.RemoveSort();
+        public PropertyDescriptorCollection GetItemProperties(PropertyDescriptor[] listAccessors) => ((ITypedList)view).GetItemProperties(listAccessors);
+        public string GetListName(PropertyDescriptor[] listAccessors) => ((ITypedList)view).GetListName(listAccessors);
     }
 }

@@ -16,7 +16,6 @@ namespace DevExpress.XtraGrid
     public enum ColumnFilterMode { Value, DisplayText }
     public enum ColumnGroupInterval { Default, Value, Date, DateMonth, DateYear, DateRange, Alphabetical, DisplayText }
     public enum FormatConditionEnum { None, Equal, NotEqual, Between, NotBetween, Less, Greater, GreaterOrEqual, LessOrEqual, Expression }
-    public enum SummaryMode { AllRows, Selection, Mixed }
     public enum GroupFooterShowMode { Hidden, VisibleIfExpanded, VisibleAlways }
 
     /// <summary>A summary (sum, count, …) of one column over the rows the view shows.</summary>
@@ -33,9 +32,8 @@ namespace DevExpress.XtraGrid
         public string FieldName { get; set; } = "";
         public string DisplayFormat { get; set; } = "";
         public object Tag { get; set; }
-        public SummaryMode Mode { get; set; }
         /// <summary>The value last worked out for the view's rows.</summary>
-        public object SummaryValue { get; internal set; }
+        internal object SummaryValue { get; set; }
 
         /// <summary>The summary's value as shown: DisplayFormat applied ("{0:n0}" or "n0").</summary>
         public string GetDisplayText(object value)
@@ -94,7 +92,7 @@ namespace DevExpress.XtraGrid
         public GridGroupSummaryItem() { }
         public GridGroupSummaryItem(SummaryItemType summaryType, string fieldName, Columns.GridColumn showInGroupColumnFooter, string displayFormat)
             : base(summaryType, fieldName, displayFormat) { ShowInGroupColumnFooter = showInGroupColumnFooter; }
-        public Columns.GridColumn ShowInGroupColumnFooter { get; set; }
+        internal Columns.GridColumn ShowInGroupColumnFooter { get; set; }
     }
 
     public class GridSummaryItemCollection : Collection<GridSummaryItem>
@@ -118,7 +116,6 @@ namespace DevExpress.XtraGrid
     public class GridColumnSummaryItemCollection : GridSummaryItemCollection
     {
         public void AddRange(GridColumnSummaryItem[] items) { foreach (var i in items) Add(i); }
-        public new GridColumnSummaryItem this[int index] => (GridColumnSummaryItem)base[index];
     }
 
     /// <summary>Colours a cell, or its row, whose value meets a condition.</summary>
@@ -263,7 +260,6 @@ namespace DevExpress.XtraGrid.Columns
         internal GridColumnSortInfoCollection(ColumnView view) { this.view = view; }
         public void AddRange(GridColumnSortInfo[] items) { foreach (var i in items) Add(i); }
         public GridColumnSortInfo Add(GridColumn column, ColumnSortOrder sortOrder) { var i = new GridColumnSortInfo(column, sortOrder); Add(i); return i; }
-        public void ClearAndAddRange(GridColumnSortInfo[] items) { Clear(); AddRange(items); }
         protected override void InsertItem(int index, GridColumnSortInfo item)
         {
             base.InsertItem(index, item);
@@ -294,7 +290,6 @@ namespace DevExpress.XtraGrid.Columns
         public bool AllowIncrementalSearch { get; set; } = true;
         public bool ShowInCustomizationForm { get; set; } = true;
         public bool ShowCaption { get; set; } = true;
-        public bool FixedWidth { get; set; }
         public bool TabStop { get; set; } = true;
     }
 
@@ -302,7 +297,6 @@ namespace DevExpress.XtraGrid.Columns
     {
         public bool AllowFilter { get; set; } = true;
         public bool AllowAutoFilter { get; set; } = true;
-        public DefaultBoolean ShowEmptyDateFilter { get; set; } = DefaultBoolean.Default;
     }
 
     public class ColumnImageOptions
@@ -349,7 +343,6 @@ namespace DevExpress.XtraGrid.Columns
         public string ToolTip { get; set; } = "";
         public int Width { get => width; set { width = Math.Max(value, 1); Changed(); } }
         public int MinWidth { get => minWidth; set { minWidth = Math.Max(value, 0); Changed(); } }
-        public int MaxWidth { get; set; }
 
         public bool Visible
         {
@@ -372,10 +365,8 @@ namespace DevExpress.XtraGrid.Columns
                 else { requestedIndex = value; visible = value >= 0; }
             }
         }
-        public int AbsoluteIndex => view == null ? -1 : view.Columns.IndexOf(this);
 
         public RepositoryItem ColumnEdit { get => columnEdit; set { columnEdit = value; Changed(); } }
-        public RepositoryItem RealColumnEdit => columnEdit;
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
@@ -385,7 +376,7 @@ namespace DevExpress.XtraGrid.Columns
         public GridColumnSummaryItemCollection Summary { get; } = new GridColumnSummaryItemCollection();
 
         /// <summary>The column's first footer summary (made on first use).</summary>
-        public GridColumnSummaryItem SummaryItem
+        public GridSummaryItem SummaryItem
         {
             get
             {
@@ -393,9 +384,9 @@ namespace DevExpress.XtraGrid.Columns
                 return Summary[0];
             }
         }
-        public string SummaryText
+        internal string SummaryText
         {
-            get { if (Summary.Count == 0) return ""; var s = Summary[0]; return s.GetDisplayText(s.SummaryValue); }
+            get { if (Summary.Count == 0) return ""; view?.EnsureSummaries(); var s = Summary[0]; return s.GetDisplayText(s.SummaryValue); }
         }
 
         public ColumnFilterInfo FilterInfo
@@ -406,8 +397,7 @@ namespace DevExpress.XtraGrid.Columns
         public ColumnFilterMode FilterMode { get; set; }
 
         public UnboundColumnType UnboundType { get => unboundType; set { unboundType = value; Changed(); } }
-        public string UnboundExpression { get; set; } = "";
-        public bool IsUnbound => unboundType != UnboundColumnType.Bound;
+        internal bool IsUnbound => unboundType != UnboundColumnType.Bound;
 
         public ColumnSortOrder SortOrder
         {
@@ -452,7 +442,6 @@ namespace DevExpress.XtraGrid.Columns
         }
 
         public void BestFit() => view?.BestFitColumn(this);
-        public void ClearFilter() => FilterInfo = new ColumnFilterInfo();
         public override string ToString() => GetCaption();
 
         protected override void Dispose(bool disposing)
@@ -493,7 +482,7 @@ namespace DevExpress.XtraGrid.Columns
         protected virtual GridColumn CreateColumn() => new GridColumn();
 
         public GridColumn this[string fieldName] => ColumnByFieldName(fieldName) ?? ColumnByName(fieldName);
-        public GridColumn ColumnByFieldName(string fieldName)
+        internal GridColumn ColumnByFieldName(string fieldName)
         {
             foreach (var c in this) if (string.Equals(c.FieldName, fieldName, StringComparison.Ordinal)) return c;
             foreach (var c in this) if (string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase)) return c;

@@ -30,7 +30,6 @@ namespace DevExpress.Data.Filtering
             return new CriteriaOperator(s);
         }
         public static string ToString(CriteriaOperator criteria) => criteria?.text ?? "";
-        public static bool ReferenceEqualsNull(CriteriaOperator criteria) => criteria is null;
         public override string ToString() => text;
     }
 }

@@ -20,8 +20,7 @@ namespace DevExpress.XtraGrid.Views.Base
     public class FocusedColumnChangedEventArgs : EventArgs
     {
         public FocusedColumnChangedEventArgs(GridColumn prevFocusedColumn, GridColumn focusedColumn)
-        { PrevFocusedColumn = prevFocusedColumn; FocusedColumn = focusedColumn; }
-        public GridColumn PrevFocusedColumn { get; }
+        { FocusedColumn = focusedColumn; }
         public GridColumn FocusedColumn { get; }
     }
 
@@ -54,14 +53,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public string ErrorText { get; set; } = "";
     }
 
-    public class InvalidRowExceptionEventArgs : XtraEditors.Controls.ExceptionEventArgs
-    {
-        public InvalidRowExceptionEventArgs(string errorText, Exception exception, int rowHandle, object row) : base(errorText, exception)
-        { RowHandle = rowHandle; Row = row; }
-        public int RowHandle { get; }
-        public object Row { get; }
-    }
-
     /// <summary>Asks for (IsGetData) or hands over (IsSetData) the value of an unbound column's cell.</summary>
     public class CustomColumnDataEventArgs : EventArgs
     {
@@ -71,31 +62,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public int ListSourceRowIndex { get; }
         public object Value { get; set; }
         public bool IsGetData { get; }
-        public bool IsSetData => !IsGetData;
         public object Row { get; internal set; }
     }
 
-    public class CustomColumnDisplayTextEventArgs : EventArgs
-    {
-        public CustomColumnDisplayTextEventArgs(GridColumn column, int listSourceRowIndex, object value, string displayText)
-        { Column = column; ListSourceRowIndex = listSourceRowIndex; Value = value; DisplayText = displayText; }
-        public GridColumn Column { get; }
-        public int ListSourceRowIndex { get; }
-        public object Value { get; }
-        public string DisplayText { get; set; }
-    }
-
-    public class RowCellCustomDrawEventArgs : EventArgs
-    {
-        public RowCellCustomDrawEventArgs(int rowHandle, GridColumn column, object cellValue, string displayText, AppearanceObject appearance)
-        { RowHandle = rowHandle; Column = column; CellValue = cellValue; DisplayText = displayText; Appearance = appearance; }
-        public int RowHandle { get; }
-        public GridColumn Column { get; }
-        public object CellValue { get; }
-        public string DisplayText { get; set; }
-        public AppearanceObject Appearance { get; }
-        public bool Handled { get; set; }
-    }
 }
 
 namespace DevExpress.XtraGrid.Views.Grid
@@ -106,14 +75,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     {
         public RowStyleEventArgs(int rowHandle, AppearanceObject appearance) : base(rowHandle) { Appearance = appearance; }
         public AppearanceObject Appearance { get; }
-        public bool HighPriority { get; set; }
-    }
-
-    public class RowCellStyleEventArgs : RowStyleEventArgs
-    {
-        public RowCellStyleEventArgs(int rowHandle, GridColumn column, AppearanceObject appearance) : base(rowHandle, appearance) { Column = column; }
-        public GridColumn Column { get; }
-        public object CellValue { get; internal set; }
     }
 
     /// <summary>Lets a handler show its own filter dialog for a column and give back the filter.</summary>
@@ -152,25 +113,10 @@ namespace DevExpress.XtraGrid.Views.Grid
         public Rectangle Bounds { get; internal set; }
     }
 
-    /// <summary>Raised before a grid menu (column header, footer, row) opens; the items can be changed.</summary>
-    public class PopupMenuShowingEventArgs : EventArgs
-    {
-        public PopupMenuShowingEventArgs(GridMenuType menuType, Menu.GridViewMenu menu, Point point, int rowHandle, GridColumn column)
-        { MenuType = menuType; Menu = menu; Point = point; RowHandle = rowHandle; Column = column; }
-        public GridMenuType MenuType { get; }
-        public Menu.GridViewMenu Menu { get; set; }
-        public Point Point { get; }
-        public int RowHandle { get; }
-        public GridColumn Column { get; }
-        public bool Allow { get; set; } = true;
-    }
-
     public delegate void RowStyleEventHandler(object sender, RowStyleEventArgs e);
-    public delegate void RowCellStyleEventHandler(object sender, RowCellStyleEventArgs e);
     public delegate void CustomFilterDialogEventHandler(object sender, CustomFilterDialogEventArgs e);
     public delegate void CustomRowCellEditEventHandler(object sender, CustomRowCellEditEventArgs e);
     public delegate void RowIndicatorCustomDrawEventHandler(object sender, RowIndicatorCustomDrawEventArgs e);
-    public delegate void PopupMenuShowingEventHandler(object sender, PopupMenuShowingEventArgs e);
 }
 
 namespace DevExpress.XtraGrid.Menu
@@ -183,7 +129,5 @@ namespace DevExpress.XtraGrid.Menu
     {
         public GridViewMenu(GridView view) { View = view; }
         public GridView View { get; }
-        public ToolStripItemCollection ItemsCollection => Items;
-        public void Init(object hitInfo) { }
     }
 }

@@ -1,5 +1,5 @@
-// Stand-in for DevExpress (XtraGrid.Views.Grid.GridView, Views.BandedGrid, Views.Layout): the table view
-// of a grid control, with its options, appearances, summaries and menus.
+// Stand-in for DevExpress (XtraGrid.Views.Grid.GridView): the table view of a grid control, with its
+// options, appearances, footer summaries, column menu, column chooser and filter dialog.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -42,16 +42,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public DrawFocusRectStyle FocusRectStyle { get; set; } = DrawFocusRectStyle.CellFocus;
         public GroupFooterShowMode GroupFooterShowMode { get; set; } = GroupFooterShowMode.VisibleIfExpanded;
         public int GroupCount { get; set; }
-        public string GroupPanelText { get; set; } = "";
-        public string NewItemRowText { get; set; } = "";
-        public int IndicatorWidth { get; set; } = -1;
-        public int RowHeight { get; set; } = -1;
-        public int ColumnPanelRowHeight { get; set; } = -1;
-        public int FooterPanelHeight { get; set; } = -1;
         public Rectangle CustomizationFormBounds { get; set; }
-        public int LevelIndent { get; set; } = -1;
-        public int PreviewIndent { get; set; } = -1;
-        public string PreviewFieldName { get; set; } = "";
 
         internal override ColumnViewOptionsBehavior Behavior => OptionsBehavior;
         internal override ColumnViewOptionsSelection Selection => OptionsSelection;
@@ -59,21 +50,14 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         public event RowStyleEventHandler RowStyle;
         public event RowIndicatorCustomDrawEventHandler CustomDrawRowIndicator;
-        public event RowCellCustomDrawEventHandler CustomDrawCell;
         public event CustomFilterDialogEventHandler CustomFilterDialog;
-        public event CustomRowCellEditEventHandler CustomRowCellEdit;
         public event CustomRowCellEditEventHandler CustomRowCellEditForEditing;
-        public event PopupMenuShowingEventHandler PopupMenuShowing;
-        public event EventHandler MasterRowExpanded;
 
         internal bool HasRowStyle => RowStyle != null;
         internal void RaiseRowStyle(RowStyleEventArgs e) => RowStyle?.Invoke(this, e);
         internal bool HasRowIndicator => CustomDrawRowIndicator != null;
         internal void RaiseRowIndicator(RowIndicatorCustomDrawEventArgs e) => CustomDrawRowIndicator?.Invoke(this, e);
-        internal bool HasCustomDrawCell => CustomDrawCell != null;
-        internal void RaiseCustomDrawCell(RowCellCustomDrawEventArgs e) => CustomDrawCell?.Invoke(this, e);
-        internal void RaiseCustomRowCellEdit(CustomRowCellEditEventArgs e) { CustomRowCellEdit?.Invoke(this, e); CustomRowCellEditForEditing?.Invoke(this, e); }
-        internal void RaisePopupMenuShowing(PopupMenuShowingEventArgs e) => PopupMenuShowing?.Invoke(this, e);
+        internal void RaiseCustomRowCellEdit(CustomRowCellEditEventArgs e) => CustomRowCellEditForEditing?.Invoke(this, e);
 
         /// <summary>Shows the view's options on the grid control's DataGridView.</summary>
         internal override void ApplyViewOptions()
@@ -111,6 +95,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             g.ColumnHeadersDefaultCellStyle = head;
             if (Appearance.Empty.Options.UseBackColor) g.BackgroundColor = Appearance.Empty.BackColor;
             control?.UpdateFooter();
+            control?.UpdateFilterRow();
         }
 
         internal override void OnSummariesUpdated() => control?.UpdateFooter();
@@ -124,22 +109,17 @@ namespace DevExpress.XtraGrid.Views.Grid
                     if (s.SummaryType != Data.SummaryItemType.None && s.SummaryType != Data.SummaryItemType.Custom)
                     {
                         string v = s.GetDisplayText(s.SummaryValue);
-                        parts.Add(s.DisplayFormat.Contains("{") ? v : c.GetCaption() + ": " + v);
+                        // A format with words of its own ("Sum: {0}") is shown as it is; a bare one gets the caption.
+                        string words = System.Text.RegularExpressions.Regex.Replace(s.DisplayFormat ?? "", @"\{[^}]*\}", "");
+                        parts.Add(words.Any(char.IsLetter) ? v : c.GetCaption() + ": " + v);
                     }
             return string.Join("     ", parts);
         }
 
-        // ---- grouping and details: the rows are shown flat, these keep the requested state
+        // ---- details: the grid control shows the focused row's details under the rows; these calls keep that
 
-        public void ExpandAllGroups() { }
-        public void CollapseAllGroups() { }
         public void CollapseAllDetails() { }
-        public void ExpandMasterRow(int rowHandle) => SetMasterRowExpanded(rowHandle, true);
-        public void CollapseMasterRow(int rowHandle) => SetMasterRowExpanded(rowHandle, false);
-        public void SetMasterRowExpanded(int rowHandle, bool expand) { if (expand) MasterRowExpanded?.Invoke(this, EventArgs.Empty); }
-        public bool GetMasterRowExpanded(int rowHandle) => false;
-        public int GetRowLevel(int rowHandle) => 0;
-        public void ClearGrouping() { foreach (var c in Columns) c.GroupIndex = -1; GroupCount = 0; }
+        public void SetMasterRowExpanded(int rowHandle, bool expand) { }
 
         /// <summary>Adds a visible unbound column (values from CustomUnboundColumnData).</summary>
         public GridColumn AddUnboundColumn()
@@ -166,9 +146,6 @@ namespace DevExpress.XtraGrid.Views.Grid
                 f.ShowDialog(control?.FindForm());
             }
         }
-        public void ShowCustomization(Point location) => ShowCustomization();
-        public void HideCustomization() { }
-        public void ShowFilterEditor(GridColumn column) => ShowFilterFor(column);
 
         /// <summary>The column filter dialog: CustomFilterDialog first; when no handler takes it, the
         /// user types the text the column's values must contain.</summary>
@@ -204,9 +181,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             menu.Items.Add("Column Chooser", null, (s, a) => ShowCustomization());
             menu.Items.Add("Best Fit", null, (s, a) => column.BestFit());
             menu.Items.Add("Best Fit (all columns)", null, (s, a) => BestFitColumns());
-            var e = new PopupMenuShowingEventArgs(GridMenuType.Column, menu, screenPoint, GridControl.InvalidRowHandle, column);
-            RaisePopupMenuShowing(e);
-            if (e.Allow && e.Menu != null) e.Menu.Show(screenPoint);
+            menu.Show(screenPoint);
         }
 
         void ClearSortKeep(GridColumn keep)
@@ -271,13 +246,13 @@ namespace DevExpress.XtraGrid.Views.Grid
             FocusRectStyle = g.FocusRectStyle;
         }
 
-        public override void ShowPrintPreview()
+        internal void ShowPrintPreview()
         {
             var doc = new XtraPrinting.Native.PlainDocument { Title = ViewCaption, RightToLeft = control?.RightToLeft == RightToLeft.Yes };
             doc.Tables.Add(ToDocTable());
             doc.ShowPreview(ViewCaption, true, control?.FindForm());
         }
-        public override void Print()
+        internal void Print()
         {
             var doc = new XtraPrinting.Native.PlainDocument { Title = ViewCaption, RightToLeft = control?.RightToLeft == RightToLeft.Yes };
             doc.Tables.Add(ToDocTable());

@@ -35,12 +35,11 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 var r = new Rectangle(cellBounds.X + 2, cellBounds.Y, Math.Max(0, cellBounds.Width - 4), cellBounds.Height - 1);
                 var flags = TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix;
-                bool rtl = DataGridView?.RightToLeft == RightToLeft.Yes;
                 switch (cellStyle.Alignment)
                 {
                     case DataGridViewContentAlignment.MiddleCenter: case DataGridViewContentAlignment.TopCenter: case DataGridViewContentAlignment.BottomCenter: flags |= TextFormatFlags.HorizontalCenter; break;
-                    case DataGridViewContentAlignment.MiddleRight: case DataGridViewContentAlignment.TopRight: case DataGridViewContentAlignment.BottomRight: flags |= rtl ? TextFormatFlags.Left : TextFormatFlags.Right; break;
-                    default: flags |= rtl ? TextFormatFlags.Right | TextFormatFlags.RightToLeft : TextFormatFlags.Left; break;
+                    case DataGridViewContentAlignment.MiddleRight: case DataGridViewContentAlignment.TopRight: case DataGridViewContentAlignment.BottomRight: flags |= TextFormatFlags.Right; break;
+                    default: flags |= TextFormatFlags.Left; break;
                 }
                 TextRenderer.DrawText(graphics, Convert.ToString(formattedValue), cellStyle.Font, r, selected ? cellStyle.SelectionForeColor : cellStyle.ForeColor, flags);
             }

@@ -1,5 +1,5 @@
 // Stand-in for DevExpress (XtraGrid.Views.Tile): a view that shows each row as a tile. Here the rows are
-// shown one a line, tall as a tile, through the columns the tile template names; a click on a row is an
+// shown one a line, tall as a tile, through the view's visible columns; a click on a row is an
 // item click.
 using System;
 using System.Collections.Generic;
@@ -91,6 +91,8 @@ namespace DevExpress.XtraGrid.Views.Tile
 
         public event TileViewItemClickEventHandler ItemClick;
         public event TileViewItemClickEventHandler ItemDoubleClick;
+        public event ContextItemClickEventHandler ContextButtonClick;
+        internal void ShowContextButtons(int rowHandle, Control grid, System.Drawing.Point at) => ContextButtonsMenu.Show(ContextButtons, rowHandle, grid, at, a => ContextButtonClick?.Invoke(this, a));
         internal void RaiseItemClick(int rowHandle) => ItemClick?.Invoke(this, new TileViewItemClickEventArgs(new TileViewItem(rowHandle)));
         internal void RaiseItemDoubleClick(int rowHandle) => ItemDoubleClick?.Invoke(this, new TileViewItemClickEventArgs(new TileViewItem(rowHandle)));
 

@@ -36,8 +36,7 @@ namespace DevExpress.XtraTreeList
     }
     public class FocusedNodeChangedEventArgs : NodeEventArgs
     {
-        public FocusedNodeChangedEventArgs(TreeListNode oldNode, TreeListNode node) : base(node) { OldNode = oldNode; }
-        public TreeListNode OldNode { get; }
+        public FocusedNodeChangedEventArgs(TreeListNode oldNode, TreeListNode node) : base(node) { }
     }
     public class BeforeDragNodeEventArgs : NodeEventArgs
     {
@@ -48,7 +47,7 @@ namespace DevExpress.XtraTreeList
     {
         public CalcNodeDragImageIndexEventArgs(TreeListNode node, int imageIndex) : base(node) { ImageIndex = imageIndex; }
         public int ImageIndex { get; set; }
-        public DragEventArgs DragArgs { get; internal set; }
+        internal DragEventArgs DragArgs { get; set; }
     }
     public class GetStateImageEventArgs : NodeEventArgs
     {
@@ -65,7 +64,6 @@ namespace DevExpress.XtraTreeList
     public delegate void BeforeDragNodeEventHandler(object sender, BeforeDragNodeEventArgs e);
     public delegate void CalcNodeDragImageIndexEventHandler(object sender, CalcNodeDragImageIndexEventArgs e);
     public delegate void GetStateImageEventHandler(object sender, GetStateImageEventArgs e);
-    public delegate void NodeEventHandler(object sender, NodeEventArgs e);
     public delegate void CellValueChangedEventHandler(object sender, CellValueChangedEventArgs e);
 
     public class TreeListOptionsView
@@ -81,9 +79,6 @@ namespace DevExpress.XtraTreeList
         public bool EnableAppearanceEvenRow { get; set; }
         public bool EnableAppearanceOddRow { get; set; }
         public bool ShowAutoFilterRow { get; set; }
-        public bool ShowRoot { get; set; } = true;
-        public bool ShowButtons { get; set; } = true;
-        public bool AutoWidth { get; set; } = true;
     }
 
     public class TreeListOptionsBehavior
@@ -96,8 +91,7 @@ namespace DevExpress.XtraTreeList
         public bool CanCloneNodesOnDrop { get; set; }
         public bool AutoChangeParent { get; set; } = true;
         public bool PopulateServiceColumns { get; set; }
-        public bool AutoPopulateColumns { get; set; } = true;
-        public bool EnableFiltering { get; set; }
+        internal bool AutoPopulateColumns { get; set; } = true;
     }
 
     public class TreeListOptionsMenu
@@ -193,8 +187,6 @@ namespace DevExpress.XtraTreeList
         public TreeListFormatRuleCollection FormatRules { get; } = new TreeListFormatRuleCollection();
         public string KeyFieldName { get; set; } = "ID";
         public string ParentFieldName { get; set; } = "ParentID";
-        public string PreviewFieldName { get; set; } = "";
-        public object RootValue { get; set; } = 0;
         public object ColumnsImageList { get; set; }
         public object SelectImageList { get; set; }
         public object StateImageList { get; set; }
@@ -208,10 +200,8 @@ namespace DevExpress.XtraTreeList
         public event BeforeDragNodeEventHandler BeforeDragNode;
         public event CalcNodeDragImageIndexEventHandler CalcNodeDragImageIndex;
         public event GetStateImageEventHandler GetStateImage;
-        public event GetStateImageEventHandler GetSelectImage;
         public event CancelEventHandler ShowingEditor;
         public event CellValueChangedEventHandler CellValueChanged;
-        public event NodeEventHandler NodeChanged;
 
         // ---- loading
 
@@ -237,7 +227,6 @@ namespace DevExpress.XtraTreeList
             RefreshView();
             return n;
         }
-        public TreeListNode AppendNode(object nodeData, int parentNodeId) => AppendNode(nodeData, FindNodeByID(parentNodeId));
         public TreeListNode AppendNode(object nodeData, TreeListNode parentNode, object tag) { var n = AppendNode(nodeData, parentNode); n.Tag = tag; return n; }
 
         public object DataSource
@@ -286,11 +275,8 @@ namespace DevExpress.XtraTreeList
 
         // ---- finding
 
-        public IEnumerable<TreeListNode> AllNodes() { foreach (var n in Nodes) { yield return n; foreach (var c in n.Descendants()) yield return c; } }
+        internal IEnumerable<TreeListNode> AllNodes() { foreach (var n in Nodes) { yield return n; foreach (var c in n.Descendants()) yield return c; } }
         public TreeListNode FindNodeByFieldValue(string fieldName, object cellValue) => AllNodes().FirstOrDefault(n => XtraGrid.Views.Base.ColumnView.SameValue(n.GetValue(fieldName), cellValue));
-        public TreeListNode FindNodeByKeyID(object keyID) => FindNodeByFieldValue(KeyFieldName, keyID);
-        public TreeListNode FindNodeByID(int nodeID) => AllNodes().FirstOrDefault(n => n.Id == nodeID);
-        public int AllNodesCount => AllNodes().Count();
         public TreeListNode GetNodeByVisibleIndex(int index) => index >= 0 && index < shown.Count ? shown[index] : null;
         public int GetVisibleIndexByNode(TreeListNode node) => shown.IndexOf(node);
 
@@ -315,7 +301,7 @@ namespace DevExpress.XtraTreeList
         public TreeListColumn FocusedColumn => grid.CurrentCell == null ? null : grid.Columns[grid.CurrentCell.ColumnIndex].Tag as TreeListColumn;
         public TreeListNode[] Selection => FocusedNode == null ? new TreeListNode[0] : new[] { FocusedNode };
 
-        int FirstColumn() => grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible)?.Index ?? -1;
+        int FirstColumn() => grid.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).OrderBy(c => c.DisplayIndex).Select(c => c.Index).DefaultIfEmpty(-1).First();
 
         void CheckFocusedNode()
         {
@@ -330,12 +316,10 @@ namespace DevExpress.XtraTreeList
         public void ExpandAll() { foreach (var n in AllNodes()) n.expanded = true; RefreshView(); }
         public void CollapseAll() { foreach (var n in AllNodes()) n.expanded = false; RefreshView(); }
         public void DeleteNode(TreeListNode node) { (node?.ParentNode?.Nodes ?? Nodes).Remove(node); }
-        public void DeleteSelectedNodes() => DeleteNode(FocusedNode);
         public void PostEditor() { if (grid.IsCurrentCellInEditMode) grid.CommitEdit(DataGridViewDataErrorContexts.Commit); }
         public void CloseEditor() { if (grid.IsCurrentCellInEditMode) grid.EndEdit(); }
         public void ShowEditor() => grid.BeginEdit(true);
         public void HideEditor() { if (grid.IsCurrentCellInEditMode) { grid.CancelEdit(); grid.EndEdit(); } }
-        public void BestFitColumns() => grid.AutoResizeColumns();
 
         /// <summary>What is at a point: the node's state image, its cell, or nothing.</summary>
         public TreeListHitInfo CalcHitInfo(Point pt)
@@ -356,7 +340,7 @@ namespace DevExpress.XtraTreeList
             return info;
         }
 
-        int InCellX(int x, int cellX, int width) => RightToLeft == RightToLeft.Yes ? cellX + width - x : x - cellX;
+        int InCellX(int x, int cellX, int width) => x - cellX;
 
         // ---- showing
 
@@ -387,6 +371,7 @@ namespace DevExpress.XtraTreeList
                 shown.Clear();
                 foreach (var n in Nodes) AddShown(n);
                 grid.RowCount = 0;
+                grid.RowTemplate = new DataGridViewRow();
                 grid.RowCount = shown.Count;
                 int fi = focused == null ? -1 : shown.IndexOf(focused);
                 if (fi < 0 && shown.Count > 0) fi = 0;
@@ -468,10 +453,10 @@ namespace DevExpress.XtraTreeList
             var n = shown[e.RowIndex];
             int indent = n.Level * TreeLevelWidth;
             int stateW = StateImageList is ImageList ? 18 : 0;
-            e.PaintBackground(e.CellBounds, (e.State & DataGridViewElementStates.Selected) != 0);
+            bool selected = (e.State & DataGridViewElementStates.Selected) != 0;
+            using (var bg = new SolidBrush(selected ? e.CellStyle.SelectionBackColor : e.CellStyle.BackColor)) e.Graphics.FillRectangle(bg, e.CellBounds);
             var b = e.CellBounds;
-            bool rtl = RightToLeft == RightToLeft.Yes;
-            int signX = rtl ? b.Right - indent - 14 : b.Left + indent + 2;
+            int signX = b.Left + indent + 2;
             if (n.HasChildren)
             {
                 var r = new Rectangle(signX, b.Top + (b.Height - 9) / 2, 9, 9);
@@ -484,13 +469,13 @@ namespace DevExpress.XtraTreeList
             {
                 int idx = n.StateImageIndex;
                 if (GetStateImage != null) { var ge = new GetStateImageEventArgs(n, idx); GetStateImage(this, ge); idx = ge.NodeImageIndex; }
-                if (idx >= 0 && idx < il.Images.Count) e.Graphics.DrawImage(il.Images[idx], rtl ? b.Right - indent - 34 : b.Left + indent + 16, b.Top + (b.Height - 16) / 2, 16, 16);
+                if (idx >= 0 && idx < il.Images.Count) e.Graphics.DrawImage(il.Images[idx], b.Left + indent + 16, b.Top + (b.Height - 16) / 2, 16, 16);
             }
             var text = Convert.ToString(e.FormattedValue);
             int textOffset = indent + 16 + stateW;
-            var tr = rtl ? new Rectangle(b.Left, b.Top, Math.Max(0, b.Width - textOffset), b.Height) : new Rectangle(b.Left + textOffset, b.Top, Math.Max(0, b.Width - textOffset), b.Height);
-            var flags = TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | (rtl ? TextFormatFlags.Right | TextFormatFlags.RightToLeft : TextFormatFlags.Left);
-            TextRenderer.DrawText(e.Graphics, text, e.CellStyle.Font, tr, (e.State & DataGridViewElementStates.Selected) != 0 ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor, flags);
+            var tr = new Rectangle(b.Left + textOffset, b.Top, Math.Max(0, b.Width - textOffset), b.Height);
+            var flags = TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | TextFormatFlags.Left;
+            TextRenderer.DrawText(e.Graphics, text, e.CellStyle.Font, tr, selected ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor, flags);
             e.Paint(e.CellBounds, DataGridViewPaintParts.Border);
             e.Handled = true;
         }
@@ -499,7 +484,7 @@ namespace DevExpress.XtraTreeList
         {
             if (e.RowIndex < 0 || e.RowIndex >= shown.Count || e.ColumnIndex < 0 || grid.Columns[e.ColumnIndex].DisplayIndex != 0) return;
             var n = shown[e.RowIndex];
-            int x = RightToLeft == RightToLeft.Yes ? grid.Columns[e.ColumnIndex].Width - e.X : e.X;
+            int x = e.X;
             int indent = n.Level * TreeLevelWidth;
             if (n.HasChildren && x >= indent && x < indent + 16) n.Expanded = !n.Expanded;
         }
@@ -507,11 +492,10 @@ namespace DevExpress.XtraTreeList
         void Grid_KeyDown(object sender, KeyEventArgs e)
         {
             var n = FocusedNode;
-            bool rtl = RightToLeft == RightToLeft.Yes;
             if (n != null && !grid.IsCurrentCellInEditMode)
             {
-                if (e.KeyCode == (rtl ? Keys.Left : Keys.Right) && n.HasChildren && !n.Expanded) { n.Expanded = true; e.Handled = true; }
-                else if (e.KeyCode == (rtl ? Keys.Right : Keys.Left) && n.Expanded) { n.Expanded = false; e.Handled = true; }
+                if (e.KeyCode == Keys.Right && n.HasChildren && !n.Expanded) { n.Expanded = true; e.Handled = true; }
+                else if (e.KeyCode == Keys.Left && n.Expanded) { n.Expanded = false; e.Handled = true; }
                 else if (e.KeyCode == Keys.Add) { n.Expanded = true; e.Handled = true; }
                 else if (e.KeyCode == Keys.Subtract) { n.Expanded = false; e.Handled = true; }
             }
@@ -566,7 +550,6 @@ namespace DevExpress.XtraTreeList
 
         internal void OnNodeChanged(TreeListNode n)
         {
-            NodeChanged?.Invoke(this, new NodeEventArgs(n));
             if (updateCount > 0) return;
             int i = shown.IndexOf(n);
             if (i >= 0) grid.InvalidateRow(i);
@@ -605,11 +588,6 @@ namespace DevExpress.XtraTreeList.Nodes
         internal object DataItem { get; set; }
         public bool Focused => TreeList.FocusedNode == this;
         public int Index => Owner.IndexOf(this);
-        public TreeListNode FirstNode => HasChildren ? nodes[0] : null;
-        public TreeListNode LastNode => HasChildren ? nodes[nodes.Count - 1] : null;
-        public TreeListNode NextNode { get { var o = Owner; int i = o.IndexOf(this); return i >= 0 && i + 1 < o.Count ? o[i + 1] : null; } }
-        public TreeListNode PrevNode { get { var o = Owner; int i = o.IndexOf(this); return i > 0 ? o[i - 1] : null; } }
-        public TreeListNode RootNode => ParentNode == null ? this : ParentNode.RootNode;
 
         public object this[object columnID] { get => GetValue(columnID); set => SetValue(columnID, value); }
 
@@ -660,7 +638,7 @@ namespace DevExpress.XtraTreeList.Nodes
 
         public void ExpandAll() { expanded = true; foreach (var n in Descendants()) n.expanded = true; TreeList.RefreshView(); }
         public void CollapseAll() { expanded = false; foreach (var n in Descendants()) n.expanded = false; TreeList.RefreshView(); }
-        public bool IsDescendantOf(TreeListNode node) { for (var p = ParentNode; p != null; p = p.ParentNode) if (p == node) return true; return false; }
+        internal bool IsDescendantOf(TreeListNode node) { for (var p = ParentNode; p != null; p = p.ParentNode) if (p == node) return true; return false; }
 
         internal IEnumerable<TreeListNode> Descendants()
         {
@@ -690,8 +668,6 @@ namespace DevExpress.XtraTreeList.Nodes
         public TreeListNode ParentNode => parent;
         public TreeList TreeList => tree;
         public int IndexOf(TreeListNode node) => items.IndexOf(node);
-        public TreeListNode FirstNode => items.Count > 0 ? items[0] : null;
-        public TreeListNode LastNode => items.Count > 0 ? items[items.Count - 1] : null;
 
         internal void AddNode(TreeListNode n) { n.ParentNode = parent; items.Add(n); }
         internal void RemoveNode(TreeListNode n) { items.Remove(n); n.ParentNode = null; }
@@ -739,7 +715,7 @@ namespace DevExpress.XtraTreeList.Columns
         public int VisibleIndex { get => visible ? visibleIndex : -1; set { visibleIndex = value; visible = value >= 0; tree?.RefreshView(); } }
         public int Width { get; set; } = 75;
         public int MinWidth { get; set; } = 20;
-        public int AbsoluteIndex => tree?.Columns.IndexOf(this) ?? -1;
+        internal int AbsoluteIndex => tree?.Columns.IndexOf(this) ?? -1;
         public FormatInfo Format { get; } = new FormatInfo();
         public AppearanceObject AppearanceCell { get; } = new AppearanceObject();
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
@@ -748,7 +724,6 @@ namespace DevExpress.XtraTreeList.Columns
         public SummaryItemType SummaryFooter { get; set; }
         public string SummaryFooterStrFormat { get; set; } = "";
         public SummaryItemType RowFooterSummary { get; set; }
-        public string RowFooterSummaryStrFormat { get; set; } = "";
         public Data.ColumnSortOrder SortOrder { get; set; }
         public FilterMode FilterMode { get; set; }
         public object Tag { get; set; }
@@ -765,8 +740,8 @@ namespace DevExpress.XtraTreeList.Columns
         public TreeListColumn AddField(string fieldName) { var c = Add(); c.FieldName = fieldName; return c; }
         public TreeListColumn AddVisible(string fieldName) { var c = AddField(fieldName); c.Visible = true; return c; }
         public TreeListColumn this[string fieldName] => ColumnByFieldName(fieldName) ?? ColumnByName(fieldName);
-        public TreeListColumn ColumnByFieldName(string fieldName) => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
-        public TreeListColumn ColumnByName(string name) => this.FirstOrDefault(c => string.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase));
+        internal TreeListColumn ColumnByFieldName(string fieldName) => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
+        internal TreeListColumn ColumnByName(string name) => this.FirstOrDefault(c => string.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase));
         protected override void InsertItem(int index, TreeListColumn item) { base.InsertItem(index, item); item.tree = tree; tree.RefreshView(); }
         protected override void RemoveItem(int index) { this[index].tree = null; base.RemoveItem(index); tree.RefreshView(); }
         protected override void ClearItems() { foreach (var c in this) c.tree = null; base.ClearItems(); tree.RefreshView(); }

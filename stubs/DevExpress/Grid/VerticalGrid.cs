@@ -28,8 +28,6 @@ namespace DevExpress.XtraVerticalGrid
         public int MinRowAutoHeight { get; set; }
         public bool ShowFocusedFrame { get; set; } = true;
         public int FixedLineWidth { get; set; } = 2;
-        bool showRows = true;
-        public bool ShowRows { get => showRows; set { showRows = value; Changed?.Invoke(); } }
     }
 
     public class VGridOptionsBehavior
@@ -39,15 +37,12 @@ namespace DevExpress.XtraVerticalGrid
         public bool Editable { get => editable; set { editable = value; Changed?.Invoke(); } }
         public bool AutoSelectAllInEditor { get; set; } = true;
         public bool SmartExpand { get; set; } = true;
-        public bool ResizeRowHeaders { get; set; } = true;
     }
 
     public class VGridAppearanceCollection
     {
         readonly VGridControl owner;
         internal VGridAppearanceCollection(VGridControl owner) { this.owner = owner; }
-        public AppearanceObject RowHeaderPanel { get; } = new AppearanceObject();
-        public AppearanceObject RecordValue { get; } = new AppearanceObject();
         public AppearanceObject Category { get; } = new AppearanceObject();
         public AppearanceObject FocusedRow { get; } = new AppearanceObject();
         public AppearanceObject Empty { get; } = new AppearanceObject();
@@ -113,8 +108,6 @@ namespace DevExpress.XtraVerticalGrid
         public int RowHeaderWidth { get => grid?.Columns.Count > 0 ? grid.Columns[0].Width : 100; set { if (grid?.Columns.Count > 0) grid.Columns[0].Width = Math.Max(10, value); } }
         public object MenuManager { get; set; }
         public string DataMember { get; set; } = "";
-        public int RecordCount => List?.Count ?? 0;
-        public int FocusedRecord { get => focusedRecord; set { focusedRecord = value; grid.Invalidate(); } }
         public BaseRow FocusedRow
         {
             get { int r = grid.CurrentCell?.RowIndex ?? -1; return r >= 0 && r < shown.Count ? shown[r] : null; }
@@ -146,9 +139,6 @@ namespace DevExpress.XtraVerticalGrid
         public void RefreshDataSource() => Refill();
         public void CloseEditor() { if (grid.IsCurrentCellInEditMode) grid.EndEdit(); }
         public void PostEditor() { if (grid.IsCurrentCellInEditMode) grid.CommitEdit(DataGridViewDataErrorContexts.Commit); }
-        public void ExpandAllRows() { foreach (var r in AllRows()) if (r is CategoryRow c) c.expanded = true; Refill(); }
-        public void CollapseAllRows() { foreach (var r in AllRows()) if (r is CategoryRow c) c.expanded = false; Refill(); }
-        public BaseRow GetRowByFieldName(string fieldName) => AllRows().FirstOrDefault(r => string.Equals(r.Properties.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
 
         IEnumerable<BaseRow> AllRows()
         {

@@ -9,7 +9,6 @@ namespace DevExpress.XtraGrid.Views.Base
 {
     public enum ShowFilterPanelMode { Default, ShowAlways, Never }
     public enum ScrollVisibility { Never, Always, Auto }
-    public enum EditorShowMode { Default, MouseDown, MouseUp, Click, MouseDownFocused }
 
     /// <summary>Options whose change the owning view shows at once.</summary>
     public abstract class ViewOptionsBase
@@ -34,9 +33,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool AllowIncrementalSearch { get; set; }
         public bool KeepFocusedRowOnUpdate { get; set; } = true;
         public bool ImmediateUpdateRowPosition { get; set; } = true;
-        public bool FocusLeaveOnTab { get; set; }
         public bool AutoSelectAllInEditor { get; set; } = true;
-        public EditorShowMode EditorShowMode { get; set; }
         public bool AllowSmoothScrolling { get; set; }
     }
 
@@ -56,12 +53,8 @@ namespace DevExpress.XtraGrid.Views.Base
     {
         public bool AllowColumnMRUFilterList { get; set; } = true;
         public bool AllowMRUFilterList { get; set; } = true;
-        public bool AllowFilterEditor { get; set; } = true;
         public bool UseNewCustomFilterDialog { get; set; }
         public int ColumnFilterPopupRowCount { get; set; } = 20;
-        public int ColumnFilterPopupMaxRecordsCount { get; set; }
-        public bool AllowFilterIncrementalSearch { get; set; } = true;
-        public bool ShowAllTableValuesInFilterPopup { get; set; }
     }
 
     public class ColumnViewOptionsLayout : OptionsLayoutBase
@@ -70,7 +63,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool StoreAppearance { get; set; }
         public bool StoreDataSettings { get; set; } = true;
         public bool StoreVisualOptions { get; set; } = true;
-        public bool StoreFormatRules { get; set; }
     }
 
     public class ColumnViewOptionsPrint
@@ -83,10 +75,6 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool UsePrintStyles { get; set; } = true;
         public bool EnableAppearanceEvenRow { get; set; }
         public bool EnableAppearanceOddRow { get; set; }
-        public bool AutoWidth { get; set; } = true;
-        public bool ExpandAllDetails { get; set; }
-        public bool PrintHorzLines { get; set; } = true;
-        public bool PrintVertLines { get; set; } = true;
     }
 
     /// <summary>Event handlers shared by the views.</summary>
@@ -94,10 +82,7 @@ namespace DevExpress.XtraGrid.Views.Base
     public delegate void FocusedColumnChangedEventHandler(object sender, FocusedColumnChangedEventArgs e);
     public delegate void CellValueChangedEventHandler(object sender, CellValueChangedEventArgs e);
     public delegate void ValidateRowEventHandler(object sender, ValidateRowEventArgs e);
-    public delegate void InvalidRowExceptionEventHandler(object sender, InvalidRowExceptionEventArgs e);
     public delegate void CustomColumnDataEventHandler(object sender, CustomColumnDataEventArgs e);
-    public delegate void CustomColumnDisplayTextEventHandler(object sender, CustomColumnDisplayTextEventArgs e);
-    public delegate void RowCellCustomDrawEventHandler(object sender, RowCellCustomDrawEventArgs e);
 }
 
 namespace DevExpress.XtraGrid.Views.Grid
@@ -107,7 +92,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     public enum DrawFocusRectStyle { None, CellFocus, RowFocus, RowFullFocus }
     public enum NewItemRowPosition { None, Top, Bottom }
     public enum GroupDrawMode { Default, Standard, Office, Office2003 }
-    public enum GridMenuType { Column, Summary, Group, Row, User, AutoFilter }
 
     public class GridOptionsView : ColumnViewOptionsView
     {
@@ -126,13 +110,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableAppearanceOddRow { get => oddRow; set => Set(ref oddRow, value); }
         public bool ShowColumnHeaders { get => showColumnHeaders; set => Set(ref showColumnHeaders, value); }
         public bool ShowGroupExpandCollapseButtons { get; set; } = true;
-        public bool ShowGroupedColumns { get; set; }
-        public bool ShowPreview { get; set; }
-        public bool RowAutoHeight { get; set; }
-        public bool ShowChildrenInGroupPanel { get; set; }
         public GroupDrawMode GroupDrawMode { get; set; }
         public DefaultBoolean ShowVerticalLines { get; set; } = DefaultBoolean.Default;
-        public DefaultBoolean ShowHorizontalLines { get; set; } = DefaultBoolean.Default;
     }
 
     public class GridOptionsMenu
@@ -140,9 +119,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableColumnMenu { get; set; } = true;
         public bool EnableFooterMenu { get; set; } = true;
         public bool EnableGroupPanelMenu { get; set; } = true;
-        public bool ShowAutoFilterRowItem { get; set; } = true;
-        public bool ShowGroupSortSummaryItems { get; set; } = true;
-        public bool ShowConditionalFormattingItem { get; set; }
     }
 
     public class GridOptionsCustomization : ViewOptionsBase
@@ -163,9 +139,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool EnableAppearanceFocusedRow { get; set; } = true;
         public bool EnableAppearanceHideSelection { get; set; } = true;
         public bool UseIndicatorForSelection { get; set; } = true;
-        public GridMultiSelectMode MultiSelectMode { get; set; }
     }
-    public enum GridMultiSelectMode { RowSelect, CellSelect, CheckBoxRowSelect }
 
     public class GridOptionsNavigation
     {
@@ -183,8 +157,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public DefaultBoolean AllowFixedGroups { get; set; } = DefaultBoolean.Default;
         public DefaultBoolean AllowPixelScrolling { get; set; } = DefaultBoolean.Default;
         public bool AutoExpandAllGroups { get; set; }
-        public bool AllowPartialGroups { get; set; }
-        public bool CopyToClipboardWithColumnHeaders { get; set; } = true;
     }
 
     public class OptionsLayoutGrid : ColumnViewOptionsLayout { }
@@ -194,9 +166,6 @@ namespace DevExpress.XtraGrid.Views.Grid
     public class GridOptionsDetail
     {
         public bool EnableMasterViewMode { get; set; } = true;
-        public bool ShowDetailTabs { get; set; } = true;
-        public bool AllowExpandEmptyDetails { get; set; }
-        public bool SmartDetailExpand { get; set; } = true;
     }
 
     /// <summary>The appearances of the parts of a grid view.</summary>
@@ -210,7 +179,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
         public AppearanceObject HeaderPanel { get; } = new AppearanceObject();
         public AppearanceObject FooterPanel { get; } = new AppearanceObject();
-        public AppearanceObject ColumnFilterButton { get; } = new AppearanceObject();
         public AppearanceObject ColumnFilterButtonActive { get; } = new AppearanceObject();
         public AppearanceObject FilterCloseButton { get; } = new AppearanceObject();
         public AppearanceObject FilterPanel { get; } = new AppearanceObject();
@@ -230,14 +198,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         public AppearanceObject RowSeparator { get; } = new AppearanceObject();
         public AppearanceObject FixedLine { get; } = new AppearanceObject();
         public AppearanceObject HorzLine { get; } = new AppearanceObject();
-        public AppearanceObject VertLine { get; } = new AppearanceObject();
         public AppearanceObject TopNewRow { get; } = new AppearanceObject();
-        public AppearanceObject DetailTip { get; } = new AppearanceObject();
         public AppearanceObject EmptySpace { get; } = new AppearanceObject();
-        public AppearanceObject ViewCaption { get; } = new AppearanceObject();
-        public AppearanceObject ItemNormal { get; } = new AppearanceObject();
-        public AppearanceObject ItemFocused { get; } = new AppearanceObject();
-        public AppearanceObject ItemSelected { get; } = new AppearanceObject();
 
         /// <summary>Every appearance of the view, for settings applied to all of them.</summary>
         public System.Collections.Generic.IEnumerator<AppearanceObject> GetEnumerator()

@@ -252,9 +252,10 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property Distribution() As String
+        Friend ReadOnly Property Distribution() As System.Drawing.Bitmap
             Get
-                Return ResourceManager.GetString("Distribution", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("Distribution", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 

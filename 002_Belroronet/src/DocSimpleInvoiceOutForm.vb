@@ -1,0 +1,14 @@
+''' <summary>
+''' The settlement voucher of an invoice (DocTemplate.InvoiceToAccount). Its simplified layout is
+''' not part of the program's files, so the voucher is shown and saved in DocumentForm, and
+''' CheckDoc hands no voucher to it.
+''' </summary>
+Public Class DocSimpleInvoiceOutForm
+    Public Shared Function CheckDoc(ByVal Doc As DocumentCls) As Boolean
+        Return False
+    End Function
+
+    Public Shared Function CustomShow(ByVal Doc As DocumentCls, ByVal ViewMode As Boolean, ByVal NonShowModal As Boolean) As Boolean
+        Return DocumentForm.CustomShow(Doc, ViewMode, NonShowModal, False)
+    End Function
+End Class
