@@ -65,8 +65,11 @@ BEGIN
 END
 $$ LANGUAGE plpgsql;
 
--- Settings a new database holds. DatabaseVersion is the program's version (major.minor.build).
+-- Settings a new database holds. DatabaseVersion is the program's version (major.minor.build);
+-- the toll and tax percents (Program.Avarez, Program.Maliat) are 0 until the settings form sets them.
 INSERT INTO DataBaseSetting (UserId, KeyName, KeyValue) VALUES
     (0, 'databaseversion', '0.0.0.0'),
-    (0, 'isfirsttimeappopen', 'True')
+    (0, 'isfirsttimeappopen', 'True'),
+    (0, 'program.avarez', '0'),
+    (0, 'program.maliat', '0')
 ON CONFLICT (UserId, KeyName) DO NOTHING;

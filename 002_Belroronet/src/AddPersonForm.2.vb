@@ -15,5 +15,5 @@ Partial Public Class AddPersonForm
     ''' Because this is Private WithEvents, only Handles clauses in this class can subscribe through
     ''' this field. Assigning another instance rewires them to it.
     ''' </summary>
-    Private WithEvents Group1AU As AutoUpdateTable
+    Private WithEvents Group1AU As New AutoUpdateTable()
 End Class

@@ -10,7 +10,12 @@ Public Class GhestInDetailForm
 
     ''' <summary>Shows the rows of Table (the instalments the main window's alarm found) in the layout of GIM.</summary>
     Public Shared Sub CustomShow(ByVal Table As DataTable, ByVal GIM As GridInfosManager.GridInfosCLS)
-        If GIM Is Nothing Then GIM = (New GridInfosManager("GhestInList", Nothing)).DefaultGridInfo
+        Try
+            If GIM Is Nothing Then GIM = (New GridInfosManager("GhestInList", Nothing)).DefaultGridInfo
+        Catch ex As Exception
+            PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+            Exit Sub
+        End Try
         CheckInDetailForm.CustomShow(Table, GIM)
     End Sub
 End Class

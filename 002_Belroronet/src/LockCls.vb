@@ -213,11 +213,11 @@ Public Class LockCls
     Public Sub FillFromLock(Optional FillAll As Boolean = False, Optional DecreaseExpCounter As Boolean = False)
         Try
 
+            SoftwareLockInfo = New SoftwareInfoLockViewModel
             HID = BelroroUniKey.HID
             DateStatus = BelroroUniKey.GetLockDateStatus()
             Status = BelroroUniKey.GetLockStatus()
             LockDate = BelroroUniKey.GetDateTime()
-            SoftwareLockInfo = New SoftwareInfoLockViewModel
             ' Type 101 stores a duration counted from the key date. Other key types store the
             ' valid date itself.
             If BelroroUniKey.GetUnikeyType() = 101 Then

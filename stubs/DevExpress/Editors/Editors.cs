@@ -250,7 +250,7 @@ namespace DevExpress.XtraEditors
         {
             if (Inner == null) return;
             Inner.Text = Properties.GetDisplayText(Color);
-            Inner.BackColor = Color.IsEmpty ? SystemColors.Window : Color;
+            Inner.BackColor = Color.IsEmpty ? SystemColors.Window : Color.FromArgb(255, Color); // a text box takes no translucent back colour
         }
         protected override void PerformButtonClick(EditorButton button) { base.PerformButtonClick(button); ShowPopup(); }
         public override void ShowPopup()
