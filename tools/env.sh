@@ -9,3 +9,7 @@ export BELRORO_SQL_DATABASE="${BELRORO_SQL_DATABASE:-Belroro}"
 export BELRORO_SQL_USER="${BELRORO_SQL_USER:-belroro}"
 export BELRORO_SQL_PASSWORD="${BELRORO_SQL_PASSWORD:-belroro-local}"
 export BELRORO_PGPORT="${BELRORO_PGPORT:-5439}"
+# The online shop stand-in's port: the seeded eShop.ApiUrl (090_EShop.sql) names it.
+export BELRORO_ESHOP_PORT="${BELRORO_ESHOP_PORT:-5480}"
+# The SMS gateway stand-in's port: SmsIrRestful.Url's default (http://localhost:8087/api/) names it.
+export BELRORO_SMS_PORT="${BELRORO_SMS_PORT:-8087}"

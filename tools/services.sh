@@ -72,6 +72,88 @@ if ! running; then
   running && grep -q listening "$run.log" || { cat "$run.log" >&2; exit 1; }
 fi
 
+# The visitor Android service stand-in (stubs/VisitorService), 127.0.0.1:8091, keeping its data in
+# obj/visitorservice; built, copied to its own folder and started like the SQL Server stand-in.
+dotnet build stubs/VisitorService/VisitorService.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/visitorservice-build.log 2>&1 \
+  || { cat obj/visitorservice-build.log >&2; exit 1; }
+vbuilt=stubs/VisitorService/bin/services/Debug/net48
+vrun=$root/obj/visitorservice-run
+vpid=$vrun.pid
+vrunning() { [ -f "$vpid" ] && grep -q VisitorService.exe "/proc/$(cat "$vpid")/cmdline" 2>/dev/null; }
+if vrunning && ! diff -q "$vbuilt/VisitorService.exe" "$vrun/VisitorService.exe" >/dev/null 2>&1; then
+  kill "$(cat "$vpid")"; sleep 1; rm -f "$vpid"
+fi
+if ! vrunning; then
+  rm -rf "$vrun"; mkdir -p "$vrun"; cp "$vbuilt"/* "$vrun"/
+  setsid nohup mono "$vrun/VisitorService.exe" "$root/obj/visitorservice" >"$vrun.log" 2>&1 </dev/null &
+  echo $! >"$vpid"
+  for _ in $(seq 1 50); do grep -q listening "$vrun.log" 2>/dev/null && break; kill -0 "$(cat "$vpid")" 2>/dev/null || break; sleep 0.2; done
+  vrunning && grep -q listening "$vrun.log" || { cat "$vrun.log" >&2; exit 1; }
+fi
+
+# The tax authority (Moadian) stand-in (stubs/TaxAuthority), 127.0.0.1:TAXAUTHORITY_PORT (8094), the
+# server address of the tax settings; built, copied to its own folder and started like the others.
+dotnet build stubs/TaxAuthority/TaxAuthority.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/taxauthority-build.log 2>&1 \
+  || { cat obj/taxauthority-build.log >&2; exit 1; }
+tbuilt=stubs/TaxAuthority/bin/services/Debug/net48
+trun=$root/obj/taxauthority-run
+tpid=$trun.pid
+trunning() { [ -f "$tpid" ] && grep -q TaxAuthority.exe "/proc/$(cat "$tpid")/cmdline" 2>/dev/null; }
+if trunning && ! diff -q "$tbuilt/TaxAuthority.exe" "$trun/TaxAuthority.exe" >/dev/null 2>&1; then
+  kill "$(cat "$tpid")"; sleep 1; rm -f "$tpid"
+fi
+if ! trunning; then
+  rm -rf "$trun"; mkdir -p "$trun"; cp "$tbuilt"/* "$trun"/
+  setsid nohup mono "$trun/TaxAuthority.exe" --port "${TAXAUTHORITY_PORT:-8094}" >"$trun.log" 2>&1 </dev/null &
+  echo $! >"$tpid"
+  for _ in $(seq 1 50); do grep -q listening "$trun.log" 2>/dev/null && break; kill -0 "$(cat "$tpid")" 2>/dev/null || break; sleep 0.2; done
+  trunning && grep -q listening "$trun.log" || { cat "$trun.log" >&2; exit 1; }
+fi
+
+# The online shop stand-in (stubs/EShopServer) on 127.0.0.1:$BELRORO_ESHOP_PORT (the port eShop.ApiUrl of
+# 090_EShop.sql names): built, copied to its own folder, where its data file stays between runs,
+# and started in the background; restarted when its build changed.
+dotnet build stubs/EShopServer/EShopServer.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/eshop-build.log 2>&1 \
+  || { cat obj/eshop-build.log >&2; exit 1; }
+ebuilt=stubs/EShopServer/bin/services/Debug/net48
+erun=$root/obj/eshopserver
+epidfile=$erun.pid
+erunning() { [ -f "$epidfile" ] && grep -q EShopServer.exe "/proc/$(cat "$epidfile")/cmdline" 2>/dev/null; }
+if erunning && ! diff -q "$ebuilt/EShopServer.exe" "$erun/EShopServer.exe" >/dev/null 2>&1; then
+  pid=$(cat "$epidfile"); kill "$pid"
+  for _ in $(seq 1 50); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
+  rm -f "$epidfile"
+fi
+if ! erunning; then
+  mkdir -p "$erun"; cp "$ebuilt"/*.exe "$ebuilt"/*.dll "$ebuilt"/*.config "$erun"/
+  ESHOP_PORT="$BELRORO_ESHOP_PORT" ESHOP_DATA="$erun/eshop-data.json" setsid nohup mono "$erun/EShopServer.exe" >"$erun.log" 2>&1 </dev/null &
+  echo $! >"$epidfile"
+  for _ in $(seq 1 50); do grep -q listening "$erun.log" 2>/dev/null && break; kill -0 "$(cat "$epidfile")" 2>/dev/null || break; sleep 0.2; done
+  erunning && grep -q listening "$erun.log" || { cat "$erun.log" >&2; exit 1; }
+fi
+
+# The SMS gateway stand-in (stubs/SmsServer) on 127.0.0.1:$BELRORO_SMS_PORT (the port of SmsIrRestful.Url's
+# default, localhost:8087), accepting the key pair 085_Sms.sql seeds; its messages stay in its folder's
+# data file. Built, copied to its own folder and started like the others; restarted when its build changed.
+dotnet build stubs/SmsServer/SmsServer.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/smsserver-build.log 2>&1 \
+  || { cat obj/smsserver-build.log >&2; exit 1; }
+sbuilt=stubs/SmsServer/bin/services/Debug/net48
+srun=$root/obj/smsserver
+spidfile=$srun.pid
+srunning() { [ -f "$spidfile" ] && grep -q SmsServer.exe "/proc/$(cat "$spidfile")/cmdline" 2>/dev/null; }
+if srunning && ! diff -q "$sbuilt/SmsServer.exe" "$srun/SmsServer.exe" >/dev/null 2>&1; then
+  pid=$(cat "$spidfile"); kill "$pid"
+  for _ in $(seq 1 50); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
+  rm -f "$spidfile"
+fi
+if ! srunning; then
+  mkdir -p "$srun"; cp "$sbuilt"/*.exe "$sbuilt"/*.dll "$sbuilt"/*.config "$srun"/
+  SMS_PORT="$BELRORO_SMS_PORT" SMS_DATA="$srun/sms-data.json" setsid nohup mono "$srun/SmsServer.exe" >"$srun.log" 2>&1 </dev/null &
+  echo $! >"$spidfile"
+  for _ in $(seq 1 50); do grep -q listening "$srun.log" 2>/dev/null && break; kill -0 "$(cat "$spidfile")" 2>/dev/null || break; sleep 0.2; done
+  srunning && grep -q listening "$srun.log" || { cat "$srun.log" >&2; exit 1; }
+fi
+
 # The program's connection setting, beside the program and the tests.
 for dir in 002_Belroronet/src/bin/Debug/net48 tests/Belroronet.Tests/bin/Debug/net48; do
   mkdir -p "$dir"

@@ -138,7 +138,7 @@ Public Module PackageUpdatesform
 
         ''' <summary>The files of a folder named "Name.{Kind}NNN".</summary>
         Private Shared Function LayoutFiles(ByVal Folder As String, ByVal Kind As String) As List(Of LayoutFile)
-            Dim Pattern As New Regex("^(.+)\." & Kind & "(\d{3})$", RegexOptions.IgnoreCase)
+            Dim Pattern As New Regex("^(.+)\." & Kind & "(\d{3,})$", RegexOptions.IgnoreCase)
             Dim Files As New List(Of LayoutFile)
             For Each FilePath As String In Directory.GetFiles(Folder)
                 Dim Match As Match = Pattern.Match(IO.Path.GetFileName(FilePath))

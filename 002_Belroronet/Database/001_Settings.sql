@@ -22,8 +22,10 @@ CREATE OR REPLACE FUNCTION stpcreatedatabasesetting(keyname varchar, keyvalue va
     ON CONFLICT (UserId, KeyName) DO UPDATE SET KeyValue = EXCLUDED.KeyValue
 $$ LANGUAGE sql;
 
+-- A user's own value, else the one every user shares (user 0): settings the program saves for all
+-- users (e.g. the reminder texts) are read back as the current user's.
 CREATE OR REPLACE FUNCTION stpGetdatabasesetting(keyname varchar, userid integer, OUT Keyvalue varchar) AS $$
-    SELECT s.KeyValue FROM DataBaseSetting s WHERE s.UserId = $2 AND s.KeyName = lower($1)
+    SELECT s.KeyValue FROM DataBaseSetting s WHERE s.UserId IN ($2, 0) AND s.KeyName = lower($1) ORDER BY s.UserId = $2 DESC LIMIT 1
 $$ LANGUAGE sql;
 
 CREATE OR REPLACE FUNCTION STPDeleteDataBaseSetting(Pattern varchar, UserId integer) RETURNS void AS $$
@@ -72,4 +74,22 @@ INSERT INTO DataBaseSetting (UserId, KeyName, KeyValue) VALUES
     (0, 'isfirsttimeappopen', 'True'),
     (0, 'program.avarez', '0'),
     (0, 'program.maliat', '0')
+ON CONFLICT (UserId, KeyName) DO NOTHING;
+
+-- The reminders a sale or a returned purchase on account makes (DocumentCls.CreateScadule; the
+-- program settings change them): their titles, texts ({0} invoice serial, {1} date, {2} customer,
+-- {3} voucher, {4} amount) and times.
+INSERT INTO DataBaseSetting (UserId, KeyName, KeyValue) VALUES
+    (0, 'style.scdsaletitlebox', 'Payment of sale invoice {0}'),
+    (0, 'style.scdfollowsaletitlebox', 'Follow up the payment of sale invoice {0}'),
+    (0, 'style.scdpaydatecommentbox', 'Invoice {0} of {1}, {2}, voucher {3}, amount {4}'),
+    (0, 'style.scdfollowdatecommentbox', 'Invoice {0} of {1}, {2}, voucher {3}, amount {4}'),
+    (0, 'style.scdmarjobetitlebox', 'Payment of returned purchase invoice {0}'),
+    (0, 'style.scdfollowmrjobetitlebox', 'Follow up the payment of returned purchase invoice {0}'),
+    (0, 'style.scdpaydatemarjobecommentbox', 'Invoice {0} of {1}, {2}, voucher {3}, amount {4}'),
+    (0, 'style.scdfollowdatemarjobecommentbox', 'Invoice {0} of {1}, {2}, voucher {3}, amount {4}'),
+    (0, 'style.scdpaytime', '09:00'),
+    (0, 'style.scdfollowtime', '09:00'),
+    (0, 'style.scdpaymarjobetime', '09:00'),
+    (0, 'style.scdfollowmarjobetime', '09:00')
 ON CONFLICT (UserId, KeyName) DO NOTHING;

@@ -16,6 +16,11 @@ CREATE TABLE IF NOT EXISTS CodeMNGUPTbl (
     IsTafsilGroup   boolean      NOT NULL DEFAULT true
 );
 
+-- Kind of an account group (AccountUpCls.AccountKind: 1 permanent, 2 temporary, 3 memorandum);
+-- Private groups keep their accounts in their own forms (persons, banks ...).
+ALTER TABLE CodeMNGUPTbl ADD COLUMN IF NOT EXISTS Kind integer NOT NULL DEFAULT 1;
+ALTER TABLE CodeMNGUPTbl ADD COLUMN IF NOT EXISTS Private boolean NOT NULL DEFAULT false;
+
 CREATE TABLE IF NOT EXISTS CodeMNGDWNTbl (
     AccountSysCode     serial         PRIMARY KEY,
     FK_AccountSysCode0 integer        NOT NULL REFERENCES CodeMNGUPTbl (AccountSysCode0),
@@ -64,6 +69,8 @@ INSERT INTO CodeMNGUPTbl (AccountSysCode0, Title) VALUES
     (14, 'درآمدها'),
     (15, 'سایر')
 ON CONFLICT (AccountSysCode0) DO NOTHING;
+-- The built-in groups whose accounts their own forms and documents make.
+UPDATE CodeMNGUPTbl SET Private = true WHERE AccountSysCode0 IN (1, 2, 3, 4, 6, 7, 8, 9, 10, 11, 12) AND NOT Private;
 
 INSERT INTO Accounts (AccountId, ParentAccountRef, Type, Code, Title) VALUES
     (1, 0, 1, 1, 'دارایی های جاری'),
@@ -246,6 +253,10 @@ $$ LANGUAGE sql;
 CREATE OR REPLACE FUNCTION StpListCostGroup2() RETURNS SETOF CostGroup2Tbl AS $$
     SELECT * FROM CostGroup2Tbl ORDER BY Title
 $$ LANGUAGE sql;
+
+-- GroupsForm edits the cost groups in place.
+COMMENT ON FUNCTION StpListCostGroup1() IS 'base table: CostGroup1Tbl';
+COMMENT ON FUNCTION StpListCostGroup2() IS 'base table: CostGroup2Tbl';
 
 -- The chart of accounts tree (LeadAccountsCls, LeadAccountsTree, AddLeadAccountFrm): main (1),
 -- moein (2) and detail (3) accounts; a detail account is tied to an account of CodeMNGDWNTbl.

@@ -56,8 +56,8 @@ CREATE TABLE IF NOT EXISTS DocTbl (
     Fk_ProjectID     integer        NOT NULL DEFAULT 0,
     Fk_TypeID        integer        NOT NULL DEFAULT 2,
     IsTemp           boolean        NOT NULL DEFAULT false,
-    OpeningMoeinCode integer        NOT NULL DEFAULT 0,
-    YearId           integer        NOT NULL DEFAULT 1,
+    OpeningMoeinCode integer,
+    Fk_YearId        integer        NOT NULL DEFAULT 1,
     Lock             boolean        NOT NULL DEFAULT false,
     UserIDNO         integer        NOT NULL DEFAULT 0,
     SystemDate       timestamp      NOT NULL DEFAULT LOCALTIMESTAMP(3)
@@ -65,7 +65,7 @@ CREATE TABLE IF NOT EXISTS DocTbl (
 
 CREATE TABLE IF NOT EXISTS DocDetailTbl (
     Syscode              serial         PRIMARY KEY,
-    Fk_docSysCode        integer        NOT NULL REFERENCES DocTbl (SysCode),
+    Fk_docSysCode        integer        NOT NULL REFERENCES DocTbl (SysCode) ON DELETE CASCADE,
     Fk_AccountSyscode    integer        NOT NULL REFERENCES CodeMNGDWNTbl (AccountSysCode),
     AmmountIN            numeric(28, 4) NOT NULL DEFAULT 0,
     AmmountOUT           numeric(28, 4) NOT NULL DEFAULT 0,
@@ -88,6 +88,22 @@ CREATE TABLE IF NOT EXISTS DocDetailTbl (
     LinkRtnFrom          integer        NOT NULL DEFAULT 0
 );
 
+-- The inline SQL of the year closing names the fiscal year Fk_YearId, deletes documents with their
+-- rows, and keeps OpeningMoeinCode NULL on documents that are not opening documents of an account.
+DO $$ BEGIN
+    IF EXISTS (SELECT 1 FROM information_schema.columns WHERE table_name = 'doctbl' AND column_name = 'yearid') THEN
+        DROP VIEW IF EXISTS VW_DocHeader CASCADE;
+        ALTER TABLE DocTbl RENAME COLUMN YearId TO Fk_YearId;
+    END IF;
+    ALTER TABLE DocTbl ALTER COLUMN OpeningMoeinCode DROP NOT NULL;
+    ALTER TABLE DocTbl ALTER COLUMN OpeningMoeinCode DROP DEFAULT;
+    UPDATE DocTbl SET OpeningMoeinCode = NULL WHERE OpeningMoeinCode = 0;
+    IF EXISTS (SELECT 1 FROM pg_constraint WHERE conname = 'docdetailtbl_fk_docsyscode_fkey' AND confdeltype <> 'c') THEN
+        ALTER TABLE DocDetailTbl DROP CONSTRAINT docdetailtbl_fk_docsyscode_fkey;
+        ALTER TABLE DocDetailTbl ADD CONSTRAINT docdetailtbl_fk_docsyscode_fkey FOREIGN KEY (Fk_docSysCode) REFERENCES DocTbl (SysCode) ON DELETE CASCADE;
+    END IF;
+END $$;
+
 -- Projects (cost centres) a document or invoice is booked to (ProjectFrm).
 CREATE TABLE IF NOT EXISTS ProjectTbl (
     ID       serial       PRIMARY KEY,
@@ -101,7 +117,7 @@ CREATE OR REPLACE VIEW VW_DocHeader AS
            coalesce(u.UID, 0) AS UID, coalesce(u.SecureLevel, 3) AS SecureLevel, d.SystemDate,
            d.Comment AS DocComment, d.Lock, d.StrCode, d.NumCode, d.CurBaseRate1, d.CurBaseRate2,
            d.CurBaseRate3, d.CurRate1Part2, d.CurRate2Part2, d.CurRate3Part2, d.Fk_ProjectID,
-           coalesce(p.Title, '')::varchar AS ProjectName, d.Fk_TypeID, d.IsTemp, d.OpeningMoeinCode, d.YearId
+           coalesce(p.Title, '')::varchar AS ProjectName, d.Fk_TypeID, d.IsTemp, d.OpeningMoeinCode, d.Fk_YearId AS YearId
     FROM DocTbl d LEFT JOIN Users u ON u.UID = d.UserIDNO LEFT JOIN ProjectTbl p ON p.ID = d.Fk_ProjectID;
 
 -- A row with the links other rows hold to it.
@@ -140,17 +156,19 @@ CREATE OR REPLACE FUNCTION STPGetDocDetail(DetailCode integer) RETURNS SETOF VW_
     SELECT * FROM VW_DocDetail WHERE Syscode = $1
 $$ LANGUAGE sql;
 
--- RETURN: the new document's code.
+-- RETURN: the new document's code. DocUser (the year closing sends it) is the document's user.
+DROP FUNCTION IF EXISTS STPCreateDocHeader(varchar, varchar, varchar, integer, numeric, numeric, numeric, numeric, numeric, numeric, integer, integer, boolean, integer, integer);
 CREATE OR REPLACE FUNCTION STPCreateDocHeader(DocDate varchar, Comment varchar, StrCode varchar, NumCode integer,
     CurBaseRate1 numeric, CurBaseRate2 numeric, CurBaseRate3 numeric, CurRate1Part2 numeric, CurRate2Part2 numeric,
-    CurRate3Part2 numeric, ProjectID integer, Type integer, IsTemp boolean, OpeningMoeinCode integer, YearId integer)
+    CurRate3Part2 numeric, ProjectID integer, Type integer, IsTemp boolean, OpeningMoeinCode integer, YearId integer,
+    DocUser integer DEFAULT NULL)
 RETURNS integer AS $$
     INSERT INTO DocTbl (DocDate, DocMiladiDate, Comment, StrCode, NumCode, CurBaseRate1, CurBaseRate2, CurBaseRate3,
                         CurRate1Part2, CurRate2Part2, CurRate3Part2, Fk_ProjectID, Fk_TypeID, IsTemp, OpeningMoeinCode,
-                        YearId, UserIDNO)
+                        Fk_YearId, UserIDNO)
     VALUES ($1, FunShamsiToMiladi($1), coalesce($2, ''), coalesce($3, ''), coalesce($4, 0), coalesce($5, 1), coalesce($6, 1),
             coalesce($7, 1), coalesce($8, 1), coalesce($9, 1), coalesce($10, 1), coalesce($11, 0), coalesce($12, 2),
-            coalesce($13, false), coalesce($14, 0), coalesce($15, 1), FunUserId())
+            coalesce($13, false), nullif($14, 0), coalesce($15, 1), coalesce($16, FunUserId()))
     RETURNING SysCode
 $$ LANGUAGE sql;
 
@@ -162,13 +180,34 @@ RETURNS void AS $$
            StrCode = coalesce($4, ''), NumCode = coalesce($5, 0), CurBaseRate1 = coalesce($6, 1),
            CurBaseRate2 = coalesce($7, 1), CurBaseRate3 = coalesce($8, 1), CurRate1Part2 = coalesce($9, 1),
            CurRate2Part2 = coalesce($10, 1), CurRate3Part2 = coalesce($11, 1), Fk_ProjectID = coalesce($12, 0),
-           Fk_TypeID = coalesce($13, 2), IsTemp = coalesce($14, false), OpeningMoeinCode = coalesce($15, 0)
+           Fk_TypeID = coalesce($13, 2), IsTemp = coalesce($14, false), OpeningMoeinCode = nullif($15, 0)
     WHERE SysCode = $1
 $$ LANGUAGE sql;
 
 CREATE OR REPLACE FUNCTION stpdeletedoc(DocCode integer) RETURNS void AS $$
     DELETE FROM DocTbl WHERE SysCode = $1
 $$ LANGUAGE sql;
+
+-- The moein a row of the account AccountCode is booked on when its form names none: the moein whose
+-- setting pairs with the account's own setting (Program.XAccountCode -> Program.XMoeinCode), the
+-- moein a detail account of the chart ties it to, else its account group's default moein.
+CREATE OR REPLACE FUNCTION FunDefaultMoeinOfAccount(AccountCode integer) RETURNS integer AS $$
+    SELECT coalesce(
+        (SELECT m.KeyValue::integer FROM DataBaseSetting a
+         JOIN DataBaseSetting m ON m.UserId = 0 AND m.KeyName = replace(replace(a.KeyName, 'accountcode', 'moeincode'), 'accoutcode', 'moeincode')
+         WHERE a.UserId = 0 AND a.KeyName LIKE 'program.%acc%code%' AND a.KeyValue = $1::varchar AND m.KeyValue ~ '^\d+$' AND m.KeyValue <> '0'
+         ORDER BY a.KeyName LIMIT 1),
+        (SELECT t.ParentAccountRef FROM Accounts t WHERE t.Type = 3 AND t.Fk_AccoutnSysCode = $1 ORDER BY t.AccountId LIMIT 1),
+        (SELECT s.KeyValue::integer FROM CodeMNGDWNTbl d
+         JOIN DataBaseSetting s ON s.UserId = 0 AND s.KeyValue ~ '^\d+$' AND s.KeyName = 'program.' || CASE d.FK_AccountSysCode0
+             WHEN 1 THEN 'receivableaccountmoeincode' WHEN 2 THEN 'remainstockmoeincode75' WHEN 3 THEN 'costdefaultmoeincode'
+             WHEN 4 THEN 'bankmoeincode' WHEN 5 THEN 'cashmoeincode' WHEN 6 THEN 'checkinmoeincode' WHEN 7 THEN 'checkoutmoeincode'
+             WHEN 8 THEN 'ghestinmoeincode' WHEN 9 THEN 'invoicesellmoeincode' WHEN 10 THEN 'invoicebuymoeincode'
+             WHEN 11 THEN 'invoicefromsellmoeincode' WHEN 12 THEN 'invoicefrombuymoeincode' WHEN 13 THEN 'jarishorakadefaultmoeincode'
+             WHEN 14 THEN 'incomedefaultmoeincode' ELSE 'otherunknowmoeincode' END
+         WHERE d.AccountSysCode = $1),
+        0)
+$$ LANGUAGE sql STABLE;
 
 -- RETURN: the new row's code. A row that another row already settles cannot be settled again
 -- (error 50202, DocumentForm's RowLinkedBefore).
@@ -189,7 +228,8 @@ BEGIN
             (SELECT count(*) + 1 FROM DocDetailTbl x WHERE x.Fk_docSysCode = STPCreateDocDetail.DocCode),
             coalesce(SndAccountCode, 0), coalesce(Comment, ''), coalesce(Cur1Amount, 0), coalesce(Cur2Amount, 0),
             coalesce(Cur3Amount, 0), coalesce(VisitorSysCode, 0), coalesce(IsVisitorAutoDoc, false),
-            coalesce(MoeinAccountID, 0), coalesce(IsMoeinRow, false), coalesce(MoreType, 0), coalesce(LinkFrom, 0),
+            coalesce(nullif(MoeinAccountID, 0), FunDefaultMoeinOfAccount(AccountCode)), coalesce(IsMoeinRow, false),
+            coalesce(MoreType, 0), coalesce(LinkFrom, 0),
             coalesce(LinkRtnMain, 0), coalesce(LinkRtnFrom, 0))
     RETURNING Syscode INTO NewCode;
     RETURN NewCode;
@@ -204,7 +244,8 @@ RETURNS void AS $$
     UPDATE DocDetailTbl SET Fk_AccountSyscode = $3, AmmountIN = coalesce($4, 0), AmmountOUT = coalesce($5, 0),
            SndFk_AccountSyscode = coalesce($6, 0), Comment = coalesce($7, ''), Cur1Amount = coalesce($8, 0),
            Cur2Amount = coalesce($9, 0), Cur3Amount = coalesce($10, 0), FK_VisitorSysCode = coalesce($11, 0),
-           IsVisitorAutoDoc = coalesce($12, false), Fk_AccountId = coalesce($13, 0), IsMoeinRow = coalesce($14, false),
+           IsVisitorAutoDoc = coalesce($12, false), Fk_AccountId = coalesce(nullif($13, 0), FunDefaultMoeinOfAccount($3)),
+           IsMoeinRow = coalesce($14, false),
            MoreType = coalesce($15, 0), LinkFrom = coalesce($16, 0), LinkRtnMain = coalesce($17, 0),
            LinkRtnFrom = coalesce($18, 0), IsUpdate = true
     WHERE Syscode = $1

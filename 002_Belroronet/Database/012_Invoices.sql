@@ -29,3 +29,4 @@ CREATE OR REPLACE FUNCTION STPListCar()
 RETURNS TABLE (ID integer, Title varchar) AS $$
     SELECT c.ID, c.Title FROM CarTBL c ORDER BY c.Title;
 $$ LANGUAGE sql;
+COMMENT ON FUNCTION STPListInvoiceCosts() IS 'base table: InvoiceCostTbl';

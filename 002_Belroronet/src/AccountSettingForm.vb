@@ -68,8 +68,8 @@ Public Class AccountSettingForm
     End Sub
 
     Private Sub EditUser(sender As Object, e As EventArgs)
-        Dim User = TryCast(TryCast(UsersList.SelectedItem, MyObjects.ComboItem)?.Value, UsermanagerCls.Users)
-        If User IsNot Nothing AndAlso AddUserForm.CustomShow(User) Then FillLists()
+        Dim Item = TryCast(UsersList.SelectedItem, MyObjects.ComboItem)
+        If Item IsNot Nothing AndAlso AddUserForm.CustomShow(Item.Value) Then FillLists()
     End Sub
 
     Private Sub NewGroup(sender As Object, e As EventArgs)

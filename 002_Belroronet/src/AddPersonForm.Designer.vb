@@ -772,7 +772,7 @@ Partial Class AddPersonForm
         Me.GridColumn1.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         resources.ApplyResources(Me.GridColumn1, "GridColumn1")
         Me.GridColumn1.ColumnEdit = Me.RepositoryItemGridGroup2
-        Me.GridColumn1.FieldName = "GroupName"
+        Me.GridColumn1.FieldName = "GoodGroup2Code"
         Me.GridColumn1.MinWidth = 23
         Me.GridColumn1.Name = "GridColumn1"
         '
@@ -824,7 +824,7 @@ Partial Class AddPersonForm
         Me.GridColumn3.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         resources.ApplyResources(Me.GridColumn3, "GridColumn3")
         Me.GridColumn3.ColumnEdit = Me.RepositoryItemGridGroup1
-        Me.GridColumn3.FieldName = "GroupName"
+        Me.GridColumn3.FieldName = "GoodGroup1Code"
         Me.GridColumn3.MinWidth = 23
         Me.GridColumn3.Name = "GridColumn3"
         '

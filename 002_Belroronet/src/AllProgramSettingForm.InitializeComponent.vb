@@ -80,6 +80,15 @@ Partial Class AllProgramSettingForm
         UserCashAccGridControl.ViewCollection.Add(UserCashAccGrid)
         OldDBGrid.MainView = DBGridView
         OldDBGrid.ViewCollection.Add(DBGridView)
+        ' The lookups show a row's title and give its key, which the code saves as a number.
+        For Each L As DevExpress.XtraEditors.LookUpEdit In {BanksNameCMB, PosBankCMB, Bank1InvoieCMB, Bank2InvoieCMB, CartTakhfifAccountCMB}
+            L.Properties.DisplayMember = "Title" : L.Properties.ValueMember = "AccountSysCode"
+        Next
+        For Each L As DevExpress.XtraEditors.LookUpEdit In {ProjectCMB, FirstCurrencySignCMB, SndCurrencySignCMB, ThdCurrencySignCMB}
+            L.Properties.DisplayMember = "Title" : L.Properties.ValueMember = "ID"
+        Next
+        WareHouseDefaultCMB.Properties.DisplayMember = "Title" : WareHouseDefaultCMB.Properties.ValueMember = "SysCode"
+        CostFactorCMB.Properties.DisplayMember = "Title" : CostFactorCMB.Properties.ValueMember = "SysCode"
 
         Dim Tabs() As DevExpress.XtraTab.XtraTabPage = {XtraTabPage1, XtraTabPage2, XtraTabPage3, XtraTabPage4, XtraTabPage5, XtraTabPage6, XtraTabPage7, XtraTabPage8, XtraTabPage9, XtraTabPage10}
         Dim Layouts() As LayoutControl = {LayoutControl1, FactorLayoutControl, ReceiveCheckLayoutControl, CashLayoutControl, NumbersLayoutControl, LayoutControl2, SMSLayoutControl, ScaduleLayoutControl, LayoutControl3, ProgramLayoutControl}

@@ -18,17 +18,18 @@ Public Class DocRowCls
 
     ''' <summary>
     ''' What a row is, worked out by Type from its account group, side and links. The names after
-    ''' PersonVisitor are the names some callers look rows up by.
+    ''' PersonVisitor are the names some callers look rows up by; some look up the person (0), bank
+    ''' (6) and cash (7) rows by number.
     ''' </summary>
     Public Enum DocRowTypeCst
-        Other = 0
-        Person = 1
-        Cash = 2
-        Bank = 3
-        Cost = 4
-        Transfer = 5
-        CheckIn = 6
-        CheckInOut = 7
+        Person = 0
+        Other = 1
+        Transfer = 2
+        Cost = 3
+        CheckIn = 4
+        CheckInOut = 5
+        Bank = 6
+        Cash = 7
         CheckInOutBack = 8
         CheckOut = 9
         CheckOutOut = 10
@@ -281,17 +282,27 @@ Public Class DocRowCls
                 Case AccountCls.CSTAcountCode0.Stock
                     If AccountCode = AppVar.TransferInAccount Or AccountCode = AppVar.TransferOutAccount Then Return DocRowTypeCst.Transfer
                 Case AccountCls.CSTAcountCode0.ChekIn
-                    If AmountStatus = AmountStatusEnum.AmountOut Then Return DocRowTypeCst.CheckInOut
+                    If AmountStatus = AmountStatusEnum.AmountOut Then Return If(IsPlainUnlinked, DocRowTypeCst.Other, DocRowTypeCst.CheckInOut)
                     If LinkRtnMain <> 0 Then Return DocRowTypeCst.CheckInOutBack
                     Return DocRowTypeCst.CheckIn
                 Case AccountCls.CSTAcountCode0.CheckOut
-                    If AmountStatus = AmountStatusEnum.AmountIn Then Return DocRowTypeCst.CheckOutOut
+                    If AmountStatus = AmountStatusEnum.AmountIn Then Return If(IsPlainUnlinked, DocRowTypeCst.Other, DocRowTypeCst.CheckOutOut)
                     Return DocRowTypeCst.CheckOut
                 Case AccountCls.CSTAcountCode0.GhestIn
-                    If AmountStatus = AmountStatusEnum.AmountOut Then Return DocRowTypeCst.GhestInOut
+                    If AmountStatus = AmountStatusEnum.AmountOut Then Return If(IsPlainUnlinked, DocRowTypeCst.Other, DocRowTypeCst.GhestInOut)
                     Return DocRowTypeCst.GhestIn
             End Select
             Return DocRowTypeCst.Other
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A plain row that settles no cheque or instalment (such as the rows of the voucher that sends
+    ''' a cheque to the bank): it is not a settling row.
+    ''' </summary>
+    Private ReadOnly Property IsPlainUnlinked As Boolean
+        Get
+            Return Me.GetType Is GetType(DocRowCls) AndAlso LinkFrom = 0
         End Get
     End Property
 
@@ -370,7 +381,13 @@ Public Class DocRowCls
             Case DocRowTypeCst.Bank
                 R = New BankDocRow(DetailCode)
             Case DocRowTypeCst.CheckIn
-                R = New CheckInDocRow(DetailCode)
+                ' Rows on the cheque accounts that carry no cheque (the vouchers sending cheques to
+                ' the bank and back) stay plain rows.
+                Try
+                    R = New CheckInDocRow(DetailCode)
+                Catch ex As CustomException
+                    Return Me
+                End Try
             Case DocRowTypeCst.CheckInOut
                 R = New CheckInOutDocRow(DetailCode)
             Case DocRowTypeCst.CheckInOutBack

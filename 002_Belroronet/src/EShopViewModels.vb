@@ -85,6 +85,7 @@ Public Class ImageListViewModel
     Public Property DestinationType As Integer
     Public Property DestinationTarget As String
     Public Property Position As Integer
+    Public Property IsActive As Boolean
     Public Property operation As Integer
 End Class
 
@@ -99,6 +100,8 @@ End Class
 Public Class GoodOfTempGroupViewModel
     Public Property id As Integer
     Public Property accountingId As Integer
+    Public Property title As String
+    Public Property discountRate As Decimal
     Public Property operation As Integer
 End Class
 
@@ -127,6 +130,12 @@ End Class
 
 Public Class SliderViewModel
     Public Property id As Integer
+    Public Property key As String
+    Public Property value As String
+    Public Property image As String
+    Public Property imageAlt As String
+    Public Property destination As String
+    Public Property isActive As Boolean
     Public Property operation As Integer
 End Class
 
@@ -266,7 +275,7 @@ Public Class TokenRequestViewModel
 End Class
 
 Public Class InvoiceDetailModifyViewModel
-    Public Property SerialNo As Integer
+    Public Property SerialNo As String
     Public Property ProductAccountingId As Integer
     Public Property Quantity As Decimal
     Public Property Fee As Decimal

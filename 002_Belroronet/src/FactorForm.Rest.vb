@@ -454,6 +454,8 @@ Partial Public Class FactorForm
         Try
             PublicTools.CustomizeGridApearence(MainGrid)
             Text = If(Invoice.InvoiceSerial > 0, Invoice.ToString, TypeTitle(Invoice.Type))
+            ' A new invoice starts on its own date (today unless it came with one).
+            If Invoice.InvoiceSerial = 0 Then DateBox.ShamsiDate = Invoice.InvoiceDate
             GridLayoutManagerCTRL1.GridInfoObject = PrintFactorSystem.InvoiceGim(Invoice)
             GridLayoutManagerCTRL1.RestoreDefaultLayout()
             GridSetting()

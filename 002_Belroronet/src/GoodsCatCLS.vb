@@ -59,7 +59,8 @@ Public Class GoodsCatCLS
            Set(ByVal value As Image)
                Dim ic As New System.Drawing.ImageConverter
                ' Only the byte array is kept, so the image read back is rebuilt from these bytes.
-               _imageByte = ic.ConvertTo(value, GetType(Byte()))
+               ' No image is an empty array, as the converter gives on Windows (Mono's throws).
+               _imageByte = If(value Is Nothing, New Byte() {}, ic.ConvertTo(value, GetType(Byte())))
            End Set
        End Property
        Private _ImageURL As String = ""

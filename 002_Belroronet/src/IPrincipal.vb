@@ -11,7 +11,7 @@ Public Class IPrincipal
 
     Public Sub New(UserName As String, PassWord As String)
         Dim User = UsermanagerCls.GetUser(0, UserName)
-        If User IsNot Nothing AndAlso Not User.Disable AndAlso User.PassWord = HashPassword(PassWord) Then
+        If User.UID <> 0 AndAlso Not User.Disable AndAlso User.PassWord = HashPassword(PassWord) Then
             _Identity = New GenericIdentity(User.UName, "Belroro.net")
             AppVar.AppMode = If(User.UserGroupId = UserLoginManager.EmergencyGroupID, AppMode.Emergency, AppMode.Normal)
         Else

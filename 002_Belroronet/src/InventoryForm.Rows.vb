@@ -22,7 +22,10 @@ Partial Public Class InventoryForm
         Dim F As InventoryForm = Nothing
         Try
             F = New InventoryForm
+            F.DateBox.ShamsiDate = AppVar.TodayDate
             F.Inventory = New InventoryCls(Type)
+            ' The grid's layout is restored when the form loads, so its grid info is set first.
+            F.Initialize()
             F.MdiParent = AppVar.MainMIDIForm
             F.Show()
             F.CrateNewInventory()
@@ -49,6 +52,7 @@ Partial Public Class InventoryForm
                     PublicTools.CheckPolicy(PolicyEnum.Inventory_TransferOut_Edit, False)
             End Select
             F.EditMode = True
+            F.Initialize()
             F.MdiParent = AppVar.MainMIDIForm
             F.Show()
             F.FillHeader()

@@ -71,7 +71,7 @@ Public Class LockCls
         Successfull = 3
         IsSuspend
     End Enum
-    Public Shared SoftwareLockInfo As SoftwareInfoLockViewModel
+    Public Shared SoftwareLockInfo As New SoftwareInfoLockViewModel
     Public Shared MainExpireDate As Date = #11/21/2030#
     Public Shared FreeDocNo As Integer = 3
     ''' <summary>

@@ -78,7 +78,7 @@ Partial Class PartnersFrm
         Me.ColVisitorCMB.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.ColVisitorCMB.Caption = "نام"
         Me.ColVisitorCMB.ColumnEdit = Me.PersonLookUpCMB
-        Me.ColVisitorCMB.FieldName = "Title"
+        Me.ColVisitorCMB.FieldName = "AccountSysCode"
         Me.ColVisitorCMB.MinWidth = 23
         Me.ColVisitorCMB.Name = "ColVisitorCMB"
         Me.ColVisitorCMB.Visible = True

@@ -163,7 +163,7 @@ Public Class SMSCls
         messageSendObject.MobileNumbers = {mobile}.ToList().ToArray()
         ' The welcome template comes from settings, with the resource text as fallback, and
         ' PersonName fills {0}.
-        messageSendObject.Messages = {String.Format(MySetting.SqlGetSetting("Style.WelComSMSTxt", My.Resources.MandehHesabSMSdefaultTxt), PersonName)}.ToList().ToArray()
+        messageSendObject.Messages = {String.Format(CStr(MySetting.SqlGetSetting("Style.WelComSMSTxt", My.Resources.MandehHesabSMSdefaultTxt)), PersonName)}.ToList().ToArray()
 
         Dim sendResult = New SmsIrRestful.MessageSendResponseObject
         sendResult = messageSend.Send(tokenKey, messageSendObject)

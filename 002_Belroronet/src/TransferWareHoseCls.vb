@@ -56,24 +56,24 @@ Public Class TransferWareHoseCls
             ISMovaghat = CBool(Cmd.Field("IsTemp", 0))
         End Using
         ' The receipt and issue slips that point at this transfer.
-        Using Cmd As New CustomCommand("SELECT SysCode, Type FROM InventoryTBL WHERE Fk_TransferSerial = @TransferSerial", Nothing, CommandType.Text, Nothing, False, False, 0)
+        Using Cmd As New CustomCommand("SELECT InventorySerial, Type FROM InventoryTBL WHERE Fk_TransferSerial = @TransferSerial", Nothing, CommandType.Text, Nothing, False, False, 0)
             Cmd.Parameters("TransferSerial", TransferSerial)
             For Each DR As DataRow In Cmd.Fill.Rows
-                If DR("Type") = InventoryCls.InventoryTypeCST.TransferOut Then InventoryOutSerial = DR("SysCode")
-                If DR("Type") = InventoryCls.InventoryTypeCST.TransferIn Then InventoryInSerial = DR("SysCode")
+                If DR("Type") = InventoryCls.InventoryTypeCST.TransferOut Then InventoryOutSerial = DR("InventorySerial")
+                If DR("Type") = InventoryCls.InventoryTypeCST.TransferIn Then InventoryInSerial = DR("InventorySerial")
             Next
         End Using
         GetTransferBody(Nothing)
     End Sub
 
     Private Sub GetTransferBody(CurrentCmd As CustomCommand)
-        Using Cmd As New CustomCommand("SELECT D.*, S.Name AS GoodName, S.Code, S.BarCode, S.Weight, WF.Title AS WareHouseFromName, WT.Title AS WareHouseToName, C.Title AS ColorName, Z.Title AS SizeName
+        Using Cmd As New CustomCommand("SELECT D.*, D.GoodSysCode AS GoodCode, S.Title AS GoodName, S.Code, S.BarCode, S.Weight, WF.Title AS WareHouseFromName, WT.Title AS WareHouseToName, C.Title AS ColorName, Z.Title AS SizeName
             FROM TransferWareHoseDetailTbl D
-            LEFT JOIN StockTbl S ON S.SysCode = D.GoodSysCode
-            LEFT JOIN WareHouseTbl WF ON WF.Id = D.WareHouseFrom
-            LEFT JOIN WareHouseTbl WT ON WT.Id = D.WareHouseTo
-            LEFT JOIN GoodColorTbl C ON C.Id = D.Color
-            LEFT JOIN GoodSizeTbl Z ON Z.Id = D.Size
+            LEFT JOIN StockTbl S ON S.GoodSysCode = D.GoodSysCode
+            LEFT JOIN WareHouseTbl WF ON WF.SysCode = D.WareHouseFrom
+            LEFT JOIN WareHouseTbl WT ON WT.SysCode = D.WareHouseTo
+            LEFT JOIN GoodColorTbl C ON C.SysCode = D.Color
+            LEFT JOIN GoodSizeTbl Z ON Z.SysCode = D.Size
             WHERE D.Fk_TransferSerial = @TransferSerial ORDER BY D.RowNo", Nothing, CommandType.Text, CurrentCmd, False, False, 0)
             Cmd.Parameters("TransferSerial", TransferSerial)
             TransferBody = Cmd.Fill
@@ -120,7 +120,7 @@ Public Class TransferWareHoseCls
                 If TransferSerial = 0 Then
                     Using H As New CustomCommand("INSERT INTO TransferWareHoseTbl (TransferNo, TransferDate, DateAndTime, SysDate, UserNo, Comment, IsTemp, Fk_YearId)
                         VALUES ((SELECT COALESCE(MAX(TransferNo), 0) + 1 FROM TransferWareHoseTbl WHERE Fk_YearId = @YearId), @TransferDate, @DateAndTime, GETDATE(), @UserNo, @Comment, @IsTemp, @YearId);
-                        SELECT SysCode, TransferNo FROM TransferWareHoseTbl WHERE SysCode = SCOPE_IDENTITY()", Nothing, CommandType.Text, Cmd, False, False, 0)
+                        SELECT SysCode, TransferNo FROM TransferWareHoseTbl WHERE SysCode = @@IDENTITY", Nothing, CommandType.Text, Cmd, False, False, 0)
                         H.Parameters("TransferDate", TransferDate, "DateAndTime", DateAndTime, "UserNo", AppVar.CurrentUser.UID, "Comment", Comment, "IsTemp", ISMovaghat, "YearId", AppVar.YearId)
                         If H.Read Then
                             TransferSerial = H.Field("SysCode", 0)

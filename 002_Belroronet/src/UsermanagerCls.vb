@@ -8,7 +8,7 @@ Imports PelvaVel.myTools
 ''' </summary>
 Public Class UsermanagerCls
 
-    Public Class Users
+    Public Structure Users
         Public UID As Integer
         Public UName As String
         Public PassWord As String
@@ -34,7 +34,7 @@ Public Class UsermanagerCls
                                        .SecureLevel = 3, .UserGroupId = UserLoginManager.AdminGroupID}
             End Get
         End Property
-    End Class
+    End Structure
 
     Public Class Groups
         Public GroupId As Integer
@@ -256,7 +256,7 @@ Public Class UsermanagerCls
     End Function
 
     ''' <summary>
-    ''' By UID when it is not 0, else by name. Nothing when there is no such user.
+    ''' By UID when it is not 0, else by name. A user with UID 0 when there is no such user.
     ''' </summary>
     Public Shared Function GetUser(UID As Integer, UName As String) As Users
         Using cmd As New CustomCommand("SELECT UID, UName, PassWord, SecureLevel, UserGroupId, Disable FROM Users WHERE (@UID <> 0 AND UID = @UID) OR (@UID = 0 AND UName = @UName)", Nothing, CommandType.Text)

@@ -29,9 +29,13 @@ Public Class eShopDiscountCoupenForm
 
     Private Async Sub eShopDiscountCoupenForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-            For Each c In If(Await Service.GetList(), New List(Of DiscountCoupenViewModel))
+            Dim Loaded = If(Await Service.GetList(), New List(Of DiscountCoupenViewModel))
+            ' Filled unbound: Mono's grid fails on rows added under its new-row line.
+            CoupenGrid.DataSource = Nothing
+            For Each c In Loaded
                 Coupens.Add(c)
             Next
+            CoupenGrid.DataSource = Coupens
             Changed.Clear()
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))

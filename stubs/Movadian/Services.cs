@@ -2,8 +2,8 @@
 // configured client), the tax-authority calls (server information, token, sending invoices,
 // inquiries, economic-code look-up) and the tax-id generator with its Verhoeff check digit.
 //
-// The calls go as JSON over HTTP to the base URL of the tax setting (a stand-in server on this
-// machine), each after the first two with "Authorization: Bearer <token>":
+// The calls go as JSON over HTTP to the base URL of the tax setting (the stand-in server of
+// stubs/TaxAuthority on this machine), each after the first two with "Authorization: Bearer <token>":
 //   GET  server-information                        -> {serverTime, version}
 //   POST token             {username, clientType, taxpayerId, timestamp} -> {token, expiresIn}
 //   POST invoices          [{uid, packetType, fiscalId, data: invoice}]

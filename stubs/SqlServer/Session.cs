@@ -6,6 +6,7 @@
 // How a procedure call maps (name without brackets/owner, any case; parameters by name):
 //   RETURNS TABLE / SETOF            -> its rows are the result set
 //   OUT / INOUT parameters           -> output parameters; an OUT parameter return_value -> RETURN status
+//   OUT refcursor(s) beside them     -> one result set for each cursor
 //   a single value (integer, ...)    -> the RETURN status
 //   refcursor(s)                     -> one result set for each cursor
 //   an argument of a row-type array  <- a table-valued parameter (its columns in order)
@@ -635,10 +636,24 @@ namespace SqlServer
                 }
                 else if (f.HasOut)
                 {
+                    // An OUT refcursor is a result set; the other OUT values are output parameters.
+                    bool rows = f.Args.Any(x => (x.mode == 'o' || x.mode == 'b') && x.type == "refcursor");
+                    NpgsqlTransaction own = rows && tx == null && !fmtOnly ? pg.BeginTransaction() : null;
+                    var cursors = new List<string>();
                     cmd.CommandText = "SELECT * FROM " + fn;
-                    using (var rd = cmd.ExecuteReader())
-                        if (rd.Read())
-                            for (int i = 0; i < rd.FieldCount; i++) outValues[rd.GetName(i)] = rd.GetValue(i);
+                    try
+                    {
+                        using (var rd = cmd.ExecuteReader())
+                            if (rd.Read())
+                                for (int i = 0; i < rd.FieldCount; i++)
+                                    if (rd.GetDataTypeName(i) != "refcursor") outValues[rd.GetName(i)] = rd.GetValue(i);
+                                    else if (!rd.IsDBNull(i)) cursors.Add(rd.GetString(i));
+                        foreach (var c in cursors)
+                            using (var fetch = new NpgsqlCommand("FETCH ALL FROM \"" + c.Replace("\"", "\"\"") + "\"", pg))
+                                RunCommand(fetch, w, 0xFF, null, f.BaseTable);
+                        own?.Commit();
+                    }
+                    catch { own?.Rollback(); throw; }
                     if (outValues.TryGetValue("return_value", out var rv) && !(rv is DBNull)) status = Convert.ToInt32(rv, CultureInfo.InvariantCulture);
                 }
                 else

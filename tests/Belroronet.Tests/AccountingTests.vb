@@ -12,6 +12,290 @@ Public Class AccountingTests
         CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
     End Sub
 
+    ''' <summary>
+    ''' What the program's start sets before any voucher job: its user, today, its default accounts
+    ''' (made by /firsttime where missing), their settings and the fiscal year.
+    ''' </summary>
+    Friend Shared Sub StartAccounting()
+        AppVar.CurrentUser = UsermanagerCls.Users.SystemStartUpUser
+        AppVar.SetDateVars()
+        ' The lock's date is the program's today (no key here: the demo lock's, now).
+        Dim Lock As New LockCls With {.LockDate = Date.Now}
+        DataBaseSetting.CreateAccounts()
+        AppVar.SetAccounts()
+        AppVar.GetFinancialYearInfo()
+    End Sub
+
+    Friend Shared Function NewProject() As Integer
+        Using Cmd As New CustomCommand("insert into ProjectTbl (Title) values (@Title) returning ID", Nothing, CommandType.Text)
+            Cmd.Parameters("Title", "project " & Guid.NewGuid().ToString("N"))
+            Return CInt(Cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' A voucher header of the current year (the year closing's own way of writing one).
+    ''' </summary>
+    Friend Shared Function NewDoc(ByVal ProjectId As Integer, Optional ByVal TypeId As Integer = 2, Optional ByVal OpeningMoeinCode As Integer = 0) As Integer
+        Dim Doc As New CreateDocCls(New List(Of AccountRemain), AppVar.YearId, ProjectId, "", TypeId, AppVar.YearName, "test voucher", "", OpeningMoeinCode, 0, AppVar.StartYearDate)
+        Doc.CreateDocHeader(Nothing)
+        Return Doc.docCode
+    End Function
+
+    Friend Shared Function Row(ByVal R As DocRowCls, ByVal DocCode As Integer, ByVal Amount As Decimal, Optional ByVal MoeinCode As Integer = 0) As DocRowCls
+        R.DocCode = DocCode
+        R.Amount = Amount
+        R.MoeinAccountCode = MoeinCode
+        R.Create(Nothing)
+        Return R
+    End Function
+
+    Friend Shared Function Fill(ByVal Procedure As String, ByVal ParamArray Pairs As Object()) As DataTable
+        Using Cmd As New CustomCommand(Procedure, Nothing, CommandType.StoredProcedure)
+            If Pairs.Length > 0 Then Cmd.Parameters(Pairs)
+            Return Cmd.Fill()
+        End Using
+    End Function
+
+    Friend Shared Sub DeleteDocs(ByVal ParamArray Codes As Integer())
+        For Each Code In Codes
+            Using Cmd As New CustomCommand("stpdeletedoc", Nothing, CommandType.StoredProcedure)
+                Cmd.Parameters("DocCode", Code)
+                Cmd.Execute()
+            End Using
+        Next
+    End Sub
+
+    Private Shared Function NewAccount(ByVal Code0 As AccountCls.CSTAcountCode0) As AccountCls
+        Dim Acc As New AccountCls(Code0, "acc " & Guid.NewGuid().ToString("N"), True)
+        Acc.Create()
+        Return Acc
+    End Function
+
+    Friend Shared Function Has(ByVal Table As DataTable, ByVal Column As String, ByVal Value As Integer) As Boolean
+        Return Table.Rows.Cast(Of DataRow)().Any(Function(r) Not IsDBNull(r(Column)) AndAlso CInt(r(Column)) = Value)
+    End Function
+
+    ''' <summary>
+    ''' Receiving a cheque (DocSimpleCheckinForm's rows): the cheque is kept with its voucher row and
+    ''' loads back in hand; spending it (CheckInOutDocRow) moves it to the payee and out of the
+    ''' cheques that can be spent, and deleting that row brings it back.
+    ''' </summary>
+    <Fact>
+    Public Sub ReceivedChequeIsKeptSpentAndBroughtBack()
+        StartAccounting()
+        Dim Person As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Dim Payee As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim DocIn As Integer = NewDoc(0), DocOut As Integer = NewDoc(0)
+        Try
+            Dim Chk As New CheckInDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankName = "Mellat",
+                                               .ACCNo = "A" & Serial, .Belongto = Person.AccountCode, .SayadiCode = "1234567890123456", .CheckComment = "first"}
+            Row(Chk, DocIn, 5000D)
+            Dim Loaded As New CheckInDocRow(Chk.DetailCode)
+            Assert.Equal(Serial, Loaded.SerialNo)
+            Assert.Equal("Mellat", Loaded.BankName)
+            Assert.Equal(AppVar.StartYearDate, Loaded.CheckDate)
+            Assert.Equal(Person.AccountCode, Loaded.Belongto)
+            Assert.Equal(5000D, Loaded.AmountIn)
+            Assert.Equal(CheckInDocRow.Status.Receive, Loaded.StatusID)
+            Assert.True(Has(CheckInDocRow.CheckListForOut(), "DetailCode", Chk.DetailCode))
+
+            Dim Spend As New CheckInOutDocRow(Loaded) With {.SeccondAccount = Payee.AccountCode}
+            Row(Spend, DocOut, Loaded.Amount)
+            Dim Spent As New CheckInDocRow(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.KharjCheck, Spent.StatusID)
+            Assert.Equal(Payee.AccountCode, Spent.ToAccountSysCode)
+            Assert.Equal(Spend.DetailCode, Spent.LinkedTo)
+            Assert.False(Has(CheckInDocRow.CheckListForOut(), "DetailCode", Chk.DetailCode))
+            ' A cheque already spent cannot be spent by a second row.
+            Assert.ThrowsAny(Of Exception)(Sub() Row(New CheckInOutDocRow(Loaded) With {.SeccondAccount = Payee.AccountCode}, DocOut, Loaded.Amount))
+
+            Spend.Remove(Nothing)
+            Dim Back As New CheckInDocRow(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.Receive, Back.StatusID)
+            Assert.True(Has(CheckInDocRow.CheckListForOut(), "DetailCode", Chk.DetailCode))
+        Finally
+            DeleteDocs(DocIn, DocOut)
+            Person.Delete()
+            Payee.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The simple receipt form takes a voucher of cheques and one person row, which it finds as row
+    ''' type 0; a plain row out of the cheque account settles a cheque only when it links to one
+    ''' (the bank voucher's rows do not).
+    ''' </summary>
+    <Fact>
+    Public Sub VoucherRowsAreTypedByAccountSideAndLink()
+        StartAccounting()
+        Dim Person As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Try
+            Dim PersonRow As New DocRowCls(New AccountCls(Person.AccountCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut}
+            Assert.True(DocSimpleCheckinForm.CheckDoc(New DocumentCls(New CheckInDocRow With {.Belongto = Person.AccountCode}, PersonRow)))
+            Dim CashRow As New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut}
+            Assert.False(DocSimpleCheckinForm.CheckDoc(New DocumentCls(New CheckInDocRow With {.Belongto = Person.AccountCode}, CashRow)))
+
+            Dim Plain As New DocRowCls(New AccountCls(AppVar.CheckInAccoutCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut}
+            Assert.Equal(DocRowCls.DocRowTypeCst.Other, Plain.Type)
+            Plain.LinkFrom = 1
+            Assert.Equal(DocRowCls.DocRowTypeCst.CheckInOut, Plain.Type)
+        Finally
+            Person.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closing the year (FiscalYearCls): a project's open received cheque is carried with its
+    ''' details, and its accounts' balances net to zero with the income and expense ones marked to
+    ''' close; a cheque spent by the closing date is not carried.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingCarriesOpenChequesAndBalances()
+        StartAccounting()
+        Dim Project As Integer = NewProject()
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim Doc As Integer = NewDoc(Project), DocOut As Integer = NewDoc(Project)
+        Try
+            Dim Chk As New CheckInDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankName = "Melli", .ACCNo = "B" & Serial}
+            Row(Chk, Doc, 900D, AppVar.CheckInMoeinCode)
+            Row(New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut}, Doc, 900D, AppVar.CashMoeinCode)
+            Dim Open As DataRow = FiscalYearCls.GetCheckInNotPass(AppVar.EndYearDate, Project).Select("SerialNo = " & Serial).Single()
+            Assert.Equal(900D, CDec(Open("AmmountIN")))
+            Assert.Equal("Melli", CStr(Open("BankName")))
+            Assert.Equal(AppVar.CheckInMoeinCode, CInt(Open("AccountId")))
+
+            Dim Remain As DataTable = FiscalYearCls.GetAccountRemain(AppVar.EndYearDate, AppVar.YearId, Project)
+            Assert.Equal(0D, Remain.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("Remain"))))
+            Dim Cash As DataRow = Remain.Select("AccountSysCode = " & AppVar.CashAccoutCode).Single()
+            Assert.Equal(-900D, CDec(Cash("Remain")))
+            Assert.False(CBool(Cash("IsMoeinAccountTemp")))
+
+            Row(New CheckInOutDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = AppVar.CashAccoutCode}, DocOut, 900D, AppVar.CheckInMoeinCode)
+            Assert.Empty(FiscalYearCls.GetCheckInNotPass(AppVar.EndYearDate, Project).Select("SerialNo = " & Serial))
+        Finally
+            DeleteDocs(Doc, DocOut)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Paying a cheque (DocSimpleCheckOUTForm): the issued cheque loads back with its bank and is due
+    ''' in the reminders until a row clears it (CheckOutOutDocRow).
+    ''' </summary>
+    <Fact>
+    Public Sub IssuedChequeIsDueUntilCleared()
+        StartAccounting()
+        Dim Bank As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Bank)
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim DocPay As Integer = NewDoc(0), DocClear As Integer = NewDoc(0)
+        Try
+            Dim Chk As New CheckOUTDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankCode = Bank.AccountCode, .CheckComment = "rent"}
+            Row(Chk, DocPay, 7000D)
+            Dim Loaded As New CheckOUTDocRow(Chk.DetailCode)
+            Assert.Equal(Serial, Loaded.SerialNo)
+            Assert.Equal(Bank.AccountCode, Loaded.BankCode)
+            Assert.Equal(7000D, Loaded.AmountOut)
+            Assert.True(Has(Fill("STPList_CheckOutForScadule", "today", AppVar.EndYearDate), "DetailCode", Chk.DetailCode))
+            ' Not yet due on the day before its date.
+            Assert.False(Has(Fill("STPList_CheckOutForScadule", "today", "0000/00/00"), "DetailCode", Chk.DetailCode))
+
+            Row(New CheckOutOutDocRow(Loaded) With {.SeccondAccount = Bank.AccountCode}, DocClear, Loaded.Amount)
+            Assert.False(Has(Fill("STPList_CheckOutForScadule", "today", AppVar.EndYearDate), "DetailCode", Chk.DetailCode))
+        Finally
+            DeleteDocs(DocPay, DocClear)
+            Bank.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Installments (AddGhest, DocPassGhestIn): an installment loads back, is offered for settling
+    ''' and is due; once a row settles it, it is neither.
+    ''' </summary>
+    <Fact>
+    Public Sub InstallmentIsOfferedUntilSettled()
+        StartAccounting()
+        Dim Person As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Dim DocGhest As Integer = NewDoc(0), DocPass As Integer = NewDoc(0)
+        Try
+            Dim Ghest As New GhestInDocRow With {.SerialNo = 3, .GhestDate = AppVar.StartYearDate, .Belongto = Person.AccountCode, .BenefitPer = 2.5D, .GhestComment = "third"}
+            Row(Ghest, DocGhest, 3000D)
+            Dim Loaded As New GhestInDocRow(Ghest.DetailCode)
+            Assert.Equal(3, Loaded.SerialNo)
+            Assert.Equal(AppVar.StartYearDate, Loaded.GhestDate)
+            Assert.Equal(2.5D, Loaded.BenefitPer)
+            Assert.True(Has(GhestInDocRow.GhestListForOut(), "DetailCode", Ghest.DetailCode))
+            Assert.True(Has(Fill("STPList_GhestInForScadule", "today", AppVar.EndYearDate), "DetailCode", Ghest.DetailCode))
+
+            Row(New GhestInOutDocRow(Loaded) With {.SeccondAccount = AppVar.CashAccoutCode}, DocPass, Loaded.Amount)
+            Assert.False(Has(GhestInDocRow.GhestListForOut(), "DetailCode", Ghest.DetailCode))
+            Assert.True(Has(GhestInDocRow.GhestListForOut(Ghest.DetailCode, True), "DetailCode", Ghest.DetailCode))
+            Assert.False(Has(Fill("STPList_GhestInForScadule", "today", AppVar.EndYearDate), "DetailCode", Ghest.DetailCode))
+        Finally
+            DeleteDocs(DocGhest, DocPass)
+            Person.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Locking (LockDocumentForm) and merging (CombineDocumentForm): a locked voucher is left out of
+    ''' those a merge takes; the merge moves the others' rows into the target and deletes them.
+    ''' </summary>
+    <Fact>
+    Public Sub LockedVouchersStayOutOfAMerge()
+        StartAccounting()
+        Dim Project As Integer = NewProject()
+        Dim Locked As Integer = NewDoc(Project), Target As Integer = NewDoc(Project), Merged As Integer = NewDoc(Project)
+        Try
+            For Each Code In {Locked, Target, Merged}
+                Row(New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)), Code, 100D)
+                Row(New DocRowCls(New AccountCls(AppVar.CheckInAccoutCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut}, Code, 100D)
+            Next
+            DocumentCls.SetDocLock(True, , , Locked, Locked)
+            Dim Free As DataTable = DocumentCls.DocsCountList(Locked, Merged, "", "", True)
+            Assert.Equal({Target, Merged}, Free.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("SysCode"))).ToArray())
+            Assert.Equal(3, DocumentCls.DocsCountList(Locked, Merged, "", "", False).Rows.Count)
+
+            Fill("STPCombineDocRow", "DocCode", Target, "FromDate", "", "ToDate", "", "FromCode", Locked, "ToCode", Merged)
+            Assert.Equal(4, Fill("STPGetDocDetailList", "DocCode", Target).Rows.Count)
+            Assert.Equal(2, Fill("STPGetDocDetailList", "DocCode", Locked).Rows.Count)
+            Assert.Empty(Fill("STPGetDocumentHeader", "DocumentCode", Merged).Rows)
+
+            DocumentCls.SetDocLock(False, , , Locked, Locked)
+            Assert.Equal(2, DocumentCls.DocsCountList(Locked, Merged, "", "", True).Rows.Count)
+        Finally
+            DeleteDocs(Locked, Target, Merged)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The trial balance (TrialBalanceFrm): a project's rows add up on their moein and its main
+    ''' account, opening vouchers apart from the turnover, with the balance on its side.
+    ''' </summary>
+    <Fact>
+    Public Sub TrialBalanceSumsAMoeinAndItsMainAccount()
+        StartAccounting()
+        Dim Project As Integer = NewProject()
+        Dim Opening As Integer = NewDoc(Project, 1), Doc As Integer = NewDoc(Project)
+        Try
+            Row(New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)), Opening, 1000D, AppVar.CashMoeinCode)
+            Row(New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)), Doc, 400D, AppVar.CashMoeinCode)
+            Row(New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut}, Doc, 100D, AppVar.CashMoeinCode)
+            Dim Tb As DataTable = Fill("STPTreeList_TrialBalance", "@StartDate", "", "@EndDate", "", "@ProjecID", Project, "@__YearId", AppVar.YearId)
+            Dim Moein As DataRow = Tb.Select("Type = 2 AND AccountId = " & AppVar.CashMoeinCode).Single()
+            Assert.Equal(1000D, CDec(Moein("FirsDebtor")))
+            Assert.Equal(400D, CDec(Moein("TurnoverDebtor")))
+            Assert.Equal(100D, CDec(Moein("TurnoverCreditor")))
+            Assert.Equal(1300D, CDec(Moein("BalanceDebtor")))
+            Assert.Equal(0D, CDec(Moein("BalanceCreditor")))
+            Dim Main As DataRow = Tb.Select("Type = 1 AND AccountId = " & CInt(Moein("ParentAccountRef"))).Single()
+            Assert.Equal(1300D, CDec(Main("BalanceDebtor")))
+            Assert.Single(Tb.Select("Type = 3 AND ParentAccountRef = " & AppVar.CashMoeinCode))
+        Finally
+            DeleteDocs(Opening, Doc)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CostAccountIsSavedInTheCostGroupAndLoadsBack()
         Dim Title As String = "cost " & Guid.NewGuid().ToString("N")

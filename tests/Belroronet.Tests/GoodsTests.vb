@@ -1,10 +1,451 @@
 Imports System.Reflection
 Imports Belroro.net
+Imports PelvaVel
+Imports PelvaVel.MyObjects
+Imports PelvaVel.MySqlServer
 
 ''' <summary>
 ''' Goods, stock and warehouse jobs of Belroronet.
 ''' </summary>
 Public Class GoodsTests
+
+    Public Sub New()
+        CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
+        AppVar.DefaultConnection = CustomCommand.R_DefaultConnection
+        ' The program's start-up user, as StartUpInit sets it before any job.
+        AppVar.CurrentUser = UsermanagerCls.Users.SystemStartUpUser
+        ' No key here: the demo lock, as the program runs without one.
+        AppVar.LockInfo = New LockCls
+    End Sub
+
+    Private Shared Function NewGood(ByVal Title As String) As GoodCls
+        Dim Good As New GoodCls With {.Title = Title, .FstUnit = "pc", .SalePrice1 = 1200D, .Code = "C" & Title.Substring(0, 8), .IgnorIfDuplicate = True}
+        Good.Create()
+        Return Good
+    End Function
+
+    Private Shared Sub Run(ByVal Sql As String, ByVal ParamArray Pairs As Object())
+        Using Cmd As New CustomCommand(Sql, Nothing, CommandType.Text)
+            Cmd.Parameters(Pairs)
+            Cmd.Execute()
+        End Using
+    End Sub
+
+    Private Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Pairs As Object()) As Object
+        Using Cmd As New CustomCommand(Sql, Nothing, CommandType.Text)
+            Cmd.Parameters(Pairs)
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Defining a good (AddKalaForm through GoodCls): it is created, found by its code, edited and
+    ''' deleted; a deleted good is no longer found and is queued for the visitors' server.
+    ''' </summary>
+    <Fact>
+    Public Sub GoodIsCreatedFoundEditedAndDeleted()
+        Dim Title As String = Guid.NewGuid().ToString("N")
+        Dim Good As GoodCls = NewGood(Title)
+        Dim Code As Integer = Good.SysCode
+        Assert.True(Code > 0)
+        Dim Loaded As New GoodCls(Code)
+        Assert.Equal(Title, Loaded.Title)
+        Assert.Equal(1200D, Loaded.SalePrice1)
+        Assert.Equal(Code, New GoodCls("C" & Title.Substring(0, 8), "").SysCode)
+        Assert.False(New GoodCls With {.Title = Title, .SysCode = Code}.IsGoodExist())
+        Assert.True(New GoodCls With {.Title = Title}.IsGoodExist())
+
+        Loaded.SalePrice1 = 1500D
+        Loaded.IgnorIfDuplicate = True
+        Loaded.Edit()
+        Assert.Equal(1500D, New GoodCls(Code).SalePrice1)
+
+        Loaded.Delete()
+        Assert.Throws(Of GoodCls.EXCGoodNotFound)(Function() New GoodCls(Code))
+        Assert.Equal(1, CInt(Scalar("select count(*) from StockDeletedTbl where GoodSysCode = @Code", "Code", Code)))
+    End Sub
+
+    ''' <summary>
+    ''' A warehouse transfer (TransferWareHoseCls) takes the quantity out of one warehouse and into
+    ''' the other; the transfer being edited is left out of the remain, and a good with stock lines
+    ''' cannot be deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferMovesStockBetweenWarehouses()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim ToHouse As Integer = CInt(Scalar("insert into WareHouseTbl (Title) values ('second') returning SysCode"))
+        Dim Tr As New TransferWareHoseCls
+        Try
+            Tr.TransferDate = "1403/05/01" : Tr.DateAndTime = Date.Now
+            Dim R As DataRow = Tr.TransferBody.NewRow
+            R("GoodSysCode") = Good.SysCode : R("Quantity") = 2 : R("UnitRate") = 3 : R("Unit") = "box"
+            R("WareHouseFrom") = 1 : R("WareHouseTo") = ToHouse
+            Tr.TransferBody.Rows.Add(R)
+            Tr.Save()
+            Assert.True(Tr.TransferSerial > 0)
+
+            Assert.Equal(-6.0, Good.GetRemainDetail(1, "", "", 0, 0))
+            Assert.Equal(6.0, Good.GetRemainDetail(ToHouse, "", "", 0, 0))
+            Assert.Equal(0.0, Good.GetRemainDetail(ToHouse, "", "", 0, 0, 0, Tr.TransferSerial))
+            Dim Back As New TransferWareHoseCls(Tr.TransferSerial)
+            Assert.Equal(6.0, Back.TotalItems())
+            Assert.Throws(Of CustomException)(Sub() Good.Delete())
+        Finally
+            Run("delete from TransferWareHoseTbl where SysCode = @S", "S", Tr.TransferSerial)
+            Run("delete from StockTbl where GoodSysCode = @G", "G", Good.SysCode)
+            Run("delete from WareHouseTbl where SysCode = @W", "W", ToHouse)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A warehouse count (WarehouseCountingCls) books the difference between the counted and the
+    ''' booked quantity, so the remain becomes the counted one; a final count blocks changes dated
+    ''' before it.
+    ''' </summary>
+    <Fact>
+    Public Sub WarehouseCountSetsTheRemainToTheCountedQuantity()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Count As New WarehouseCountingCls
+        Count.ShamsiDate = "1403/06/01" : Count.MiladiDate = New Date(2099, 1, 1) : Count.Comment = ""
+        Dim R As DataRow = Count.Body.NewRow
+        R("GoodSysCode") = Good.SysCode : R("RealQty") = 5 : R("RemainQty") = 0 : R("Quantity") = 5
+        R("InvQuantity") = 0 : R("RemainInvQty") = 0 : R("UnitRate") = 1 : R("Unit") = "pc" : R("WareHouse") = 1
+        R("Fee") = 100 : R("Size") = 0 : R("Color") = 0 : R("SerialNo") = "" : R("DateExpire") = "" : R("RowNo") = 1
+        Count.Body.Rows.Add(R)
+        Using Cmd As New CustomCommand("", Nothing, CommandType.StoredProcedure)
+            Cmd.BeginTrans()
+            Count.Save(Cmd)
+            Cmd.Commit()
+        End Using
+        Try
+            Assert.Equal(5.0, Good.GetRemainDetail(1, "", "", 0, 0))
+            Dim Back As New WarehouseCountingCls(Count.Id)
+            Assert.Equal(1, Back.Body.Rows.Count)
+            Assert.Equal(500D, Back.Amount)
+            Assert.True(WarehouseCountingCls.IsExistsAfterDate(New Date(2098, 12, 31)))
+        Finally
+            Run("delete from WarehouseCounting where Id = @I", "I", Count.Id)
+            Run("delete from StockTbl where GoodSysCode = @G", "G", Good.SysCode)
+        End Try
+        Assert.Equal(0.0, Good.GetRemainDetail(1, "", "", 0, 0))
+    End Sub
+
+    Private Shared Function NewSlip(ByVal Type As InventoryCls.InventoryTypeCST, ByVal Good As Integer, ByVal Quantity As Decimal) As InventoryCls
+        Dim Slip As New InventoryCls(Type) With {.InventoryDate = "1403/07/01", .InventoryMiladiDate = New Date(2024, 9, 22), .Comment = "goods test"}
+        Dim R As DataRow = Slip.InventoryBody.NewRow
+        R("GoodSysCode") = Good : R("Quantity") = Quantity : R("UnitRate") = 1 : R("Unit") = "pc" : R("WareHouse") = 1 : R("RowNo") = 1
+        Slip.InventoryBody.Rows.Add(R)
+        Return Slip
+    End Function
+
+    ''' <summary>
+    ''' A stock receipt and a stock issue (InventoryForm through InventoryCls): the receipt puts the
+    ''' quantity into the slips' remain of the warehouse, the issue takes it out, each slip reads
+    ''' back with its type and lines, and a deleted slip no longer counts.
+    ''' </summary>
+    <Fact>
+    Public Sub ReceiptAndIssueMoveTheSlipsRemain()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Receipt As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferIn, Good.SysCode, 5)
+        Dim Issue As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferOut, Good.SysCode, 2)
+        Try
+            Receipt.Save()
+            Assert.Equal(5.0, Good.GetInventoryDetailRemain("", 1, 0, 0, ""))
+            Issue.Save()
+            Assert.Equal(3.0, Good.GetInventoryDetailRemain("", 1, 0, 0, ""))
+
+            Dim Back As New InventoryCls(Issue.InventorySerial)
+            Assert.Equal(InventoryCls.InventoryTypeCST.TransferOut, Back.Type)
+            Assert.Equal("1403/07/01", Back.InventoryDate)
+            Assert.Equal(2.0, Back.TotalItems())
+
+            Back.Delete()
+            Assert.Equal(5.0, Good.GetInventoryDetailRemain("", 1, 0, 0, ""))
+        Finally
+            Run("delete from InventoryDetailTbl where GoodSysCode = @G", "G", Good.SysCode)
+            Run("delete from InventoryTBL where InventorySerial in (@R, @I)", "R", Receipt.InventorySerial, "I", Issue.InventorySerial)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An issue of more than the slips hold is refused: the line is marked, nothing of the slip is
+    ''' kept, and the slip stays new so that saving again inserts it again.
+    ''' </summary>
+    <Fact>
+    Public Sub IssueBeyondTheRemainIsRefusedAndNothingIsKept()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Try
+            Dim Issue As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferOut, Good.SysCode, 1)
+            Assert.Throws(Of CustomException)(Sub() Issue.Save())
+            Assert.Equal(0, Issue.InventorySerial)
+            Assert.NotEqual("", CStr(Issue.InventoryBody.Rows(0)("Error")))
+            Assert.Equal(0, CInt(Scalar("select count(*) from InventoryDetailTbl where GoodSysCode = @G", "G", Good.SysCode)))
+        Finally
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saving a stored slip again (an edit) replaces its lines and header rather than adding to them.
+    ''' </summary>
+    <Fact>
+    Public Sub SavingAStoredSlipAgainReplacesItsLines()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Receipt As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferIn, Good.SysCode, 5)
+        Try
+            Receipt.Save()
+            Dim Serial As Integer = Receipt.InventorySerial
+            Receipt.InventoryBody.Rows(0)("Quantity") = 7
+            Receipt.Comment = "changed"
+            Receipt.Save()
+            Assert.Equal(Serial, Receipt.InventorySerial)
+            Assert.Equal(7.0, Good.GetInventoryDetailRemain("", 1, 0, 0, ""))
+            Dim Back As New InventoryCls(Serial)
+            Assert.Equal(1, Back.InventoryBody.Rows.Count)
+            Assert.Equal("changed", Back.Comment)
+        Finally
+            Run("delete from InventoryDetailTbl where GoodSysCode = @G", "G", Good.SysCode)
+            Run("delete from InventoryTBL where InventorySerial = @R", "R", Receipt.InventorySerial)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Barcode labels from a stock slip (BarcodeFrm.CustomShowINV): one row a line of the slip, with
+    ''' the good's code and as many labels as base units, listed for the label grid.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelsOfAStockReceiptAreListedForPrinting()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Receipt As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferIn, Good.SysCode, 4)
+        Try
+            Receipt.Save()
+            Using Cmd As New CustomCommand("[STPCreateBarcodeForInventory]")
+                Cmd.Parameters("@InventorySerialNo", Receipt.InventorySerial)
+                Cmd.Execute()
+            End Using
+            Dim AU As New AutoUpdateTable
+            AU.SelectCMd = AU.MakeCommand(New GridInfosManager("Barcode").DefaultGridInfo.StpName)
+            Dim Label As DataRow = AU.FilledDT.Select("GoodCode=" & Good.SysCode).Single()
+            Assert.Equal(4, CInt(Label("Quantity")))
+            Assert.Equal(Good.Code, CStr(Label("PartNoCode")))
+        Finally
+            Run("delete from BarcodeTbl where GoodCode = @G", "G", Good.SysCode)
+            Run("delete from InventoryDetailTbl where GoodSysCode = @G", "G", Good.SysCode)
+            Run("delete from InventoryTBL where InventorySerial = @R", "R", Receipt.InventorySerial)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Goods quotas (GoodsQuotaForm): a row added to the list is saved through AutoUpdateTable into
+    ''' its table and read back by the list procedure.
+    ''' </summary>
+    <Fact>
+    Public Sub GoodsQuotaRowIsSavedFromTheList()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Try
+            Dim AU As New AutoUpdateTable
+            AU.SelectCMd = AU.MakeCommand("[STPListGoodsQuota]")
+            Dim DT As DataTable = AU.FilledDT()
+            AU.AutoUpdate = True
+            Dim R As DataRow = DT.NewRow
+            R("GoodCode") = Good.SysCode : R("WareHouseID") = 1 : R("Quantity") = 12
+            R("SartDateShamsi") = "1403/01/01" : R("EndDateShamsi") = "1403/12/29"
+            DT.Rows.Add(R)
+            AU.SetDatatable(DT)
+            AU.Save()
+            Assert.Equal("", R.RowError)
+            AU.SelectCMd = AU.MakeCommand("[STPListGoodsQuota]")
+            Dim Back As DataRow = AU.FilledDT().Select("GoodCode=" & Good.SysCode).Single()
+            Assert.Equal(12D, CDec(Back("Quantity")))
+        Finally
+            Run("delete from GoodsQuotaTBL where GoodCode = @G", "G", Good.SysCode)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The goods category tree (CategoryGoodsForm through GoodsCatCLS): a category with no picture
+    ''' is saved, one saved under another gets its new id and the next level, and is listed; a
+    ''' category with no child and no goods is deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub CategoryIsCreatedUnderItsParentAndDeleted()
+        ' As the form sets it: a category may have no picture.
+        Dim Parent As New GoodsCatCLS With {.Title = "P" & Guid.NewGuid().ToString("N"), .PID = 0, .Img = Nothing}
+        Parent.Save()
+        Assert.True(Parent.ID > 0)
+        Dim Child As New GoodsCatCLS With {.Title = "C" & Guid.NewGuid().ToString("N"), .PID = Parent.ID}
+        Child.Save()
+        Try
+            Assert.True(Child.ID > Parent.ID)
+            Assert.Equal(2, GoodsCatCLS.GetLevel(Child.ID))
+            Assert.Equal(Parent.ID, CInt(GoodsCatCLS.CategoryList.Select("ID=" & Child.ID).Single()("PID")))
+            Child.Delete()
+            Assert.Empty(GoodsCatCLS.CategoryList.Select("ID=" & Child.ID))
+        Finally
+            Run("delete from GoodsCategoryTBL where ID in (@P, @C)", "P", Parent.ID, "C", Child.ID)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The goods stock card (GoodCardForm through GoodCardService): a final warehouse count of the
+    ''' good shows in the card's count totals and in its remains per warehouse.
+    ''' </summary>
+    <Fact>
+    Public Sub StockCardShowsTheGoodsCountAndRemain()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Count As New WarehouseCountingCls
+        Count.ShamsiDate = "1403/06/02" : Count.MiladiDate = New Date(2024, 8, 23) : Count.Comment = ""
+        Dim R As DataRow = Count.Body.NewRow
+        R("GoodSysCode") = Good.SysCode : R("RealQty") = 4 : R("RemainQty") = 0 : R("Quantity") = 4
+        R("InvQuantity") = 0 : R("RemainInvQty") = 0 : R("UnitRate") = 1 : R("Unit") = "pc" : R("WareHouse") = 1
+        R("Fee") = 10 : R("Size") = 0 : R("Color") = 0 : R("SerialNo") = "" : R("DateExpire") = "" : R("RowNo") = 1
+        Count.Body.Rows.Add(R)
+        Using Cmd As New CustomCommand("", Nothing, CommandType.StoredProcedure)
+            Cmd.BeginTrans()
+            Count.Save(Cmd)
+            Cmd.Commit()
+        End Using
+        Try
+            Dim Card As New GoodCardService(Good.SysCode)
+            Assert.Equal(4.0, Card.WarehouseCountingQty)
+            Assert.Equal(4D, Card.GetInvoiceDetailRemain().Rows.Cast(Of DataRow).Sum(Function(X) CDec(X("Remain"))))
+        Finally
+            Run("delete from WarehouseCounting where Id = @I", "I", Count.Id)
+            Good.Delete()
+        End Try
+    End Sub
+
+    Private Shared Function AddListRow(ByVal Stp As String, ByVal Column As String, ByVal Value As String, ByVal ParamArray Params As SqlClient.SqlParameter()) As DataRow
+        Dim AU As New AutoUpdateTable
+        AU.SelectCMd = AU.MakeCommand("[" & Stp & "]", Params)
+        Dim DT As DataTable = AU.FilledDT
+        AU.SetDatatable(DT)
+        AU.AutoUpdate = True
+        Dim R As DataRow = DT.NewRow
+        R(Column) = Value
+        DT.Rows.Add(R)
+        AU.Save()
+        Return R
+    End Function
+
+    ''' <summary>
+    ''' Goods groups (GroupsForm.KalaGroupCustomShow): a group added by its name alone in the list is
+    ''' saved and offered to the goods form; a group a good uses cannot be deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub GoodsGroupAddedByNameIsOfferedAndKeptWhileUsed()
+        Dim Name As String = "G" & Guid.NewGuid().ToString("N")
+        Dim R As DataRow = AddListRow("STPListGoodGroup1", "GroupName", Name)
+        Assert.Equal("", R.RowError)
+        Dim Id As Integer = CInt(Scalar("select GroupId from stockGroup1Tbl where GroupName = @N", "N", Name))
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Try
+            Good.GroupId1 = Id : Good.IgnorIfDuplicate = True
+            Good.Edit()
+            Assert.Equal(Id, New GoodCls(Good.SysCode).GroupId1)
+            Assert.ThrowsAny(Of Exception)(Sub() Run("delete from stockGroup1Tbl where GroupId = @I", "I", Id))
+        Finally
+            Good.Delete()
+            Run("delete from stockGroup1Tbl where GroupId = @I", "I", Id)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Warehouses (WareHouseListForm): a warehouse added by its name in the list is saved and is
+    ''' one of the warehouses the stock forms offer.
+    ''' </summary>
+    <Fact>
+    Public Sub WarehouseAddedInTheListIsOffered()
+        Dim Name As String = "W" & Guid.NewGuid().ToString("N")
+        Dim R As DataRow = AddListRow("STPListWareHouse", "Title", Name, New SqlClient.SqlParameter("@GoodSysCode", 0))
+        Try
+            Assert.Equal("", R.RowError)
+            Assert.Single(GoodCls.WareHouseList(0, True).Select("Title='" & Name & "'"))
+        Finally
+            Run("delete from WareHouseTbl where Title = @N", "N", Name)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The visitors' tab of a good (AddKalaForm): a row with the sale percent alone is saved, and
+    ''' the invoice reads that percent for a sale and nothing for a return from sale.
+    ''' </summary>
+    <Fact>
+    Public Sub VisitorRowWithOnlyASalePercentIsSavedAndRead()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Try
+            Dim AU As New AutoUpdateTable
+            AU.SelectCMd = AU.MakeCommand("STPListGoodVisitor", New SqlClient.SqlParameter("@GoodSysCode", Good.SysCode))
+            Dim DT As DataTable = AU.FilledDT
+            AU.SetDatatable(DT)
+            AU.AutoUpdate = True
+            Dim R As DataRow = DT.NewRow
+            R("GoodSysCode") = Good.SysCode : R("Title") = 77 : R("SalePer") = 0.05D
+            DT.Rows.Add(R)
+            AU.Save()
+            Assert.Equal("", R.RowError)
+
+            Good.GetPerAndFeeVisitorRow(1, 77)
+            Assert.Equal(0.05D, CDec(Good.VisitorRowPer))
+            Good.GetPerAndFeeVisitorRow(3, 77)
+            Assert.Equal(0D, CDec(Good.VisitorRowPer))
+        Finally
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The goods list (AnbarSubItem's grid info) and its menu's check list (KallaMenus through
+    ''' GoodCls.ChangeCheck): a good put on the check list shows so in the list, with no stock.
+    ''' </summary>
+    <Fact>
+    Public Sub GoodsListShowsTheCheckMarkOfAGood()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Try
+            Good.ChangeCheck(True)
+            Dim Row As DataRow
+            Using Cmd As New CustomCommand(New GridInfosManager("GoodList", Nothing).DefaultGridInfo.StpName, Nothing, CommandType.StoredProcedure)
+                Row = Cmd.Fill.Select("GoodSysCode=" & Good.SysCode).Single()
+            End Using
+            Assert.True(CBool(Row("CheckList")))
+            Assert.Equal(0D, CDec(Row("Remain")))
+        Finally
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A temporary transfer is made final from the transfers list (TransferWareHouseContextMenu,
+    ''' SabtGhatee): it reads back final with its lines unchanged.
+    ''' </summary>
+    <Fact>
+    Public Sub TemporaryTransferIsMadeFinal()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim ToHouse As Integer = CInt(Scalar("insert into WareHouseTbl (Title) values ('other') returning SysCode"))
+        Dim Tr As New TransferWareHoseCls With {.TransferDate = "1403/05/02", .DateAndTime = New Date(2024, 7, 23), .ISMovaghat = True}
+        Try
+            Dim R As DataRow = Tr.TransferBody.NewRow
+            R("GoodSysCode") = Good.SysCode : R("Quantity") = 1 : R("UnitRate") = 1 : R("Unit") = "pc"
+            R("WareHouseFrom") = 1 : R("WareHouseTo") = ToHouse
+            Tr.TransferBody.Rows.Add(R)
+            Tr.Save()
+            Assert.True(New TransferWareHoseCls(Tr.TransferSerial).ISMovaghat)
+
+            Dim Final As New TransferWareHoseCls(Tr.TransferSerial) With {.ISMovaghat = False}
+            Final.SaveGhatee()
+            Dim Back As New TransferWareHoseCls(Tr.TransferSerial)
+            Assert.False(Back.ISMovaghat)
+            Assert.Equal(1.0, Back.TotalItems())
+        Finally
+            Run("delete from TransferWareHoseTbl where SysCode = @S", "S", Tr.TransferSerial)
+            Run("delete from WareHouseTbl where SysCode = @W", "W", ToHouse)
+            Good.Delete()
+        End Try
+    End Sub
 
     Private Shared Function DesignerMember(Owner As Object, Name As String) As Object
         Return Owner.GetType().GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Owner)

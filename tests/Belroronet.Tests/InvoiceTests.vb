@@ -10,6 +10,341 @@ Public Class InvoiceTests
 
     Public Sub New()
         CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
+        ' The invoice jobs are the Admin user's, as after a login.
+        UserLoginManager.CreateDefaultUsersAndGroups()
+        AppVar.CurrentUser = UsermanagerCls.GetUser(UserLoginManager._AdminUserId(), Nothing)
+        UserLoginManager.ReadDefaultUsersAndGroups()
+        ' The program's number format (AppVar.Culcure, which rounds the totals), leaving the
+        ' thread's own culture as it was.
+        Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+        PublicTools.SetCalture()
+        Threading.Thread.CurrentThread.CurrentCulture = Culture
+    End Sub
+
+    Private Shared Function Sql(ByVal Text As String, ByVal ParamArray Pairs As Object()) As Object
+        Using Cmd As New CustomCommand(Text, Nothing, CommandType.Text)
+            If Pairs.Length > 0 Then Cmd.Parameters(Pairs)
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function Proc(ByVal Name As String, ByVal ParamArray Pairs As Object()) As DataTable
+        Using Cmd As New CustomCommand(Name, Nothing, CommandType.StoredProcedure)
+            If Pairs.Length > 0 Then Cmd.Parameters(Pairs)
+            Return Cmd.Fill()
+        End Using
+    End Function
+
+    ''' <summary>A customer account and a good of unit "pc" sold at 1000 (at most 100000) with 9% + 1% tax.</summary>
+    Private Shared Sub NewCustomerAndGood(ByRef Account As Integer, ByRef Good As Integer)
+        Dim Tag = Guid.NewGuid().ToString("N")
+        Account = CInt(Sql("insert into CodeMNGDWNTbl (FK_AccountSysCode0, Title) values (1, @T) returning AccountSysCode", "@T", "customer " & Tag))
+        Sql("insert into PersonTbl (FK_AccountSysCode) values (@A)", "@A", Account)
+        Good = CInt(Sql("insert into StockTbl (Title, Code, FstUnit, SalePrice1, SalePrice5, MaliatArzeshAfzoodeh, Avarez) values (@T, @C, 'pc', 1000, 100000, 0.09, 0.01) returning GoodSysCode",
+                        "@T", "good " & Tag, "@C", Tag.Substring(0, 12)))
+    End Sub
+
+    ''' <summary>A new invoice of a type for the customer, with one row of the good: 3 at 1000 less 10%, in warehouse 1.</summary>
+    Private Shared Function NewInvoice(ByVal Type As InvoiceCls.InvoiveTypeCST, ByVal Account As Integer, ByVal Good As Integer) As InvoiceCls
+        Dim Inv As New InvoiceCls(Type)
+        Inv.FK_AccountSysCode = Account
+        Inv.CustomerName = "customer"
+        Inv.InvoiceDate = LocalSets.MYDate.MiladiToShamsi(Date.Today) : Inv.InvoiceMiladiDate = Date.Today
+        Inv.InvoiceNo = Inv.NewInvoiceNo()
+        Dim R As DataRow = Inv.InvoiceBody.NewRow
+        R("GoodSysCode") = Good : R("Unit") = "pc" : R("UnitRate") = 1 : R("Quantity") = 3 : R("Fee") = 1000
+        R("DiscountPercent") = 0.1 : R("DiscountPercent2") = 0 : R("DiscountFee") = 0 : R("MaliatArzeshAfzoodeh") = 0.09 : R("Avarez") = 0.01
+        R("WareHouse") = 1 : R("Size") = 0 : R("Color") = 0 : R("RowNo") = 1 : R("UserPrice") = 0 : R("Visitor") = 0 : R("Cost") = 0
+        R("VisitorFee") = 0 : R("VisitorPer") = 0 : R("WeightCar") = 0 : R("WeighCarwithBar") = 0 : R("BenefitCost") = 0
+        R("PromotionGoodSysCode") = 0 : R("BuyLastFee") = 0 : R("SerialNo") = "" : R("DateExpire") = ""
+        Inv.InvoiceBody.Rows.Add(R)
+        Return Inv
+    End Function
+
+    ''' <summary>
+    ''' Saves an invoice as a voucher's invoice row does (InvoiceDocRow): on the voucher's
+    ''' transaction, taking its serial once committed.
+    ''' </summary>
+    Private Shared Sub Save(ByVal Inv As InvoiceCls)
+        Using Cmd As New CustomCommand
+            Cmd.BeginTrans()
+            Inv.Save(Cmd)
+            Cmd.Commit()
+        End Using
+        Inv.Completed()
+    End Sub
+
+    ''' <summary>
+    ''' Viewing an invoice by its number (InvoiceViewNoBTN) and by its voucher row (InvoiceViewBTN with a
+    ''' negative code): the next number of a type follows the last one, the number finds the invoice,
+    ''' and once booked on a voucher row the row finds it too.
+    ''' </summary>
+    <Fact>
+    Public Sub InvoiceIsFoundByNumberAndByVoucherRow()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.FromSell, Account, Good)
+        Save(Inv)
+        Assert.Equal(Inv.InvoiceNo + 1, New InvoiceCls(InvoiceCls.InvoiveTypeCST.FromSell).NewInvoiceNo())
+        Dim Found = InvoiceCls.InvoiceListByInvoiceNo(Inv.InvoiceNo, InvoiceCls.InvoiveTypeCST.FromSell)
+        Assert.Contains(Found.Rows.Cast(Of DataRow), Function(r) CInt(r(0)) = Inv.InvoiceSerial)
+
+        Dim Doc = CInt(Sql("insert into DocTbl (DocDate) values (@D) returning SysCode", "@D", Inv.InvoiceDate))
+        Dim Row = CInt(Sql("insert into DocDetailTbl (Fk_docSysCode, Fk_AccountSyscode) values (@D, @A) returning Syscode", "@D", Doc, "@A", Account))
+        Inv.FK_DocsysCode = Row
+        Assert.True(Inv.UpdateDocSysCode())
+        Dim ByRow As New InvoiceCls(0, Row)
+        Assert.Equal(Inv.InvoiceSerial, ByRow.InvoiceSerial)
+        Assert.False(ByRow.Movaghat)
+        Assert.Equal(1, CInt(Sql("select Sign from InvoiceTbl where InvoiceSerialNo = @S", "@S", Inv.InvoiceSerial)))
+    End Sub
+
+    ''' <summary>
+    ''' A sale row is refused when the good is not in stock in its warehouse (error 50603), unless the
+    ''' user may ignore the stock; a posted purchase brings the stock that lets it through.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleRowNeedsStockUnlessIgnored()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Sale = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Save(Sale)
+        Dim AddRow = Sub(Ignore As Boolean)
+                         Using Cmd As New CustomCommand("STPCreateinvoicedetail", Nothing, CommandType.StoredProcedure)
+                             Cmd.Parameters("GoodSysCode", Good, "Quantity", 2, "Fee", 1000, "Unit", "pc", "UnitRate", 1, "WareHouse", 1,
+                                            "FK_InvoiceSysCode", Sale.InvoiceSerial, "RowNo", 2, "@IgnoreAvailability", Ignore, "@IgnorLowPrice", True,
+                                            "@invoiceType", InvoiceCls.InvoiveTypeCST.Sell2)
+                             Cmd.Execute()
+                         End Using
+                     End Sub
+        Dim Refused = Assert.Throws(Of SqlClient.SqlException)(Sub() AddRow(False))
+        Assert.Equal(50603, Refused.Number)
+        AddRow(True)
+
+        Dim Buy = NewInvoice(InvoiceCls.InvoiveTypeCST.Buy, Account, Good)
+        Buy.InvoiceBody.Rows(0)("Quantity") = 10
+        Buy.Amani = True
+        Save(Buy)
+        AddRow(False)
+        Assert.Equal(3, New InvoiceCls(Sale.InvoiceSerial, 0).InvoiceBody.Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Changing an order's status (InvoiceStatus form through InvoiceCls): the status, its message,
+    ''' the dates, the post code and the return reason are kept and read back.
+    ''' </summary>
+    <Fact>
+    Public Sub OrderStatusIsKept()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Save(Inv)
+        Assert.Contains(InvoiceCls.InvoiceStatus().Rows.Cast(Of DataRow), Function(r) CInt(r("ID")) = InvoiceCls.InvoiveStatus.SendOrder)
+        Inv.StatusID = InvoiceCls.InvoiveStatus.SendOrder
+        Inv.StatusPromp = "sent"
+        Inv.DeliverDate = Inv.InvoiceDate
+        Inv.PostFollowCode = "P-1"
+        Inv.EditInvoiceStatus()
+        Dim Loaded As New InvoiceCls(Inv.InvoiceSerial, 0)
+        Assert.Equal(InvoiceCls.InvoiveStatus.SendOrder, Loaded.StatusID)
+        Assert.Equal("sent", Loaded.StatusPromp)
+        Assert.Equal(Inv.InvoiceDate, Loaded.DeliverDate)
+        Assert.Equal("P-1", Loaded.PostFollowCode)
+    End Sub
+
+    ''' <summary>
+    ''' Extra cost and revenue lines of an invoice (its cost grid): every kind is offered, the amounts
+    ''' given are saved, and a revenue kind (sign -1) counts against the total.
+    ''' </summary>
+    <Fact>
+    Public Sub CostLinesAreSavedWithTheirSign()
+        Dim Cost = CInt(Sql("insert into InvoiceCostTbl (Title, Sign) values (@T, 1) returning SysCode", "@T", "freight " & Guid.NewGuid().ToString("N")))
+        Dim Revenue = CInt(Sql("insert into InvoiceCostTbl (Title, Sign) values (@T, -1) returning SysCode", "@T", "rebate " & Guid.NewGuid().ToString("N")))
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        For Each R As DataRow In Inv.InvoiceCost.Rows
+            If CInt(R("SysCode")) = Cost Then R("Amount") = 200
+            If CInt(R("SysCode")) = Revenue Then R("Amount") = 50
+        Next
+        Save(Inv)
+        Dim Loaded As New InvoiceCls(Inv.InvoiceSerial, 0)
+        Assert.Equal(150D, Loaded.CostAmount)
+        Assert.Equal(2970D + 150D, Loaded.TotalAmount)
+        Assert.Equal(2, CInt(Sql("select count(*) from InvoiceCostDetailTbl where FK_FactorSerialNo = @S", "@S", Inv.InvoiceSerial)))
+    End Sub
+
+    ''' <summary>
+    ''' A customer's price list (PricingCls): saved with its rows, read back, and its prices made the
+    ''' goods' sale prices (ViewPricing's re-pricing); then deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub PriceListIsSavedAppliedAndDeleted()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim P As New PricingCls()
+        P.AccountSysCode = Account
+        P.PricingDate = LocalSets.MYDate.MiladiToShamsi(Date.Today) : P.PricingMiladiDate = Date.Today
+        P.PricingNo = P.NewPricingNo()
+        Dim R As DataRow = P.PricingBody.NewRow
+        R("GoodSysCode") = Good : R("Fee") = 900 : R("DiscountPer") = 0 : R("LastDiscountPer") = 0 : R("TasviehDay") = 30 : R("RowNo") = 1
+        For i = 1 To 5
+            R("SalePrice" & i & "Per") = 0 : R("SalePrice" & i) = 1000 + i
+        Next
+        P.PricingBody.Rows.Add(R)
+        P.Save()
+        Dim Serial = P.PricingSerial
+        Assert.True(Serial > 0)
+        Dim Loaded As New PricingCls(Serial)
+        Assert.Equal(Account, Loaded.AccountSysCode)
+        Assert.Equal(1, Loaded.PricingBody.Rows.Count)
+        Assert.Equal(900D, CDec(Loaded.PricingBody.Rows(0)("Fee")))
+        Assert.Equal(P.PricingNo + 1, Loaded.NewPricingNo())
+
+        Using Cmd As New CustomCommand("[STPRePricingGoods]", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("ID", Serial)
+            Cmd.Execute()
+        End Using
+        Assert.Equal(1003D, New GoodCls(Good).SalePrice3)
+
+        Loaded.Delete()
+        Assert.Throws(Of MyObjects.CustomException)(Function() New PricingCls(Serial))
+    End Sub
+
+    ''' <summary>
+    ''' A distribution list (DistributionCls) takes sales out: it is saved with its invoices and read
+    ''' back, the invoice then names its list, and a sale already on a list is not offered again.
+    ''' </summary>
+    <Fact>
+    Public Sub DistributionListHoldsItsInvoices()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Save(Inv)
+        Assert.Contains(DistributionCls.ListInvoiceForDistribution().Rows.Cast(Of DataRow), Function(x) CInt(x("InvoiceSerialNo")) = Inv.InvoiceSerial)
+
+        Dim D As New DistributionCls
+        D.DistributionDate = Inv.InvoiceDate : D.DistributionMiladiDate = Date.Today
+        D.DistributionNo = D.NewDistributionNo()
+        Dim R As DataRow = D.DistributionBody.NewRow
+        R("InvoiceSerialCode") = Inv.InvoiceSerial : R("InvoiceCode") = Inv.InvoiceSerial : R("RowNo") = 1
+        D.DistributionBody.Rows.Add(R)
+        D.Save()
+        Assert.True(D.DistributionSerial > 0)
+
+        Dim Loaded As New DistributionCls(D.DistributionSerial)
+        Assert.Equal(Inv.InvoiceSerial, CInt(Loaded.DistributionBody.Rows.Cast(Of DataRow).Single()("InvoiceSerialCode")))
+        Assert.Equal(2970D, CDec(Loaded.DistributionBody.Rows(0)("TotalAmount")))
+        Assert.Equal(D.DistributionSerial, New InvoiceCls(Inv.InvoiceSerial, 0).DistributionSerial)
+        Assert.DoesNotContain(DistributionCls.ListInvoiceForDistribution().Rows.Cast(Of DataRow), Function(x) CInt(x("InvoiceSerialNo")) = Inv.InvoiceSerial)
+    End Sub
+
+    ''' <summary>
+    ''' Issuing a sale (FactorForm through InvoiceCls): the header and its row are
+    ''' stored, read back with the same totals, listed among the sales, changed and deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleIsSavedReadBackEditedAndDeleted()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        ' 3 x 1000 less 10% is 2700, and 10% tax on it makes 2970.
+        Assert.Equal(2970D, Inv.InvoiceAmount)
+        Save(Inv)
+        Dim Serial = Inv.InvoiceSerial
+        Assert.True(Serial > 0)
+
+        Dim Loaded As New InvoiceCls(Serial, 0)
+        Assert.Equal(InvoiceCls.InvoiveTypeCST.Sell2, Loaded.Type)
+        Assert.True(Loaded.Movaghat)
+        Assert.Equal(Account, Loaded.FK_AccountSysCode)
+        Assert.Equal(1, Loaded.InvoiceBody.Rows.Count)
+        Assert.Equal(2970D, Loaded.InvoiceAmount)
+        Assert.Equal(270D, Loaded.InvoiceAmountMaliat + Loaded.InvoiceAmountAvarez)
+        Dim Listed = Proc("STPListInvoiceSell").Select("InvoiceSerialNo = " & Serial)
+        Assert.Equal(2970D, CDec(Listed.Single()("TotalAmount")))
+
+        Loaded.InvoiceBody.Rows(0)("Quantity") = 4
+        Save(Loaded)
+        Assert.Equal(3960D, New InvoiceCls(Serial, 0).InvoiceAmount)
+
+        Loaded.Delete()
+        Assert.Throws(Of MyObjects.CustomException)(Function() New InvoiceCls(Serial, 0))
+    End Sub
+
+    ''' <summary>
+    ''' Editing the invoice list in place (FactorListForm's editable grid, through the procedure
+    ''' STPInvoiceHeader-SomeEdit): the payment, delivery and archive columns set on a row are saved.
+    ''' </summary>
+    <Fact>
+    Public Sub InvoiceListRowIsEditedInPlace()
+        AppVar.DefaultConnection = CustomCommand.R_DefaultConnection
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Save(Inv)
+        Dim List = Proc("STPListInvoiceSell")
+        Dim Grid As New DevExpress.XtraGrid.GridControl
+        Dim View As New DevExpress.XtraGrid.Views.Grid.GridView(Grid)
+        Grid.MainView = View
+        Grid.DataSource = List
+        Dim AU As AutoUpdateTable = Nothing
+        AutoUpdateTable.InitializeAutoUpdate(AU, View, "STPInvoiceHeader-SomeEdit", "InvoiceSerialNo", "", True, Nothing, Nothing)
+        AU.SetDatatable(List)
+        Dim Row = List.Select("InvoiceSerialNo = " & Inv.InvoiceSerial).Single()
+        Row("PaymentDate") = "1403/06/01" : Row("RecivedDate") = "1403/06/02" : Row("ArchiveName") = "box 7"
+        AU.Save()
+        Assert.Equal("", Row.RowError)
+        Dim Loaded As New InvoiceCls(Inv.InvoiceSerial, 0)
+        Assert.Equal("1403/06/01", Loaded.PaymentDate)
+        Assert.Equal("1403/06/02", Loaded.RecieveDate)
+        Assert.Equal("box 7", CStr(Sql("select ArchiveName from InvoiceTbl where InvoiceSerialNo = @S", "@S", Inv.InvoiceSerial)))
+    End Sub
+
+    ''' <summary>
+    ''' The visitors' visit schedule (VisitScaduleForm): a visitor's day added to the list is saved
+    ''' through AutoUpdateTable into its table and read back by the list procedure.
+    ''' </summary>
+    <Fact>
+    Public Sub VisitDayIsSavedFromTheList()
+        AppVar.DefaultConnection = CustomCommand.R_DefaultConnection
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim AU As New AutoUpdateTable
+        AU.SelectCMd = AU.MakeCommand("[STPListVisitScadule]")
+        Dim DT As DataTable = AU.FilledDT()
+        AU.AutoUpdate = True
+        Dim R As DataRow = DT.NewRow
+        R("Title") = Account : R("ShamsiDate") = "1403/02/03" : R("date") = LocalSets.MYDate.CCDate("1403/02/03") : R("Comment") = "" : R("Zone") = 0
+        DT.Rows.Add(R)
+        AU.SetDatatable(DT)
+        AU.Save()
+        Assert.Equal("", R.RowError)
+        AU.SelectCMd = AU.MakeCommand("[STPListVisitScadule]")
+        Dim Back As DataRow = AU.FilledDT().Select("Title=" & Account).Single()
+        Assert.Equal("1403/02/03", CStr(Back("ShamsiDate")))
+    End Sub
+
+    ''' <summary>
+    ''' The kinds of invoice costs (InvoiceCostListForm): a kind added to the list is saved through
+    ''' AutoUpdateTable and offered on every new invoice.
+    ''' </summary>
+    <Fact>
+    Public Sub CostKindIsSavedFromTheList()
+        AppVar.DefaultConnection = CustomCommand.R_DefaultConnection
+        Dim Title As String = "packing " & Guid.NewGuid().ToString("N")
+        Dim AU As New AutoUpdateTable
+        AU.SelectCMd = AU.MakeCommand("STPListInvoiceCosts")
+        Dim DT As DataTable = AU.FilledDT()
+        AU.AutoUpdate = True
+        Dim R As DataRow = DT.NewRow
+        R("Title") = Title : R("Sign") = -1 : R("CostPersent") = 0
+        DT.Rows.Add(R)
+        AU.SetDatatable(DT)
+        AU.Save()
+        Assert.Equal("", R.RowError)
+        Dim Offered = New InvoiceCls(InvoiceCls.InvoiveTypeCST.Sell2).InvoiceCost.Select("Title = '" & Title & "'")
+        Assert.Equal(-1, CInt(Offered.Single()("Sign")))
     End Sub
 
     ''' <summary>

@@ -1,10 +1,49 @@
 Imports Belroro.net
+Imports PelvaVel
+Imports PelvaVel.MyObjects
+Imports PelvaVel.MySqlServer
 
 ''' <summary>
 ''' The opening balance (OpeningBalanceFrm and its lists): the totals of the opening balance rows
 ''' by the main account each moein is under, as OpeningBalanceCls sums them.
 ''' </summary>
 Public Class OpeningBalanceTests
+
+    Public Sub New()
+        CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
+    End Sub
+
+    ''' <summary>
+    ''' An account's opening voucher (the opening balance lists and the year closing write it with
+    ''' CreateDocCls): it must balance; saved, DocumentCls finds it by project and moein with its
+    ''' rows; saved again, it replaces the first.
+    ''' </summary>
+    <Fact>
+    Public Sub OpeningVoucherOfAnAccountIsFoundAndReplaced()
+        AccountingTests.StartAccounting()
+        Dim Project As Integer = AccountingTests.NewProject()
+        Dim Accounts As New List(Of AccountRemain) From {
+            New AccountRemain With {.accountSysCode = AppVar.CashAccoutCode, .accountId = AppVar.CashMoeinCode, .remain = 800D, .lastDate = ""}}
+        Dim Doc As New CreateDocCls(Accounts, AppVar.YearId, Project, "", 1, AppVar.YearName, "opening", "row", AppVar.CashMoeinCode,
+                                    AppVar.ProfitAndLossSummaryAccountCode, AppVar.StartYearDate)
+        Assert.Throws(Of CustomException)(Sub() Doc.Save(Nothing))
+        Doc.RemainRow(Accounts, AppVar.ProfitAndLossSummaryAccountCode, AppVar.ProfitAndLossSummaryMoeinCode)
+        Doc.Save(Nothing)
+        Dim First As Integer = Doc.docCode
+        Try
+            Dim Found As New DocumentCls(Project, AppVar.CashMoeinCode, "")
+            Assert.Equal(First, Found.DocCode)
+            Assert.Equal(2, Found.DocRows.Count)
+            Assert.Equal(800D, Found.DocRows.Cast(Of DocRowCls)().Sum(Function(r) r.AmountIn))
+
+            Doc.Save(Nothing)
+            Assert.NotEqual(First, Doc.docCode)
+            Assert.Equal(Doc.docCode, New DocumentCls(Project, AppVar.CashMoeinCode, "").DocCode)
+            Assert.Empty(AccountingTests.Fill("STPGetDocumentHeader", "DocumentCode", First).Rows)
+        Finally
+            AccountingTests.DeleteDocs(First, Doc.docCode)
+        End Try
+    End Sub
 
     <Fact>
     Public Sub WealthGrowsByDebitWhileDebtsAndPartnersGrowByCredit()

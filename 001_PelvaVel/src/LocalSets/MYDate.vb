@@ -50,7 +50,12 @@ Namespace LocalSets
             Return True
         End Function
 
+        ''' <summary>
+        ''' No date (an empty text, as a new row's date is) is Nothing: callers convert through IIf,
+        ''' which converts even when it then takes the other value.
+        ''' </summary>
         Public Function ShamsiToMiladi(ByVal ShamsiDate As String) As Date
+            If ShamsiDate Is Nothing OrElse ShamsiDate.Trim = "" Then Return Nothing
             Dim Y, M, D As Integer
             If Not TryParseShamsi(ShamsiDate, Y, M, D) Then Throw New MyObjects.CustomException(String.Format(My.Resources.NotValidShamsiDate, ShamsiDate))
             Return Calendar.ToDateTime(Y, M, D, 0, 0, 0, 0)
@@ -63,6 +68,7 @@ Namespace LocalSets
         ''' <summary>The Miladi date of a Shamsi date text; a Date is returned as it is.</summary>
         Public Function CCDate(ByVal ShamsiDate As Object) As Date
             If TypeOf ShamsiDate Is Date Then Return CDate(ShamsiDate)
+            If TypeOf ShamsiDate Is DBNull Then Return Nothing
             Return ShamsiToMiladi(CStr(ShamsiDate))
         End Function
 

@@ -123,11 +123,28 @@ Namespace VisitorAndroidService
     <System.Serializable(),
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/BelroroWebservice.Model")>
     Public Class BelroroUser
+        Public Property UID As Integer
+        Public Property UName As String
+        Public Property PhoneNo As String
+        Public Property IsActive As Boolean
+        Public Property AccountSysCode As Integer
+        <System.Xml.Serialization.XmlIgnoreAttribute()>
+        Public Property AccountSysCodeSpecified As Boolean
+        Public Property BelroroUID As String
+        Public Property StartWorkingTime As String
+        Public Property EndWorkingTime As String
+        Public Property GPSTrackingMinutes As Integer
+        Public Property GPSTrackingMeters As Integer
+        Public Property AndroidToken As String
     End Class
 
     <System.Serializable(),
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/BelroroWebservice.Model")>
     Public Class ShopActivePerson
+        Public Property AccountSysCode As Integer
+        Public Property Title As String
+        Public Property TelNo As String
+        Public Property AndroidToken As String
     End Class
 
 End Namespace

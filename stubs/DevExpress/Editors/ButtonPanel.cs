@@ -111,8 +111,6 @@ namespace DevExpress.XtraEditors
             CustomHeaderButtons.Changed = BuildHeader;
             AppearanceCaption.Changed += (s, e) => AppearanceCaption.ApplyTo(this);
             Appearance.Changed += (s, e) => Appearance.ApplyTo(this);
-            Controls.Add(header);
-            header.Visible = false;
         }
 
         public BaseButtonCollection CustomHeaderButtons { get; } = new BaseButtonCollection();
@@ -152,7 +150,9 @@ namespace DevExpress.XtraEditors
                 c.Click += (s, e) => CustomButtonClick?.Invoke(this, new DevExpress.XtraBars.Docking2010.BaseButtonEventArgs(button));
                 header.Controls.Add(c);
             }
+            // The header is a child only while it has buttons: code reads the group's own controls by index.
             header.Visible = header.Controls.Count > 0;
+            if (header.Visible) Controls.Add(header); else Controls.Remove(header);
             PlaceHeader();
         }
 

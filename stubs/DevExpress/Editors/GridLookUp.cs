@@ -53,7 +53,8 @@ namespace DevExpress.XtraEditors.Repository
             get => popupView ?? (popupView = new GridView());
             set { popupView = value; if (grid != null && value != null) grid.MainView = value; else if (value != null && DataSource != null) EnsureGrid(); }
         }
-        public GridView View => PopupView as GridView;
+        /// <summary>The drop-down's view, on its grid (made now, so that code may reach View.GridControl before the drop-down opens).</summary>
+        public GridView View { get { EnsureGrid(); return PopupView as GridView; } }
         public bool ShowFooter { get; set; }
         public string SearchMode { get; set; }
 

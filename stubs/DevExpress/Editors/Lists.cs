@@ -43,6 +43,8 @@ namespace DevExpress.XtraEditors
         public object StyleController { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public int ItemCount => base.Items.Count;
+        /// <summary>Kept for the designers; the check boxes follow clicks whatever it is.</summary>
+        public new SelectionMode SelectionMode { get; set; } = SelectionMode.One;
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
 
         protected override void OnItemCheck(ItemCheckEventArgs ice)

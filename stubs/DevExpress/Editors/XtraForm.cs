@@ -18,6 +18,21 @@ namespace DevExpress.XtraEditors
         }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
+
+        bool loaded, creating, loadPending;
+        /// <summary>Load is raised once: Mono raises it again when a Load handler sets a property that
+        /// recreates the window (ShowInTaskbar, FormBorderStyle). Mono raises it while the window is still
+        /// being made; a window recreated from there is left behind, live, and feeds the closed form mouse
+        /// messages, so Load waits until the window is made.</summary>
+        protected override void OnLoad(EventArgs e) { if (loaded) return; if (creating) { loadPending = true; return; } loaded = true; base.OnLoad(e); }
+        protected override void CreateHandle()
+        {
+            creating = true;
+            try { base.CreateHandle(); } finally { creating = false; }
+            if (!loadPending) return;
+            loadPending = false;
+            try { OnLoad(EventArgs.Empty); } catch (Exception ex) { Application.OnThreadException(ex); }
+        }
     }
 
     /// <summary>A user control; Appearance sets its font and colours.</summary>

@@ -1191,7 +1191,8 @@ namespace DevExpress.XtraGrid.Views.Base
         internal virtual void ReadViewOptions(XmlElement e) { }
 
         /// <summary>Restores the columns of a saved layout: those it names come back with their
-        /// settings (added when missing); the view's other columns are hidden.</summary>
+        /// settings (added when missing); the view's other columns are hidden. A layout that names no
+        /// columns leaves them as they are.</summary>
         void ReadLayout(XmlElement root)
         {
             if (root == null || root.Name != "GridLayout") throw new InvalidDataException("Not a grid layout.");
@@ -1226,7 +1227,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     foreach (XmlElement s in e.GetElementsByTagName("Summary"))
                         c.Summary.Add(new GridColumnSummaryItem(Enm(s, "Type", SummaryItemType.None), s.GetAttribute("FieldName"), s.GetAttribute("DisplayFormat")));
                 }
-                foreach (var c in Columns.ToList()) if (!seen.Contains(c)) c.Visible = false;
+                if (seen.Count > 0) foreach (var c in Columns.ToList()) if (!seen.Contains(c)) c.Visible = false;
             }
             finally
             {

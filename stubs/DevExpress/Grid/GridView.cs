@@ -77,6 +77,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             g.AllowUserToResizeRows = OptionsCustomization.AllowRowSizing;
             var mode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
             if (g.AutoSizeColumnsMode != mode) g.AutoSizeColumnsMode = mode;
+            var rowMode = OptionsView.RowAutoHeight ? DataGridViewAutoSizeRowsMode.AllCells : DataGridViewAutoSizeRowsMode.None;
+            if (g.AutoSizeRowsMode != rowMode) g.AutoSizeRowsMode = rowMode;
             g.ScrollBars = VertScrollVisibility == ScrollVisibility.Never ? ScrollBars.Horizontal : ScrollBars.Both;
 
             var rows = new DataGridViewCellStyle();
@@ -93,7 +95,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             var head = new DataGridViewCellStyle(g.ColumnHeadersDefaultCellStyle);
             ColumnView.ApplyAppearance(Appearance.HeaderPanel, head);
             g.ColumnHeadersDefaultCellStyle = head;
-            if (Appearance.Empty.Options.UseBackColor) g.BackgroundColor = Appearance.Empty.BackColor;
+            if (Appearance.Empty.Options.UseBackColor && !Appearance.Empty.BackColor.IsEmpty) g.BackgroundColor = Appearance.Empty.BackColor;
             control?.UpdateFooter();
             control?.UpdateFilterRow();
         }

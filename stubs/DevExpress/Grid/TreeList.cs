@@ -372,7 +372,8 @@ namespace DevExpress.XtraTreeList
                 foreach (var n in Nodes) AddShown(n);
                 grid.RowCount = 0;
                 grid.RowTemplate = new DataGridViewRow();
-                grid.RowCount = shown.Count;
+                // A DataGridView takes no rows before it has a column.
+                grid.RowCount = grid.Columns.Count > 0 ? shown.Count : 0;
                 int fi = focused == null ? -1 : shown.IndexOf(focused);
                 if (fi < 0 && shown.Count > 0) fi = 0;
                 int col = FirstColumn();

@@ -96,7 +96,7 @@ namespace DevExpress.XtraGrid.Views.Grid
     public class GridOptionsView : ColumnViewOptionsView
     {
         bool showGroupPanel = true, showFooter, showIndicator = true, showColumnHeaders = true, showAutoFilterRow;
-        bool columnAutoWidth = true, evenRow, oddRow;
+        bool columnAutoWidth = true, evenRow, oddRow, rowAutoHeight;
         NewItemRowPosition newItemRowPosition;
         public bool ShowGroupPanel { get => showGroupPanel; set => Set(ref showGroupPanel, value); }
         public NewItemRowPosition NewItemRowPosition { get => newItemRowPosition; set => Set(ref newItemRowPosition, value); }
@@ -106,6 +106,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         public bool AllowCellMerge { get; set; }
         public bool ShowIndicator { get => showIndicator; set => Set(ref showIndicator, value); }
         public bool ColumnAutoWidth { get => columnAutoWidth; set => Set(ref columnAutoWidth, value); }
+        public bool RowAutoHeight { get => rowAutoHeight; set => Set(ref rowAutoHeight, value); }
         public bool EnableAppearanceEvenRow { get => evenRow; set => Set(ref evenRow, value); }
         public bool EnableAppearanceOddRow { get => oddRow; set => Set(ref oddRow, value); }
         public bool ShowColumnHeaders { get => showColumnHeaders; set => Set(ref showColumnHeaders, value); }

@@ -1,0 +1,313 @@
+Imports Belroro.net
+Imports PelvaVel
+Imports PelvaVel.MySqlServer
+
+''' <summary>
+''' Persons and the master data around them: persons, contacts, banks, partners, account groups
+''' and the lists edited in place.
+''' </summary>
+Public Class PersonsTests
+
+    Public Sub New()
+        CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
+        AppVar.DefaultConnection = CustomCommand.R_DefaultConnection
+        ' The program's start-up user, as StartUpInit sets it before any job.
+        AppVar.CurrentUser = UsermanagerCls.Users.SystemStartUpUser
+    End Sub
+
+    Private Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Pairs As Object()) As Object
+        Using Cmd As New CustomCommand(Sql, Nothing, CommandType.Text)
+            Cmd.Parameters(Pairs)
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function NewContact(ByVal Name As String, ByVal Mobile As String) As ContactCLS
+        Dim C As New ContactCLS(0, False) With {.Name = Name, .Address = "Street 1", .Company = "Co", .Ostan = 8, .City = 8}
+        C.NoItems = {New TelNosCLS With {.Item = Mobile, .KindCode = TelTypeCLS.TelTypeEnum.Mobile, .Title = "m"},
+                     New TelNosCLS With {.Item = "021-1", .KindCode = TelTypeCLS.TelTypeEnum.Tel, .Title = "t"}}
+        Return C
+    End Function
+
+    ''' <summary>
+    ''' Defining a person (AddPersonForm through PersonAccount): the account and its person record
+    ''' with its contact are saved together, load back by account or by the user's code, edit, and
+    ''' the person leaves with its account.
+    ''' </summary>
+    <Fact>
+    Public Sub PersonIsCreatedLoadedEditedAndDeleted()
+        Dim Title As String = "P" & Guid.NewGuid().ToString("N")
+        Dim UserCode As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim P As New PersonAccount With {.Title = Title, .Code = UserCode, .PersonKind = 5, .Credit = 500D, .ShopName = "Shop",
+                                         .VisitorColor = Drawing.Color.Red}
+        P.ContactInfo = NewContact(Title, "0912" & UserCode.ToString)
+        P.Create()
+        Dim Code As Integer = P.AccountCode
+        Assert.True(Code > 0)
+        Assert.True(P.ContactId > 0)
+
+        Dim Loaded As New PersonAccount(Code)
+        Assert.Equal(Title, Loaded.Title)
+        Assert.Equal(UserCode, Loaded.Code)
+        Assert.Equal(5, Loaded.PersonKind)
+        Assert.Equal(500D, Loaded.Credit)
+        Assert.Equal(Drawing.Color.Red.ToArgb, Loaded.VisitorColor.ToArgb)
+        Assert.Equal("Street 1", Loaded.ContactInfo.Address)
+        Assert.Equal(2, Loaded.ContactInfo.NoItems.Length)
+        Assert.Equal(Code, New PersonAccount(0, UserCode).AccountCode)
+        ' The mobile the welcome and club messages go to (AddPersonForm.SendSMS).
+        Using Cmd As New CustomCommand("STPGetMobileByAccCode")
+            Cmd.Parameters("@AccountSysCode", Code)
+            Cmd.Parameter("@No", "", 50, ParameterDirection.InputOutput)
+            Cmd.Execute()
+            Assert.Equal("0912" & UserCode.ToString, CStr(Cmd.Parameter("@No")))
+        End Using
+
+        Loaded.ShopName = "Other"
+        Loaded.Comment = "edited"
+        Loaded.Edit()
+        Dim Edited As New PersonAccount(Code)
+        Assert.Equal("Other", Edited.ShopName)
+        Assert.Equal("edited", Edited.Comment)
+
+        ' With no contact left on the person, deleting it asks nothing.
+        Dim Contact As ContactCLS = Edited.ContactInfo
+        Edited.ContactId = 0
+        Edited.Delete()
+        Assert.Throws(Of EXCPersonNotFound)(Function() New PersonAccount(Code))
+        Contact.RemoveContact()
+    End Sub
+
+    ''' <summary>
+    ''' The person pickers (PersonAccount.AccountsList) list every person with the persons policy,
+    ''' only the customers with the customers policy alone, and none without either.
+    ''' </summary>
+    <Fact>
+    Public Sub PersonListFollowsThePolicies()
+        Dim Customer As New PersonAccount With {.Title = "C" & Guid.NewGuid().ToString("N"), .PersonKind = 5}
+        Customer.Create()
+        Dim Supplier As New PersonAccount With {.Title = "S" & Guid.NewGuid().ToString("N"), .PersonKind = 3}
+        Supplier.Create()
+        Try
+            Dim ListOf = Function(Person As Boolean, Cust As Boolean) As DataTable
+                             Using Cmd As New CustomCommand("STPListAccountForInvoice")
+                                 Cmd.Parameters("SecurityLevel", 3, "Person", Person, "customer", Cust)
+                                 Return Cmd.Fill
+                             End Using
+                         End Function
+            Dim Has = Function(T As DataTable, Code As Integer) T.Select("AccountSysCode=" & Code).Length = 1
+            Dim All As DataTable = ListOf(True, False)
+            Assert.True(Has(All, Customer.AccountCode) And Has(All, Supplier.AccountCode))
+            Dim Customers As DataTable = ListOf(False, True)
+            Assert.True(Has(Customers, Customer.AccountCode))
+            Assert.False(Has(Customers, Supplier.AccountCode))
+            Assert.Equal(0, ListOf(False, False).Rows.Count)
+        Finally
+            Customer.Delete()
+            Supplier.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A discount card number (AddPersonForm, DiscountCardForm) may belong to one person only.
+    ''' </summary>
+    <Fact>
+    Public Sub DiscountCardNumberBelongsToOnePerson()
+        Dim CardNo As String = "6037" & (Date.Now.Ticks Mod 1000000000000L).ToString("000000000000")
+        Dim Holder As New PersonAccount With {.Title = "H" & Guid.NewGuid().ToString("N"), .PersonKind = 4, .CardNo = CardNo}
+        Holder.Create()
+        Try
+            Dim Exists = Function(AccountCode As Integer) As Boolean
+                             Dim comm As New CustomCommand("STPIsCardTakhfifNoExist", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+                             comm.Parameters("CardNo", CardNo, "AccountCode", AccountCode)
+                             comm.Parameter("Resault", 0, ParameterDirection.ReturnValue)
+                             comm.Execute(False)
+                             Dim R As Boolean = (comm.Parameter("Resault") = 1)
+                             comm.Dispose()
+                             Return R
+                         End Function
+            Assert.True(Exists(0))
+            Assert.False(Exists(Holder.AccountCode))
+        Finally
+            Holder.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The phone book (TelBook, AddContactForm): a contact is saved with its numbers and picture,
+    ''' an edit replaces its numbers, another user's private contact is not found, and a removed
+    ''' contact is gone.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactIsSavedEditedAndRemoved()
+        Dim Name As String = "T" & Guid.NewGuid().ToString("N")
+        Dim C As ContactCLS = NewContact(Name, "09120000001")
+        C.Image = New Byte() {1, 2, 3}
+        C.AddContact()
+        Dim Id As Integer = C.ContactID
+        Assert.True(Id > 0)
+        Assert.True(TelBook.ContactsList().Select("ID=" & Id).Length = 1)
+
+        Dim Loaded As New ContactCLS(Id, True)
+        Assert.Equal(Name, Loaded.Name)
+        Assert.Equal("تهران", Loaded.OstanName)
+        Assert.Equal(2, Loaded.NoItems.Length)
+        Using Cmd As New CustomCommand("STPGetContactImage")
+            Cmd.Parameters("ContactID", Id)
+            Assert.Equal(New Byte() {1, 2, 3}, CType(Cmd.ExecuteScalar(), Byte()))
+        End Using
+
+        Loaded.NoItems = {New TelNosCLS With {.Item = "09129999999", .KindCode = TelTypeCLS.TelTypeEnum.Mobile, .Title = ""}}
+        Loaded.EditContact()
+        Assert.Equal("09129999999", New ContactCLS(Id, True).NoItems.Single().Item)
+
+        Loaded.OwnerUserID = 99999
+        Loaded.EditContact()
+        Assert.Throws(Of ContactCLS.EXPContactNotFoundException)(Sub() Call New ContactCLS(Id, True).LoadContact())
+
+        Loaded.RemoveContact()
+        Assert.Equal(0, CInt(Scalar("select count(*) from TelBook where ID = @Id", "Id", Id)))
+    End Sub
+
+    ''' <summary>
+    ''' Defining a bank (AddBankForm through BankAccount): the account and its bank record load
+    ''' back and edit.
+    ''' </summary>
+    <Fact>
+    Public Sub BankIsCreatedLoadedAndEdited()
+        Dim B As New BankAccount With {.Title = "B" & Guid.NewGuid().ToString("N"), .AccountNo = "123-4", .Iban = "IR01"}
+        B.Create()
+        Dim Code As Integer = B.AccountCode
+        Try
+            Dim Loaded As New BankAccount(Code)
+            Assert.Equal("123-4", Loaded.AccountNo)
+            Assert.Equal("IR01", Loaded.Iban)
+            Assert.True(BankAccount.BankNameList().Select("AccountSysCode=" & Code).Length = 1)
+            Loaded.TerminalNo = "T9"
+            Loaded.Edit()
+            Assert.Equal("T9", New BankAccount(Code).TerminalNo)
+        Finally
+            B.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A person's credit (PersonCreditForm, FactorForm): its received cheques count until cleared
+    ''' and its installments until paid.
+    ''' </summary>
+    <Fact>
+    Public Sub PersonCheckAndInstallmentRemainsCountUnsettledOnly()
+        Dim P As New PersonAccount With {.Title = "R" & Guid.NewGuid().ToString("N")}
+        P.Create()
+        Try
+            Dim Doc As Integer = CInt(Scalar("insert into DocTbl (DocDate) values ('1403/01/01') returning SysCode"))
+            Dim Row = Function(Amount As Decimal) CInt(Scalar("insert into DocDetailTbl (Fk_docSysCode, Fk_AccountSyscode, AmmountIN) values (@Doc, @Acc, @Amount) returning Syscode",
+                                                              "Doc", Doc, "Acc", P.AccountCode, "Amount", Amount))
+            Scalar("insert into CheckInTBL (FK_DocSysCode, CheckDate, Belongto, StatusID) values (@R, '1403/02/01', @Acc, 1)", "R", Row(100D), "Acc", P.AccountCode)
+            Scalar("insert into CheckInTBL (FK_DocSysCode, CheckDate, Belongto, StatusID, PassDate) values (@R, '1403/02/01', @Acc, 4, '1403/02/01')", "R", Row(40D), "Acc", P.AccountCode)
+            Scalar("insert into GhestInTBL (FK_DocSysCode, Date, Belongto) values (@R, '1403/03/01', @Acc)", "R", Row(30D), "Acc", P.AccountCode)
+            Scalar("insert into GhestInTBL (FK_DocSysCode, Date, Belongto, PassDate) values (@R, '1403/03/01', @Acc, '1403/03/01')", "R", Row(7D), "Acc", P.AccountCode)
+            Assert.Equal(100D, P.CheckRemain())
+            Assert.Equal(30D, P.GhestRemain())
+            Scalar("delete from DocTbl where SysCode = @Doc", "Doc", Doc)
+            Assert.Equal(0D, P.CheckRemain())
+        Finally
+            P.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists edited in place (ZoneForm, the person groups, PartnersFrm) save through the program's
+    ''' AutoUpdateTable into their tables; the partners list reads back with its shares.
+    ''' </summary>
+    <Fact>
+    Public Sub ListsEditedInPlaceAreSaved()
+        Dim ZoneName As String = "Z" & Guid.NewGuid().ToString("N")
+        Dim AU As New AutoUpdateTable
+        AU.SelectCMd = AU.MakeCommand("[STPListZone]")
+        Dim DT As DataTable = AU.FilledDT
+        AU.SetDatatable(DT)
+        AU.AutoUpdate = True
+        DT.Rows.Add(DT.NewRow())
+        DT.Rows(DT.Rows.Count - 1)("Zone") = ZoneName
+        AU.Save()
+        Assert.False(DT.HasErrors)
+        Assert.True(CType(ContactCLS.ZoneList(), DataTable).Select("Zone='" & ZoneName & "'").Length = 1)
+        Scalar("delete from ZoneTBL where Zone = @Z", "Z", ZoneName)
+
+        Dim P As New PersonAccount With {.Title = "Partner" & Guid.NewGuid().ToString("N")}
+        P.Create()
+        Try
+            Dim PA As New AutoUpdateTable
+            PA.SelectCMd = PA.MakeCommand("[STPListPartners]")
+            Dim PT As DataTable = PA.FilledDT
+            PA.SetDatatable(PT)
+            PA.AutoUpdate = True
+            Dim R As DataRow = PT.NewRow()
+            R("AccountSysCode") = P.AccountCode : R("StockPer") = 0.25D
+            PT.Rows.Add(R)
+            PA.Save()
+            Assert.False(PT.HasErrors)
+            Dim Partner As DataRow = PartnersCls.PartnersList().Select("AccountSysCode=" & P.AccountCode).Single()
+            Assert.Equal(0.25D, CDec(Partner("StockPer")))
+            Assert.Equal(P.Title, CStr(Partner("Title")))
+            Assert.Equal(0D, CDec(Partner("Amount")))
+        Finally
+            Scalar("delete from PartnersTBL where AccountSysCode = @A", "A", P.AccountCode)
+            P.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A person's activities (AddPersonForm): every activity is listed with the person's choice,
+    ''' and the form's update procedure stores a choice and changes it.
+    ''' </summary>
+    <Fact>
+    Public Sub PersonActivityChoiceIsStored()
+        Dim P As New PersonAccount With {.Title = "A" & Guid.NewGuid().ToString("N")}
+        P.Create()
+        Dim Activity As Integer = CInt(Scalar("insert into PersonActivityTbl (Title) values (@T) returning ID", "T", "act" & P.AccountCode))
+        Try
+            Dim Choice = Function() As DataRow
+                             Using Cmd As New CustomCommand("STPListPerson_Activity")
+                                 Cmd.Parameters("FK_AccountsysCode", P.AccountCode)
+                                 Return Cmd.Fill.Select("ID=" & Activity).Single()
+                             End Using
+                         End Function
+            Assert.False(CBool(Choice()("ISActive")))
+            For Each Active As Boolean In {True, False}
+                Using Cmd As New CustomCommand("STPEditPerson_Activity")
+                    Cmd.Parameters("ActivityID", Activity, "Fk_AccountSysCode", P.AccountCode, "ISActive", Active, "ActivityPer", 12.5F)
+                    Cmd.Execute()
+                End Using
+                Assert.Equal(Active, CBool(Choice()("ISActive")))
+            Next
+            Assert.Equal(12.5F, CSng(Choice()("ActivityPer")))
+        Finally
+            P.Delete()
+            Scalar("delete from PersonActivityTbl where ID = @A", "A", Activity)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Account groups (AccountsFrm, AccountUpCls): a new group loads back, and a group that holds
+    ''' accounts cannot be deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountGroupWithAccountsIsNotDeleted()
+        Dim Code0 As Integer = CInt(Scalar("select greatest(100, max(AccountSysCode0)) + 1 + floor(random() * 100000)::integer from CodeMNGUPTbl"))
+        Using Cmd As New CustomCommand("STPCreateUpAccount")
+            Cmd.Parameters("AccountCode", Code0, "Kind", 2, "Title", "G" & Code0)
+            Cmd.Execute()
+        End Using
+        Dim G As New AccountUpCls(Code0)
+        Assert.Equal("G" & Code0, G.Title)
+        Assert.Equal(AccountUpCls.AccountKind.Movaghat, G.Kind)
+        Dim Acc As New AccountCls(CType(Code0, AccountCls.CSTAcountCode0), "in group")
+        Acc.Create()
+        Assert.Throws(Of MyObjects.CustomException)(Sub() G.Delete())
+        Acc.Delete()
+        G.Delete()
+        Assert.Throws(Of AccountCls.EXPAccountNotFoundException)(Function() New AccountUpCls(Code0))
+    End Sub
+End Class

@@ -1,0 +1,301 @@
+Imports Belroro.net
+Imports PelvaVel
+Imports PelvaVel.MySqlServer
+
+''' <summary>
+''' The manager's charts, the stored dashboards, the reminders between users and the parameters of
+''' the data-driven reports (Belroronet) against the SQL Server stand-in, on the default connection
+''' that LocalSetting.inf of the test folder names.
+''' </summary>
+Public Class ReportsTests
+
+    Public Sub New()
+        CustomCommand.R_DefaultConnection = BelroroSqlSetting.GetDefaultConnection(False)
+        ' The jobs are the Admin user's, as after a login.
+        UserLoginManager.CreateDefaultUsersAndGroups()
+        AppVar.CurrentUser = UsermanagerCls.GetUser(UserLoginManager._AdminUserId(), Nothing)
+        UserLoginManager.ReadDefaultUsersAndGroups()
+        AppVar.DateType = "shamsi"
+        If AppVar.TodayDate Is Nothing Then AppVar.TodayDate = "1405/09/23"
+    End Sub
+
+    Private Shared Function Sql(ByVal Text As String, ByVal ParamArray Pairs As Object()) As Object
+        Using Cmd As New CustomCommand(Text, Nothing, CommandType.Text)
+            If Pairs.Length > 0 Then Cmd.Parameters(Pairs)
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>A new account of a group (3 cost, 1 person, ...).</summary>
+    Private Shared Function NewAccount(ByVal Code0 As Integer, ByVal Title As String) As Integer
+        Return CInt(Sql("insert into CodeMNGDWNTbl (FK_AccountSysCode0, Title) values (@G, @T) returning AccountSysCode",
+                        "@G", Code0, "@T", Title & " " & Guid.NewGuid().ToString("N")))
+    End Function
+
+    ''' <summary>A document of a date with one row of an amount on an account.</summary>
+    Private Shared Function NewDoc(ByVal DocDate As String, ByVal Account As Integer, ByVal AmountIn As Decimal) As Integer
+        Dim Doc = CInt(Sql("insert into DocTbl (DocDate, DocMiladiDate) values (@D, FunShamsiToMiladi(@D)) returning SysCode", "@D", DocDate))
+        Sql("insert into DocDetailTbl (Fk_docSysCode, Fk_AccountSyscode, AmmountIN) values (@H, @A, @M)", "@H", Doc, "@A", Account, "@M", AmountIn)
+        Return Doc
+    End Function
+
+    ''' <summary>An issued invoice of a type and date: one row of Quantity of a good at Fee.</summary>
+    Private Shared Sub NewInvoice(ByVal Type As Integer, ByVal InvoiceDate As String, ByVal Account As Integer, ByVal Good As Integer,
+                                  ByVal Quantity As Decimal, ByVal Fee As Decimal)
+        Dim Doc = CInt(Sql("insert into DocTbl (DocDate) values (@D) returning SysCode", "@D", InvoiceDate))
+        Dim Inv = CInt(Sql("insert into InvoiceTbl (Type, InvoiceDate, InvoiceMiladiDate, FK_AccountSysCode, CustomerName, FK_DocsysCode) " &
+                           "values (@T, @D, FunShamsiToMiladi(@D), @A, 'customer', @H) returning InvoiceSerialNo",
+                           "@T", Type, "@D", InvoiceDate, "@A", Account, "@H", Doc))
+        Sql("insert into invoiceDetailTbl (FK_InvoiceSysCode, GoodSysCode, Quantity, Fee, UnitRate) values (@I, @G, @Q, @F, 1)",
+            "@I", Inv, "@G", Good, "@Q", Quantity, "@F", Fee)
+    End Sub
+
+    ''' <summary>A Get method of ChartsProvider, a class of the program's own assembly only.</summary>
+    Private Shared Function Chart(ByVal Name As String, ByVal ParamArray Args As Object()) As DataTable
+        Dim T As Type = GetType(MainForm).Assembly.GetType("Belroro.net.ChartsProvider")
+        Return CType(T.GetMethod(Name, Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, Args), DataTable)
+    End Function
+
+    Private Shared Function MonthAmount(ByVal Table As DataTable, ByVal Month As Integer, ByVal Column As String) As Decimal
+        Return CDec(Table.Select("Month = " & Month)(0)(Column))
+    End Function
+
+    ''' <summary>
+    ''' The cost chart (CostChart through ChartsProvider): the year of a cost document is offered,
+    ''' and its month's bar grows by the document's cost.
+    ''' </summary>
+    <Fact>
+    Public Sub CostChartShowsTheMonthlyCostsOfADocumentYear()
+        Dim Before = Chart("GetMonthlyCost", "1391")
+        Dim Cost = NewAccount(3, "cost")
+        NewDoc("1391/05/10", Cost, 1234)
+        Assert.Contains("1391", Chart("GetYears").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Years"))))
+        Dim After = Chart("GetMonthlyCost", "1391")
+        Assert.Equal(12, After.Rows.Count)
+        Assert.Equal(1234D, MonthAmount(After, 5, "Amount") - MonthAmount(Before, 5, "Amount"))
+        Assert.Equal(MonthAmount(Before, 6, "Amount"), MonthAmount(After, 6, "Amount"))
+        Assert.Contains(Cost, Chart("GetTotalCost").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("AccountSysCode"))))
+    End Sub
+
+    ''' <summary>
+    ''' The goods' benefit charts (GoodsChart): two purchases at 100 and 200, then a sale of 3 at
+    ''' 300. First in first out costs 100+100+200, the average 3 x 150; the group shows what it sold.
+    ''' </summary>
+    <Fact>
+    Public Sub GoodsBenefitChartCostsTheSaleByFifoOrByTheAverage()
+        Dim Tag = Guid.NewGuid().ToString("N")
+        Dim Group = CInt(Sql("insert into stockGroup1Tbl (GroupName) values (@N) returning GroupId", "@N", "group " & Tag))
+        Dim Good = CInt(Sql("insert into StockTbl (Title, Code, GroupID1) values (@T, @C, @G) returning GoodSysCode",
+                            "@T", "good " & Tag, "@C", Tag.Substring(0, 12), "@G", Group))
+        Dim Customer = NewAccount(1, "customer")
+        Dim SoodBefore = MonthAmount(Chart("GetSoodMonthly", "1392", 0), 2, "Sood")
+        NewInvoice(2, "1392/02/01", Customer, Good, 2, 100)
+        NewInvoice(2, "1392/02/02", Customer, Good, 2, 200)
+        NewInvoice(1, "1392/02/03", Customer, Good, 3, 300)
+        Dim Visitor = NewAccount(1, "visitor")
+        Sql("update InvoiceTbl set VisitorSysCode = @V where InvoiceSerialNo = (select max(FK_InvoiceSysCode) from invoiceDetailTbl where GoodSysCode = @G)", "@V", Visitor, "@G", Good)
+
+        Dim Fifo = Chart("GetGoodsG1Benefit", 1, "1392/01/01", "1392/12/29").Select("GroupName1 = 'group " & Tag & "'")
+        Dim Avg = Chart("GetGoodsG1Benefit", 0, "1392/01/01", "1392/12/29").Select("GroupName1 = 'group " & Tag & "'")
+        Assert.Equal(500D, CDec(Fifo(0)("Benefit")))
+        Assert.Equal(450D, CDec(Avg(0)("Benefit")))
+        Assert.Equal(3D, CDec(Fifo(0)("QtySell")))
+        ' Outside the range the sale is not counted.
+        Assert.Empty(Chart("GetGoodsG1Benefit", 1, "1393/01/01", "1393/12/29").Select("GroupName1 = 'group " & Tag & "'"))
+        ' The visitors' chart: the visitor's sale.
+        Dim VisitorTitle = CStr(Sql("select Title from CodeMNGDWNTbl where AccountSysCode = @A", "@A", Visitor))
+        Dim VisitorRow = Chart("GetVisitorReport", "1392/01/01", "1392/12/29").Select("Title = '" & VisitorTitle & "'")
+        Assert.Equal(900D, CDec(VisitorRow(0)("NetSales")))
+        ' The monthly benefit by the last purchase fee: 900 - 3 x 200.
+        Assert.Equal(300D, MonthAmount(Chart("GetSoodMonthly", "1392", 0), 2, "Sood") - SoodBefore)
+    End Sub
+
+    ''' <summary>The main dashboard's tiles are read by row number: six rows, the value in column 1.</summary>
+    <Fact>
+    Public Sub MainDashboardTilesComeInTheirSixRows()
+        AppVar.TodayMiladiDate = Date.Today
+        Dim Tiles = Chart("GetDashbordTileValue")
+        Assert.Equal(6, Tiles.Rows.Count)
+        For Each R As DataRow In Tiles.Rows
+            Assert.IsAssignableFrom(Of Decimal)(R(1))
+        Next
+        Assert.Equal(31, Chart("SalesDailyCurrentMonth").Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' A dashboard made in the designer (DashboardDesignerCLS): created with its file, listed,
+    ''' loaded back, renamed, saved again and deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub DashboardIsStoredListedEditedAndDeleted()
+        Dim Title = "dashboard " & Guid.NewGuid().ToString("N")
+        Dim D As New DashboardDesignerCLS
+        D.Title = Title
+        D.ByteFile = System.Text.Encoding.UTF8.GetBytes("<Dashboard />")
+        D.Create()
+        Assert.NotEqual(0, D.ID)
+        Try
+            Assert.Single(DashboardDesignerCLS.List().Select("ID = " & D.ID))
+            Dim Loaded As New DashboardDesignerCLS(D.ID)
+            Assert.Equal(Title, Loaded.Title)
+            Assert.True(Loaded.UseCurrentDatabase)
+            Assert.Equal("<Dashboard />", System.Text.Encoding.UTF8.GetString(Loaded.ByteFile))
+
+            Loaded.Title = Title & " 2"
+            Loaded.ByteFile = System.Text.Encoding.UTF8.GetBytes("<Dashboard Title='2' />")
+            Loaded.Edit()
+            Loaded.UseCurrentDatabase = False
+            Loaded.EditUseCurrentDB()
+            Dim Again As New DashboardDesignerCLS(D.ID)
+            Assert.Equal(Title & " 2", Again.Title)
+            Assert.False(Again.UseCurrentDatabase)
+            Assert.Equal("<Dashboard Title='2' />", System.Text.Encoding.UTF8.GetString(Again.ByteFile))
+        Finally
+            D.Delete()
+        End Try
+        Assert.Empty(DashboardDesignerCLS.List().Select("ID = " & D.ID))
+        ' A dashboard no longer stored loads as a new one.
+        Assert.Equal(0, New DashboardDesignerCLS(D.ID).ID)
+    End Sub
+
+    Private Shared Function Viewed(ByVal SysCode As Integer, ByVal Receiver As Integer) As Boolean
+        Return CBool(ScaduleDetailForm.List(0, False, Receiver).Select("SysCode = " & SysCode)(0)("Viwed"))
+    End Function
+
+    ''' <summary>
+    ''' A reminder sent to a user (Scadule, AddScaduleForm): saved, listed among the receiver's
+    ''' open ones, forwarded (its circuit then shows both steps), seen, finished and deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub ReminderIsSentForwardedFinishedAndDeleted()
+        Dim Me_ As Integer = AppVar.CurrentUser.UID
+        Dim Title = "task " & Guid.NewGuid().ToString("N")
+        Dim S As New Scadule(AppVar.TodayDate, Now, "call the customer", 0)
+        S.Title = Title
+        S.RecevieUserID = Me_
+        S.Save()
+        Assert.NotEqual(0, S.SysCode)
+        Try
+            Dim Loaded As New Scadule(S.SysCode)
+            Assert.Equal(Title, Loaded.Title)
+            Assert.Equal("call the customer", Loaded.Comment)
+            Assert.Equal(Me_, Loaded.RecevieUserID)
+            Assert.False(Loaded.Finished)
+            Assert.Single(ScaduleDetailForm.List(0, False, Me_).Select("SysCode = " & S.SysCode))
+            Assert.Empty(ScaduleDetailForm.List(Me_, True).Select("SysCode = " & S.SysCode))
+
+            ' Seen by the receiver (MainForm's reminder alert).
+            Assert.False(Viewed(S.SysCode, Me_))
+            Loaded.SetViwed()
+            Assert.True(Viewed(S.SysCode, Me_))
+
+            ' Forwarding (ShowScaduleForm) passes it on with a new note and makes it unread again.
+            Loaded.IsForward = True
+            Loaded.Comment = "done half"
+            Loaded.ShamsiSysDate = AppVar.TodayDate
+            Loaded.Save()
+            Assert.Equal(S.SysCode, Loaded.SysCode)
+            Dim Circuit = Loaded.CommentCircuit()
+            Assert.Contains("call the customer", Circuit)
+            Assert.Contains("done half", Circuit)
+            Assert.False(Viewed(S.SysCode, Me_))
+
+            ' Finishing moves it to the finished lists.
+            Loaded.IsForward = False
+            Loaded.Finished = True
+            Loaded.FinishUserId = Me_
+            Loaded.FinishShamsiDate = AppVar.TodayDate
+            Loaded.Save()
+            Assert.True(New Scadule(S.SysCode).Finished)
+            Assert.Single(ScaduleDetailForm.List(0, True, Me_).Select("SysCode = " & S.SysCode))
+            Assert.Empty(ScaduleDetailForm.List(0, False, Me_).Select("SysCode = " & S.SysCode))
+        Finally
+            S.Delete()
+        End Try
+        Assert.Throws(Of MyObjects.CustomException)(Function() New Scadule(S.SysCode))
+    End Sub
+
+    ''' <summary>
+    ''' The parameters of a report (SmartFill through GetParameterValueFRM): a parameter the
+    ''' program fills itself (the fiscal year) is given without a dialog; one the caller gave stays.
+    ''' </summary>
+    <Fact>
+    Public Sub ReportParametersTheProgramKnowsAreFilledWithoutAsking()
+        AppVar.YearId = 1
+        Using Cmd As New CustomCommand("[STPListLeadAccountDocDetails]", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@AccountId", 1)
+            Assert.True(GetParameterValueFRM.FillParameters(Cmd))
+            Assert.Equal(1, CInt(Cmd.CmdParameters("@__yearid").Value))
+            Assert.Equal(1, CInt(Cmd.CmdParameters("@AccountId").Value))
+        End Using
+        ' A reminder's key comes back through an output parameter.
+        Using Cmd As New CustomCommand("STPListParameter", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@StpName", "[STPSaveScadule]", "@OutPutOnly", True)
+            Dim Outs = Cmd.Fill()
+            Assert.Equal("@syscode", CStr(Outs.Rows(0)("PARAMETER_NAME")).ToLower())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The data-driven report menus (MainForm's OtherReport and PrintReport): a report asks for the
+    ''' dates it needs, with date editors, and lists by them.
+    ''' </summary>
+    <Fact>
+    Public Sub OtherReportAsksForItsDatesAndListsByThem()
+        Dim Gim As New GridInfosManager("OtherReport", Nothing)
+        Dim Report = Gim.GridInfos.Cast(Of GridInfosManager.GridInfosCLS)().First(Function(g) g.STPName = "STPReportScaduleByDate")
+        Using Cmd As New CustomCommand("StpListParameter", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@StpName", Report.STPName)
+            Dim Asked = Cmd.Fill()
+            Assert.Equal(2, Asked.Rows.Count)
+            Assert.All(Asked.Rows.Cast(Of DataRow)(), Sub(r) Assert.Equal("date", CStr(r("PARAMETER_EDITOR"))))
+        End Using
+        Dim S As New Scadule("1390/01/05", Now, "old", 0)
+        S.Title = "old task"
+        S.RecevieUserID = AppVar.CurrentUser.UID
+        S.Save()
+        Try
+            Using Cmd As New CustomCommand(Report.STPName, Nothing, CommandType.StoredProcedure)
+                Cmd.Parameters("@__StartDate", "1390/01/01", "@__EndDate", "1390/01/31")
+                Assert.Single(Cmd.Fill().Select("SysCode = " & S.SysCode))
+            End Using
+            Using Cmd As New CustomCommand(Report.STPName, Nothing, CommandType.StoredProcedure)
+                Cmd.Parameters("@__StartDate", "1390/02/01", "@__EndDate", "1390/02/31")
+                Assert.Empty(Cmd.Fill().Select("SysCode = " & S.SysCode))
+            End Using
+        Finally
+            S.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A group of users and its policies (AddEditGroupForm through UsermanagerCls): the allowed
+    ''' policies are stored, read back for the group, renamed with it and cleared.
+    ''' </summary>
+    <Fact>
+    Public Sub GroupPoliciesAreStoredAndReadBack()
+        Dim Name = "group " & Guid.NewGuid().ToString("N")
+        Dim Id = UsermanagerCls.AddGroup(Name)
+        Try
+            Dim Pols = UsermanagerCls.PolicysTable(Id)
+            Assert.All(Pols, Sub(p) Assert.Equal(0, p.PolicyValue))
+            Pols(Array.FindIndex(Pols, Function(p) p.PolicyID = UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Cost)).PolicyValue = 1
+            UsermanagerCls.AddPolicy(Id, Pols)
+            Dim Again = UsermanagerCls.PolicysTable(Id)
+            Assert.Equal(1, Again.First(Function(p) p.PolicyID = UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Cost).PolicyValue)
+            Assert.Equal(1, Again.Count(Function(p) p.PolicyValue <> 0))
+            UsermanagerCls.EditGroup(Id, Name & " 2")
+            Assert.Contains(UsermanagerCls.GroupsTable(), Function(g) g.GroupId = Id AndAlso g.GroupName = Name & " 2")
+        Finally
+            UsermanagerCls.RemoveAllPolicy(Id)
+        End Try
+        Assert.All(UsermanagerCls.PolicysTable(Id), Sub(p) Assert.Equal(0, p.PolicyValue))
+    End Sub
+
+    ''' <summary>The currencies the settings offer (Currency): culture and sign of a currency.</summary>
+    <Fact>
+    Public Sub CurrencyGivesItsCultureAndSign()
+        Assert.Equal("en-US", Currency.CurrencySignName(1))
+        Assert.Equal("$", Currency.GetSign(1))
+    End Sub
+End Class
