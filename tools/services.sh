@@ -72,6 +72,10 @@ if ! running; then
   running && grep -q listening "$run.log" || { cat "$run.log" >&2; exit 1; }
 fi
 
+# sqlcmd.exe's stand-in (stubs/SqlCmd), which stubs/SqlCmd/path/sqlcmd.exe (on PATH, tools/env.sh) runs.
+dotnet build stubs/SqlCmd/SqlCmd.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/sqlcmd-build.log 2>&1 \
+  || { cat obj/sqlcmd-build.log >&2; exit 1; }
+
 # The visitor Android service stand-in (stubs/VisitorService), 127.0.0.1:8091, keeping its data in
 # obj/visitorservice; built, copied to its own folder and started like the SQL Server stand-in.
 dotnet build stubs/VisitorService/VisitorService.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/visitorservice-build.log 2>&1 \

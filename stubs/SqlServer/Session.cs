@@ -13,7 +13,8 @@
 //   COMMENT 'base table: X'          -> result columns named as X's belong to X (SqlCommandBuilder)
 //   RAISE EXCEPTION 'Msg N: text'    -> SQL Server error number N with that text
 // PostgreSQL's own errors get SQL Server's numbers and texts where the program reads them
-// (547 foreign key, 2627/2601 duplicate key, 515 null, 208/207 names, 2812 missing procedure).
+// (547 foreign key, 2627/2601 duplicate key (level 14), 515 null, 208/207 names, 2714 existing
+// object, 2812 missing procedure).
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -338,7 +339,7 @@ namespace SqlServer
                 catch { }
                 var (number, text) = MapError(ex, statement, proc);
                 Console.Error.WriteLine($"error {number}: {text} [{statement}]");
-                Error(w, number, text, 16, proc);
+                Error(w, number, text, (byte)(number == 2627 || number == 2601 ? 14 : 16), proc);
                 return false;
             }
         }
@@ -814,6 +815,7 @@ namespace SqlServer
                 case "23502": return (515, $"Cannot insert the value NULL into column '{p.ColumnName}', table '{database}.{table}'; column does not allow nulls.");
                 case "42P01": return (208, "Invalid object name '" + Quoted(p.MessageText) + "'.");
                 case "42703": return (207, "Invalid column name '" + Quoted(p.MessageText) + "'.");
+                case "42P07": return (2714, "There is already an object named '" + Quoted(p.MessageText) + "' in the database.");
                 case "42883": return proc != null ? (2812, $"Could not find stored procedure '{proc}'.") : (195, p.MessageText);
                 case "22012": return (8134, "Divide by zero error encountered.");
                 case "40P01": return (1205, "Transaction was deadlocked on lock resources with another process and has been chosen as the deadlock victim. Rerun the transaction.");

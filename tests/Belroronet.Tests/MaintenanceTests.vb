@@ -1,0 +1,165 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Belroro.net
+Imports PelvaVel
+Imports PelvaVel.MySqlServer
+
+''' <summary>
+''' The maintenance switches (MyApplication.DoCommand): /update runs a folder's numbered scripts
+''' through sqlcmd.exe and logs what they printed (SQLDataBaseUpdate), /uploadfiles writes every
+''' layout and filter to files, /addlayouts and /package take such files back. sqlcmd.exe must be on
+''' PATH (tools/env.sh). Boxes and the update log are closed as they open; the log's rows are kept.
+''' </summary>
+Public Class MaintenanceTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "maint-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly Name As String = "Maint " & Guid.NewGuid.ToString("N").Substring(0, 8)
+    Private UpdateLog As DataTable
+
+    Public Sub New()
+        AppVar.SetConnection()
+        Directory.CreateDirectory(Folder)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Row As DataRow In Fill("[GetAllGridLayouts]").Rows
+            If CStr(Row("LayoutName")) = Name Then Exec("[STPDeleteGridLayout]", "@FKID", Row("FKID"), "@LayoutID", Row("id"))
+        Next
+        For Each Row As DataRow In Fill("[GetAllFilterLayouts]").Rows
+            If CStr(Row("DisplayText")) = Name Then Exec("[StpDeleteGridLayoutFilter]", "@FilterId", Row("SysCode"))
+        Next
+        Directory.Delete(Folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateRunsTheNumberedScriptsInNumberOrderAndLogsWhatTheyPrint()
+        Dim Table As String = "MaintUpd" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Script("1.sql", "CREATE TABLE " & Table & " (ID int)")
+        Script("2.sql", "INSERT INTO " & Table & " (ID) VALUES (1)")
+        ' 10 comes after 2 (by name it would come before and drop the table first).
+        Script("10.sql", "DROP TABLE " & Table & vbCrLf & "GO" & vbCrLf & "SELECT ID FROM " & Table)
+        Script("notes.sql", "not a script")
+
+        Switch("update", Folder)
+
+        Assert.Equal({"2.sql", "10.sql"}, UpdateLog.Rows.Cast(Of DataRow).Select(Function(R) CStr(R("ScriptName"))).ToArray)
+        Assert.Equal("(1 rows affected)", UpdateLog.Rows(0)("Resault"))
+        Assert.Equal("", UpdateLog.Rows(0)("ErrorType").ToString)
+        Assert.StartsWith("Msg 208, Level 16, State 1", CStr(UpdateLog.Rows(1)("Resault")))
+        Assert.Equal("WARNING", UpdateLog.Rows(1)("ErrorType"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateOnADatabaseThatIsNotThereIsLoggedAsAnError()
+        Script("1.sql", "SELECT 1")
+        Dim Server() As String = AppVar.DefaultConnection.ComputerServer().Split("\"c)
+        Dim Missing As New MyConnection(Server(0), Server(1), "MaintNoSuchDatabase")
+
+        Answering(Sub() Assert.True(New SQLDataBaseUpdate(Missing, Folder).Update()))
+
+        Assert.Contains("Msg 4060, Level 11", CStr(UpdateLog.Rows(0)("Resault")))
+        Assert.Equal("ERROR", UpdateLog.Rows(0)("ErrorType"))
+    End Sub
+
+    <Fact>
+    Public Sub UploadFilesWritesEachLayoutAndFilterAsAFileThatAddLayoutsTakesBack()
+        Dim LayoutId As Integer = PackageUpdatesform.GridLayout.AddGridLayoutToDataBase(New MemoryStream(Text.Encoding.UTF8.GetBytes("<GridLayout />")), 1234, Name, False, True, 0)
+        PackageUpdatesform.GridLayout.CreateFilter(LayoutId, Name, {"Title"}, {"abc"})
+
+        Switch("uploadfiles", Folder)
+
+        ' Ids of 1000 or more keep all their digits.
+        Assert.Equal("<GridLayout />", File.ReadAllText(Path.Combine(Folder, Name & ".1234")))
+        Assert.Contains("abc", File.ReadAllText(Path.Combine(Folder, Name & ".f" & LayoutId.ToString("000"))))
+
+        Dim Back As String = Path.Combine(Folder, "back")
+        Directory.CreateDirectory(Back)
+        File.Copy(Path.Combine(Folder, Name & ".1234"), Path.Combine(Back, Name & ".1235"))
+        Switch("addlayouts", Back)
+
+        Dim Added = PackageUpdatesform.GridLayout.LayoutsList(1235).Rows.Cast(Of DataRow).Where(Function(R) CStr(R("LayoutName")) = Name).ToList
+        Assert.Single(Added)
+    End Sub
+
+    <Fact>
+    Public Sub PackageRunsTheUpdateThenPutsTheFolderLayoutsAndFiltersInPlaceOfTheirNamesakes()
+        Dim OldId As Integer = PackageUpdatesform.GridLayout.AddGridLayoutToDataBase(New MemoryStream(Text.Encoding.UTF8.GetBytes("<old />")), 1236, Name, False, True, 0)
+        PackageUpdatesform.GridLayout.CreateFilter(1236, Name, {"Title"}, {"old"})
+        Script("1.sql", "SELECT 1 AS One")
+        File.WriteAllText(Path.Combine(Folder, Name & ".1236"), "<new />")
+        File.WriteAllText(Path.Combine(Folder, Name & ".f1236"), "/*" & Name & "/*" & vbCrLf & "Title" & vbCrLf & Name & vbCrLf & "new" & vbCrLf)
+
+        Switch("package", Folder)
+
+        Assert.Equal("1.sql", UpdateLog.Rows(0)("ScriptName"))
+        Dim Layouts = PackageUpdatesform.GridLayout.LayoutsList(1236).Rows.Cast(Of DataRow).Where(Function(R) CStr(R("LayoutName")) = Name).ToList
+        Assert.Equal(OldId, CInt(Layouts.Single()("id")))
+        Assert.Equal("<new />", Text.Encoding.UTF8.GetString(GridLayoutController.GetLayoutStream(New GridLayoutController.GridLayoutCls("", OldId, False, False, False), 1236)))
+        Dim Filters = Fill("[StpListGridLayoutFilter]", "@LayoutId", 1236).Rows.Cast(Of DataRow).Where(Function(R) CStr(R("DisplayText")) = Name).ToList
+        Assert.Equal("new", GridFilter.FilterDT(CInt(Filters.Single()("SysCode"))).Rows(0)("FilterText"))
+    End Sub
+
+    <Fact>
+    Public Sub AddNewLayoutsLeavesANameTheGridHasAlone()
+        PackageUpdatesform.GridLayout.AddGridLayoutToDataBase(New MemoryStream(Text.Encoding.UTF8.GetBytes("<old />")), 1237, Name, False, True, 0)
+        File.WriteAllText(Path.Combine(Folder, Name & ".1237"), "<new />")
+        File.WriteAllText(Path.Combine(Folder, Name & " 2.1237"), "<new />")
+
+        Switch("addnewlayouts", Folder)
+
+        Dim Names = PackageUpdatesform.GridLayout.LayoutsList(1237).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("LayoutName"))).ToList
+        Assert.Single(Names, Name)
+        Assert.Contains(Name & " 2", Names)
+        For Each Row As DataRow In Fill("[ListGridLayouts]", "@FKID", 1237).Rows
+            If CStr(Row("LayoutName")) = Name & " 2" Then Exec("[STPDeleteGridLayout]", "@FKID", 1237, "@LayoutID", Row("id"))
+        Next
+    End Sub
+
+#Region "Helpers"
+    ''' <summary>Runs a switch as the command line does (MyApplication.DoCommand).</summary>
+    Private Sub Switch(Key As String, Param As String)
+        Dim AppType As Type = GetType(AppVar).Assembly.GetType("Belroro.net.My.MyApplication")
+        Dim App As Object = Activator.CreateInstance(AppType, True)
+        Answering(Sub() AppType.GetMethod("DoCommand").Invoke(App, {Key, Param}))
+    End Sub
+
+    ''' <summary>Runs Action, closing each box and the update log it opens (keeping the log's rows).</summary>
+    Private Sub Answering(Action As Action)
+        Dim Tick As New Timer With {.Interval = 300}
+        AddHandler Tick.Tick, Sub()
+                                  For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                      If TypeOf F Is SqlUpdateLog Then
+                                          UpdateLog = CType(CType(F.GetType.GetField("Grid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), DataGridView).DataSource, DataTable)
+                                      End If
+                                      F.Close()
+                                  Next
+                              End Sub
+        Tick.Start()
+        Try
+            Action()
+        Finally
+            Tick.Dispose()
+        End Try
+    End Sub
+
+    Private Sub Script(FileName As String, Sql As String)
+        File.WriteAllText(Path.Combine(Folder, FileName), Sql & vbCrLf & "GO" & vbCrLf)
+    End Sub
+
+    Private Shared Function Fill(Procedure As String, ParamArray Parameters() As Object) As DataTable
+        Using Cmd As New CustomCommand(Procedure, Nothing, CommandType.StoredProcedure)
+            If Parameters.Length > 0 Then Cmd.Parameters(Parameters)
+            Return Cmd.Fill
+        End Using
+    End Function
+
+    Private Shared Sub Exec(Procedure As String, ParamArray Parameters() As Object)
+        Using Cmd As New CustomCommand(Procedure, Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters(Parameters)
+            Cmd.Execute()
+        End Using
+    End Sub
+#End Region
+End Class
