@@ -68,7 +68,6 @@ Namespace LocalSets
         ''' <summary>The Miladi date of a Shamsi date text; a Date is returned as it is.</summary>
         Public Function CCDate(ByVal ShamsiDate As Object) As Date
             If TypeOf ShamsiDate Is Date Then Return CDate(ShamsiDate)
-            If TypeOf ShamsiDate Is DBNull Then Return Nothing
             Return ShamsiToMiladi(CStr(ShamsiDate))
         End Function
 
