@@ -4,7 +4,9 @@ export DOTNET_CLI_TELEMETRY_OPTOUT=1
 export DOTNET_NOLOGO=1
 # The database: PostgreSQL behind the SQL Server stand-in (stubs/SqlServer). The SQL login and its
 # password are settings of this machine; tools/services.sh writes them into LocalSetting.inf.
-export BELRORO_SQL_INSTANCE="${BELRORO_SQL_INSTANCE:-127.0.0.1\\BELRORO}"
+# ".\BELRORO" names this computer as the server (the program takes another name for a client PC);
+# SqlClient finds the instance's port through the stand-in's browser answer on UDP 1434.
+export BELRORO_SQL_INSTANCE="${BELRORO_SQL_INSTANCE:-.\\BELRORO}"
 export BELRORO_SQL_DATABASE="${BELRORO_SQL_DATABASE:-Belroro}"
 export BELRORO_SQL_USER="${BELRORO_SQL_USER:-belroro}"
 export BELRORO_SQL_PASSWORD="${BELRORO_SQL_PASSWORD:-belroro-local}"

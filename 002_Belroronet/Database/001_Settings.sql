@@ -1,10 +1,6 @@
 -- Settings store of the program (MySetting.Sql*Setting) and the database's own clock.
 -- Every file here can be loaded again over an existing database.
 
--- SQL Server's bit columns take 0 and 1: let integers stand for booleans as they do there.
-UPDATE pg_cast SET castcontext = 'i'
-WHERE castsource = 'integer'::regtype AND casttarget = 'boolean'::regtype AND castcontext <> 'i';
-
 CREATE TABLE IF NOT EXISTS DataBaseSetting (
     UserId   integer       NOT NULL,
     KeyName  varchar(400)  NOT NULL,

@@ -1,6 +1,7 @@
 // Stands in for SQL Server's T-SQL dialect: turns the program's statements into PostgreSQL ones
 // in the mechanical ways its own SQL needs (TOP, ISNULL, GETDATE, LEN, [brackets], N'..', dbo.,
-// DELETE without FROM, statements without ';', IF [NOT] EXISTS (...) statement).
+// DELETE without FROM, statements without ';', IF [NOT] EXISTS (...) statement, 0 and 1 for bit
+// columns, SQL Server's column types and IDENTITY in CREATE/ALTER statements).
 using System;
 using System.Collections.Generic;
 using System.Text;
@@ -42,6 +43,17 @@ namespace SqlServer
 
         static bool Is(Tok t, string w) => t.Kind == K.Word && t.Text.Equals(w, StringComparison.OrdinalIgnoreCase);
 
+        /// <summary>SQL Server's column types PostgreSQL lacks; those that may also be a column's name
+        /// (bit, money, image, datetime, binary) only where a column definition or CAST puts a type.</summary>
+        static readonly Dictionary<string, string> Types = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase)
+        {
+            ["nvarchar"] = "varchar", ["nchar"] = "char", ["ntext"] = "text", ["uniqueidentifier"] = "uuid",
+            ["smalldatetime"] = "timestamp(0)", ["datetime2"] = "timestamp", ["datetimeoffset"] = "timestamptz",
+            ["tinyint"] = "smallint", ["varbinary"] = "bytea", ["smallmoney"] = "numeric(10,4)",
+            ["bit"] = "boolean", ["money"] = "numeric(19,4)", ["image"] = "bytea", ["datetime"] = "timestamp(3)", ["binary"] = "bytea",
+        };
+        static readonly HashSet<string> NameLike = new HashSet<string>(StringComparer.OrdinalIgnoreCase) { "bit", "money", "image", "datetime", "binary" };
+
         /// <summary>PostgreSQL text of a T-SQL batch.</summary>
         public static string Translate(string sql)
         {
@@ -56,12 +68,16 @@ namespace SqlServer
             var limits = new Dictionary<int, string>();   // paren depth -> pending LIMIT
             int depth = 0;
             bool pendingIfExists = false; int ifDepth = -1;
+            bool ddl = false; int valuesDepth = -1;   // a CREATE/ALTER statement; the depth of a VALUES list's rows
+            Func<int, Tok> back = k => sig.Count >= k ? sig[sig.Count - k] : new Tok(K.Space, "");
+            Func<Tok, bool> col = x => x.Kind == K.Word || x.Kind == K.QIdent;
 
             Action<int> flushLimit = d => { if (limits.TryGetValue(d, out var n)) { sb.Append(" LIMIT ").Append(n); limits.Remove(d); } };
             Action endStatement = () =>
             {
                 flushLimit(0);
                 if (pendingIfExists) { sb.Append("; END IF; END $IF$"); pendingIfExists = false; }
+                ddl = false; valuesDepth = -1;
             };
 
             for (int i = 0; i < toks.Count; i++)
@@ -93,6 +109,42 @@ namespace SqlServer
                     depth--; sb.Append(')'); sig.Add(t);
                     if (pendingIfExists && ifDepth == depth) { sb.Append(" THEN "); ifDepth = -2; sig.Clear(); sig.Add(new Tok(K.Sym, "then")); }
                     continue;
+                }
+
+                if ((Is(t, "create") || Is(t, "alter")) && (sig.Count == 0 || (sig.Count == 1 && back(1).Text == "then"))) ddl = true;
+                if (Is(t, "values")) valuesDepth = depth + 1;
+                if (t.Kind == K.Num && (t.Text == "0" || t.Text == "1"))
+                {
+                    // SQL Server's bit takes 0 and 1: compared with or given to a column, or as a column's
+                    // default, the number goes untyped, so PostgreSQL reads it as the column's type.
+                    int k = 1; while (back(k).Text == "(") k++;
+                    bool untyped = (back(1).Text == "=" && (col(back(2)) || (back(2).Text == "!" && col(back(3)))))
+                        || (back(1).Text == ">" && back(2).Text == "<" && col(back(3)))
+                        || Is(back(k), "default")
+                        || (depth == valuesDepth && (back(1).Text == "(" || back(1).Text == ",") && (next(1).Text == "," || next(1).Text == ")"));
+                    if (untyped) { sb.Append('\'').Append(t.Text).Append('\''); sig.Add(t); continue; }
+                }
+                // ALTER COLUMN name type -> ALTER COLUMN name TYPE type
+                if (ddl && t.Kind == K.Word && col(back(1)) && Is(back(2), "column") && Is(back(3), "alter")) sb.Append("TYPE ");
+                if (t.Kind == K.Word && Types.TryGetValue(t.Text, out var pgType)
+                    && (!NameLike.Contains(t.Text)
+                        || (ddl && col(back(1)) && (back(2).Text == "(" || back(2).Text == "," || Is(back(2), "add") || Is(back(2), "column")))
+                        || (Is(back(1), "as") && (next(1).Text == ")" || next(1).Text == "("))))
+                {
+                    // nvarchar(n) keeps its length; (max), a binary's length and datetime2's precision go.
+                    bool facet = next(1).Text == "(";
+                    bool max = facet && Is(next(2), "max");
+                    if (facet && (max || pgType == "bytea" || pgType == "timestamp"))
+                    { int c = 0; while (c < 3) { i++; if (toks[i].Kind != K.Space) c++; } }
+                    sb.Append(max && pgType != "bytea" ? "text" : pgType); sig.Add(t); continue;
+                }
+                if (ddl && Is(t, "varchar") && next(1).Text == "(" && Is(next(2), "max"))
+                { int c = 0; while (c < 3) { i++; if (toks[i].Kind != K.Space) c++; } sb.Append("text"); sig.Add(t); continue; }
+                if (ddl && Is(t, "identity"))
+                {
+                    // IDENTITY(seed, increment) -> an identity column PostgreSQL numbers.
+                    if (next(1).Text == "(") { int c = 0; while (i + 1 < toks.Count) { i++; if (toks[i].Text == "(") c++; if (toks[i].Text == ")" && --c == 0) break; } }
+                    sb.Append("GENERATED BY DEFAULT AS IDENTITY"); sig.Add(t); continue;
                 }
 
                 switch (t.Kind)
