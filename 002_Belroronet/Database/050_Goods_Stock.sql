@@ -922,6 +922,12 @@ RETURNS TABLE (InventorySerial integer, InventoryNo integer, UserNo integer, UNa
     WHERE h.InventorySerial = $1
 $$ LANGUAGE sql STABLE;
 
+-- RETURN: the next slip number of a type (InventoryCls.NewInventoryNo), in the slips' own series:
+-- the slip types 1 and 2 are the invoices' sale and purchase types too.
+CREATE OR REPLACE FUNCTION STPGetLastInventoryNo(Type integer) RETURNS integer AS $$
+    SELECT coalesce(max(i.InventoryNo), 0) + 1 FROM InventoryTBL i WHERE i.Type = $1
+$$ LANGUAGE sql STABLE;
+
 CREATE OR REPLACE FUNCTION STPGetInventoryByInventoryNo(InventoryNo integer, InventoryType integer)
 RETURNS SETOF InventoryTBL AS $$
     SELECT * FROM InventoryTBL h WHERE h.InventoryNo = $1 AND h.Type = $2 ORDER BY h.InventorySerial
@@ -1143,18 +1149,25 @@ CREATE TABLE IF NOT EXISTS BarcodeTbl (
     SizeName   varchar(200) NOT NULL DEFAULT '',
     Quantity   integer      NOT NULL DEFAULT 1
 );
+-- BarcodeFrm writes the good's code into SysCode as well as GoodCode.
+ALTER TABLE BarcodeTbl ADD COLUMN IF NOT EXISTS SysCode integer;
 
 CREATE OR REPLACE FUNCTION StpListBarcodeForAutoEdit() RETURNS SETOF BarcodeTbl AS $$
     SELECT * FROM BarcodeTbl ORDER BY ID
 $$ LANGUAGE sql STABLE;
 COMMENT ON FUNCTION StpListBarcodeForAutoEdit() IS 'base table: BarcodeTbl';
 
+-- The labels to print (GridInfos 'Barcode'), one row a label.
+CREATE OR REPLACE FUNCTION STPPrintBarcode() RETURNS SETOF BarcodeTbl AS $$
+    SELECT b.* FROM BarcodeTbl b CROSS JOIN LATERAL generate_series(1, greatest(b.Quantity, 1)) n ORDER BY b.ID, n
+$$ LANGUAGE sql STABLE;
+
 -- Labels for the lines of an invoice / a stock slip (one label a base unit).
 CREATE OR REPLACE FUNCTION STPCreateBarcodeForInvoice(InvoiceSerialNo integer) RETURNS void AS $$
 BEGIN
-    INSERT INTO BarcodeTbl (GoodCode, PartNoCode, BarCode, Color, ColorName, Size, SizeName, Quantity)
+    INSERT INTO BarcodeTbl (GoodCode, PartNoCode, BarCode, Color, ColorName, Size, SizeName, Quantity, SysCode)
     SELECT d.GoodSysCode, s.Code, s.BarCode, coalesce(d.Color, 0), coalesce(c.Title, ''), coalesce(d.Size, 0),
-        coalesce(z.Title, ''), greatest(ceil(coalesce(d.Quantity, 0) * coalesce(nullif(d.UnitRate, 0), 1)), 1)::integer
+        coalesce(z.Title, ''), greatest(ceil(coalesce(d.Quantity, 0) * coalesce(nullif(d.UnitRate, 0), 1)), 1)::integer, d.GoodSysCode
     FROM invoiceDetailTbl d
     JOIN StockTbl s ON s.GoodSysCode = d.GoodSysCode
     LEFT JOIN GoodColorTbl c ON c.SysCode = d.Color
@@ -1164,9 +1177,9 @@ END
 $$ LANGUAGE plpgsql;
 
 CREATE OR REPLACE FUNCTION STPCreateBarcodeForInventory(InventorySerialNo integer) RETURNS void AS $$
-    INSERT INTO BarcodeTbl (GoodCode, PartNoCode, BarCode, Color, ColorName, Size, SizeName, Quantity)
+    INSERT INTO BarcodeTbl (GoodCode, PartNoCode, BarCode, Color, ColorName, Size, SizeName, Quantity, SysCode)
     SELECT d.GoodSysCode, s.Code, s.BarCode, d.Color, coalesce(c.Title, ''), d.Size, coalesce(z.Title, ''),
-        greatest(ceil(d.Quantity * d.UnitRate), 1)::integer
+        greatest(ceil(d.Quantity * d.UnitRate), 1)::integer, d.GoodSysCode
     FROM InventoryDetailTbl d
     JOIN StockTbl s ON s.GoodSysCode = d.GoodSysCode
     LEFT JOIN GoodColorTbl c ON c.SysCode = d.Color
@@ -1302,6 +1315,52 @@ RETURNS TABLE (WarehouseCountingId integer, Code integer, ShamsiDate varchar, Mi
     ORDER BY c.ShamsiDate DESC, c.Id DESC
 $$ LANGUAGE sql STABLE;
 
+-- The prints (ReportPrint through GridInfos' printstpname): a slip's and a transfer's tables, each
+-- procedure of which gets the document's serial (PrintInventorySystem: @SerialNo,
+-- PrintTransferWareHouseSystem: @TransferNo); a count's rows (@SerialNo).
+CREATE OR REPLACE FUNCTION STPInventoryPrintTables(Type integer DEFAULT 0) RETURNS TABLE (stpname varchar, tablename varchar) AS $$
+    VALUES ('STPPrintInventoryHeader'::varchar, 'Inventory'::varchar), ('STPPrintInventoryDetail', 'InventoryDetail')
+$$ LANGUAGE sql IMMUTABLE;
+
+CREATE OR REPLACE FUNCTION STPPrintInventoryHeader(SerialNo integer)
+RETURNS TABLE (InventorySerial integer, InventoryNo integer, UserNo integer, UName varchar, Type integer,
+    ShamsiDate varchar, Date timestamp, ShamsiSysDate varchar, SysDate timestamp, Comment varchar, IsTemp boolean,
+    Fk_InvoiceSerial integer, Fk_TransferSerial integer, Fk_DriversSysCode integer, Fk_DistributorSysCode integer,
+    Field1 varchar, Field2 varchar, Field3 varchar, Field4 varchar, Field5 varchar, FK_AccountSysCode integer,
+    CustomerName varchar, Fk_YearId integer) AS $$
+    SELECT * FROM STPGetInventory($1)
+$$ LANGUAGE sql STABLE;
+
+CREATE OR REPLACE FUNCTION STPPrintInventoryDetail(SerialNo integer)
+RETURNS TABLE (SysCode integer, FK_InventorySysCode integer, RowNo integer, GoodSysCode integer, GoodCode integer,
+    Title varchar, Code varchar, BarCode varchar, Quantity numeric, Unit varchar, UnitRate numeric, SerialNo varchar,
+    DateExpire varchar, Size integer, SizeName varchar, Color integer, ColorName varchar, WareHouse integer,
+    WareHouseName varchar, Comment varchar, Field1 varchar, Field2 varchar, Weight real, InvoiceDetailSysCode integer) AS $$
+    SELECT * FROM STPListInventoryDetail($1)
+$$ LANGUAGE sql STABLE;
+
+CREATE OR REPLACE FUNCTION STPTransferWareHousePrintTables() RETURNS TABLE (stpname varchar, tablename varchar) AS $$
+    VALUES ('STPPrintTransferWareHouseHeader'::varchar, 'TransferWareHouse'::varchar),
+           ('STPPrintTransferWareHouseDetail', 'TransferWareHouseDetail')
+$$ LANGUAGE sql IMMUTABLE;
+
+CREATE OR REPLACE FUNCTION STPPrintTransferWareHouseHeader(TransferNo integer)
+RETURNS TABLE (TransferSerialNo integer, TransferNo integer, TransferDate varchar, ISMovaghat boolean, Comment varchar,
+    UName varchar, TotalQTY numeric, Fk_YearId integer) AS $$
+    SELECT * FROM STPListTransferWareHouse() t WHERE t.TransferSerialNo = $1
+$$ LANGUAGE sql STABLE;
+
+CREATE OR REPLACE FUNCTION STPPrintTransferWareHouseDetail(TransferNo integer)
+RETURNS TABLE (RowNo integer, GoodSysCode integer, Title varchar, Quantity numeric, Unit varchar, UnitRate numeric,
+    WareHouseFromName varchar, WareHouseToName varchar, ColorName varchar, SizeName varchar, SerialNo varchar,
+    DateExpire varchar, Comment varchar) AS $$
+    SELECT * FROM STPListTransferWareHouseDetail($1)
+$$ LANGUAGE sql STABLE;
+
+CREATE OR REPLACE FUNCTION STPPrintWarehouseCountingDetail(SerialNo integer) RETURNS SETOF VW_WarehouseCountingDetail AS $$
+    SELECT * FROM VW_WarehouseCountingDetail v WHERE v.WarehouseCountingId = $1 ORDER BY v.RowNo, v.Id
+$$ LANGUAGE sql STABLE;
+
 -- Grid lists of the goods and stock jobs (GridInfosManager reference names), IDs 300-399.
 INSERT INTO GridInfos (ID, RefrenceName, DisplayName, StpName, SortOrder) VALUES
     (300, 'GoodList', 'فهرست کالاها', 'STPListGoods', 0),
@@ -1323,6 +1382,13 @@ INSERT INTO GridInfos (ID, RefrenceName, DisplayName, StpName, SortOrder) VALUES
     (332, 'WarehouseCouting', 'انبارگردانی', 'STPListWarehouseCountingDetail', 0),
     (340, 'Barcode', 'برچسب بارکد', 'StpListBarcodeForAutoEdit', 0)
 ON CONFLICT (ID) DO NOTHING;
+-- The printable screens' print procedure and tables (also over rows seeded before).
+UPDATE GridInfos g SET PrintOutPut = true, printstpname = v.Stp, tableName = v.Tbl, multitable = v.Multi
+FROM (VALUES (315, 'STPInventoryPrintTables', 'InventoryDetail', true), (316, 'STPInventoryPrintTables', 'InventoryDetail', true),
+             (322, 'STPTransferWareHousePrintTables', 'TransferWareHouseDetail', true),
+             (332, 'STPPrintWarehouseCountingDetail', 'WarehouseCountingDetail', false),
+             (340, 'STPPrintBarcode', 'Barcode', false)) v (ID, Stp, Tbl, Multi)
+WHERE g.ID = v.ID;
 
 -- One layout each, the plainest: the grid shows the columns its data has.
 INSERT INTO GridLayoutTBL (FKID, LayoutName, Layout, DefaultLayout, PrimaryLayout)

@@ -79,7 +79,7 @@ Public Class InventoryCls
         Cmd.Dispose()
     End Function
     Public Function NewInventoryNo() As Integer
-        Dim Cmd As New CustomCommand("[STPGetLastInvoiceNo]", , CommandType.StoredProcedure)
+        Dim Cmd As New CustomCommand("[STPGetLastInventoryNo]", , CommandType.StoredProcedure)
         Cmd.Parameters("type", Type)
         Cmd.Parameter("NewNo", 0, ParameterDirection.ReturnValue)
         Cmd.Execute()

@@ -539,7 +539,7 @@ Partial Public Class InventoryForm
         Try
             Dim List As DataTable = InventoryCls.InventoryListByInventoryNo(NullFilter(NumberBox.EditValue, 0), Inventory.Type)
             If List Is Nothing OrElse List.Rows.Count = 0 Then Throw New PelvaVel.MyObjects.CustomException(My.Resources.InventoryNotFoundException)
-            CustomShow(CInt(List.Rows(List.Rows.Count - 1)("SysCode")))
+            CustomShow(CInt(List.Rows(List.Rows.Count - 1)("InventorySerial")))
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try

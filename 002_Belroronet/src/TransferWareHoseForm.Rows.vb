@@ -117,12 +117,22 @@ Partial Public Class TransferWareHoseForm
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Reads the column roles from the grid's layout; the good column shows the good's name and the
+    ''' row editors' lists follow the current good, as in the invoices' rows.
+    ''' </summary>
     Private Sub GridSetting()
+        For Each Fill As GoodChangedNotNullEventHandler In New GoodChangedNotNullEventHandler() {AddressOf FillUnit, AddressOf FillColor, AddressOf FillSize, AddressOf FillSerialNo, AddressOf FillDateExpire}
+            RemoveHandler GoodChangedNotNull, Fill
+            AddHandler GoodChangedNotNull, Fill
+        Next
         For Each Col As GridColumn In MainGridView.Columns
             Select Case LCase(Col.FieldName)
                 Case "barcode" : BarCodeFiled = Col.FieldName
                 Case "code" : GoodPartCodeField = Col.FieldName
-                Case "goodcode" : GoodField = Col.FieldName
+                Case "goodcode"
+                    GoodField = Col.FieldName
+                    Col.ColumnEdit = GoodCmbEditor
                 Case "goodsyscode" : GoodSysCodeField = Col.FieldName
                 Case "serialno" : SerialNoField = Col.FieldName
                 Case "dateexpire" : DateExpireField = Col.FieldName
@@ -143,6 +153,7 @@ Partial Public Class TransferWareHoseForm
 #Region "Handlers"
     Private Sub TransferWareHoseForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         PublicTools.CustomizeGridApearence(MainGrid)
+        GoodCmbEditor.DataSource = New BindingSource With {.DataSource = GoodCls.ListForSellInvoice()}
         GoodInfo.Visible = اطلاعاتکالاToolStripMenuItem.Checked
     End Sub
 
