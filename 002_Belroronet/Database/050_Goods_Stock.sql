@@ -1149,8 +1149,12 @@ CREATE TABLE IF NOT EXISTS BarcodeTbl (
     SizeName   varchar(200) NOT NULL DEFAULT '',
     Quantity   integer      NOT NULL DEFAULT 1
 );
--- BarcodeFrm writes the good's code into SysCode as well as GoodCode.
+-- BarcodeFrm writes the good's code into SysCode as well as GoodCode, and leaves colour, size and
+-- codes empty (null) for a good that has none.
 ALTER TABLE BarcodeTbl ADD COLUMN IF NOT EXISTS SysCode integer;
+ALTER TABLE BarcodeTbl ALTER COLUMN PartNoCode DROP NOT NULL, ALTER COLUMN BarCode DROP NOT NULL,
+    ALTER COLUMN Color DROP NOT NULL, ALTER COLUMN ColorName DROP NOT NULL, ALTER COLUMN Size DROP NOT NULL,
+    ALTER COLUMN SizeName DROP NOT NULL, ALTER COLUMN Quantity DROP NOT NULL;
 
 CREATE OR REPLACE FUNCTION StpListBarcodeForAutoEdit() RETURNS SETOF BarcodeTbl AS $$
     SELECT * FROM BarcodeTbl ORDER BY ID
@@ -1159,7 +1163,7 @@ COMMENT ON FUNCTION StpListBarcodeForAutoEdit() IS 'base table: BarcodeTbl';
 
 -- The labels to print (GridInfos 'Barcode'), one row a label.
 CREATE OR REPLACE FUNCTION STPPrintBarcode() RETURNS SETOF BarcodeTbl AS $$
-    SELECT b.* FROM BarcodeTbl b CROSS JOIN LATERAL generate_series(1, greatest(b.Quantity, 1)) n ORDER BY b.ID, n
+    SELECT b.* FROM BarcodeTbl b CROSS JOIN LATERAL generate_series(1, greatest(coalesce(b.Quantity, 1), 1)) n ORDER BY b.ID, n
 $$ LANGUAGE sql STABLE;
 
 -- Labels for the lines of an invoice / a stock slip (one label a base unit).
