@@ -135,6 +135,35 @@ Public Class WarehouseCountingCls
         Dc = New DataColumn("TotalFeeInv", GetType(Decimal), "Fee * InvQuantity")
         Body.Columns.Add(Dc)
     End Sub
+    ''' <summary>
+    ''' Each row's booked remain in its good, warehouse, colour, size, serial and expiry (this
+    ''' count's own rows left out), the difference the count makes (Quantity: RealQty less that
+    ''' remain, in the row's unit) and its value (Fee: the good's last purchase fee of a row unit),
+    ''' which the totals and the adjustment voucher read.
+    ''' </summary>
+    Public Sub SetDifferences(Optional CurrentCMD As CustomCommand = Nothing)
+        Dim Goods As New DataTable
+        Goods.Columns.Add("Id", GetType(Integer))
+        For Each R As DataRow In Body.Rows
+            If R.RowState <> DataRowState.Deleted AndAlso NullFilter(R("GoodSysCode"), 0) > 0 Then Goods.Rows.Add(R("GoodSysCode"))
+        Next
+        If Goods.Rows.Count = 0 Then Exit Sub
+        Dim Remains As DataTable = GoodCls.GetRemainDetail_Range(CurrentCMD, Goods, 0, 0, Id)
+        For Each R As DataRow In Body.Rows
+            If R.RowState = DataRowState.Deleted OrElse NullFilter(R("GoodSysCode"), 0) = 0 Then Continue For
+            Dim Rate As Decimal = NullFilter(R("UnitRate"), 1)
+            If Rate = 0 Then Rate = 1
+            Dim Remain As Decimal = 0, Fee As Decimal = 0
+            For Each M As DataRow In Remains.Select("GoodSysCode = " & R("GoodSysCode"))
+                Fee = M("BuyLastFee")
+                If M("WareHouse") = NullFilter(R("WareHouse"), 0) AndAlso M("Color") = NullFilter(R("Color"), 0) AndAlso M("Size") = NullFilter(R("Size"), 0) AndAlso
+                    M("SerialNo") = NullFilter(R("SerialNo"), "") AndAlso M("DateExpire") = CStr(NullFilter(R("DateExpire"), "")).Trim Then Remain += M("Remain")
+            Next
+            R("RemainQty") = Remain / Rate
+            R("Quantity") = NullFilter(R("RealQty"), 0) - Remain / Rate
+            R("Fee") = Fee * Rate
+        Next
+    End Sub
     Public Sub RemoveNullValues()
         For Each R As DataRow In Body.Rows
             If R("GoodSysCode") Is DBNull.Value OrElse R("GoodSysCode") = 0 Then

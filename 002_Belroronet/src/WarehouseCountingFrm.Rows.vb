@@ -58,6 +58,7 @@ Partial Public Class WarehouseCountingFrm
     End Sub
 
     Private Sub FillTotalBox()
+        Instance.SetDifferences()
         TotalItemsTXT.Caption = Instance.Body.Compute("Sum(TotalQTY)", "").ToString
         AdditionalAmountTXT.EditValue = Instance.AdditionalAmount
         DeficitAmountTXT.EditValue = Instance.DeficitAmount
@@ -69,12 +70,22 @@ Partial Public Class WarehouseCountingFrm
         Return NullFilter(DR("GoodSysCode"), 0) > 0
     End Function
 
+    ''' <summary>
+    ''' Reads the column roles from the grid's layout; the good column shows the good's name and the
+    ''' row editors' lists follow the current good, as in the invoices' rows.
+    ''' </summary>
     Private Sub GridSetting()
+        For Each Fill As GoodChangedNotNullEventHandler In New GoodChangedNotNullEventHandler() {AddressOf FillUnit, AddressOf FillColor, AddressOf FillSize, AddressOf FillSerialNo, AddressOf FillDateExpire}
+            RemoveHandler GoodChangedNotNull, Fill
+            AddHandler GoodChangedNotNull, Fill
+        Next
         For Each Col As GridColumn In MainGridView.Columns
             Select Case LCase(Col.FieldName)
                 Case "barcode" : BarCodeFiled = Col.FieldName
                 Case "code" : GoodPartCodeField = Col.FieldName
-                Case "goodcode" : GoodField = Col.FieldName
+                Case "goodcode"
+                    GoodField = Col.FieldName
+                    Col.ColumnEdit = GoodCmbEditor
                 Case "goodsyscode" : GoodSysCodeField = Col.FieldName
                 Case "serialno" : SerialNoField = Col.FieldName
                 Case "dateexpire" : DateExpireField = Col.FieldName
@@ -104,6 +115,7 @@ Partial Public Class WarehouseCountingFrm
             Instance.Code = NullFilter(NumberBox.EditValue, 0)
             Instance.Comment = NullFilter(CommentBox.EditValue, "")
             Instance.IsTemp = Temp
+            Instance.SetDifferences()
             If Not Instance.IsValidate() Then
                 MakeNewRow(True)
                 Exit Sub
@@ -146,6 +158,7 @@ Partial Public Class WarehouseCountingFrm
     Private Sub WarehouseCountingFrm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             PublicTools.CustomizeGridApearence(MainGrid)
+            GoodCmbEditor.DataSource = New BindingSource With {.DataSource = GoodCls.ListForSellInvoice()}
             GridLayoutManagerCTRL1.GridInfoObject = PrintWarehouseCountingSystem.WarehouseCountingGim
             GridLayoutManagerCTRL1.RestoreDefaultLayout()
             GridSetting()
