@@ -475,4 +475,95 @@ Public Class GoodsTests
             Assert.Equal({"SN-1", "SN-3"}, Serials.Rows.Cast(Of DataRow).Select(Function(R) CStr(R("Serial"))).ToArray())
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Stock slips (InventoryForm's number box through InventoryCls): a receipt and an issue are
+    ''' numbered in the slips' own series of their type, whatever the invoices' numbers, and a slip
+    ''' is found again by its number and type.
+    ''' </summary>
+    <Fact>
+    Public Sub SlipsAreNumberedInTheirOwnSeriesAndFoundByNumber()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Invoice As Integer = CInt(Scalar("insert into InvoiceTbl (Type, InvoiceDate, InvoiceNo) values (2, '1403/07/01', 900000) returning InvoiceSerialNo"))
+        Dim Receipt As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferIn, Good.SysCode, 5)
+        Dim Issue As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferOut, Good.SysCode, 2)
+        Try
+            Dim LastIssue As Integer = CInt(Scalar("select coalesce(max(InventoryNo), 0) from InventoryTBL where Type = 1"))
+            Receipt.InventoryNo = Receipt.NewInventoryNo
+            Assert.Equal(CInt(Scalar("select coalesce(max(InventoryNo), 0) + 1 from InventoryTBL where Type = 2")), Receipt.InventoryNo)
+            Receipt.Save()
+            Issue.InventoryNo = Issue.NewInventoryNo
+            Assert.Equal(LastIssue + 1, Issue.InventoryNo)
+            Issue.Save()
+            Assert.Equal(Receipt.InventoryNo + 1, New InventoryCls(InventoryCls.InventoryTypeCST.TransferIn).NewInventoryNo)
+
+            Dim Found As DataTable = InventoryCls.InventoryListByInventoryNo(Receipt.InventoryNo, InventoryCls.InventoryTypeCST.TransferIn)
+            Assert.Equal(Receipt.InventorySerial, CInt(Found.Rows(Found.Rows.Count - 1)("InventorySerial")))
+        Finally
+            Run("delete from InventoryTBL where InventorySerial in (@R, @I)", "R", Receipt.InventorySerial, "I", Issue.InventorySerial)
+            Run("delete from InvoiceTbl where InvoiceSerialNo = @V", "V", Invoice)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Barcode labels typed in the list (BarcodeFrm through AutoUpdateTable): a label of a good with
+    ''' no colour, size or barcode is kept with its good's code in both code columns.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelOfAGoodWithoutColourOrSizeIsKept()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Try
+            Dim AU As New AutoUpdateTable
+            AU.SelectCMd = AU.MakeCommand("[StpListBarcodeForAutoEdit]")
+            AU.AutoUpdate = True
+            AU.ContinueWithError = True
+            Dim DT As DataTable = AU.FilledDT
+            AU.SetDatatable(DT)
+            Dim R As DataRow = DT.NewRow
+            R("GoodCode") = Good.SysCode : R("SysCode") = Good.SysCode : R("PartNoCode") = Good.Code : R("Quantity") = 2
+            DT.Rows.Add(R)
+            AU.Save()
+            Assert.False(DT.HasErrors)
+            Assert.Equal(2, CInt(Scalar("select Quantity from BarcodeTbl where GoodCode = @G and SysCode = @G", "G", Good.SysCode)))
+        Finally
+            Run("delete from BarcodeTbl where GoodCode = @G", "G", Good.SysCode)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A warehouse count (WarehouseCountingFrm through WarehouseCountingCls): a count of 6 against a
+    ''' booked remain of 5 keeps a row of 1 valued at the good's last purchase fee, the amount its
+    ''' adjustment voucher row takes.
+    ''' </summary>
+    <Fact>
+    Public Sub CountOfSixAgainstARemainOfFiveKeepsOneAtItsPurchaseFee()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Invoice As Integer = CInt(Scalar("insert into InvoiceTbl (Type, InvoiceDate, Amani) values (2, '1403/06/01', true) returning InvoiceSerialNo"))
+        Run("insert into invoiceDetailTbl (FK_InvoiceSysCode, GoodSysCode, Quantity, UnitRate, Fee, WareHouse) values (@V, @G, 5, 1, 1000, 1)", "V", Invoice, "G", Good.SysCode)
+        Dim Count As New WarehouseCountingCls
+        Try
+            Count.ShamsiDate = "1403/06/02" : Count.MiladiDate = New Date(2099, 1, 1) : Count.Comment = ""
+            Dim R As DataRow = Count.Body.NewRow
+            R("GoodSysCode") = Good.SysCode : R("RealQty") = 6 : R("Quantity") = 1 : R("UnitRate") = 1 : R("Unit") = "pc" : R("WareHouse") = 1 : R("RowNo") = 1
+            Count.Body.Rows.Add(R)
+            Count.SetDifferences()
+            Assert.Equal(1000D, Count.Amount)
+            Assert.Equal(1000D, New WarehouseCountingDocRow(Count).AmountIn)
+            Using Cmd As New CustomCommand("", Nothing, CommandType.StoredProcedure)
+                Cmd.BeginTrans()
+                Count.Save(Cmd)
+                Cmd.Commit()
+            End Using
+            Dim Back As DataRow = New WarehouseCountingCls(Count.Id).Body.Rows(0)
+            Assert.Equal(5D, CDec(Back("RemainQty")))
+            Assert.Equal(1D, CDec(Back("Quantity")))
+            Assert.Equal(6.0, Good.GetRemainDetail(1, "", "", 0, 0))
+        Finally
+            Run("delete from WarehouseCounting where Id = @I", "I", Count.Id)
+            Run("delete from InvoiceTbl where InvoiceSerialNo = @V", "V", Invoice)
+            Run("delete from StockTbl where GoodSysCode = @G", "G", Good.SysCode)
+        End Try
+    End Sub
 End Class

@@ -298,4 +298,101 @@ Public Class ReportsTests
         Assert.Equal("en-US", Currency.CurrencySignName(1))
         Assert.Equal("$", Currency.GetSign(1))
     End Sub
+
+    ''' <summary>
+    ''' The report of a print layout made in the program (PrintLayoutManagerForm's New: a blank
+    ''' report saved as a layout of the screen's grid), as ReportPrint builds it for printing.
+    ''' </summary>
+    Private Shared Function PrintedTables(ByVal Gim As GridInfosManager.GridInfosCLS, ByVal Guide As PrintReportGuidINT,
+                                          Optional ByVal Mode As GridLayoutManagerCTRL.PrintModeEnum = GridLayoutManagerCTRL.PrintModeEnum.GridAutoMode) As DataSet
+        If AppVar.MainMIDIForm Is Nothing Then AppVar.MainMIDIForm = New MainForm
+        Dim Blank As New IO.MemoryStream
+        Call New DevExpress.XtraReports.UI.XtraReport().SaveLayout(Blank)
+        Dim LayoutId As Integer
+        Using Cmd As New CustomCommand("[STPAddPrintLayout]", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@FKID", Gim.Id, "@LayoutName", "test", "@Layout", Blank.ToArray, "@DefaultLayout", False, "@PreLayout", False, "@OldLayoutId", 0)
+            LayoutId = CInt(Cmd.ExecuteScalar())
+        End Using
+        ' A failing report shows its error in a message box: closed, so that the test fails instead of waiting.
+        Dim CloseBoxes As New Threading.Timer(Sub()
+                                                  SyncLock Windows.Forms.Application.OpenForms
+                                                      For Each Box As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                          Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                      Next
+                                                  End SyncLock
+                                              End Sub, Nothing, 5000, 2000)
+        Try
+            Dim Report As CustomReport = New ReportPrint(Gim, Nothing, Guide, Mode).GetReport(LayoutId)
+            Assert.NotNull(Report)
+            Return CType(Report.Report.DataSource, DataSet)
+        Finally
+            CloseBoxes.Dispose()
+            Sql("delete from PrintLayoutTBL where ID = @I", "@I", LayoutId)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Printing a warehouse transfer (PrintTransferWareHouseSystem) through a layout made in the
+    ''' program: the report gets the transfer's header and rows.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferPrintsItsRowsThroughAProgramLayout()
+        Dim Good = CInt(Sql("insert into StockTbl (Title, FstUnit) values (@T, 'pc') returning GoodSysCode", "@T", "print " & Guid.NewGuid().ToString("N")))
+        Dim ToHouse = CInt(Sql("insert into WareHouseTbl (Title) values ('print') returning SysCode"))
+        Dim Tr As New TransferWareHoseCls With {.TransferDate = "1405/09/01", .DateAndTime = Date.Now}
+        Try
+            Dim R As DataRow = Tr.TransferBody.NewRow
+            R("GoodSysCode") = Good : R("Quantity") = 2 : R("UnitRate") = 1 : R("Unit") = "pc" : R("WareHouseFrom") = 1 : R("WareHouseTo") = ToHouse
+            Tr.TransferBody.Rows.Add(R)
+            Tr.Save()
+            Dim Printed = PrintedTables(PrintTransferWareHouseSystem.TransferGim, New PrintTransferWareHouseSystem(New TransferWareHoseCls(Tr.TransferSerial)))
+            Assert.Equal(Tr.TransferNo, CInt(Printed.Tables("TransferWareHouse").Rows.Cast(Of DataRow).Single()("TransferNo")))
+            Dim Row As DataRow = Printed.Tables("TransferWareHouseDetail").Rows.Cast(Of DataRow).Single()
+            Assert.Equal(Good, CInt(Row("GoodSysCode")))
+            Assert.Equal("pc", CStr(Row("Unit")))
+        Finally
+            Sql("delete from TransferWareHoseTbl where SysCode = @S", "@S", Tr.TransferSerial)
+            Sql("delete from StockTbl where GoodSysCode = @G", "@G", Good)
+            Sql("delete from WareHouseTbl where SysCode = @W", "@W", ToHouse)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Printing a stock receipt (PrintInventorySystem) through a layout made in the program: the
+    ''' report gets the slip's header and rows.
+    ''' </summary>
+    <Fact>
+    Public Sub StockSlipPrintsItsRowsThroughAProgramLayout()
+        Dim Good = CInt(Sql("insert into StockTbl (Title, FstUnit) values (@T, 'pc') returning GoodSysCode", "@T", "print " & Guid.NewGuid().ToString("N")))
+        Dim Slip As New InventoryCls(InventoryCls.InventoryTypeCST.TransferIn) With {.InventoryDate = "1405/09/01", .InventoryMiladiDate = Date.Now}
+        Try
+            Dim R As DataRow = Slip.InventoryBody.NewRow
+            R("GoodSysCode") = Good : R("Quantity") = 4 : R("UnitRate") = 1 : R("Unit") = "pc" : R("WareHouse") = 1 : R("RowNo") = 1
+            Slip.InventoryBody.Rows.Add(R)
+            Slip.Save()
+            Dim Back As New InventoryCls(Slip.InventorySerial)
+            Dim Printed = PrintedTables(PrintInventorySystem.InventoryGim(Back), New PrintInventorySystem(Back))
+            Assert.Equal(Slip.InventorySerial, CInt(Printed.Tables("Inventory").Rows.Cast(Of DataRow).Single()("InventorySerial")))
+            Assert.Equal(4D, CDec(Printed.Tables("InventoryDetail").Rows.Cast(Of DataRow).Single()("Quantity")))
+        Finally
+            Sql("delete from InventoryTBL where InventorySerial = @S", "@S", Slip.InventorySerial)
+            Sql("delete from StockTbl where GoodSysCode = @G", "@G", Good)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Printing barcode labels (BarcodeFrm's print, its grid in report-file mode) through a layout
+    ''' made in the program: one label a quantity of each kept row.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelsPrintOneAQuantityThroughAProgramLayout()
+        Dim Good = CInt(Sql("insert into StockTbl (Title, FstUnit) values (@T, 'pc') returning GoodSysCode", "@T", "label " & Guid.NewGuid().ToString("N")))
+        Try
+            Sql("insert into BarcodeTbl (GoodCode, SysCode, Quantity) values (@G, @G, 3)", "@G", Good)
+            Dim Printed = PrintedTables(New GridInfosManager("Barcode").DefaultGridInfo, Nothing, GridLayoutManagerCTRL.PrintModeEnum.ReportFileMode)
+            Assert.Equal(3, Printed.Tables("Barcode").Select("GoodCode = " & Good).Length)
+        Finally
+            Sql("delete from StockTbl where GoodSysCode = @G", "@G", Good)
+        End Try
+    End Sub
 End Class
