@@ -14,7 +14,8 @@ Public Class MySetting
     Public Enum SettingType
         User = 0
         Program = 1
-        ' The other names the callers use; each is stored under user id 0 like Program.
+        ' The other names the callers use; UserSetting is stored under the current user like User,
+        ' the rest under user id 0 like Program.
         Value = 2
         Software = 3
         General = 4
@@ -71,7 +72,7 @@ Public Class MySetting
 
     Private Shared Function UIDSetting(ByVal Type As SettingType) As Integer
         ' Example: with R_CurrentUserID 5, User gives 5 and Program gives 0.
-        Return IIf(Type = SettingType.User, R_CurrentUserID, 0)
+        Return IIf(Type = SettingType.User OrElse Type = SettingType.UserSetting, R_CurrentUserID, 0)
     End Function
     Private Shared Function LocalFilePath() As String
 
@@ -116,7 +117,10 @@ Public Class MySetting
             .Dispose()
             ' The cache key is Key followed by the type number, such as "Width1" for a Program
             ' setting, in the same form SqlGetSetting reads.
-            CacheSetting.SetSetting(Key & Type, Value)
+            ' Cached by the user id the row is stored under, so every name of one store reads it; a
+            ' value for all users clears the current user's read of it, which fell back to it.
+            If UIDSetting(Type) = 0 Then CacheSetting.SetSetting(Key & "@" & R_CurrentUserID, Nothing)
+            CacheSetting.SetSetting(Key & "@" & UIDSetting(Type), Value)
         End With
     End Sub
 #End Region
@@ -199,7 +203,7 @@ Public Class MySetting
 
         ' The cached value is the one after defaulting, so a later call with a different default
         ' gets the first stored result.
-        Dim CacheValue As Object = CacheSetting.GetSetting(Key & Type)
+        Dim CacheValue As Object = CacheSetting.GetSetting(Key & "@" & UserUnchedK)
         If CacheValue IsNot Nothing Then
             Return CacheValue
         End If
@@ -212,7 +216,7 @@ Public Class MySetting
 
             .Execute(False)
             R = myTools.DataTools.NullFilter(.Parameter("keyvalue"), DefaultValue)
-            CacheSetting.SetSetting(Key & Type, R)
+            CacheSetting.SetSetting(Key & "@" & UserUnchedK, R)
             .Dispose()
         End With
 
@@ -265,7 +269,9 @@ Public Class MySetting
         ' that order.
         Dim s As String = SqlGetSetting(NewSetting, , Type)
         If s Is Nothing Then
-            s = SqlGetSetting(OldSetting, DefaultVal, Type)
+            s = SqlGetSetting(OldSetting, Nothing, Type)
+            ' Only a value found under the old key moves; none leaves no row to hide a later save.
+            If s Is Nothing Then Return DefaultVal
             SqlSaveSetting(NewSetting, s, Type)
             SqlDeleteSetting(OldSetting, Type)
         End If

@@ -368,8 +368,10 @@ CREATE OR REPLACE FUNCTION FunDocInRange(SysCode integer, DocDate varchar, FromD
        AND (coalesce($5, 0) = 0 OR $1 >= $5) AND (coalesce($6, 0) = 0 OR $1 <= $6)
 $$ LANGUAGE sql IMMUTABLE;
 
+-- A range of codes 0 to 0 with no dates (a voucher not yet saved) locks or unlocks nothing.
 CREATE OR REPLACE FUNCTION StpLockDoc(FromDate varchar, ToDate varchar, FromCode integer, ToCode integer, lock boolean) RETURNS void AS $$
     UPDATE DocTbl d SET Lock = coalesce($5, false) WHERE FunDocInRange(d.SysCode, d.DocDate, $1, $2, $3, $4)
+      AND (coalesce($3, 0) <> 0 OR coalesce($4, 0) <> 0 OR coalesce($1, '') <> '' OR coalesce($2, '') <> '')
 $$ LANGUAGE sql;
 
 -- The vouchers of the range; UnlocksAndUnArchiveOnly keeps the unlocked ones none of whose rows

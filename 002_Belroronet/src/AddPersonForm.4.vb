@@ -423,7 +423,7 @@ Partial Public Class AddPersonForm
 #End Region
 
 #Region "CardNo"
-    Private Sub CardNoTXT_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub CardNoTXT_KeyDown(sender As Object, e As KeyEventArgs) Handles CardNoTXT.KeyDown
 
         Try
             ' Parsing runs only when the OemQuestion key arrives. Every earlier keystroke just

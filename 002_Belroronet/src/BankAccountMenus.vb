@@ -113,7 +113,7 @@ End Sub
             value.ContextMenuStrip = New ContextMenuStrip
             Dim lenght = MainMenuCtrl.Items.Count
             For i As Integer = 1 To lenght
-                _Grid.ContextMenuStrip.Items.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _Grid.ContextMenuStrip.Items.Add(It)
             Next
 
         End Set
@@ -140,7 +140,7 @@ End Sub
             ' VB evaluates the upper bound once, so the loop still runs once per item while each
             ' Add empties MainMenuCtrl by one.
             For i As Integer = 0 To MainMenuCtrl.Items.Count - 1
-                _MainMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _MainMenu.DropDownItems.Add(It)
             Next
 
         End Set

@@ -41,7 +41,7 @@ Public Class BankDocMenus
             ' Add moves the first item out of MainMenuCtrl, so index 0 is always the next one. The
             ' bound is read once, so 4 items give 4 moves.
             For I = 0 To Me.MainMenuCtrl.Items.Count - 1
-                _DocMenu.DropDownItems.Add(Me.MainMenuCtrl.Items(0))
+                Dim It = Me.MainMenuCtrl.Items(0) : Me.MainMenuCtrl.Items.RemoveAt(0) : _DocMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

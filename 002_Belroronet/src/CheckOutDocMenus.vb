@@ -43,7 +43,7 @@ Public Class CheckOutDocMenus
             ' holds the next item. The bound is read once: with 5 items, 5 passes move all 5 in
             ' order.
             For z As Integer = 0 To MainMenuCtrl.Items.Count - 1
-                _DocMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _DocMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

@@ -34,7 +34,7 @@ Public Class CostDocMenus
                 ' Adding an item to another menu removes it from MainMenuCtrl, so index 0 is
                 ' always the next item to move. The loop bound is read once, before any item
                 ' moves.
-                _DocMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _DocMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

@@ -25,7 +25,7 @@ Public Class InventoryGoodMenus
             For i = 1 To Count
                 ' Adding an item to another strip removes it from MainMenuCtrl, so index 0 is
                 ' always the next item still left there.
-                cm.Items.Add(MainMenuCtrl.Items.Item(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : cm.Items.Add(It)
             Next
             Return cm
         End Get
@@ -42,7 +42,7 @@ Public Class InventoryGoodMenus
             value.ContextMenuStrip = New ContextMenuStrip
             Dim Count = MainMenuCtrl.Items.Count
             For i = 1 To Count
-                _Grid.ContextMenuStrip.Items.Add(MainMenuCtrl.Items.Item(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _Grid.ContextMenuStrip.Items.Add(It)
             Next
         End Set
     End Property
@@ -58,7 +58,7 @@ Public Class InventoryGoodMenus
             If DesignMode Then Exit Property
             ' The upper bound is evaluated once, before items start moving out.
             For i = 0 To MainMenuCtrl.Items.Count - 1
-                _MainMenu.DropDownItems.Add(MainMenuCtrl.Items.Item(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _MainMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

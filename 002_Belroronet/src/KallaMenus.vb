@@ -23,7 +23,7 @@ Public Class KallaMenus
             ' is also why index 0 is always the next item.
             Dim n = MainMenuCtrl.Items.Count
             For i = 1 To n
-                MyContexMenu.Items.Add(MainMenuCtrl.Items(0)) '---- After this jump, list contain n-1 items     
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : MyContexMenu.Items.Add(It) '---- After this jump, list contain n-1 items     
             Next
             Return MyContexMenu
         End Get
@@ -42,7 +42,7 @@ Public Class KallaMenus
             For i = 1 To n
                 ' The same move as in ContexMenu, so only one of Grid, MainMenu or ContexMenu
                 ' receives the items.
-                _Grid.ContextMenuStrip.Items.Add(MainMenuCtrl.Items(0)) '---- After this jump, list contain n-1 items     
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _Grid.ContextMenuStrip.Items.Add(It) '---- After this jump, list contain n-1 items     
             Next
         End Set
     End Property
@@ -66,7 +66,7 @@ Public Class KallaMenus
             If DesignMode Then Exit Property
             '---- After this jump, list contain n-1 items
             For i = 0 To MainMenuCtrl.Items.Count - 1
-                _MainMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _MainMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

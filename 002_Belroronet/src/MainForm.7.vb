@@ -123,7 +123,7 @@ Partial Public Class MainForm
             Dim Rcmd As New CustomCommand("[STPList_CheckOutForScadule]")
             ' n is the look-ahead in days. With n = 3 every cheque due up to today + 3 is listed,
             ' and the caption names the 3. With n = 0 the "today" wording is used instead.
-            Dim n As Integer = SqlGetSetting("Style.CheckDaysToDate", 0, SettingType.Program)
+            Dim n As Integer = SqlGetSetting("Style.CheckDaysToDate", 0, SettingType.User)
             Rcmd.Parameters("@today", MYDate.AddToDate(AppVar.TodayDate, n))
             CheckOutDT = Rcmd.Fill
             ' The button is only ever made visible here, never hidden. A later empty result leaves
@@ -146,7 +146,7 @@ Partial Public Class MainForm
             If CheckPolicy(UsermanagerCls.PolicyEnum.Account_CheckIn, True) = False Then Exit Sub
             Dim Rcmd As New CustomCommand("[STPList_CheckInForScadule]")
             ' Same pattern as CheckOutForScadules, with its own day setting and captions.
-            Dim n As Integer = SqlGetSetting("Style.CheckInDaysToDateBox", 0, SettingType.Program)
+            Dim n As Integer = SqlGetSetting("Style.CheckInDaysToDateBox", 0, SettingType.User)
             Rcmd.Parameters("@today", MYDate.AddToDate(AppVar.TodayDate, n))
             CheckInDT = Rcmd.Fill
             If CheckInDT.Rows.Count > 0 Then
@@ -167,7 +167,7 @@ Partial Public Class MainForm
             If CheckPolicy(UsermanagerCls.PolicyEnum.Account_GhestIn, True) = False Then Exit Sub
             Dim Rcmd As New CustomCommand("[STPList_GhestInForScadule]")
             ' Same pattern again for instalments, driven by Style.GhestDaysToDateBox.
-            Dim n As Integer = SqlGetSetting("Style.GhestDaysToDateBox", 0, SettingType.Program)
+            Dim n As Integer = SqlGetSetting("Style.GhestDaysToDateBox", 0, SettingType.User)
             Rcmd.Parameters("@today", MYDate.AddToDate(AppVar.TodayDate, n))
             GhestDT = Rcmd.Fill
             If GhestDT.Rows.Count > 0 Then
@@ -187,9 +187,9 @@ Partial Public Class MainForm
         CheckExpiryDate()
         ' SqlGetSetting returns text such as "true" or "false", which converts to Boolean here.
         ' The expiry check always runs first, whatever these settings say.
-        If SqlGetSetting("Style.CheckOutToScaduleOnStartupChk", "false", SettingType.Program, "CheckOutToScaduleOnStartupChk") Then CheckOutForScadules()
-        If SqlGetSetting("Style.CheckInToScaduleOnStartupChk", "false", SettingType.Program, "CheckInToScaduleOnStartupChk") Then CheckInForScadules()
-        If SqlGetSetting("Style.GhestInToScaduleOnStartupChk", "false", SettingType.Program, "GhestInToScaduleOnStartupChk") Then GhestInForScadules()
+        If SqlGetSetting("Style.CheckOutToScaduleOnStartupChk", "false", SettingType.User, "CheckOutToScaduleOnStartupChk") Then CheckOutForScadules()
+        If SqlGetSetting("Style.CheckInToScaduleOnStartupChk", "false", SettingType.User, "CheckInToScaduleOnStartupChk") Then CheckInForScadules()
+        If SqlGetSetting("Style.GhestInToScaduleOnStartupChk", "false", SettingType.User, "GhestInToScaduleOnStartupChk") Then GhestInForScadules()
     End Sub
 
     Private Sub CheckExpiryDate()

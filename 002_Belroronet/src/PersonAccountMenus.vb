@@ -17,7 +17,7 @@ Public Class PersonAccountMenus
                 ' Adding an item to another strip removes it from MainMenuCtrl, so index 0 is
                 ' always the next item, and the count is read once before the loop. The items are
                 ' moved, not copied, and MainMenuCtrl is left empty.
-                Value.ContextMenuStrip.Items.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : Value.ContextMenuStrip.Items.Add(It)
             Next
         End Set
         Get
@@ -42,7 +42,7 @@ Public Class PersonAccountMenus
             For i As Integer = 0 To MainMenuCtrl.Items.Count - 1
                 ' This moves items the same way as Grid does. If Grid was set first, MainMenuCtrl
                 ' is already empty and nothing is added here.
-                _MainMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _MainMenu.DropDownItems.Add(It)
             Next
         End Set
         Get

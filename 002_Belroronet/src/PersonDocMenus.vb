@@ -36,7 +36,7 @@ Public Class PersonDocMenus
             ' MainMenuCtrl, so Items(0) is always the next unmoved item. Afterwards MainMenuCtrl
             ' is empty, so a later DocMenu set or ContMenu call gets no items.
             For i = 0 To MainMenuCtrl.Items.Count - 1
-                _DocMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _DocMenu.DropDownItems.Add(It)
             Next
 
         End Set
@@ -45,7 +45,7 @@ Public Class PersonDocMenus
         Dim M As ContextMenuStrip = New ContextMenuStrip
         ' This also moves the items, so only the first menu built gets the document items.
         For i = 0 To MainMenuCtrl.Items.Count - 1
-            M.Items.Add(MainMenuCtrl.Items(0))
+            Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : M.Items.Add(It)
         Next
         Return M
 

@@ -22,7 +22,7 @@ Public Class SandooghDocMenus
             For i = 0 To MainMenuCtrl.Items.Count - 1
                 ' Adding an item to another menu removes it from MainMenuCtrl, so index 0 is
                 ' always the next item. The loop bound is read once, before any items move.
-                _DocMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _DocMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

@@ -21,7 +21,7 @@ Public Class UpAccountAccountMenus
                 ' Each Add moves the item out of MainMenuCtrl, so index 0 always holds the next
                 ' one and the loop bound is read only once. Whichever of Grid or MainMenu is set
                 ' first takes every item; the other gets none.
-                value.ContextMenuStrip.Items.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : value.ContextMenuStrip.Items.Add(It)
             Next
             If AppVar.Language = "English" Then
                 ListHesab.Text = "Account List"
@@ -48,7 +48,7 @@ Public Class UpAccountAccountMenus
             If value Is Nothing Then Exit Property
             If Me.DesignMode Then Exit Property
             For i = 0 To MainMenuCtrl.Items.Count - 1
-                _MainMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _MainMenu.DropDownItems.Add(It)
             Next
         End Set
     End Property

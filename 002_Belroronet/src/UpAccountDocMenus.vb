@@ -148,7 +148,7 @@ Public Class UpAccountDocMenus
                 ' Adding an item to another collection removes it from MainMenuCtrl, so index 0 is
                 ' always the next item, and the loop bound is read once, before any item moves.
                 ' Afterwards MainMenuCtrl is empty.
-                _DocMenu.DropDownItems.Add(MainMenuCtrl.Items(0))
+                Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : _DocMenu.DropDownItems.Add(It)
             Next
 
         End Set
@@ -175,7 +175,7 @@ Public Class UpAccountDocMenus
         For I = 0 To MainMenuCtrl.Items.Count - 1
             ' This moves the items the same way, so whichever of DocMenu or ContMenu runs last
             ' holds them. Once they have moved, a later call gets an empty menu.
-            ContextMenu.Items.Add(MainMenuCtrl.Items(0))
+            Dim It = MainMenuCtrl.Items(0) : MainMenuCtrl.Items.RemoveAt(0) : ContextMenu.Items.Add(It)
         Next
         Return ContextMenu
     End Function
