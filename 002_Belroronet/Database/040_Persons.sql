@@ -809,3 +809,7 @@ INSERT INTO GridLayoutTBL (FKID, LayoutName, Layout, DefaultLayout, PrimaryLayou
 SELECT g.ID, g.DisplayName, convert_to('<GridLayout />', 'UTF8'), true, true
 FROM GridInfos g
 WHERE g.ID BETWEEN 100 AND 199 AND NOT EXISTS (SELECT 1 FROM GridLayoutTBL l WHERE l.FKID = g.ID);
+
+-- A sub-account added from its group's list (SubAccountsFrm) leaves the debtor-only flag empty: the
+-- column takes an empty flag as not set, as SQL Server's nullable flag with its default does.
+ALTER TABLE CodeMNGDWNTbl ALTER COLUMN BedehkarOnly DROP NOT NULL;
