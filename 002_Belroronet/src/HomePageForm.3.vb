@@ -30,6 +30,9 @@ Partial Public Class HomePageForm
         btnReguestSupport.Enabled = False
         btnUpdate.Enabled = False
         LockBGWorker.RunWorkerAsync()
+        CurrencyTimer.SynchronizingObject = Me
+        CurrencyTimer.Start()
+        CurrencyBGWorker.RunWorkerAsync()
     End Sub
 
     Private Sub HomePageForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -49,7 +52,7 @@ Partial Public Class HomePageForm
             LastVer = service.LastVersion()
             Updatelist = service.VersionList(CurVer)
         Finally
-            service.Abort()
+            service?.Abort()
         End Try
     End Sub
 
@@ -69,14 +72,37 @@ Partial Public Class HomePageForm
         Next
     End Sub
 
-    Private Sub btnReguestSupport_Click(sender As Object, e As EventArgs) Handles btnReguestSupport.Click
+    ''' <summary>
+    ''' The currency rates, away from the window, at opening and every 30 minutes.
+    ''' </summary>
+    Private Sub CurrencyBGWorker_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles CurrencyBGWorker.DoWork
         Dim service As New UnikeyServiceClient
         Try
+            Curlist = service.CurrencyList()
+        Finally
+            service.Abort()
+        End Try
+    End Sub
+
+    Private Sub CurrencyBGWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CurrencyBGWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then Exit Sub
+        CurrencyGrid.DataSource = Curlist
+        CurrencyTotalGrid.DataSource = Curlist
+    End Sub
+
+    Private Sub CurrencyTimer_Elapsed(sender As Object, e As System.Timers.ElapsedEventArgs) Handles CurrencyTimer.Elapsed
+        If Not CurrencyBGWorker.IsBusy Then CurrencyBGWorker.RunWorkerAsync()
+    End Sub
+
+    Private Sub btnReguestSupport_Click(sender As Object, e As EventArgs) Handles btnReguestSupport.Click
+        Dim service As UnikeyServiceClient = Nothing
+        Try
+            service = New UnikeyServiceClient
             MyMsg.MyMsgBox(service.GetRequestSupport(LockHIDEncrypt), MsgBoxStyle.Information, "", Nothing, "")
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         Finally
-            service.Abort()
+            service?.Abort()
         End Try
     End Sub
 
@@ -84,13 +110,14 @@ Partial Public Class HomePageForm
     ''' Opens the download of the newest version.
     ''' </summary>
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
-        Dim service As New UnikeyServiceClient
+        Dim service As UnikeyServiceClient = Nothing
         Try
+            service = New UnikeyServiceClient
             Process.Start(service.UpdateFileLink())
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         Finally
-            service.Abort()
+            service?.Abort()
         End Try
     End Sub
 
@@ -129,8 +156,9 @@ Partial Public Class HomePageForm
         ElseIf mobile.Length <> 11 OrElse Not mobile.All(AddressOf Char.IsDigit) Then
             MyMsg.MyErrorMsgBox(My.Resources.MobileNotCorrectErr, Nothing, "") : MobileIntroCustomerTxt.Focus() : Exit Sub
         End If
-        Dim service As New UnikeyServiceClient
+        Dim service As UnikeyServiceClient = Nothing
         Try
+            service = New UnikeyServiceClient
             If service.IsExistsIntroMobile(mobile) Then
                 MyMsg.MyErrorMsgBox(My.Resources.MobileIsDuplicateErr, Nothing, "")
             ElseIf service.IntroCreate(New IntroducerPeopleViewModel With {.Name = name, .Mobile = mobile, .IntroducerHID = LockHIDEncrypt}) Then
@@ -140,7 +168,7 @@ Partial Public Class HomePageForm
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         Finally
-            service.Abort()
+            service?.Abort()
         End Try
     End Sub
 
@@ -150,8 +178,9 @@ Partial Public Class HomePageForm
     Private Sub InfoIntoCustomerBtn_Click(sender As Object, e As EventArgs) Handles InfoIntoCustomerBtn.Click
         Dim mobile As String = CStr(MyInput.MyInputBox(My.Resources.IntroGetMobileTXT, MobileIntroCustomerTxt.Text, 0, Nothing, Nothing))
         If String.IsNullOrEmpty(mobile) Then Exit Sub
-        Dim service As New UnikeyServiceClient
+        Dim service As UnikeyServiceClient = Nothing
         Try
+            service = New UnikeyServiceClient
             Dim intro = service.GetIntro(Trim(mobile))
             If intro Is Nothing Then
                 MyMsg.MyErrorMsgBox(My.Resources.MobileNotCorrectErr, Nothing, "")
@@ -161,7 +190,7 @@ Partial Public Class HomePageForm
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         Finally
-            service.Abort()
+            service?.Abort()
         End Try
     End Sub
 End Class

@@ -261,8 +261,9 @@ Public Class RestWebService
         Try
             Using client = New System.Net.WebClient()
                 ' Any exception, such as DNS, timeout or an HTTP error, counts as no connection.
-                ' The stream is closed without being read.
-                Using stream = client.OpenRead("http://www.reachability.example")
+                ' The stream is closed without being read. The config's InternetCheck.Url names
+                ' the address when set.
+                Using stream = client.OpenRead(If(Configuration.ConfigurationManager.AppSettings("InternetCheck.Url"), "http://www.reachability.example"))
                     Return True
                 End Using
             End Using

@@ -70,6 +70,14 @@ namespace VisitorService
                     resp.ContentType = "application/octet-stream";
                     resp.OutputStream.Write(bytes, 0, bytes.Length);
                 }
+                // The service's address itself answers as a WCF service answers a browser (the
+                // program's internet check opens it).
+                else if (ctx.Request.Url.AbsolutePath.EndsWith(".svc", StringComparison.OrdinalIgnoreCase))
+                {
+                    var page = Encoding.UTF8.GetBytes("<html><body>BelroroService</body></html>");
+                    resp.ContentType = "text/html; charset=utf-8";
+                    resp.OutputStream.Write(page, 0, page.Length);
+                }
                 else resp.StatusCode = 404;
                 resp.Close();
                 return;
