@@ -95,6 +95,26 @@ if ! vrunning; then
   vrunning && grep -q listening "$vrun.log" || { cat "$vrun.log" >&2; exit 1; }
 fi
 
+# The vendor's web service stand-in (stubs/VendorService), 127.0.0.1:8093 (the program's client
+# endpoint in its App.config), keeping its lists and what it gets in obj/vendorservice; built, copied
+# to its own folder and started like the visitor service's.
+dotnet build stubs/VendorService/VendorService.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/vendorservice-build.log 2>&1 \
+  || { cat obj/vendorservice-build.log >&2; exit 1; }
+wbuilt=stubs/VendorService/bin/services/Debug/net48
+wrun=$root/obj/vendorservice-run
+wpid=$wrun.pid
+wrunning() { [ -f "$wpid" ] && grep -q VendorService.exe "/proc/$(cat "$wpid")/cmdline" 2>/dev/null; }
+if wrunning && ! diff -q "$wbuilt/VendorService.exe" "$wrun/VendorService.exe" >/dev/null 2>&1; then
+  kill "$(cat "$wpid")"; sleep 1; rm -f "$wpid"
+fi
+if ! wrunning; then
+  rm -rf "$wrun"; mkdir -p "$wrun"; cp "$wbuilt"/* "$wrun"/
+  setsid nohup mono "$wrun/VendorService.exe" "$root/obj/vendorservice" >"$wrun.log" 2>&1 </dev/null &
+  echo $! >"$wpid"
+  for _ in $(seq 1 50); do grep -q listening "$wrun.log" 2>/dev/null && break; kill -0 "$(cat "$wpid")" 2>/dev/null || break; sleep 0.2; done
+  wrunning && grep -q listening "$wrun.log" || { cat "$wrun.log" >&2; exit 1; }
+fi
+
 # The tax authority (Moadian) stand-in (stubs/TaxAuthority), 127.0.0.1:TAXAUTHORITY_PORT (8094), the
 # server address of the tax settings; built, copied to its own folder and started like the others.
 dotnet build stubs/TaxAuthority/TaxAuthority.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/taxauthority-build.log 2>&1 \

@@ -3,7 +3,7 @@
 // endpoints the program calls, with the shop's data kept in a JSON file in its own folder.
 // A client signs in with the key pair (POST auth) and sends the token it gets as a Bearer header.
 // The shop's own site (customers signing up, placing orders) is not part of it: such rows are
-// the data file's "Accounts" and "Invoices".
+// the data file's "Accounts" and "Invoices", read again whenever the file changed.
 //
 // Settings (arguments --name value, else environment variables):
 //   --port   ESHOP_PORT        port on 127.0.0.1 (5480)

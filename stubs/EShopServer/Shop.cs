@@ -111,11 +111,27 @@ namespace EShopServer
         readonly string dataFile, apiKey, secretKey;
         readonly HashSet<string> tokens = new HashSet<string>();
         Store s;
+        DateTime read;
 
         public Shop(string dataFile, string apiKey, string secretKey)
         {
             this.dataFile = dataFile; this.apiKey = apiKey; this.secretKey = secretKey;
             s = File.Exists(dataFile) ? JsonConvert.DeserializeObject<Store>(File.ReadAllText(dataFile)) ?? new Store() : new Store();
+            read = File.Exists(dataFile) ? File.GetLastWriteTimeUtc(dataFile) : DateTime.MinValue;
+        }
+
+        // The shop's site writes its customers and orders into the data file: a file changed since
+        // it was read or written here is read again (a file still being written is read next time).
+        void ReadIfChanged()
+        {
+            if (!File.Exists(dataFile) || File.GetLastWriteTimeUtc(dataFile) == read) return;
+            try
+            {
+                var changed = File.GetLastWriteTimeUtc(dataFile);
+                s = JsonConvert.DeserializeObject<Store>(File.ReadAllText(dataFile)) ?? new Store();
+                read = changed;
+            }
+            catch (JsonException) { }
         }
 
         void Save()
@@ -124,6 +140,7 @@ namespace EShopServer
             File.WriteAllText(tmp, JsonConvert.SerializeObject(s, Formatting.Indented));
             if (File.Exists(dataFile)) File.Delete(dataFile);
             File.Move(tmp, dataFile);
+            read = File.GetLastWriteTimeUtc(dataFile);
         }
 
         int NewId() => ++s.LastId;
@@ -147,6 +164,7 @@ namespace EShopServer
 
         public Reply Handle(Request r)
         {
+            ReadIfChanged();
             var p = r.Path.ToLowerInvariant();
             if (p.StartsWith("files/")) return File_(p.Split('/'));
             if (!p.StartsWith("api/")) return Json(null, 404);
