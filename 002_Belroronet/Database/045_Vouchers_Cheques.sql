@@ -797,7 +797,7 @@ RETURNS TABLE (AccountSysCode integer, Remain numeric, Cur1Amount numeric, Cur2A
            d.Fk_AccountId, FunIsMoeinAccountTemp(d.Fk_AccountId), max(h.DocDate), a.FK_AccountSysCode0
     FROM DocDetailTbl d JOIN DocTbl h ON h.SysCode = d.Fk_docSysCode
     JOIN CodeMNGDWNTbl a ON a.AccountSysCode = d.Fk_AccountSyscode
-    WHERE h.Fk_YearId = $2 AND h.DocDate <= $1 AND NOT h.IsTemp AND (coalesce($3, 0) = 0 OR h.Fk_ProjectID = $3)
+    WHERE h.Fk_YearId = $2 AND h.DocDate <= $1 AND NOT h.IsTemp AND (coalesce($3, 0) IN (0, -1) OR h.Fk_ProjectID = $3)
     GROUP BY d.Fk_AccountSyscode, d.Fk_AccountId, a.FK_AccountSysCode0
     HAVING sum(d.AmmountIN - d.AmmountOUT) <> 0
     ORDER BY d.Fk_AccountId, d.Fk_AccountSyscode
@@ -832,7 +832,7 @@ RETURNS TABLE (SysCode integer, AmmountIN numeric, SerialNo bigint, CheckComment
     LEFT JOIN LATERAL (SELECT x.Fk_AccountSyscode, x.Fk_AccountId FROM DocDetailTbl x
                        WHERE c.StatusID = 3 AND x.Fk_docSysCode = c.BehesabDocCode AND x.AmmountIN > 0 LIMIT 1) b ON true
     WHERE h.Fk_YearId = FunYearOfDate($1) AND h.DocDate <= $1 AND coalesce(c.StatusID, 1) IN (1, 3, 5, 6)
-      AND (coalesce($2, 0) = 0 OR h.Fk_ProjectID = $2)
+      AND (coalesce($2, 0) IN (0, -1) OR h.Fk_ProjectID = $2)
     ORDER BY c.CheckDate, c.SysCode
 $$ LANGUAGE sql;
 
@@ -846,7 +846,7 @@ RETURNS TABLE (SysCode integer, AmmountIN numeric, SerialNo integer, GhestDate v
            d.Cur1Amount, d.Cur2Amount, d.Cur3Amount, g.PassDate, g.PassMiladiDate, g.MiladiDate, g.Benefit
     FROM GhestInTBL g JOIN DocDetailTbl d ON d.Syscode = g.FK_DocSysCode
     JOIN DocTbl h ON h.SysCode = d.Fk_docSysCode
-    WHERE h.Fk_YearId = FunYearOfDate($1) AND h.DocDate <= $1 AND (coalesce($2, 0) = 0 OR h.Fk_ProjectID = $2)
+    WHERE h.Fk_YearId = FunYearOfDate($1) AND h.DocDate <= $1 AND (coalesce($2, 0) IN (0, -1) OR h.Fk_ProjectID = $2)
       AND NOT EXISTS (SELECT 1 FROM DocDetailTbl x JOIN DocTbl xh ON xh.SysCode = x.Fk_docSysCode
                       WHERE x.LinkFrom = g.FK_DocSysCode AND xh.DocDate <= $1)
     ORDER BY g.Date, g.SysCode
@@ -861,7 +861,7 @@ RETURNS TABLE (SysCode integer, AmmountOut numeric, SerialNo bigint, CheckDate v
            d.Fk_AccountSyscode, d.Fk_AccountId, d.Cur1Amount, d.Cur2Amount, d.Cur3Amount
     FROM CheckOutTBL c JOIN DocDetailTbl d ON d.Syscode = c.FK_DocSysCode
     JOIN DocTbl h ON h.SysCode = d.Fk_docSysCode
-    WHERE h.Fk_YearId = FunYearOfDate($1) AND h.DocDate <= $1 AND (coalesce($2, 0) = 0 OR h.Fk_ProjectID = $2)
+    WHERE h.Fk_YearId = FunYearOfDate($1) AND h.DocDate <= $1 AND (coalesce($2, 0) IN (0, -1) OR h.Fk_ProjectID = $2)
       AND NOT EXISTS (SELECT 1 FROM DocDetailTbl x JOIN DocTbl xh ON xh.SysCode = x.Fk_docSysCode
                       WHERE x.LinkFrom = c.FK_DocSysCode AND xh.DocDate <= $1)
     ORDER BY c.CheckDate, c.SysCode
@@ -892,7 +892,7 @@ BEGIN
         JOIN Accounts m ON m.AccountId = d.Fk_AccountId JOIN Accounts p ON p.AccountId = m.ParentAccountRef
         WHERE p.Code IN (5, 6) AND h.Fk_YearId = FunTarazSoodKolByFee.YearId AND NOT h.IsTemp
           AND h.DocDate BETWEEN FunTarazSoodKolByFee.StartDate AND FunTarazSoodKolByFee.EndDate
-          AND (coalesce(FunTarazSoodKolByFee.ProjectId, 0) = 0 OR h.Fk_ProjectID = FunTarazSoodKolByFee.ProjectId)
+          AND (coalesce(FunTarazSoodKolByFee.ProjectId, 0) IN (0, -1) OR h.Fk_ProjectID = FunTarazSoodKolByFee.ProjectId)
         GROUP BY m.AccountId, m.Code, m.Title;
     RETURN QUERY
         SELECT 11, coalesce((SELECT a.Title FROM Accounts a WHERE a.AccountId = stock_moein), '')::varchar,
@@ -900,7 +900,7 @@ BEGIN
         FROM DocDetailTbl d JOIN DocTbl h ON h.SysCode = d.Fk_docSysCode
         WHERE d.Fk_AccountId = stock_moein AND h.Fk_YearId = FunTarazSoodKolByFee.YearId AND NOT h.IsTemp
           AND h.DocDate <= FunTarazSoodKolByFee.EndDate
-          AND (coalesce(FunTarazSoodKolByFee.ProjectId, 0) = 0 OR h.Fk_ProjectID = FunTarazSoodKolByFee.ProjectId);
+          AND (coalesce(FunTarazSoodKolByFee.ProjectId, 0) IN (0, -1) OR h.Fk_ProjectID = FunTarazSoodKolByFee.ProjectId);
     IF FeeKind = 2 THEN
         SELECT coalesce(sum(r.Remain * FunFIFOFeeByDate(r.GoodSysCode, r.Remain, EndDate, 0, YearId, ProjectId)), 0) INTO stock
         FROM FunGoodRemainByDate(EndDate, YearId, ProjectId) r WHERE r.Remain > 0;

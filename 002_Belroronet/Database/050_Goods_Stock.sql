@@ -432,12 +432,12 @@ FROM StockTbl s
 LEFT JOIN VW_CompleteRemain_Anbar_Transfer r ON r.GoodSysCode = s.GoodSysCode
 GROUP BY s.GoodSysCode;
 
--- Remain of each good up to a date (Shamsi) in a fiscal year; ProjectId 0: every project.
+-- Remain of each good up to a date (Shamsi) in a fiscal year; ProjectId 0 or -1 (the close of the year): every project.
 CREATE OR REPLACE FUNCTION FunGoodRemainByDate(EndDate varchar, YearId integer, ProjectId integer)
 RETURNS TABLE (GoodSysCode integer, Remain numeric) AS $$
     SELECT m.GoodSysCode, sum(m.Quantity)
     FROM FunStockMoves() m
-    WHERE m.ShamsiDate <= $1 AND m.YearId = $2 AND (coalesce($3, 0) = 0 OR m.Kind <> 1 OR m.ProjectId = $3)
+    WHERE m.ShamsiDate <= $1 AND m.YearId = $2 AND (coalesce($3, 0) IN (0, -1) OR m.Kind <> 1 OR m.ProjectId = $3)
     GROUP BY m.GoodSysCode
 $$ LANGUAGE sql STABLE;
 
@@ -447,7 +447,7 @@ RETURNS TABLE (GoodSysCode integer, Remain numeric, Color integer, Size integer,
                WareHouse integer, DateExpire varchar) AS $$
     SELECT m.GoodSysCode, sum(m.Quantity), m.Color, m.Size, m.SerialNo, m.WareHouse, m.DateExpire
     FROM FunStockMoves() m
-    WHERE m.ShamsiDate <= $1 AND m.YearId = $2 AND (coalesce($3, 0) = 0 OR m.Kind <> 1 OR m.ProjectId = $3)
+    WHERE m.ShamsiDate <= $1 AND m.YearId = $2 AND (coalesce($3, 0) IN (0, -1) OR m.Kind <> 1 OR m.ProjectId = $3)
     GROUP BY m.GoodSysCode, m.Color, m.Size, m.SerialNo, m.WareHouse, m.DateExpire
     HAVING sum(m.Quantity) <> 0
 $$ LANGUAGE sql STABLE;

@@ -732,7 +732,7 @@ Public Class InventoryCls
                               "Field5", Field5,
                           "FK_AccountSysCode", FK_AccountSysCode,
                                 "CustomerName", CustomerName,
-                                 "YearId", AppVar.YearId)
+                                 "YearId", If(YearId > 0, YearId, AppVar.YearId))
             ' The new serial comes back as the procedure's return value and is stored in
             ' InventorySerial. CreateDetail then uses it as FK_InventorySysCode, so the header
             ' must be created before the lines.
