@@ -316,4 +316,55 @@ Public Class AccountingTests
         End Try
         Assert.Throws(Of AccountCls.EXPAccountNotFoundException)(Function() New CostAccount(Code))
     End Sub
+
+    ''' <summary>
+    ''' Closing the year with every project (-1, as CloseFiscalYearForm asks): a voucher's balances
+    ''' and a final receipt slip's stock (IsTemp = 0 in the given SQL) are counted, and the stock
+    ''' carried over (CreateInventoryFiscalYear) is a slip of the new year.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingOfEveryProjectCountsBalancesAndCarriesStockIntoTheNewYear()
+        StartAccounting()
+        Dim Doc As Integer = NewDoc(0)
+        Dim Good As Integer
+        Using Cmd As New CustomCommand("insert into StockTbl (Title, Code, FstUnit) values (@T, @C, 'pc') returning GoodSysCode", Nothing, CommandType.Text)
+            Dim Tag As String = Guid.NewGuid().ToString("N")
+            Cmd.Parameters("@T", "good " & Tag, "@C", Tag.Substring(0, 12))
+            Good = CInt(Cmd.ExecuteScalar())
+        End Using
+        Dim Slip As New InventoryCls(InventoryCls.InventoryTypeCST.TransferIn)
+        Dim R As DataRow = Slip.InventoryBody.NewRow
+        R("GoodSysCode") = Good : R("Comment") = "" : R("Quantity") = 5 : R("Unit") = "pc" : R("UnitRate") = 1 : R("WareHouse") = 1 : R("RowNo") = 1
+        Slip.InventoryBody.Rows.Add(R)
+        Slip.Save()
+        Try
+            Row(New DocRowCls(New AccountCls(AppVar.CashAccoutCode, 0, True)) With {.AmountStatus = DocRowCls.AmountStatusEnum.AmountIn}, Doc, 700D, AppVar.CashMoeinCode)
+            Dim Cash As DataRow = FiscalYearCls.GetAccountRemain(AppVar.EndYearDate, AppVar.YearId, -1).Select("AccountSysCode = " & AppVar.CashAccoutCode).Single()
+            Assert.Equal(CDec(FiscalYearCls.GetAccountRemain(AppVar.EndYearDate, AppVar.YearId, 0).Select("AccountSysCode = " & AppVar.CashAccoutCode).Single()("Remain")), CDec(Cash("Remain")))
+
+            Dim Stock As DataRow = FiscalYearCls.GetGoodInventoryRemainByDate("9999/99/99", AppVar.YearId, -1).Select("GoodSysCode = " & Good).Single()
+            Assert.Equal(5D, CDec(Stock("Remain")))
+
+            Dim Year As New FiscalYearCls("9999/99/99", AppVar.YearId, -1)
+            Year.newYearInfo = New FiscalYearInfoViewModel With {.Id = 900 + AppVar.YearId, .Title = "next", .StartDateShamsi = AppVar.EndYearDate, .EndDateShamsi = AppVar.EndYearDate,
+                .StartDateMiladi = AppVar.EndYearDateMiladi, .EndDateMiladi = AppVar.EndYearDateMiladi, .Active = False}
+            Year.GoodDetailInventoryRemainList = New List(Of GoodDetailInventoryRemain) From {New GoodDetailInventoryRemain With {.goodSysCode = Good, .remain = 5, .wareHouse = 1, .serialNo = "", .dateExpire = ""}}
+            Using Cmd As New CustomCommand("", Nothing, CommandType.StoredProcedure)
+                Cmd.BeginTrans()
+                Try
+                    Call New CreateNewFiscalYear().insert(Year.newYearInfo, Cmd)
+                    Dim Carry As New CreateInventoryFiscalYear
+                    Carry.Execute(Year, Cmd)
+                    Using Read As New CustomCommand("select Fk_YearId from InventoryTBL where InventorySerial = @S", Nothing, CommandType.Text, Cmd)
+                        Read.Parameters("@S", Carry.inventoryIn.InventorySerial)
+                        Assert.Equal(Year.newYearInfo.Id, CInt(Read.ExecuteScalar()))
+                    End Using
+                Finally
+                    Cmd.RollBack()
+                End Try
+            End Using
+        Finally
+            DeleteDocs(Doc)
+        End Try
+    End Sub
 End Class

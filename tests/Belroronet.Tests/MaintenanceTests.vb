@@ -117,7 +117,24 @@ Public Class MaintenanceTests
         Next
     End Sub
 
-#Region "Helpers"
+<Fact>
+    Public Sub UpdateScriptsWithSqlServerColumnTypesRun()
+        ' An update script is T-SQL: nvarchar, bit with a default of 0, IDENTITY, datetime; bits set and compared as 0 and 1.
+        Dim Table As String = "MaintTypes" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Script("1.sql", "CREATE TABLE " & Table & " (ID int IDENTITY(1,1) NOT NULL, Name nvarchar(50) NULL, Note nvarchar(max) NULL, Done bit NOT NULL DEFAULT ((0)), Made datetime NULL)")
+        Script("2.sql", "INSERT INTO " & Table & " (Name, Done) VALUES (N'one', 1)" & vbCrLf & "GO" & vbCrLf & "UPDATE " & Table & " SET Done = 0 WHERE Done = 1")
+        Script("3.sql", "DROP TABLE " & Table)
+
+        Switch("update", Folder)
+
+        ' Only what printed is logged: the insert and the update, each one row.
+        Assert.Equal({"2.sql"}, UpdateLog.Rows.Cast(Of DataRow).Select(Function(R) CStr(R("ScriptName"))).ToArray)
+        Assert.Equal("", UpdateLog.Rows(0)("ErrorType").ToString)
+        Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(CStr(UpdateLog.Rows(0)("Resault")), "\(1 rows affected\)").Count)
+    End Sub
+
+
+    #Region "Helpers"
     ''' <summary>Runs a switch as the command line does (MyApplication.DoCommand).</summary>
     Private Sub Switch(Key As String, Param As String)
         Dim AppType As Type = GetType(AppVar).Assembly.GetType("Belroro.net.My.MyApplication")

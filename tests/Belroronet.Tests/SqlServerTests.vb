@@ -133,4 +133,11 @@ Public Class SqlServerTests
             IO.Directory.Delete(Folder, True)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub DefaultConnectionNamesThisComputerAsTheServer()
+        ' Closing the fiscal year and activation are refused on a client PC (AppVar.ISClient).
+        Belroro.net.AppVar.SetConnection()
+        Assert.False(Belroro.net.AppVar.ISClient())
+    End Sub
 End Class
