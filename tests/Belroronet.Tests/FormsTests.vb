@@ -28,4 +28,70 @@ Public Class FormsTests
         Next
         Return Nothing
     End Function
+
+    ' Definition, stock and sales windows take their places, grid columns and header buttons from
+    ' their .resx: each window built by its designer shows what the designer meant to show.
+
+    Private Shared Function Make(Name As String) As Form
+        ' Lists that the forms make at construction read through the program's connection.
+        PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection = PelvaVel.BelroroSqlSetting.GetDefaultConnection(False)
+        AppVar.DefaultConnection = PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection
+        AppVar.CurrentUser = UsermanagerCls.Users.SystemStartUpUser
+        ' The forms are Friend to the program.
+        Return CType(Activator.CreateInstance(GetType(MainForm).Assembly.GetType("Belroro.net." & Name), True), Form)
+    End Function
+
+    Private Shared Function Field(Owner As Object, Name As String) As Object
+        Return Owner.GetType().GetProperty(Name, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic).GetValue(Owner)
+    End Function
+
+    <Fact>
+    Public Sub MainLayoutsFillTheirWindows()
+        For Each Pair In {({"AddKalaForm", "MainLayout"}), ({"AddPersonForm", "AddPersonLayout"}), ({"AddContactForm", "ContactLayout"}),
+                          ({"TransferWareHoseForm", "TransferLayout"}), ({"InventoryForm", "MainLayout"}), ({"WarehouseCountingFrm", "MainLayout"}), ({"FactorForm", "MainLayout"})}
+            Using Window = Make(Pair(0))
+                Dim Layout = CType(Field(Window, Pair(1)), Control)
+                Assert.True(Layout.Dock = DockStyle.Fill, Pair(0) & "." & Pair(1) & " is " & Layout.Size.ToString)
+                Assert.True(Window.ClientSize.Width >= 400 AndAlso Window.ClientSize.Height >= 300, Pair(0) & " opens at " & Window.ClientSize.ToString)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub GridColumnsShowAfterTheFormIsMade()
+        For Each Name In {"ZoneForm", "AddPersonActivity", "BranchContactForm", "AccountsFrm", "SubAccountsFrm", "InvoiceCostListForm", "GoodsQuotaForm", "VisitScaduleForm"}
+            Using Window = Make(Name)
+                Dim Columns = Window.GetType().GetProperties(System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic).
+                    Where(Function(P) GetType(DevExpress.XtraGrid.Columns.GridColumn).IsAssignableFrom(P.PropertyType)).
+                    Select(Function(P) CType(P.GetValue(Window), DevExpress.XtraGrid.Columns.GridColumn)).ToList()
+                Assert.NotEmpty(Columns)
+                For Each Column In Columns
+                    Assert.True(Column.Visible, Name & "." & Column.Name & " is hidden")
+                Next
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PersonActivityGridsDoNotCoverEachOther()
+        Using Window = Make("AddPersonActivity")
+            Dim Grids = {"ActivityGrid", "CostMountlyGrid", "CustomerKindGrid", "CommercialGrid"}.Select(Function(N) CType(Field(Window, N), Control).Bounds).ToList()
+            For I = 0 To Grids.Count - 1
+                For J = I + 1 To Grids.Count - 1
+                    Assert.False(Grids(I).IntersectsWith(Grids(J)), Grids(I).ToString & " covers " & Grids(J).ToString)
+                Next
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvoicePersonGroupHasTheQuickCustomerButton()
+        Using Window = Make("FactorForm")
+            Dim Group = CType(Field(Window, "PersonGroup"), DevExpress.XtraEditors.GroupControl)
+            Assert.Equal(1, Group.CustomHeaderButtons.Count)
+            Dim Button = Group.CustomHeaderButtons(0)
+            Assert.True(Button.Properties.Visible AndAlso Button.Properties.Enabled)
+            Assert.NotEqual("", Button.Properties.Caption)
+        End Using
+    End Sub
 End Class
