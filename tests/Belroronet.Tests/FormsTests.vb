@@ -28,4 +28,27 @@ Public Class FormsTests
         Next
         Return Nothing
     End Function
+    ' The right-click menu of a list row that is not a person's account is UpAccountDocMenus, whose
+    ' designer reads its .resx.
+    <Fact>
+    Public Sub AccountRowMenuLoadsItsResources()
+        ' The class is Friend to the program.
+        Dim Menu As SpecialMenuInterface = Activator.CreateInstance(GetType(MainForm).Assembly.GetType("Belroro.net.AccountContextMenu"), 0)
+        Assert.True(Menu.MenuList.Count > 0)
+    End Sub
+
+    ' A voucher row reads index 0 of its debit/credit combo as debit: both directions must be
+    ' offered and kept.
+    <Fact>
+    Public Sub VoucherRowKeepsDebitAndCredit()
+        PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection = PelvaVel.BelroroSqlSetting.GetDefaultConnection(False)
+        AccountingTests.StartAccounting()
+        AppVar.LockInfo = New LockCls
+        For Each Row As DocControl In {New DocRowCTRL, New BankDocRowCTRL}
+            Row.RowAmountStatus = DocRowCls.AmountStatusEnum.AmountIn
+            Assert.Equal(DocRowCls.AmountStatusEnum.AmountIn, Row.RowAmountStatus)
+            Row.RowAmountStatus = DocRowCls.AmountStatusEnum.AmountOut
+            Assert.Equal(DocRowCls.AmountStatusEnum.AmountOut, Row.RowAmountStatus)
+        Next
+    End Sub
 End Class
