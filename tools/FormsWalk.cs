@@ -1,4 +1,4 @@
-// A run for the drive (../shared/drive/run tools/FormsWalk.cs): logs in, makes every form and user
+// A run for the program driver (given this file, from the project root): logs in, makes every form and user
 // control of the program that its designer builds from a .resx, lays it out without showing it, and
 // reports each control that has no size or lies outside its parent. WALK=Name1,Name2 limits it.
 using System;
