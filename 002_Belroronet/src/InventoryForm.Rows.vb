@@ -331,19 +331,43 @@ Partial Public Class InventoryForm
     End Function
 
     ''' <summary>
-    ''' Reads the column roles from the grid's layout.
+    ''' Reads the column roles from the grid's layout; the good column shows the good's name and the
+    ''' row editors' lists follow the current good, as in the other stock forms' rows.
     ''' </summary>
     Private Sub GridSetting()
+        RemoveHandler GoodChangedNotNull, AddressOf FillGoodLists
+        AddHandler GoodChangedNotNull, AddressOf FillGoodLists
         For Each Col As GridColumn In MainGridView.Columns
             Select Case LCase(Col.FieldName)
                 Case "barcode" : BarCodeFiled = Col.FieldName
                 Case "code" : GoodPartCodeField = Col.FieldName
-                Case "goodcode" : GoodField = Col.FieldName
+                Case "goodcode"
+                    GoodField = Col.FieldName
+                    Col.ColumnEdit = GoodCmbEditor
                 Case "goodsyscode" : GoodSysCodeField = Col.FieldName
                 Case "serialno" : SerialNoField = Col.FieldName
                 Case "dateexpire" : DateExpireField = Col.FieldName
             End Select
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The current good's units (the first at rate 1, the second at its rate), colours, sizes,
+    ''' serials and expiry dates, whose first items FillRow writes into the row.
+    ''' </summary>
+    Private Sub FillGoodLists()
+        Dim Units(0) As ItemValues
+        Units(0).DisplayValue = _CurrentGood.FstUnit : Units(0).EditValue = _CurrentGood.FstUnit : Units(0).GridValue = 1
+        If _CurrentGood.UnitRate <> 1 And Not _CurrentGood.SerialNo Then
+            ReDim Preserve Units(1)
+            Units(1).DisplayValue = _CurrentGood.SecUnit & " = " & _CurrentGood.UnitRate.ToString & "  " & _CurrentGood.FstUnit
+            Units(1).EditValue = _CurrentGood.SecUnit : Units(1).GridValue = _CurrentGood.UnitRate
+        End If
+        UnitCmbEditor.Fill(Units, IIf(ProgramSetting.Invoice.SndUnitDefault And _CurrentGood.UnitRate <> 1, 1, 0))
+        ColorCmbEditor.Fill(_CurrentGood.ColorList, "Title", "SysCode")
+        SizeCmbEditor.Fill(_CurrentGood.SizeList, "Title", "SysCode")
+        SerialCmbEditor.Fill(If(_CurrentGood.SerialNo, _CurrentGood.SerialNoList, Nothing), "title", "title")
+        DateExpireEditor.Fill(If(_CurrentGood.DateExpire, _CurrentGood.DateExpireList, Nothing), "title", "title")
     End Sub
 
     Private Sub FillWareHouseList()
@@ -360,6 +384,7 @@ Partial Public Class InventoryForm
     Private Sub InventoryForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             PublicTools.CustomizeGridApearence(MainGrid)
+            GoodCmbEditor.DataSource = New BindingSource With {.DataSource = GoodCls.ListForSellInvoice()}
             GridLayoutManagerCTRL1.RestoreDefaultLayout()
             GridSetting()
             With DriverCMB.Properties
