@@ -538,7 +538,6 @@ Partial Public Class InventoryForm
             Else
                 RemoveError(My.Resources.QuantityLessThanAcceptable, 0, R.Row)
             End If
-            MakeNewRow(True)
         Catch ex As Exception
         End Try
     End Sub
