@@ -316,4 +316,56 @@ Public Class AccountingTests
         End Try
         Assert.Throws(Of AccountCls.EXPAccountNotFoundException)(Function() New CostAccount(Code))
     End Sub
+
+    ''' <summary>
+    ''' A sub-account added in its group's list (SubAccountsFrm through AutoUpdateTable) with the
+    ''' debtor-only flag left empty is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub SubAccountWithEmptyFlagIsSaved()
+        AppVar.DefaultConnection = CustomCommand.R_DefaultConnection
+        Dim AU As New AutoUpdateTable
+        AU.SelectCMd = AU.MakeCommand("[STPListDownAccount]", New SqlClient.SqlParameter("@Code0", 15))
+        AU.ContinueWithError = True
+        AU.AutoUpdate = True
+        Dim DT As DataTable = AU.FilledDT()
+        AU.SetDatatable(DT)
+        Dim Title As String = "sub " & Guid.NewGuid().ToString("N")
+        Dim R As DataRow = DT.NewRow()
+        R("FK_AccountSysCode0") = 15 : R("Title") = Title : R("CreditLimit") = 0 : R("SecurLevel") = 0
+        DT.Rows.Add(R)
+        AU.Save()
+        Assert.False(DT.HasErrors, String.Join(" ", DT.GetErrors().Select(Function(E) E.RowError)))
+        Using Cmd As New CustomCommand("delete from CodeMNGDWNTbl where Title = @Title returning AccountSysCode", Nothing, CommandType.Text)
+            Cmd.Parameters("Title", Title)
+            Assert.NotNull(Cmd.ExecuteScalar())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Settings (program title and tax, fonts, reminders): a value saved for all users is read
+    ''' back as the user's own in the same run and after a new start, and a read before any save
+    ''' leaves no row of its own to hide it; UserSetting reads the user's own value.
+    ''' </summary>
+    <Fact>
+    Public Sub SettingsAreReadBackUnderTheStoreTheyAreSavedIn()
+        Dim Key As String = "Program.T" & Guid.NewGuid().ToString("N")
+        Dim Own As String = "Style.T" & Guid.NewGuid().ToString("N")
+        MySetting.R_CurrentUserID = 7
+        Try
+            Assert.Equal("none", MySetting.SqlGetSetting(Key, "none", MySetting.SettingType.User, "Old" & Key))
+            MySetting.SqlSaveSetting(Key, "Title A", MySetting.SettingType.Combine)
+            Assert.Equal("Title A", MySetting.SqlGetSetting(Key, "", MySetting.SettingType.User, "Old" & Key))
+            CacheSetting.Clear()
+            Assert.Equal("Title A", MySetting.SqlGetSetting(Key, "", MySetting.SettingType.User, "Old" & Key))
+            MySetting.SqlSaveSetting(Own, "mine", MySetting.SettingType.User)
+            CacheSetting.Clear()
+            Assert.Equal("mine", MySetting.SqlGetSetting(Own, "", MySetting.SettingType.UserSetting))
+            Assert.Equal("", MySetting.SqlGetSetting(Own, "", MySetting.SettingType.Program))
+        Finally
+            MySetting.SqlDeleteSetting(Key, MySetting.SettingType.Program)
+            MySetting.SqlDeleteSetting(Own, MySetting.SettingType.User)
+            MySetting.R_CurrentUserID = 0
+        End Try
+    End Sub
 End Class

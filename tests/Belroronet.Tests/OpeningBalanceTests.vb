@@ -69,4 +69,29 @@ Public Class OpeningBalanceTests
         Assert.NotEqual("other wealth", CStr(dt.Rows(1)("Title")))
         Assert.Equal("partner", CStr(dt.Rows(3)("Title")))
     End Sub
+
+    ''' <summary>
+    ''' An opening balance list unlocks its voucher before saving it (DocumentCls.SetLock): a voucher
+    ''' not yet saved (code 0) must leave the other vouchers' locks as they are.
+    ''' </summary>
+    <Fact>
+    Public Sub UnsavedVoucherUnlocksNoOtherVoucher()
+        Dim Code As Integer
+        Using Cmd As New CustomCommand("insert into DocTbl (DocDate, Comment, Lock) values (@DocDate, @Comment, @Lock) returning SysCode", Nothing, CommandType.Text)
+            Cmd.Parameters("DocDate", "1405/01/02", "Comment", "locked voucher", "Lock", True)
+            Code = CInt(Cmd.ExecuteScalar())
+        End Using
+        Try
+            Call New DocumentCls().SetLock(False)
+            Using Cmd As New CustomCommand("select Lock from DocTbl where SysCode = @Code", Nothing, CommandType.Text)
+                Cmd.Parameters("Code", Code)
+                Assert.True(CBool(Cmd.ExecuteScalar()))
+            End Using
+        Finally
+            Using Cmd As New CustomCommand("delete from DocTbl where SysCode = @Code", Nothing, CommandType.Text)
+                Cmd.Parameters("Code", Code)
+                Cmd.Execute()
+            End Using
+        End Try
+    End Sub
 End Class

@@ -310,4 +310,21 @@ Public Class PersonsTests
         G.Delete()
         Assert.Throws(Of AccountCls.EXPAccountNotFoundException)(Function() New AccountUpCls(Code0))
     End Sub
+
+    ''' <summary>
+    ''' A person list's row menu (PersonAccountMenus on the list's grid): every item of the menu
+    ''' reaches the grid's menu, not only the first (under Mono adding an item does not take it
+    ''' from its old strip).
+    ''' </summary>
+    <Fact>
+    Public Sub PersonMenuGivesTheGridAllItsItems()
+        Dim Menus As New PersonAccountMenus
+        Dim Grid As New DevExpress.XtraGrid.GridControl
+        Menus.Grid = Grid
+        Dim Names = Grid.ContextMenuStrip.Items.Cast(Of Windows.Forms.ToolStripItem)().Select(Function(I) I.Name).ToList()
+        Assert.Equal(11, Names.Count)
+        Assert.Equal(11, Names.Distinct().Count())
+        Assert.Contains("PersonCreditManageFRM", Names)
+        Assert.Contains("DiscountCardFrm", Names)
+    End Sub
 End Class
