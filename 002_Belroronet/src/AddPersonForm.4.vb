@@ -188,8 +188,8 @@ Partial Public Class AddPersonForm
 
             ' Saved on every close under the same keys read at load. Closing an edit dialog, where
             ' both start unchecked, therefore also stores false.
-            MySetting.SqlSaveSetting("Style.SendWelComMsgCHK", SendWelComMsgCHK.Checked)
-            MySetting.SqlSaveSetting("Style.InsertToCustomerClubCHK", InsertToCustomerClubCHK.Checked)
+            MySetting.SqlSaveSetting("Style.SendWelComMsgCHK", SendWelComMsgCHK.Checked, MySetting.SettingType.Global)
+            MySetting.SqlSaveSetting("Style.InsertToCustomerClubCHK", InsertToCustomerClubCHK.Checked, MySetting.SettingType.Global)
         Catch ex As Exception
         End Try
     End Sub

@@ -32,12 +32,12 @@ Partial Public Class AllProgramSettingForm
             Dim Rate As String = CurBox.EditValue & ";" & PerBox.EditValue & ";" & FloatBox.EditValue
             ' The three values are joined in a fixed order, so a reader must split them in the
             ' same order. For example, 0, 2 and 3 are stored as "0;2;3".
-            SqlSaveSetting("Style.NumberSetting", Rate, SettingType.User)
+            SqlSaveSetting("Style.NumberSetting", Rate, SettingType.Combine)
 
             SqlSaveSetting("Program.BankAccountcode", BankAccountCode.ToString, SettingType.User)
             SqlSaveSetting("Program.CardTakhfifAccountcode", CatdTakhfifAccountCode.ToString, SettingType.Combine)
 
-            SqlSaveSetting("Program.Language", LanguageCMB.Text, SettingType.User)
+            SqlSaveSetting("Program.Language", LanguageCMB.Text, SettingType.Program)
             ' EditValue must not be Nothing here. Otherwise ToString throws, and every later
             ' setting goes unsaved.
             SqlSaveSetting("Style.MainCurrencySign", MainCurrencySignBox.EditValue.ToString.Trim, SettingType.Combine)
@@ -86,14 +86,14 @@ Partial Public Class AllProgramSettingForm
 
             SqlSaveSetting("Style.MandehHesabSMSTxt", MandehHesabSMSTxt.Text, SettingType.Combine)
             SqlSaveSetting("Style.WelComSMSTxt", WelComSMSTxt.Text, SettingType.Combine)
-            SqlSaveSetting("Style.InvoiceSMSTxt", InvoiceSMSBox.Text, SettingType.User)
+            SqlSaveSetting("Style.InvoiceSMSTxt", InvoiceSMSBox.Text, SettingType.Combine)
             SqlSaveSetting("Style.CheckinSmsTxt", CheckinSmsTxt.Text, SettingType.Combine)
             SqlSaveSetting("Style.GhestinSmsTxt", GhestSmsTxt.Text, SettingType.Combine)
             SqlSaveSetting("Style.DocSmsTxt", DocSmsTxt.Text, SettingType.Combine)
             SqlSaveSetting("Style.FreeSmsTxt", FreeSMSTXTBox.Text, SettingType.Combine)
             SqlSaveSetting("Style.BirthDaySmsTxt", BirthDaySmsTXT.Text, SettingType.Combine)
-            SqlSaveSetting("Style.CheckSMSDayGap", CheckSMSDaysGapBox.Value, SettingType.UserSetting)
-            SqlSaveSetting("Style.GhestSMSDayGap", GhestSMSDaysGapBox.Value, SettingType.UserSetting)
+            SqlSaveSetting("Style.CheckSMSDayGap", CheckSMSDaysGapBox.Value, SettingType.Combine)
+            SqlSaveSetting("Style.GhestSMSDayGap", GhestSMSDaysGapBox.Value, SettingType.Combine)
             SqlSaveSetting("Style.ScdPayTime", ScdPayTime.Time, SettingType.Combine)
             SqlSaveSetting("Style.ScdFollowTime", ScdFollowTime.Time, SettingType.Combine)
             SqlSaveSetting("Style.ScdPayMarjobeTime", ScdPayMarjobeTime.Time, SettingType.Combine)

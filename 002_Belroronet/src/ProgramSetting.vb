@@ -491,7 +491,7 @@ Public Class ProgramSetting
         ' "1" and the CInt in LoadUserSetting reads it back. Saving with ToString would store the
         ' member name instead, and CInt would then throw on load.
         SqlSaveSetting("Program.Invoice." & NameOf(Invoice.GoodsRemainCheckOPT), CStr(Invoice.GoodsRemainCheckOPT))
-        SqlSaveSetting("Program.Invoice." & NameOf(Invoice.SelectPersonCheckOPt), CStr(Invoice.SelectPersonCheckOPt))
+        SqlSaveSetting("Program.Invoice." & NameOf(Invoice.SelectPersonCheckOPt), CStr(Invoice.SelectPersonCheckOPt), SettingType.Program)
         SqlSaveSetting("Program.Invoice." & NameOf(Invoice.SelectPosCheckOPt), CStr(Invoice.SelectPosCheckOPt))
         SqlSaveSetting("Program.Invoice." & NameOf(Invoice.GoodsSearchMode), CStr(Invoice.GoodsSearchMode))
 
@@ -517,7 +517,7 @@ Public Class ProgramSetting
         SqlSaveSetting("Interface." & NameOf(ProgSetting) & "." & NameOf(Doc.AshkhasCreditCheckOPT), CStr(Doc.AshkhasCreditCheckOPT), SettingType.Software)
         SqlSaveSetting("Interface." & NameOf(ProgSetting) & "." & NameOf(Doc.ProjectDefaultID), CStr(Doc.ProjectDefaultID))
 
-        SqlSaveSetting("Style." & NameOf(SMS.SmsSendTypeOPT), CStr(SMS.SmsSendTypeOPT))
+        SqlSaveSetting("Style." & NameOf(SMS.SmsSendTypeOPT), CStr(SMS.SmsSendTypeOPT), SettingType.Software)
         SqlSaveSetting("Style." & NameOf(SMS.SecurityCode), SMS.SecurityCode, SettingType.Software)
         SqlSaveSetting("Style." & NameOf(SMS.ApiKey), SMS.ApiKey, SettingType.Software)
         SqlSaveSetting("Style." & NameOf(SMS.Number), SMS.Number, SettingType.Software)
