@@ -51,14 +51,18 @@ namespace VendorService
             while (true)
             {
                 var ctx = listener.GetContext();
-                try { Serve(ctx); }
-                catch (Exception ex) { Console.Error.WriteLine(ex); }
+                System.Threading.ThreadPool.QueueUserWorkItem(_ =>
+                {
+                    try { Serve(ctx); }
+                    catch (Exception ex) { Console.Error.WriteLine(ex); }
+                });
             }
         }
 
         private static void Serve(HttpListenerContext ctx)
         {
             var resp = ctx.Response;
+            resp.KeepAlive = false;
             string body;
             int status = 200;
             if (ctx.Request.HttpMethod == "GET")

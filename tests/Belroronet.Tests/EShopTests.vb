@@ -278,4 +278,24 @@ Public Class EShopTests
         Assert.True(Service.SetUserAccountSysCode().Result)
         Assert.Equal("n-" & Tag, CStr(Sql("select eShopId from PersonTbl where FK_AccountSysCode = @A", "@A", Account)))
     End Sub
+
+    ''' <summary>
+    ''' Goods to the shop (Sync_StockRange through EShopApi.AddGoodRange): a queued good with a
+    ''' category goes in the list request, and the ids the shop answers take its queue row out.
+    ''' </summary>
+    <Fact>
+    Public Sub QueuedGoodsGoToTheShopAndLeaveTheQueue()
+        Dim Category = CInt(Sql("insert into GoodsCategoryTBL (Title) values (@T) returning ID", "@T", "category " & Guid.NewGuid().ToString("N")))
+        Dim Title = "good " & Guid.NewGuid().ToString("N")
+        Dim Good = CInt(Sql("insert into StockTbl (Title, FstUnit, CategoryID) values (@T, 'pc', @C) returning GoodSysCode", "@T", Title, "@C", Category))
+        Dim sent As New Concurrent.ConcurrentBag(Of String)
+        SignIn()
+        Replies("Product/AddListByAccountingIds") = Function(r)
+                                                         sent.Add(ReadBody(r))
+                                                         Return $"[{{""statusCode"":200,""statusTitle"":""PRODUCT_ADD_LIST_ACCOUNTINGID_DONE"",""requestId"":""{Good}""}}]"
+                                                     End Function
+        Assert.True(New GalnenoAutoSync(New List(Of ISyncEngine) From {New Sync_StockRange}).Sync().Result)
+        Assert.Contains(sent, Function(b) b.Contains(Title))
+        Assert.Equal(0, CInt(Sql("select count(*) from AutoSync where EntityName = 'Stock' and EntityId = @G", "@G", Good)))
+    End Sub
 End Class

@@ -34,4 +34,20 @@ Public Class StartTests
         Assert.True(Lock.CheckFeature(LockCls.Feature.Multi_Factor))
         Assert.False(Lock.CheckFeature(LockCls.Feature.Multi_WareHouse))
     End Sub
+
+    ''' <summary>
+    ''' The home page asks the vendor's service, through the client endpoint of the config, for the
+    ''' support days, videos, blog posts and versions (empty lists when the service holds none).
+    ''' </summary>
+    <Fact>
+    Public Sub TheHomePageListsComeFromTheVendorsService()
+        Dim Home As New HomePageForm
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(HomePageForm).GetField("lock", Flags).SetValue(Home, New LockCls)
+        Dim Work As New ComponentModel.DoWorkEventArgs(Nothing)
+        GetType(HomePageForm).GetMethod("LockBGWorker_DoWork", Flags).Invoke(Home, {Nothing, Work})
+        Assert.Equal(0, CInt(Work.Result))
+        Assert.NotNull(GetType(HomePageForm).GetField("VideoList", Flags).GetValue(Home))
+        Assert.NotNull(GetType(HomePageForm).GetField("Updatelist", Flags).GetValue(Home))
+    End Sub
 End Class
