@@ -60,7 +60,6 @@ namespace VisitorService
         private static void Serve(HttpListenerContext ctx)
         {
             var resp = ctx.Response;
-            resp.KeepAlive = false;
             if (ctx.Request.HttpMethod == "GET")
             {
                 // Photos and logos the service keeps, at the addresses it handed out.
