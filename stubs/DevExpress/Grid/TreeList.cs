@@ -741,7 +741,9 @@ namespace DevExpress.XtraTreeList.Columns
         public TreeListColumn AddField(string fieldName) { var c = Add(); c.FieldName = fieldName; return c; }
         public TreeListColumn AddVisible(string fieldName) { var c = AddField(fieldName); c.Visible = true; return c; }
         public TreeListColumn this[string fieldName] => ColumnByFieldName(fieldName) ?? ColumnByName(fieldName);
-        internal TreeListColumn ColumnByFieldName(string fieldName) => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
+        /// <summary>The column of a field; a column added with no field name goes by its caption.</summary>
+        internal TreeListColumn ColumnByFieldName(string fieldName) => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
+            ?? this.FirstOrDefault(c => string.IsNullOrEmpty(c.FieldName) && !string.IsNullOrEmpty(fieldName) && string.Equals(c.Caption, fieldName, StringComparison.Ordinal));
         internal TreeListColumn ColumnByName(string name) => this.FirstOrDefault(c => string.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase));
         protected override void InsertItem(int index, TreeListColumn item) { base.InsertItem(index, item); item.tree = tree; tree.RefreshView(); }
         protected override void RemoveItem(int index) { this[index].tree = null; base.RemoveItem(index); tree.RefreshView(); }
