@@ -536,6 +536,31 @@ namespace DevExpress.XtraBars
     }
 
     /// <summary>The skin gallery of a ribbon; this stand-in has a single look, so it lists nothing.</summary>
-    public class SkinRibbonGalleryBarItem : BarSubItem { }
-    public class SkinPaletteRibbonGalleryBarItem : BarSubItem { }
+    /// <summary>The skins to pick from: one item a skin name; picking one makes it the program's skin.</summary>
+    public class SkinRibbonGalleryBarItem : BarSubItem
+    {
+        public SkinRibbonGalleryBarItem()
+        {
+            foreach (var name in LookAndFeel.UserLookAndFeel.SkinNames)
+            {
+                var item = new BarButtonItem { Caption = name };
+                item.ItemClick += (s, e) => LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(name);
+                AddItem(item);
+            }
+        }
+    }
+
+    /// <summary>The palettes of the skin in use: picking one keeps the skin with that palette.</summary>
+    public class SkinPaletteRibbonGalleryBarItem : BarSubItem
+    {
+        public SkinPaletteRibbonGalleryBarItem()
+        {
+            foreach (var name in LookAndFeel.UserLookAndFeel.PaletteNames)
+            {
+                var item = new BarButtonItem { Caption = name };
+                item.ItemClick += (s, e) => LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(LookAndFeel.UserLookAndFeel.Default.SkinName, name);
+                AddItem(item);
+            }
+        }
+    }
 }
