@@ -419,10 +419,17 @@ namespace DevExpress.XtraEditors
                 Combo.AutoCompleteSource = AutoCompleteSource.ListItems;
             }
             finally { Updating = false; }
+            // A text set while there were no rows chooses the row that shows it, once rows come.
+            if (EditValue is string text && Properties.GetIndexByKeyValue(EditValue) < 0)
+            {
+                var key = Properties.GetKeyValueByDisplayText(text);
+                if (key != null) SetEditValue(key, false);
+            }
             UpdateDisplay();
         }
 
         protected internal override void OnPropertiesChanged() { base.OnPropertiesChanged(); Reload(); }
+
 
         /// <summary>Index of the chosen row in the data source.</summary>
         public int ItemIndex
@@ -447,7 +454,7 @@ namespace DevExpress.XtraEditors
                 else
                 {
                     Combo.SelectedIndex = -1;
-                    if (Combo.DropDownStyle == ComboBoxStyle.DropDown) Combo.Text = Combo.Focused && IsNull(EditValue) ? "" : Properties.GetDisplayText(EditValue);
+                    if (Combo.DropDownStyle == ComboBoxStyle.DropDown) Combo.Text = Combo.Focused && IsNull(EditValue) ? "" : Properties.DataSource == null && EditValue is string s ? s : Properties.GetDisplayText(EditValue);
                 }
             }
             finally { Updating = false; }
@@ -481,17 +488,18 @@ namespace DevExpress.XtraEditors
         }
 
         protected override void OnInnerLostFocus() { if (Combo != null && Combo.SelectedIndex < 0 && !Properties.AcceptEditorTextAsNewValue) UpdateDisplay(); }
+        /// <summary>Text set by code chooses the row that shows it; with no data yet the text is kept until rows come.</summary>
         protected override void SetText(string value)
         {
             var key = Properties.GetKeyValueByDisplayText(value);
-            EditValue = key ?? (Properties.AcceptEditorTextAsNewValue ? value : null);
+            EditValue = key ?? (Properties.AcceptEditorTextAsNewValue || Properties.DataSource == null ? value : null);
         }
         public override string GetDisplayText() => Properties.GetDisplayText(EditValue);
 
         /// <summary>The shown text; empty while there is no value (NullText is only shown).</summary>
         public override string Text
         {
-            get => EditValue == null || EditValue is DBNull ? "" : base.Text;
+            get => EditValue == null || EditValue is DBNull ? "" : Properties.DataSource == null && EditValue is string s ? s : base.Text;
             set => base.Text = value;
         }
     }

@@ -117,6 +117,8 @@ namespace DevExpress.XtraEditors.Repository
             if (a == null || b == null) return a == null && b == null;
             if (Equals(a, b)) return true;
             if (IsNumber(a) && IsNumber(b)) { try { return Convert.ToDecimal(a) == Convert.ToDecimal(b); } catch { return false; } }
+            // Rows (a lookup without a value member gives its rows) are the same only as one object.
+            if (!(a is IConvertible) || !(b is IConvertible)) return false;
             return string.Equals(Convert.ToString(a, CultureInfo.InvariantCulture), Convert.ToString(b, CultureInfo.InvariantCulture), StringComparison.Ordinal);
         }
         internal static bool IsNumber(object v) => v is byte || v is sbyte || v is short || v is ushort || v is int || v is uint || v is long || v is ulong || v is float || v is double || v is decimal;
