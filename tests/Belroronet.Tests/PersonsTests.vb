@@ -310,4 +310,28 @@ Public Class PersonsTests
         G.Delete()
         Assert.Throws(Of AccountCls.EXPAccountNotFoundException)(Function() New AccountUpCls(Code0))
     End Sub
+
+    ''' <summary>
+    ''' Zones (ZoneForm): a zone typed into the new item row of the list is saved by OK, the first
+    ''' into the list as it opens and the next into a list that already holds rows.
+    ''' </summary>
+    <Fact>
+    Public Sub ZoneTypedIntoTheNewItemRowIsSaved()
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        For Each Name In {"Z" & Guid.NewGuid().ToString("N").Substring(0, 12), "Z" & Guid.NewGuid().ToString("N").Substring(0, 12)}
+            Using F As New ZoneForm
+                F.Show()
+                Windows.Forms.Application.DoEvents()
+                Dim Grid = CType(GetType(ZoneForm).GetProperty("ZoneGrid", Flags).GetValue(F), Windows.Forms.Control)
+                Dim Rows = Grid.Controls.OfType(Of Windows.Forms.DataGridView)().Single()
+                Dim Col = Rows.Columns.Cast(Of Windows.Forms.DataGridViewColumn)().Single(Function(c) c.DataPropertyName = "Zone").Index
+                Rows.CurrentCell = Rows(Col, Rows.NewRowIndex)
+                Rows.BeginEdit(True)
+                Rows.EditingControl.Text = Name
+                Rows.NotifyCurrentCellDirty(True)
+                CType(GetType(ZoneForm).GetProperty("OkBtn", Flags).GetValue(F), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            End Using
+            Assert.Equal(1, CInt(Scalar("select count(*) from ZoneTBL where Zone = @Z", "@Z", Name)))
+        Next
+    End Sub
 End Class

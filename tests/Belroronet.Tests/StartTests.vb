@@ -34,4 +34,29 @@ Public Class StartTests
         Assert.True(Lock.CheckFeature(LockCls.Feature.Multi_Factor))
         Assert.False(Lock.CheckFeature(LockCls.Feature.Multi_WareHouse))
     End Sub
+
+    ''' <summary>
+    ''' A new user group (AddEditGroupForm): a policy checked in its policy tree, whose policy-id
+    ''' column has only a caption, is saved with the group.
+    ''' </summary>
+    <Fact>
+    Public Sub NewUserGroupIsSavedWithItsCheckedPolicy()
+        Dim FormType = GetType(MainForm).Assembly.GetType("Belroro.net.AddEditGroupForm")
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim Name = "G" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Dim Policys = UsermanagerCls.PolicysTable(0)
+        Dim Pid = Policys.Last().PolicyID
+        Using F = CType(Activator.CreateInstance(FormType, True), Windows.Forms.Form)
+            FormType.GetField("CurrentPolicys").SetValue(F, Policys)
+            FormType.GetMethod("loadPolicyTree", Flags).Invoke(F, Nothing)
+            CType(FormType.GetProperty("GroupNameBox", Flags).GetValue(F), Windows.Forms.Control).Text = Name
+            Dim Tree As DevExpress.XtraTreeList.TreeList = FormType.GetProperty("PolicysTree", Flags).GetValue(F)
+            Tree.FindNodeByFieldValue("PID", Pid).SetValue("Check", Windows.Forms.CheckState.Checked)
+            FormType.GetMethod("OkBtn_Click", Flags).Invoke(F, {Nothing, EventArgs.Empty})
+        End Using
+        Using Cmd As New CustomCommand("select P.PolicyValue from GroupPolicys P join Groups G on G.GroupId = P.GroupId where G.GroupName = @N and P.PolicyID = @P", Nothing, CommandType.Text)
+            Cmd.Parameters("@N", Name, "@P", Pid)
+            Assert.Equal(1, CInt(Cmd.ExecuteScalar()))
+        End Using
+    End Sub
 End Class
