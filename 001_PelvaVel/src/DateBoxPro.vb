@@ -66,7 +66,7 @@ Public Class DateBoxPro
         End Set
     End Property
 
-    ''' <summary>The date as Shamsi text; text that is not a date stays as the user typed it.</summary>
+    ''' <summary>The date as Shamsi text; text that is not a date stays as the user typed it, and an empty text leaves the box empty.</summary>
     Public Property ShamsiDate As String
         Get
             If MYDate.MiladiDate Then Return MYDate.MiladiToShamsi(MiladiDate)
@@ -74,7 +74,9 @@ Public Class DateBoxPro
         End Get
         Set(value As String)
             Dim Parsed As Date
-            If TryShamsi(value, Parsed) Then
+            If value Is Nothing OrElse value.Trim = "" Then
+                Box.Text = ""
+            ElseIf TryShamsi(value, Parsed) Then
                 SetDate(Parsed)
             ElseIf Not MYDate.MiladiDate Then
                 Box.Text = value

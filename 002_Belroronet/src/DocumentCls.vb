@@ -1822,7 +1822,8 @@ Public Class DocumentCls
 
 
     ''' <summary>
-    ''' Saves two reminders for the invoice, one on the payment date and one on the follow-up date.
+    ''' Saves two reminders for the invoice, one on the payment date and one on the follow-up date,
+    ''' each when its date is given.
     ''' No transaction joins them, so the first can stay saved if the second fails.
     ''' </summary>
     Public Sub CreateScadule(ByVal Invoice As InvoiceCls)
@@ -1881,7 +1882,7 @@ Public Class DocumentCls
             ScaduleWith_Payer.Title = MatneTitr
             ScaduleWith_Payer.PersonACC = Invoice.FK_AccountSysCode
             ScaduleWith_Payer.RecevieUserID = PayerUserID
-            ScaduleWith_Payer.Save()
+            If Invoice.PaymentDate <> "" Then ScaduleWith_Payer.Save()
 
             ScaduleWith_Recevieu.Comment =
                 String.Format(MatneCRecevieu,
@@ -1898,7 +1899,7 @@ Public Class DocumentCls
             ScaduleWith_Recevieu.Title = MatneTitrPayer
             ScaduleWith_Recevieu.RecevieUserID = RecevieuUserID
             ScaduleWith_Recevieu.PersonACC = Invoice.FK_AccountSysCode
-            ScaduleWith_Recevieu.Save()
+            If Invoice.FollowDate <> "" Then ScaduleWith_Recevieu.Save()
         Catch ex As Exception
             MyErrorMsgBox(ex, , False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
         End Try

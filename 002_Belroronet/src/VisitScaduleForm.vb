@@ -139,6 +139,7 @@ Public Class VisitScaduleForm
     Private Sub InsertVisitorToGridBTN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles InsertVisitorToGridBTN.ItemClick
         Dim startDateText As String = StartDate.EditValue
         Dim endDateText As String = EndDate.EditValue
+        LocalSets.MYDate.IsitShamsiDate(startDateText) : LocalSets.MYDate.IsitShamsiDate(endDateText)
         Dim VisitorID As Integer = VisitorCMB.EditValue
         Dim date1 As DateTime = LocalSets.MYDate.CCDate(startDateText)
         Dim date2 As DateTime = LocalSets.MYDate.CCDate(endDateText)

@@ -373,4 +373,18 @@ Public Class InvoiceTests
             End Using
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A new invoice's payment and follow-up dates (FactorForm.Invoice sets them to ""): an empty
+    ''' text leaves the date box empty, and a date put in later shows as given.
+    ''' </summary>
+    <Fact>
+    Public Sub EmptyDateLeavesTheDateBoxEmpty()
+        Using Box As New DateBoxPro
+            Box.ShamsiDate = ""
+            Assert.Equal("", Box.ShamsiDate)
+            Box.ShamsiDate = "1403/02/05"
+            Assert.Equal("1403/02/05", Box.ShamsiDate)
+        End Using
+    End Sub
 End Class
