@@ -45,9 +45,11 @@ CREATE OR REPLACE FUNCTION GetGridLayoutByID(FKID integer, LayoutID integer) RET
     SELECT l.Layout FROM GridLayoutTBL l WHERE l.ID = $2
 $$ LANGUAGE sql;
 
+-- Layout LayoutID; with 0 (none chosen), the screen's default layout, else its first.
 DROP FUNCTION IF EXISTS GetPrintLayoutByID(integer, integer);
 CREATE OR REPLACE FUNCTION GetPrintLayoutByID(LayoutID integer, FKID integer) RETURNS TABLE (Layout bytea) AS $$
-    SELECT l.Layout FROM PrintLayoutTBL l WHERE l.ID = $1
+    SELECT l.Layout FROM PrintLayoutTBL l WHERE l.ID = $1 OR ($1 = 0 AND l.FKID = $2)
+    ORDER BY l.DefaultLayout DESC, l.ID LIMIT 1
 $$ LANGUAGE sql;
 
 -- Saves over layout OldLayoutId (keeping its name when none is given), or adds a new one; a

@@ -387,4 +387,25 @@ Public Class InvoiceTests
             Assert.Equal("1403/02/05", Box.ShamsiDate)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Printing an invoice with no layout chosen (layout 0) finds the layout made for its screen
+    ''' (the invoice type's grid info); a chosen layout is found by its id.
+    ''' </summary>
+    <Fact>
+    Public Sub InvoicePrintFindsTheScreensLayout()
+        Dim Screen As Integer = PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.TransferIn).Id
+        Dim Layout As Byte() = {1, 2, 3}
+        Dim Id As Integer
+        Using Cmd As New CustomCommand("[STPAddPrintLayout]", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@FKID", Screen, "@LayoutName", "invoice " & Guid.NewGuid().ToString("N"), "@Layout", Layout, "@DefaultLayout", True, "@PreLayout", False, "@OldLayoutId", 0)
+            Id = CInt(Cmd.ExecuteScalar())
+        End Using
+        Try
+            Assert.Equal(Layout, ReportPrint.GetPrintLayoutStream(0, Screen))
+            Assert.Equal(Layout, ReportPrint.GetPrintLayoutStream(Id, Screen))
+        Finally
+            Sql("delete from PrintLayoutTBL where ID = @Id", "@Id", Id)
+        End Try
+    End Sub
 End Class
