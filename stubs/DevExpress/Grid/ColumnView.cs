@@ -486,7 +486,7 @@ namespace DevExpress.XtraGrid.Views.Base
             get
             {
                 var g = Grid;
-                if (g?.CurrentCell != null) return g.Columns[g.CurrentCell.ColumnIndex].Tag as GridColumn;
+                if (g?.CurrentCell != null && g.CurrentCell.ColumnIndex >= 0 && g.CurrentCell.ColumnIndex < g.Columns.Count) return g.Columns[g.CurrentCell.ColumnIndex].Tag as GridColumn;
                 return focusedColumnNoGrid ?? (visibleOrder.Count > 0 ? visibleOrder[0] : null);
             }
             set
@@ -682,6 +682,31 @@ namespace DevExpress.XtraGrid.Views.Base
                 CheckFocusedRowChanged();
             }
             else if (list is IBindingList bl && bl.AllowNew) bl.AddNew();
+        }
+
+        /// <summary>The user enters the row for a new item: a new item is added (or the one being added is
+        /// focused again) and the column's cell takes the focus.</summary>
+        internal void StartNewItem(int columnIndex)
+        {
+            var g = Grid;
+            // A new item with values is kept first (as when its row is left), then the next one starts.
+            if (NewItemRow() != null) { CloseEditor(); if (modifiedRows.Contains(NewItemRow()) && !UpdateCurrentRow()) return; }
+            if (NewItemRow() == null) AddNewRow();
+            int h = list.Count - 1;
+            if (columnIndex < 0 || columnIndex >= g.Columns.Count || !g.Columns[columnIndex].Visible) columnIndex = FirstVisibleGridColumn(g);
+            if (h >= 0 && h < g.Rows.Count && !g.Rows[h].IsNewRow && columnIndex >= 0 && (g.CurrentCell == null || g.CurrentCell.RowIndex != h || g.CurrentCell.ColumnIndex != columnIndex))
+                try { g.CurrentCell = g[columnIndex, h]; } catch (InvalidOperationException) { }
+            CheckFocusedRowChanged();
+        }
+
+        /// <summary>When the grid row given shows a new item nothing was typed into, the item is dropped; true then.</summary>
+        internal bool DropUntouchedNewItem(int rowIndex)
+        {
+            if (list == null || rowIndex < 0 || rowIndex >= list.Count || cm == null) return false;
+            object item = list[rowIndex];
+            if (!IsPendingNew(item) || modifiedRows.Contains(item) || cm.Position != rowIndex) return false;
+            cm.CancelCurrentEdit();
+            return true;
         }
 
         /// <summary>Removes a row from the data (a DataRow is marked deleted).</summary>
