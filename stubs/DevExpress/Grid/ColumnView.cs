@@ -663,6 +663,8 @@ namespace DevExpress.XtraGrid.Views.Base
             MessageBox.Show(control?.FindForm(), (string.IsNullOrEmpty(text) ? "Invalid row" : text) + Environment.NewLine + Environment.NewLine + "Do you want to correct the value?",
                 "Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error) != DialogResult.No;
 
+        internal bool AddingNew;
+
         /// <summary>Starts a new row (the new item row) and focuses it.</summary>
         public void AddNewRow()
         {
@@ -670,7 +672,8 @@ namespace DevExpress.XtraGrid.Views.Base
             CloseEditor();
             if (cm != null)
             {
-                cm.AddNew();
+                AddingNew = true;
+                try { cm.AddNew(); } finally { AddingNew = false; }
                 int h = list.Count - 1;
                 var g = Grid;
                 if (g != null && h < g.Rows.Count)
