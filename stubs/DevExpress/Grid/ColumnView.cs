@@ -664,6 +664,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 "Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error) != DialogResult.No;
 
         internal bool AddingNew;
+        internal int ListCount => list?.Count ?? 0;
 
         /// <summary>Starts a new row (the new item row) and focuses it.</summary>
         public void AddNewRow()
