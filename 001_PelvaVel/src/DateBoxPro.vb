@@ -74,9 +74,7 @@ Public Class DateBoxPro
         End Get
         Set(value As String)
             Dim Parsed As Date
-            If value Is Nothing OrElse value.Trim = "" Then
-                Box.Text = ""
-            ElseIf TryShamsi(value, Parsed) Then
+            If TryShamsi(value, Parsed) Then
                 SetDate(Parsed)
             ElseIf Not MYDate.MiladiDate Then
                 Box.Text = value
@@ -114,6 +112,8 @@ Public Class DateBoxPro
     End Property
 
     Private Shared Function TryShamsi(ByVal Value As String, ByRef Result As Date) As Boolean
+        ' An empty text is no date (ShamsiToMiladi gives Nothing for it).
+        If Value Is Nothing OrElse Value.Trim = "" Then Return False
         Try
             Result = MYDate.ShamsiToMiladi(Value)
             Return True

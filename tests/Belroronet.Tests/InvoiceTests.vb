@@ -376,12 +376,15 @@ Public Class InvoiceTests
 
     ''' <summary>
     ''' A new invoice's payment and follow-up dates (FactorForm.Invoice sets them to ""): an empty
-    ''' text leaves the date box empty, and a date put in later shows as given.
+    ''' text leaves the date box empty, also once the box is left, and a date put in later shows
+    ''' as given.
     ''' </summary>
     <Fact>
     Public Sub EmptyDateLeavesTheDateBoxEmpty()
         Using Box As New DateBoxPro
             Box.ShamsiDate = ""
+            ' Leaving the box reads its text again, as MiladiDate does.
+            Call Box.MiladiDate.ToString()
             Assert.Equal("", Box.ShamsiDate)
             Box.ShamsiDate = "1403/02/05"
             Assert.Equal("1403/02/05", Box.ShamsiDate)
