@@ -117,6 +117,13 @@ Partial Public Class FactorForm
     ''' Reads the column roles from the grid's layout and gives each column its editor.
     ''' </summary>
     Private Sub GridSetting()
+        ' Runs again on each layout change, so the lists of the shown columns are joined to the
+        ' good's change once.
+        RemoveHandler GoodChangedNotNull, AddressOf FillSerialNo
+        RemoveHandler GoodChangedNotNull, AddressOf FillDateExpire
+        RemoveHandler GoodChangedNotNull, AddressOf FillColor
+        RemoveHandler GoodChangedNotNull, AddressOf FillSize
+        RemoveHandler GoodChangedNotNull, AddressOf FillVisitorRow
         For Each Col As GridColumn In MainGridView.Columns
             Select Case LCase(Col.FieldName)
                 Case "barcode" : BarCodeFiled = Col.FieldName
@@ -130,14 +137,22 @@ Partial Public Class FactorForm
                 Case "serialno"
                     SerialNoField = Col.FieldName
                     Col.ColumnEdit = SerialCmbEditor
+                    If Col.Visible Then AddHandler GoodChangedNotNull, AddressOf FillSerialNo
                 Case "dateexpire"
                     DateExpireField = Col.FieldName
                     Col.ColumnEdit = DateExpireEditor
+                    If Col.Visible Then AddHandler GoodChangedNotNull, AddressOf FillDateExpire
                 Case "unit" : Col.ColumnEdit = UnitCmbEditor
-                Case "colorname" : Col.ColumnEdit = ColorCmbEditor
-                Case "sizename" : Col.ColumnEdit = SizeCmbEditor
+                Case "colorname"
+                    Col.ColumnEdit = ColorCmbEditor
+                    If Col.Visible Then AddHandler GoodChangedNotNull, AddressOf FillColor
+                Case "sizename"
+                    Col.ColumnEdit = SizeCmbEditor
+                    If Col.Visible Then AddHandler GoodChangedNotNull, AddressOf FillSize
                 Case "warehousename" : Col.ColumnEdit = WareHouseCmbEditor
-                Case "visitorname" : Col.ColumnEdit = VisitorRowCmbEditor
+                Case "visitorname"
+                    Col.ColumnEdit = VisitorRowCmbEditor
+                    If Col.Visible Then AddHandler GoodChangedNotNull, AddressOf FillVisitorRow
                 Case "fee" : Col.ColumnEdit = PriceCmbEditor
                 Case "quantity" : Col.ColumnEdit = QuantityTextEditor
                 Case "discountper", "discountper2" : Col.ColumnEdit = DisPerTextEditor
@@ -456,9 +471,23 @@ Partial Public Class FactorForm
             Text = If(Invoice.InvoiceSerial > 0, Invoice.ToString, TypeTitle(Invoice.Type))
             ' A new invoice starts on its own date (today unless it came with one).
             If Invoice.InvoiceSerial = 0 Then DateBox.ShamsiDate = Invoice.InvoiceDate
+            ' The row editors write their choice into the row's value column.
+            WareHouseCmbEditor.Initialize("WareHouse", MainGridView)
+            UnitCmbEditor.Initialize("UnitRate", MainGridView)
+            PriceCmbEditor.Initialize("", MainGridView)
+            ColorCmbEditor.Initialize("Color", MainGridView)
+            SizeCmbEditor.Initialize("Size", MainGridView)
+            VisitorRowCmbEditor.Initialize("Visitor", MainGridView)
+            SerialCmbEditor.Initialize("", MainGridView)
+            DateExpireEditor.Initialize("", MainGridView)
             GridLayoutManagerCTRL1.GridInfoObject = PrintFactorSystem.InvoiceGim(Invoice)
             GridLayoutManagerCTRL1.RestoreDefaultLayout()
             GridSetting()
+            ' A good picked in a row fills the lists FillRow takes the row's unit, fee and
+            ' warehouse from.
+            AddHandler GoodChangedNotNull, AddressOf FillUnit
+            AddHandler GoodChangedNotNull, AddressOf FillPrice
+            AddHandler GoodChangedNotNull, AddressOf FillWareHouse
             SetCurrencyCmb()
             SetAccountCmb()
             SetVisitorCmb()

@@ -411,4 +411,30 @@ Public Class InvoiceTests
             Sql("delete from PrintLayoutTBL where ID = @Id", "@Id", Id)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Picking a good in a row of the invoice window fills the row from the good: its unit and
+    ''' unit rate, its sale price as the fee, and the header's warehouse.
+    ''' </summary>
+    <Fact>
+    Public Sub PickedGoodFillsTheInvoiceRow()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            ' The window's controls are Friend to the program.
+            Dim Control = Function(Name As String) GetType(FactorForm).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = Control("MainGridView")
+            CType(Control("DefaultWareHouseCMB"), DevExpress.XtraEditors.LookUpEdit).EditValue = 1
+            View.FocusedRowHandle = 0
+            View.SetRowCellValue(0, "GoodCode", Good)
+            Dim Row As DataRow = Form.Invoice.InvoiceBody.Rows(0)
+            Assert.Equal("pc", Row("Unit"))
+            Assert.Equal(1.0, CDbl(Row("UnitRate")))
+            Assert.Equal(1000.0, CDbl(Row("Fee")))
+            Assert.Equal(1, CInt(Row("WareHouse")))
+        End Using
+    End Sub
 End Class
