@@ -497,6 +497,7 @@ Partial Public Class FactorForm
             SetSettlementCmb()
             SetProjectCmb()
             SetWarehouseDefault()
+            FillDiscountCard()
             RefreshGoods()
             LoadFormSetting()
             GoodPic.Visible = GoodImageChk.Checked
