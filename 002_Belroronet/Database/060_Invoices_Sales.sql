@@ -1097,3 +1097,8 @@ INSERT INTO GridLayoutTBL (FKID, LayoutName, Layout, DefaultLayout, PrimaryLayou
 SELECT g.ID, g.DisplayName, convert_to('<GridLayout />', 'UTF8'), true, true
 FROM GridInfos g
 WHERE g.ID BETWEEN 400 AND 499 AND NOT EXISTS (SELECT 1 FROM GridLayoutTBL l WHERE l.FKID = g.ID);
+
+-- The POS terminal's address (ProgramSetting: Program.POSIP) is this machine where none is set,
+-- so a payment asks no terminal on another network.
+INSERT INTO DataBaseSetting AS s (UserId, KeyName, KeyValue) VALUES (0, 'program.posip', '127.0.0.1')
+ON CONFLICT (UserId, KeyName) DO UPDATE SET KeyValue = EXCLUDED.KeyValue WHERE coalesce(s.KeyValue, '') = '';
