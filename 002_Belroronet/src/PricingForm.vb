@@ -99,6 +99,10 @@ Public Class PricingForm
             Pricing.TasviehDay = NullFilter(TasviehDayBox.EditValue, 0)
             Pricing.Comment = NullFilter(CommentBox.EditValue, "")
             Pricing.RemoveNullValues()
+            ' The rows are numbered as the grid shows them.
+            For Handle As Integer = 0 To MainGridView.RowCount - 1
+                If MainGridView.GetDataRow(Handle) IsNot Nothing Then MainGridView.GetDataRow(Handle)("RowNo") = Handle + 1
+            Next
             If Not Pricing.IsPricingValidate() Then Exit Sub
             If Pricing.PricingSerial = 0 Then Pricing.PricingNo = Pricing.NewPricingNo()
             Pricing.Save()
