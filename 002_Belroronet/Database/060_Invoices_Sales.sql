@@ -1102,3 +1102,8 @@ WHERE g.ID BETWEEN 400 AND 499 AND NOT EXISTS (SELECT 1 FROM GridLayoutTBL l WHE
 -- so a payment asks no terminal on another network.
 INSERT INTO DataBaseSetting AS s (UserId, KeyName, KeyValue) VALUES (0, 'program.posip', '127.0.0.1')
 ON CONFLICT (UserId, KeyName) DO UPDATE SET KeyValue = EXCLUDED.KeyValue WHERE coalesce(s.KeyValue, '') = '';
+
+-- The loyalty card's cost account (ManiBon reads it as a number when an invoice window opens):
+-- none where none is set.
+INSERT INTO DataBaseSetting AS s (UserId, KeyName, KeyValue) VALUES (0, 'program.costfactor', '0')
+ON CONFLICT (UserId, KeyName) DO UPDATE SET KeyValue = EXCLUDED.KeyValue WHERE coalesce(s.KeyValue, '') = '';
