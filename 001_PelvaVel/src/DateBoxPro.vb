@@ -114,6 +114,8 @@ Public Class DateBoxPro
     End Property
 
     Private Shared Function TryShamsi(ByVal Value As String, ByRef Result As Date) As Boolean
+        ' An empty text is no date (ShamsiToMiladi gives Nothing for it).
+        If Value Is Nothing OrElse Value.Trim = "" Then Return False
         Try
             Result = MYDate.ShamsiToMiladi(Value)
             Return True

@@ -376,15 +376,65 @@ Public Class InvoiceTests
 
     ''' <summary>
     ''' A new invoice's payment and follow-up dates (FactorForm.Invoice sets them to ""): an empty
-    ''' text leaves the date box empty, and a date put in later shows as given.
+    ''' text leaves the date box empty, also once the box is left, and a date put in later shows
+    ''' as given.
     ''' </summary>
     <Fact>
     Public Sub EmptyDateLeavesTheDateBoxEmpty()
         Using Box As New DateBoxPro
             Box.ShamsiDate = ""
+            ' Leaving the box reads its text again, as MiladiDate does.
+            Call Box.MiladiDate.ToString()
             Assert.Equal("", Box.ShamsiDate)
             Box.ShamsiDate = "1403/02/05"
             Assert.Equal("1403/02/05", Box.ShamsiDate)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Printing an invoice with no layout chosen (layout 0) finds the layout made for its screen
+    ''' (the invoice type's grid info); a chosen layout is found by its id.
+    ''' </summary>
+    <Fact>
+    Public Sub InvoicePrintFindsTheScreensLayout()
+        Dim Screen As Integer = PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.TransferIn).Id
+        Dim Layout As Byte() = {1, 2, 3}
+        Dim Id As Integer
+        Using Cmd As New CustomCommand("[STPAddPrintLayout]", Nothing, CommandType.StoredProcedure)
+            Cmd.Parameters("@FKID", Screen, "@LayoutName", "invoice " & Guid.NewGuid().ToString("N"), "@Layout", Layout, "@DefaultLayout", True, "@PreLayout", False, "@OldLayoutId", 0)
+            Id = CInt(Cmd.ExecuteScalar())
+        End Using
+        Try
+            Assert.Equal(Layout, ReportPrint.GetPrintLayoutStream(0, Screen))
+            Assert.Equal(Layout, ReportPrint.GetPrintLayoutStream(Id, Screen))
+        Finally
+            Sql("delete from PrintLayoutTBL where ID = @Id", "@Id", Id)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Picking a good in a row of the invoice window fills the row from the good: its unit and
+    ''' unit rate, its sale price as the fee, and the header's warehouse.
+    ''' </summary>
+    <Fact>
+    Public Sub PickedGoodFillsTheInvoiceRow()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            ' The window's controls are Friend to the program.
+            Dim Control = Function(Name As String) GetType(FactorForm).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = Control("MainGridView")
+            CType(Control("DefaultWareHouseCMB"), DevExpress.XtraEditors.LookUpEdit).EditValue = 1
+            View.FocusedRowHandle = 0
+            View.SetRowCellValue(0, "GoodCode", Good)
+            Dim Row As DataRow = Form.Invoice.InvoiceBody.Rows(0)
+            Assert.Equal("pc", Row("Unit"))
+            Assert.Equal(1.0, CDbl(Row("UnitRate")))
+            Assert.Equal(1000.0, CDbl(Row("Fee")))
+            Assert.Equal(1, CInt(Row("WareHouse")))
         End Using
     End Sub
 End Class
