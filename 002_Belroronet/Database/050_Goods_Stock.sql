@@ -854,7 +854,7 @@ CREATE OR REPLACE FUNCTION STPGetVisitorByVisitGoodGroup(GoodGroupCode integer, 
 BEGIN
     VisitorSysCode := 0;
     IF to_regclass('persontbl') IS NOT NULL THEN
-        EXECUTE 'SELECT coalesce(min(p.AccountCode), 0) FROM PersonTbl p WHERE p.VisitorGoodGroupCode = $1'
+        EXECUTE 'SELECT coalesce(min(p.FK_AccountSysCode), 0) FROM PersonTbl p WHERE p.VisitorGoodGroupCode = $1'
             INTO VisitorSysCode USING GoodGroupCode;
     END IF;
 END
