@@ -489,6 +489,8 @@ Partial Public Class FactorForm
             AddHandler GoodChangedNotNull, AddressOf FillPrice
             AddHandler GoodChangedNotNull, AddressOf FillWareHouse
             SetCurrencyCmb()
+            ' A new invoice takes the rates of its currency as a change of currency gives them.
+            If Invoice.InvoiceSerial = 0 Then CurrencyCMB_EditValueChanged(CurrencyCMB, EventArgs.Empty)
             SetAccountCmb()
             SetVisitorCmb()
             SetVisitor2Cmb()
