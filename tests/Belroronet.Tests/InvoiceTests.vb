@@ -437,4 +437,20 @@ Public Class InvoiceTests
             Assert.Equal(1, CInt(Row("WareHouse")))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A new invoice window shows its currency's rates (1 for the main currency), which the save
+    ''' reads as numbers.
+    ''' </summary>
+    <Fact>
+    Public Sub NewInvoiceHasItsCurrencyRates()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Buy, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            Dim Control = Function(Name As String) GetType(FactorForm).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            Assert.Equal(1.0, CDbl(CType(Control("BaseRateBox"), DevExpress.XtraEditors.TextEdit).Text))
+            Assert.Equal(1.0, CDbl(CType(Control("MainRateBox"), DevExpress.XtraEditors.TextEdit).Text))
+        End Using
+    End Sub
 End Class
