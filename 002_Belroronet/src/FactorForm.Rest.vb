@@ -361,7 +361,8 @@ Partial Public Class FactorForm
     Private Sub PrintSettingRbTS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles PrintSettingRbTS.ItemClick, LayoutManagerRbTS.ItemClick
         Try
             Dim LayoutCTRL = New GridLayoutManagerCTRL
-            LayoutCTRL.GridInfoObject = PrintFactorSystem.InvoiceGim(Invoice)
+            ' The layouts of the screen this invoice prints on once saved with its voucher.
+            LayoutCTRL.GridInfoObject = PrintFactorSystem.InvoiceGim(Invoice.Type, Invoice.Amani)
             AddHandler LayoutCTRL.RP.ReportIsCreating, AddressOf RP_ReportIsCreating
             LayoutCTRL.ShowPrintLayoutManagerForm()
         Catch ex As Exception
