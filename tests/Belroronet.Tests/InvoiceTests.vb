@@ -453,4 +453,31 @@ Public Class InvoiceTests
             Assert.Equal(1.0, CDbl(CType(Control("MainRateBox"), DevExpress.XtraEditors.TextEdit).Text))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The layout manager of a new sale invoice's window holds the layouts of the screen the
+    ''' invoice prints on once saved with its voucher (the sale invoice, not the temporary one).
+    ''' </summary>
+    <Fact>
+    Public Sub InvoiceLayoutManagerIsTheSavedInvoicesScreen()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            Dim Shown As Integer = -1
+            Dim Closer As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler Closer.Tick, Sub()
+                                        Dim Manager = System.Windows.Forms.Application.OpenForms.OfType(Of PrintLayoutManagerForm).FirstOrDefault
+                                        If Manager Is Nothing Then Exit Sub
+                                        Closer.Stop()
+                                        Dim RP As ReportPrint = GetType(PrintLayoutManagerForm).GetField("RP", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Manager)
+                                        Shown = RP.RefId
+                                        Manager.Close()
+                                    End Sub
+            Closer.Start()
+            GetType(FactorForm).GetMethod("PrintSettingRbTS_ItemClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form, New Object() {Nothing, Nothing})
+            Closer.Dispose()
+            Assert.Equal(PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.Sell2).Id, Shown)
+        End Using
+    End Sub
 End Class
