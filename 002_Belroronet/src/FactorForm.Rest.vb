@@ -361,7 +361,8 @@ Partial Public Class FactorForm
     Private Sub PrintSettingRbTS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles PrintSettingRbTS.ItemClick, LayoutManagerRbTS.ItemClick
         Try
             Dim LayoutCTRL = New GridLayoutManagerCTRL
-            LayoutCTRL.GridInfoObject = PrintFactorSystem.InvoiceGim(Invoice)
+            ' The layouts of the screen this invoice prints on once saved with its voucher.
+            LayoutCTRL.GridInfoObject = PrintFactorSystem.InvoiceGim(Invoice.Type, Invoice.Amani)
             AddHandler LayoutCTRL.RP.ReportIsCreating, AddressOf RP_ReportIsCreating
             LayoutCTRL.ShowPrintLayoutManagerForm()
         Catch ex As Exception
@@ -489,6 +490,8 @@ Partial Public Class FactorForm
             AddHandler GoodChangedNotNull, AddressOf FillPrice
             AddHandler GoodChangedNotNull, AddressOf FillWareHouse
             SetCurrencyCmb()
+            ' A new invoice takes the rates of its currency as a change of currency gives them.
+            If Invoice.InvoiceSerial = 0 Then CurrencyCMB_EditValueChanged(CurrencyCMB, EventArgs.Empty)
             SetAccountCmb()
             SetVisitorCmb()
             SetVisitor2Cmb()
