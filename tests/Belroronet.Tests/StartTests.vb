@@ -45,7 +45,9 @@ Public Class StartTests
         Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         GetType(HomePageForm).GetField("lock", Flags).SetValue(Home, New LockCls)
         Dim Work As New ComponentModel.DoWorkEventArgs(Nothing)
-        GetType(HomePageForm).GetMethod("LockBGWorker_DoWork", Flags).Invoke(Home, {Nothing, Work})
+        ' On a pool thread, as the form's BackgroundWorker runs it: the service client's answers must
+        ' not wait for the test runner's own threads.
+        Threading.Tasks.Task.Run(Sub() GetType(HomePageForm).GetMethod("LockBGWorker_DoWork", Flags).Invoke(Home, {Nothing, Work})).Wait()
         Assert.Equal(0, CInt(Work.Result))
         Assert.NotNull(GetType(HomePageForm).GetField("VideoList", Flags).GetValue(Home))
         Assert.NotNull(GetType(HomePageForm).GetField("Updatelist", Flags).GetValue(Home))
