@@ -1,7 +1,8 @@
 // Stands in for SQL Server's server-level work on whole databases, done on PostgreSQL:
 // BACKUP DATABASE ... TO DISK (a pg_dump file), RESTORE DATABASE ... FROM DISK (the database made
 // anew from such a file), sp_attach_db (a database made from a data file, which here is such a
-// dump) and sp_detach_db (the database dumped to <data folder>/<name>.mdf, then dropped).
+// dump) and sp_detach_db (the database dumped to <data folder>/<name>.mdf, then dropped; a missing
+// database is SQL Server's error 15010, and no file is written).
 using System;
 using System.Collections.Generic;
 using System.Diagnostics;
@@ -42,6 +43,7 @@ namespace SqlServer
                 case "sp_detach_db":
                     {
                         string db = arg("dbname");
+                        if (!Exists(db)) throw new SqlError(15010, $"The database '{db}' does not exist. Supply a valid database name. To see available databases, use sys.databases.");
                         Directory.CreateDirectory(cfg.DataFolder);
                         Dump(db, Path.Combine(cfg.DataFolder, Pg(db) + ".mdf"));
                         Drop(db);

@@ -12,6 +12,7 @@
 //   an argument of a row-type array  <- a table-valued parameter (its columns in order)
 //   COMMENT 'base table: X'          -> result columns named as X's belong to X (SqlCommandBuilder)
 //   RAISE EXCEPTION 'Msg N: text'    -> SQL Server error number N with that text
+//   a notice of SQLSTATE 'PRINT'     -> an information message (class 0), as PRINT sends
 // PostgreSQL's own errors get SQL Server's numbers and texts where the program reads them
 // (547 foreign key, 2627/2601 duplicate key (level 14), 515 null, 208/207 names, 2714 existing
 // object, 2812 missing procedure).
@@ -33,6 +34,7 @@ namespace SqlServer
         readonly TcpClient client;
         readonly Config cfg;
         TdsStream io;
+        TdsWriter answer;   // the answer being written, which PRINT's messages join
         NpgsqlConnection pg;
         NpgsqlTransaction tx;
         string database;
@@ -56,7 +58,7 @@ namespace SqlServer
                     var msg = io.ReadMessage(out byte type, out byte status);
                     if (msg == null) break;
                     if ((status & 0x18) != 0) ResetConnection();
-                    var w = new TdsWriter();
+                    var w = answer = new TdsWriter();
                     switch (type)
                     {
                         case 0x12: PreLogin(w); break;
@@ -155,6 +157,7 @@ namespace SqlServer
             string pgdb = db.Equals("master", StringComparison.OrdinalIgnoreCase) ? "postgres" : db.ToLowerInvariant();
             var csb = new NpgsqlConnectionStringBuilder(cfg.Postgres) { Database = pgdb, ApplicationName = app.Length > 60 ? app.Substring(0, 60) : app };
             pg = new NpgsqlConnection(csb.ConnectionString);
+            pg.Notice += (s, e) => { if (e.Notice.SqlState == "PRINT") answer?.Message(false, 0, 1, 0, e.Notice.MessageText, cfg.ServerName, "", 1); };
             pg.Open();
             database = db;
             if (Catalogs.TryAdd(pgdb, true))

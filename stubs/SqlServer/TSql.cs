@@ -1,7 +1,8 @@
 // Stands in for SQL Server's T-SQL dialect: turns the program's statements into PostgreSQL ones
 // in the mechanical ways its own SQL needs (TOP, ISNULL, GETDATE, LEN, [brackets], N'..', dbo.,
 // DELETE without FROM, statements without ';', IF [NOT] EXISTS (...) statement, 0 and 1 for bit
-// columns, SQL Server's column types and IDENTITY in CREATE/ALTER statements).
+// columns, SQL Server's column types and IDENTITY in CREATE/ALTER statements). PRINT text becomes a
+// PostgreSQL notice of SQLSTATE 'PRINT', which the session sends back as SQL Server's information message.
 using System;
 using System.Collections.Generic;
 using System.Text;
@@ -41,6 +42,9 @@ namespace SqlServer
             return r;
         }
 
+        /// <summary>Words that start the next statement after a PRINT's expression written without ';'.</summary>
+        static readonly string[] PrintEnds = { "select", "if", "create", "alter", "drop", "exec", "execute", "declare", "set", "truncate", "return", "raiserror", "while", "begin" };
+
         static bool Is(Tok t, string w) => t.Kind == K.Word && t.Text.Equals(w, StringComparison.OrdinalIgnoreCase);
 
         /// <summary>SQL Server's column types PostgreSQL lacks; those that may also be a column's name
@@ -68,6 +72,7 @@ namespace SqlServer
             var limits = new Dictionary<int, string>();   // paren depth -> pending LIMIT
             int depth = 0;
             bool pendingIfExists = false; int ifDepth = -1;
+            bool pendingPrint = false;   // a PRINT at a statement's start, in a DO block of its own
             bool ddl = false; int valuesDepth = -1;   // a CREATE/ALTER statement; the depth of a VALUES list's rows
             Func<int, Tok> back = k => sig.Count >= k ? sig[sig.Count - k] : new Tok(K.Space, "");
             Func<Tok, bool> col = x => x.Kind == K.Word || x.Kind == K.QIdent;
@@ -76,6 +81,7 @@ namespace SqlServer
             Action endStatement = () =>
             {
                 flushLimit(0);
+                if (pendingPrint) { sb.Append("; END $PRINT$"); pendingPrint = false; }
                 if (pendingIfExists) { sb.Append("; END IF; END $IF$"); pendingIfExists = false; }
                 ddl = false; valuesDepth = -1;
             };
@@ -90,9 +96,18 @@ namespace SqlServer
                 if (t.Kind == K.Sym && t.Text == ";" && depth == 0) { endStatement(); sb.Append(';'); sig.Clear(); continue; }
 
                 // A new statement that follows another without ';'.
-                if (depth == 0 && sig.Count > 0 && prev.Text != "(" && (Is(t, "update") || Is(t, "insert") || Is(t, "delete"))
+                if (depth == 0 && sig.Count > 0 && prev.Text != "(" && (Is(t, "update") || Is(t, "insert") || Is(t, "delete") || Is(t, "print")
+                        || (pendingPrint && Array.Exists(PrintEnds, w => Is(t, w))))
                     && !(pendingIfExists && prev.Text == "then"))
                 { endStatement(); sb.Append(';'); sig.Clear(); }
+
+                if (Is(t, "print") && (sig.Count == 0 || (pendingIfExists && sig.Count == 1 && prev.Text == "then")))
+                {
+                    // PRINT expression -> RAISE NOTICE (inside the IF's DO block, else in a DO block of its own)
+                    if (sig.Count == 0) { sb.Append("DO $PRINT$ BEGIN "); pendingPrint = true; }
+                    sb.Append("RAISE NOTICE USING ERRCODE = 'PRINT', MESSAGE = ");
+                    sig.Add(t); continue;
+                }
 
                 if (Is(t, "if") && sig.Count == 0)
                 {
