@@ -1,5 +1,5 @@
 ''' <summary>
-''' The version-6 data converter that SettingsForm ("Enteghal", "Convert 6 to 7") and the
+''' Stands in for the version-6 data converter that SettingsForm ("Enteghal", "Convert 6 to 7") and the
 ''' convert6to7 / irankhodro command-line switches open. Only what its callers show is here:
 ''' CustomShow opens the window; IranKhodroGoods takes the parts-list file the caller picked.
 ''' </summary>
