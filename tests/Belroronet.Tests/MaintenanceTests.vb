@@ -9,7 +9,8 @@ Imports PelvaVel.MySqlServer
 ''' The maintenance switches (MyApplication.DoCommand): /update runs a folder's numbered scripts
 ''' through sqlcmd.exe and logs what they printed (SQLDataBaseUpdate), /uploadfiles writes every
 ''' layout and filter to files, /addlayouts and /package take such files back. sqlcmd.exe must be on
-''' PATH (tools/env.sh). Boxes and the update log are closed as they open; the log's rows are kept.
+''' PATH (tools/env.sh). A box that asks is answered Yes, other boxes and the update log are closed as they
+''' open; the log's rows and the boxes' texts are kept.
 ''' </summary>
 Public Class MaintenanceTests
     Implements IDisposable
@@ -17,6 +18,7 @@ Public Class MaintenanceTests
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "maint-" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Name As String = "Maint " & Guid.NewGuid.ToString("N").Substring(0, 8)
     Private UpdateLog As DataTable
+    Private ReadOnly Boxes As New List(Of String)
 
     Public Sub New()
         AppVar.SetConnection()
@@ -118,6 +120,28 @@ Public Class MaintenanceTests
     End Sub
 
 <Fact>
+    Public Sub UpdateAsksAtAPrintedWarningAndStopsAtAPrintedCriticalOne()
+        Dim Table As String = "MaintMark" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Script("1.sql", "CREATE TABLE " & Table & " (Step int)")
+        Script("2.sql", "PRINT 'ERROR:WARNING Go on?'" & vbCrLf & "INSERT INTO " & Table & " (Step) VALUES (2)")
+        Script("3.sql", "PRINT 'ERROR:CRITICAL Stop here'")
+        Script("4.sql", "INSERT INTO " & Table & " (Step) VALUES (4)")
+
+        Switch("update", Folder)
+
+        ' The warning was asked and answered Yes (2.sql's insert stands); the critical one was shown and 4.sql never ran.
+        Assert.StartsWith(" Go on?", Boxes(0))
+        Assert.StartsWith(" Stop here", Boxes(1))
+        Assert.Equal(2, Boxes.Count)
+        Using Cmd As New CustomCommand("SELECT Step FROM " & Table, Nothing, CommandType.Text)
+            Assert.Equal({2}, Cmd.Fill.Rows.Cast(Of DataRow).Select(Function(R) CInt(R("Step"))).ToArray)
+        End Using
+        Using Cmd As New CustomCommand("DROP TABLE " & Table, Nothing, CommandType.Text)
+            Cmd.Execute()
+        End Using
+    End Sub
+
+<Fact>
     Public Sub UpdateScriptsWithSqlServerColumnTypesRun()
         ' An update script is T-SQL: nvarchar, bit with a default of 0, IDENTITY, datetime; bits set and compared as 0 and 1.
         Dim Table As String = "MaintTypes" & Guid.NewGuid.ToString("N").Substring(0, 8)
@@ -142,7 +166,8 @@ Public Class MaintenanceTests
         Answering(Sub() AppType.GetMethod("DoCommand").Invoke(App, {Key, Param}))
     End Sub
 
-    ''' <summary>Runs Action, closing each box and the update log it opens (keeping the log's rows).</summary>
+    ''' <summary>Runs Action, answering Yes to each box that asks, closing the others and the update log it
+    ''' opens (keeping the log's rows and the boxes' texts).</summary>
     Private Sub Answering(Action As Action)
         Dim Tick As New Timer With {.Interval = 300}
         AddHandler Tick.Tick, Sub()
@@ -150,7 +175,10 @@ Public Class MaintenanceTests
                                       If TypeOf F Is SqlUpdateLog Then
                                           UpdateLog = CType(CType(F.GetType.GetField("Grid", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F), DataGridView).DataSource, DataTable)
                                       End If
-                                      F.Close()
+                                      Dim Text = F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                      If Text IsNot Nothing Then Boxes.Add(CStr(Text.GetValue(F)))
+                                      Dim Yes = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                                      If Yes IsNot Nothing Then Yes.PerformClick() Else F.Close()
                                   Next
                               End Sub
         Tick.Start()

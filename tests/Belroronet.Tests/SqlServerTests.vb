@@ -135,6 +135,17 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
+    Public Sub DetachingADatabaseThatIsNotThereIsSqlServersErrorAndLeavesNoFile()
+        Dim Cnn As MyConnection = CustomCommand.R_DefaultConnection
+        Dim DataFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(Cnn.PhyisicalName), "sqlnosuchdatabase.mdf")
+
+        Dim Ex = Assert.Throws(Of SqlException)(Sub() BelroroSqlSetting.DetachDB(Cnn.ServerName, "SqlNoSuchDatabase"))
+
+        Assert.Equal(15010, Assert.Single(Ex.Errors.Cast(Of SqlError)).Number)
+        Assert.False(IO.File.Exists(DataFile))
+    End Sub
+
+    <Fact>
     Public Sub DefaultConnectionNamesThisComputerAsTheServer()
         ' Closing the fiscal year and activation are refused on a client PC (AppVar.ISClient).
         Belroro.net.AppVar.SetConnection()
