@@ -76,7 +76,7 @@ Partial Public Class MainForm
             NewDistributionListBTN.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Distribution)
             btnProject.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Project)
 
-            BtnOpeningBalance.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.DocUment_OpeningBalance)
+            BtnOpeningBalance.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.DocUment_OpeningBalance, True)
             MapBTN.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Map)
             ' Only user group 1 may change the default accounts.
             DefaultAccSettingBtn.Enabled = AppVar.CurrentUser.UserGroupId = 1
@@ -84,18 +84,18 @@ Partial Public Class MainForm
             MovadianTabPolicySetting()
             eShopTabPolicySetting()
 
-            If AppVar.LockInfo.CheckFeature(LockCls.Feature.ManagerDashbord) And CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart) Then
+            If AppVar.LockInfo.CheckFeature(LockCls.Feature.ManagerDashbord) And CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart, True) Then
                 MainRibbon.ShowApplicationButton = DevExpress.Utils.DefaultBoolean.True
 
-                CostBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Cost)
-                BankAndCashBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_CashAndBank)
-                SalesBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Sales)
-                ChecksBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Checks)
-                BenefitBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Benefit)
-                VisitorBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Visitors)
-                GoodsBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Goods)
-                PersonBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Person)
-                StateCityZoneBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Zone)
+                CostBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Cost, True)
+                BankAndCashBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_CashAndBank, True)
+                SalesBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Sales, True)
+                ChecksBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Checks, True)
+                BenefitBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Benefit, True)
+                VisitorBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Visitors, True)
+                GoodsBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Goods, True)
+                PersonBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Person, True)
+                StateCityZoneBST.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_Zone, True)
 
                 DashboardDesignBTN.Enabled = True
             Else
@@ -117,7 +117,7 @@ Partial Public Class MainForm
             HomePageForm.CustomShow()
 
             XtraTabbedMdiManager1.UseFormIconAsPageImage = DevExpress.Utils.DefaultBoolean.False
-            If AppVar.LockInfo.CheckFeature(LockCls.Feature.ManagerDashbord) And CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage) Then
+            If AppVar.LockInfo.CheckFeature(LockCls.Feature.ManagerDashbord) And CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage, True) Then
                 MainDashboardBTN.Enabled = True
 
                 ' The dashboard opens at start only when both the licence and the policy checked
@@ -157,20 +157,20 @@ Partial Public Class MainForm
 
     Private Sub MovadianTabPolicySetting()
         ' Both the Movadian licence feature and the matching user policy are needed.
-        MovadianSettingBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Movadian) And CheckPolicy(UsermanagerCls.PolicyEnum.Movadian_Setting)
-        TaxInvoiceBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Movadian) And CheckPolicy(UsermanagerCls.PolicyEnum.Movadian_InvoiceList)
+        MovadianSettingBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Movadian) And CheckPolicy(UsermanagerCls.PolicyEnum.Movadian_Setting, True)
+        TaxInvoiceBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.Movadian) And CheckPolicy(UsermanagerCls.PolicyEnum.Movadian_InvoiceList, True)
     End Sub
     Private Sub eShopTabPolicySetting()
-        eShopSettingBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.eShop) And CheckPolicy(UsermanagerCls.PolicyEnum.eShop_Setting)
-        eShopInvoiceNoDownloadBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.eShop) And CheckPolicy(UsermanagerCls.PolicyEnum.eShop_NewInvoiceList)
-        eShopNewUsersListBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.eShop) And CheckPolicy(UsermanagerCls.PolicyEnum.eShop_NewUserList)
+        eShopSettingBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.eShop) And CheckPolicy(UsermanagerCls.PolicyEnum.eShop_Setting, True)
+        eShopInvoiceNoDownloadBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.eShop) And CheckPolicy(UsermanagerCls.PolicyEnum.eShop_NewInvoiceList, True)
+        eShopNewUsersListBtn.Enabled = AppVar.LockInfo.CheckFeature(LockCls.Feature.eShop) And CheckPolicy(UsermanagerCls.PolicyEnum.eShop_NewUserList, True)
         ' These eShop list buttons depend on the user policy alone, not on the eShop licence
         ' feature.
-        eShopInvoiceListBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_InvoiceList)
-        eShopPersonListBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_PersonList)
-        LogsReportBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_LogList)
-        EshopNotSendListBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_SyncList)
-        eShopSentDataBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_LogSyncedList)
+        eShopInvoiceListBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_InvoiceList, True)
+        eShopPersonListBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_PersonList, True)
+        LogsReportBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_LogList, True)
+        EshopNotSendListBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_SyncList, True)
+        eShopSentDataBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.eShop_LogSyncedList, True)
 
     End Sub
 
@@ -186,51 +186,51 @@ Partial Public Class MainForm
         ' Without the policy the result is NeverPermit. With the policy, GozarAzSaghfEtebari True
         ' gives AskPerMit and False gives AlwaysPermit. CreditPerson below follows the same
         ' mapping.
-        AppVar.CreditPermition = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.Document_IgnorCredit), IIf(ProgramSetting.Doc.GozarAzSaghfEtebari, CreditPermitionCST.AskPerMit, CreditPermitionCST.AlwaysPermit), CreditPermitionCST.NeverPermit)
-        AppVar.CreditPerson = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Credit), IIf(ProgramSetting.Doc.GozarAzSaghfEtebari, CreditPersonCST.AskPerMit, CreditPersonCST.AlwaysPermit), CreditPersonCST.NeverPermit)
-        BackUpBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Program_Backup)
+        AppVar.CreditPermition = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.Document_IgnorCredit, True), IIf(ProgramSetting.Doc.GozarAzSaghfEtebari, CreditPermitionCST.AskPerMit, CreditPermitionCST.AlwaysPermit), CreditPermitionCST.NeverPermit)
+        AppVar.CreditPerson = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Credit, True), IIf(ProgramSetting.Doc.GozarAzSaghfEtebari, CreditPersonCST.AskPerMit, CreditPersonCST.AlwaysPermit), CreditPersonCST.NeverPermit)
+        BackUpBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Program_Backup, True)
 
-        BankAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Bank_Add_Edit)
-        GoodsAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Add)
-        GoodsGroupAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Add)
+        BankAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Bank_Add_Edit, True)
+        GoodsAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Add, True)
+        GoodsGroupAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Add, True)
 
         ' These branches only ever enable the button. When the right or the licence is missing,
         ' the button keeps the state it already had.
-        If CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Add) And AppVar.LockInfo.CheckFeature(LockCls.Feature.Multi_WareHouse) Then
+        If CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Add, True) And AppVar.LockInfo.CheckFeature(LockCls.Feature.Multi_WareHouse) Then
             WarehouseAddBTN.Enabled = True
         End If
-        If CheckPolicy(UsermanagerCls.PolicyEnum.TransferWareHouse) And AppVar.LockInfo.CheckFeature(LockCls.Feature.Multi_WareHouse) Then
+        If CheckPolicy(UsermanagerCls.PolicyEnum.TransferWareHouse, True) And AppVar.LockInfo.CheckFeature(LockCls.Feature.Multi_WareHouse) Then
             TransferWarehoseBBI.Enabled = True
         End If
 
-        PersonAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Add)
-        PersonGroupAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Add)
+        PersonAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Add, True)
+        PersonGroupAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Add, True)
 
-        CostAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Cost_Add_Edit)
-        CostGroupBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Cost_Add_Edit)
+        CostAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Cost_Add_Edit, True)
+        CostGroupBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Cost_Add_Edit, True)
 
         ' UserDependSetting runs after the licence check in Load and assigns this button again
         ' from the user policy alone. This later value is the one that stays.
-        CostInvoiceAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Admin_InvoiceDaramad)
-        CashRemainBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Cash_ShowCashRemain)
-        AccessSettingBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Setting_Users)
+        CostInvoiceAddBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Admin_InvoiceDaramad, True)
+        CashRemainBtn.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Cash_ShowCashRemain, True)
+        AccessSettingBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Setting_Users, True)
 
-        FForoshBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Sell_Add)
-        FKharidBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Buy_Add)
-        FMarjoAzBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromSell_Add)
-        FMarjoBeBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromBuy_Add)
+        FForoshBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Sell_Add, True)
+        FKharidBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Buy_Add, True)
+        FMarjoAzBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromSell_Add, True)
+        FMarjoBeBBI.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromBuy_Add, True)
         ' The invoice ribbon page stays enabled when the user may add at least one of the four
         ' invoice types.
         FactorRPG.Enabled = FForoshBBI.Enabled Or FKharidBBI.Enabled Or FMarjoAzBBI.Enabled Or FMarjoBeBBI.Enabled
 
-        InvoiceViewBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Sell) Or CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromBuy) Or CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Buy) Or CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromSell)
-        DocViewBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Documnet)
+        InvoiceViewBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Sell, True) Or CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromBuy, True) Or CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_Buy, True) Or CheckPolicy(UsermanagerCls.PolicyEnum.Invoice_FromSell, True)
+        DocViewBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Documnet, True)
 
-        DocLockBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Document_HeadEdit)
-        EditPersonBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Edit)
-        EditGoodBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Edit)
+        DocLockBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Document_HeadEdit, True)
+        EditPersonBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Account_Person_Edit, True)
+        EditGoodBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_Edit, True)
         ' Merging requires all three rights: head edit, row edit and delete.
-        MergDocBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Document_HeadEdit) And CheckPolicy(UsermanagerCls.PolicyEnum.Documnet_RowEdit) And CheckPolicy(UsermanagerCls.PolicyEnum.Documnet_Delete)
+        MergDocBTN.Enabled = CheckPolicy(UsermanagerCls.PolicyEnum.Document_HeadEdit, True) And CheckPolicy(UsermanagerCls.PolicyEnum.Documnet_RowEdit, True) And CheckPolicy(UsermanagerCls.PolicyEnum.Documnet_Delete, True)
 
         GetFiscalYearList()
 
