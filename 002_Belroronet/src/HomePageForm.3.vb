@@ -29,6 +29,9 @@ Partial Public Class HomePageForm
         txtLockValidDate.EditValue = If([lock].DateStatus = LockCls.LockDateStatus.Unlimited, "", [lock].ValidDateShamsi)
         btnReguestSupport.Enabled = False
         btnUpdate.Enabled = False
+        ' The first client reads the service settings, which Mono cannot read from the two workers
+        ' at once: it is made here, before they start.
+        Call New UnikeyServiceClient().Abort()
         LockBGWorker.RunWorkerAsync()
         CurrencyTimer.SynchronizingObject = Me
         CurrencyTimer.Start()
