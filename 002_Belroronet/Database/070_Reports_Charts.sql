@@ -658,7 +658,7 @@ COMMENT ON FUNCTION STPListOldDBName() IS 'base table: OldDBNameTbl';
 CREATE OR REPLACE FUNCTION STPReportLogsByDate(__StartDate varchar, __EndDate varchar)
 RETURNS TABLE (ID integer, LogDate timestamp, ShamsiDate varchar, UName varchar, Action integer, Source varchar, Comment varchar) AS $$
     SELECT l.ID, l.LogDate, FunMiladiToShamsiDate(l.LogDate), coalesce(u.UName, '')::varchar, l.Action, l.Source, l.Comment
-    FROM Logs l LEFT JOIN Users u ON u.UID = l.UserId
+    FROM UserLogs l LEFT JOIN Users u ON u.UID = l.UserId
     WHERE FunMiladiToShamsiDate(l.LogDate) BETWEEN coalesce(nullif($1, ''), '0000/00/00') AND coalesce(nullif($2, ''), '9999/99/99')
     ORDER BY l.LogDate, l.ID
 $$ LANGUAGE sql STABLE;

@@ -180,12 +180,10 @@ CREATE OR REPLACE FUNCTION STPListeShopInvoice() RETURNS SETOF VW_InvoiceList AS
 $$ LANGUAGE sql STABLE;
 COMMENT ON FUNCTION STPListeShopInvoice() IS 'base table: InvoiceTbl';
 
--- The program's log (LogsReportForm), newest first.
-CREATE OR REPLACE FUNCTION STPListLogsReport()
-RETURNS TABLE (ID integer, LogDate timestamp, UserId integer, UName varchar, Action integer, Source varchar, Comment varchar) AS $$
-    SELECT l.ID, l.LogDate, l.UserId, coalesce(u.UName, '')::varchar, l.Action, l.Source, l.Comment
-    FROM Logs l LEFT JOIN Users u ON u.UID = l.UserId
-    ORDER BY l.LogDate DESC, l.ID DESC
+-- The shop's log (LogsReportForm), newest first.
+DROP FUNCTION IF EXISTS STPListLogsReport();
+CREATE FUNCTION STPListLogsReport() RETURNS SETOF Logs AS $$
+    SELECT * FROM Logs ORDER BY LogDate DESC, ID DESC
 $$ LANGUAGE sql STABLE;
 
 -- The shop's lists. The orders, their lines and the shop's new users come from the shop itself
