@@ -357,11 +357,19 @@ Partial Public Class WarehouseCountingFrm
     End Sub
 
     ''' <summary>
-    ''' Opens the stored count whose Id is typed.
+    ''' Opens the stored count whose number (Code) is typed: the last one of that number.
     ''' </summary>
     Private Sub NumberBox_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles NumberBox.ButtonClick
-        Dim Code As Integer = NullFilter(NumberBox.EditValue, 0)
-        If Code > 0 Then CustomShow(Code)
+        Try
+            Using Cmd As New PelvaVel.MySqlServer.CustomCommand("select Id from WarehouseCounting where Code = @Code order by Id", Nothing, CommandType.Text)
+                Cmd.Parameters("@Code", NullFilter(NumberBox.EditValue, 0))
+                Dim List As DataTable = Cmd.Fill
+                If List.Rows.Count = 0 Then Throw New PelvaVel.MyObjects.CustomException(My.Resources.InventoryNotFoundException)
+                CustomShow(CInt(List.Rows(List.Rows.Count - 1)("Id")))
+            End Using
+        Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+        End Try
     End Sub
 
     Private Sub RefreshDataRbBTN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles RefreshDataRbBTN.ItemClick
