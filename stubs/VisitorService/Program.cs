@@ -272,9 +272,10 @@ namespace VisitorService
 
                 // What the visitors' phones made, handed to the program.
                 case "Invoice_Download":
-                    return Set(op, Unread("Invoice", d), Unread("InvoiceBody", d, "FK_InvoiceSysCode", "Invoice", "InvoiceID"), store.Rows(store.Load("Visit"), d));
+                    return Set(op, ("Invoice", Unread("Invoice", d)), ("InvoiceBody", Unread("InvoiceBody", d, "FK_InvoiceSysCode", "Invoice", "InvoiceID")),
+                        ("Visit", store.Rows(store.Load("Visit"), d)));
                 case "ShopInvoice_Download":
-                    return Set(op, Unread("ShopInvoice", d), Unread("ShopInvoiceBody", d, "FK_InvoiceSysCode", "ShopInvoice", "InvoiceID"));
+                    return Set(op, ("ShopInvoice", Unread("ShopInvoice", d)), ("ShopInvoiceBody", Unread("ShopInvoiceBody", d, "FK_InvoiceSysCode", "ShopInvoice", "InvoiceID")));
                 case "Invoice_MarkAsRead":
                 {
                     // The serials come encrypted, comma separated, as the program lists them.
@@ -431,15 +432,30 @@ namespace VisitorService
             return sb.Append($"</{op}Result>").ToString();
         }
 
-        // A DataSet result (schema and diffgram), one table per row list, without the company column.
-        private static string Set(string op, params IEnumerable<DataRow>[] tables)
+        // The columns the program reads of each downloaded collection by name (VisitorAppSetting's
+        // downloads), which an answer without rows still carries.
+        private static readonly Dictionary<string, string[]> ReadColumns = new Dictionary<string, string[]>
+        {
+            ["Invoice"] = new[] { "InvoiceID", "InvoiceSerialNo", "Type", "FK_AccountSysCode", "CustomerName", "InvoiceDate", "UserNo", "VisitorSysCode",
+                "SysDate", "VisitorSyScode2", "Comment", "SettlementSysCode", "FromVisitor", "CustomerSignature" },
+            ["InvoiceBody"] = new[] { "FK_InvoiceSysCode", "RowNo" },
+            ["Visit"] = new[] { "_InvoiceSerialNo" },
+            ["ShopInvoice"] = new[] { "InvoiceID", "InvoiceSerialNo", "Type", "FK_AccountSysCode", "CustomerName", "InvoiceDate", "UserNo", "VisitorSysCode",
+                "SysDate", "VisitorSyScode2", "Comment", "SettlementSysCode", "FromVisitor", "CustomerSignature", "TelNo", "AddressText", "PostalCode", "Fullname", "ShopUID" },
+            ["ShopInvoiceBody"] = new[] { "FK_InvoiceSysCode" },
+        };
+
+        // A DataSet result (schema and diffgram), one table per collection's row list, without the
+        // company column; a list without rows keeps the collection's columns and those the program reads.
+        private static string Set(string op, params (string Name, IEnumerable<DataRow> Rows)[] tables)
         {
             var ds = new DataSet("NewDataSet");
             var names = new[] { "Table", "Table1", "Table2" };
             for (var i = 0; i < tables.Length; i++)
             {
-                var rows = tables[i].ToList();
-                DataTable t = rows.Count > 0 ? rows.CopyToDataTable() : new DataTable();
+                var rows = tables[i].Rows.ToList();
+                DataTable t = rows.Count > 0 ? rows.CopyToDataTable() : store.Load(tables[i].Name).Clone();
+                foreach (var c in ReadColumns[tables[i].Name]) if (rows.Count == 0 && !t.Columns.Contains(c)) t.Columns.Add(c);
                 t.TableName = names[i];
                 foreach (var c in new[] { Store.Company, "IsRead", "Delivered" }) if (t.Columns.Contains(c)) t.Columns.Remove(c);
                 ds.Tables.Add(t);
