@@ -298,4 +298,24 @@ Public Class EShopTests
         Assert.Contains(sent, Function(b) b.Contains(Title))
         Assert.Equal(0, CInt(Sql("select count(*) from AutoSync where EntityName = 'Stock' and EntityId = @G", "@G", Good)))
     End Sub
+
+    ''' <summary>
+    ''' A call the shop refuses (activating a good it does not have) is listed in the shop's error
+    ''' list (LogsReportForm's grid); that list's delete leaves the user log's log-ins.
+    ''' </summary>
+    <Fact>
+    Public Sub ARefusedCallIsInTheShopsErrorListWhoseDeleteLeavesTheLogIns()
+        SignIn()
+        Replies("Product/ChangeActiveStatusByAccountingId") = Function(r) "{""statusCode"":404,""statusTitle"":""PRODUCT_NOT_FOUND""}"
+        Dim Good = New Random().Next(100000, 900000)
+        Assert.False(New EShopApi().GoodChangeActiveStatus(Good, True).Result)
+        Assert.Single(GridRows("LogsReport").Select($"Action = 'GoodChangeActiveStatus' AND StatusTitle = 'PRODUCT_NOT_FOUND' AND RequestData LIKE '%:{Good},%'"))
+        LogCls.AddUserLogin()
+        Dim LogIns = CInt(Sql("select count(*) from UserLogs where Action = @A", "@A", LogCls.CSTLogAction.UserLogin))
+        Using Cmd As New CustomCommand("Delete logs", Nothing, CommandType.Text)
+            Cmd.Execute()
+        End Using
+        Assert.Empty(GridRows("LogsReport").Rows)
+        Assert.Equal(LogIns, CInt(Sql("select count(*) from UserLogs where Action = @A", "@A", LogCls.CSTLogAction.UserLogin)))
+    End Sub
 End Class

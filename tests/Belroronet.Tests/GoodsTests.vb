@@ -566,4 +566,32 @@ Public Class GoodsTests
             Run("delete from StockTbl where GoodSysCode = @G", "G", Good.SysCode)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A count is reopened by its number (WarehouseCountingFrm's number box), which is not its id.
+    ''' </summary>
+    <Fact>
+    Public Sub ACountIsReopenedByItsNumber()
+        Dim Id = CInt(Scalar("insert into WarehouseCounting (Code, ShamsiDate, MiladiDate) values (0, '1403/06/03', '2099-01-01') returning Id"))
+        Run("update WarehouseCounting set Code = Id + 1000 where Id = @I", "I", Id)
+        ' A count not found shows its error in a message box: closed, so that the test fails instead of waiting.
+        Dim CloseBoxes As New Threading.Timer(Sub()
+                                                  For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                      Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                  Next
+                                              End Sub, Nothing, 5000, 2000)
+        Try
+            Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Using Frm As New WarehouseCountingFrm
+                CType(GetType(WarehouseCountingFrm).GetProperty("NumberBox", Flags).GetValue(Frm), DevExpress.XtraEditors.BaseEdit).EditValue = Id + 1000
+                GetType(WarehouseCountingFrm).GetMethod("NumberBox_ButtonClick", Flags).Invoke(Frm, {Nothing, Nothing})
+            End Using
+            Dim Opened = Windows.Forms.Application.OpenForms.OfType(Of WarehouseCountingFrm).Single()
+            Assert.Equal(Id, Opened.Instance.Id)
+            Opened.Close()
+        Finally
+            CloseBoxes.Dispose()
+            Run("delete from WarehouseCounting where Id = @I", "I", Id)
+        End Try
+    End Sub
 End Class

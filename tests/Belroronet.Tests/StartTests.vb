@@ -77,4 +77,27 @@ Public Class StartTests
             Assert.Equal(1, CInt(Cmd.ExecuteScalar()))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A user of a group with two policies (the shop's invoice and error lists): the main window
+    ''' sets its shop items from the group's policies, the others disabled, without raising for them.
+    ''' </summary>
+    <Fact>
+    Public Sub ARestrictedUsersMainWindowDisablesTheItemsOfOtherPolicies()
+        Dim Group = UsermanagerCls.AddGroup("G" & Guid.NewGuid().ToString("N").Substring(0, 12))
+        UsermanagerCls.AddPolicy(Group, {New UsermanagerCls.Policys With {.PolicyID = UsermanagerCls.PolicyEnum.eShop_InvoiceList, .PolicyValue = 1},
+                                         New UsermanagerCls.Policys With {.PolicyID = UsermanagerCls.PolicyEnum.eShop_LogList, .PolicyValue = 1}})
+        AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = 0, .UserGroupId = Group}
+        AppVar.LockInfo = New LockCls
+        UserLoginManager.FillPolicyTable()
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Using Main As New MainForm
+            GetType(MainForm).GetMethod("eShopTabPolicySetting", Flags).Invoke(Main, Nothing)
+            Dim Enabled = Function(Name As String) CType(GetType(MainForm).GetProperty(Name, Flags).GetValue(Main), DevExpress.XtraBars.BarItem).Enabled
+            Assert.True(Enabled("eShopInvoiceListBtn"))
+            Assert.True(Enabled("LogsReportBtn"))
+            Assert.False(Enabled("EshopNotSendListBtn"))
+            Assert.False(Enabled("eShopSettingBtn"))
+        End Using
+    End Sub
 End Class
