@@ -8,7 +8,8 @@ Imports PelvaVel.MySqlServer
 
 Public Class ManiBon
 
-    Private BaseAdress As String
+    ' The service's address: the appSetting ManiBon.Url of the program's config, else the service's own.
+    Private BaseAdress As String = If(Configuration.ConfigurationManager.AppSettings("ManiBon.Url"), "http://betaapi.manibon.ir/api/client/")
     Public SaveTransaction As Boolean = False
     Private _Ratio As Decimal
     Private _AuthoriztionCode As String = MySetting.SqlGetSetting("Program.CRMAutorizeCode", "", MySetting.SettingType.Server, Nothing)
@@ -73,17 +74,17 @@ Public Class ManiBon
         Dim Res As HttpResponseMessage = New HttpResponseMessage
         Try
 
-            Client.BaseAddress = New Uri("http://betaapi.manibon.ir/api/client/")
+            Client.BaseAddress = New Uri(BaseAdress)
 
             Client.DefaultRequestHeaders.Accept.Clear()
             Client.DefaultRequestHeaders.Accept.Add(New MediaTypeWithQualityHeaderValue("application/json"))
             Dim ops As Object
             ops = Client.DefaultRequestHeaders.Add("Authorization", _AuthoriztionCode)
             If Len(Serial) = 16 Then
-                Res = Await Client.GetAsync($"http://betaapi.manibon.ir/api/client/GetbalanceWithSerialnumber?serialnumber={Serial}")
+                Res = Await Client.GetAsync($"{BaseAdress}GetbalanceWithSerialnumber?serialnumber={Serial}")
 
             ElseIf Len(Serial) = 11 Then
-                Res = Await Client.GetAsync($"http://betaapi.manibon.ir/api/client/Getbalance?Cellphone={Serial}")
+                Res = Await Client.GetAsync($"{BaseAdress}Getbalance?Cellphone={Serial}")
 
             Else
                 Return -1
@@ -113,25 +114,24 @@ Public Class ManiBon
         Try
 
 
-            Client.BaseAddress = New Uri("http://betaapi.manibon.ir/api/client/")
+            Client.BaseAddress = New Uri(BaseAdress)
             Client.DefaultRequestHeaders.Accept.Clear()
             Client.DefaultRequestHeaders.Accept.Add(New MediaTypeWithQualityHeaderValue("application/json"))
             Dim ops As Object
             ops = Client.DefaultRequestHeaders.Add("Authorization", _AuthoriztionCode)
             If Len(ID) = 11 Then
-                Res = Await Client.GetAsync($"http://betaapi.manibon.ir/api/client/addtransaction?Cellphone={ID}&Price={(Invoice.TotalAmount - Invoice.InvoiceAmountNoDiscountCard) / _Ratio}&usecredit={UseCredit.ToString.ToLower}") '100000/10=10000
+                Res = Await Client.GetAsync($"{BaseAdress}addtransaction?Cellphone={ID}&Price={(Invoice.TotalAmount - Invoice.InvoiceAmountNoDiscountCard) / _Ratio}&usecredit={UseCredit.ToString.ToLower}") '100000/10=10000
             ElseIf Len(ID) = 16 Then
-                Res = Await Client.GetAsync($"http://betaapi.manibon.ir/api/client/addtransaction?serialnumber={ID}&Price={(Invoice.TotalAmount - Invoice.InvoiceAmountNoDiscountCard) / _Ratio}&usecredit={UseCredit.ToString.ToLower}") '100000/10=10000
+                Res = Await Client.GetAsync($"{BaseAdress}addtransaction?serialnumber={ID}&Price={(Invoice.TotalAmount - Invoice.InvoiceAmountNoDiscountCard) / _Ratio}&usecredit={UseCredit.ToString.ToLower}") '100000/10=10000
             End If
 
 
-            Dim Msg As New ManiBonResponse
             Dim Read As String = Await Res.Content.ReadAsStringAsync
+            Dim Msg As ManiBonResponse = If(Res.IsSuccessStatusCode, FromJson(Read), New ManiBonResponse)
             Msg.UseCredit = UseCredit
             Msg.InvoiceAmount = (Invoice.TotalAmount - Invoice.InvoiceAmountNoDiscountCard) / _Ratio
 
             If Res.IsSuccessStatusCode Then
-                Msg = FromJson(Read)
                 Msg.totalDedicatedCredit = Msg.totalDedicatedCredit * _Ratio
                 Msg.transactionDedicatedCredit = Msg.transactionDedicatedCredit * _Ratio
                 Msg.ResMessage = My.Resources.TransactionSaveSuccessfully
