@@ -375,6 +375,8 @@ Partial Public Class FactorForm
         ' not Me.Invoice.
         Me.OldInvoiceNo = Me.Invoice.InvoiceSerial
         Me.Invoice.UpdateBuyLastFee(Nothing)
+        ' A sale with a card (its balance found) is sent to the loyalty card service, which logs it.
+        If CRM.SaveTransaction Then Await CRM.AddTransaction(Me.Invoice)
         If Me.Invoice.IsAndroidInvoice Then
             ' The payload is the mobile serial followed by a comma, encrypted with the shared key.
             ' The call is not awaited.
