@@ -15,5 +15,7 @@ export BELRORO_PGPORT="${BELRORO_PGPORT:-5439}"
 export BELRORO_ESHOP_PORT="${BELRORO_ESHOP_PORT:-5480}"
 # The SMS gateway stand-in's port: SmsIrRestful.Url's default (http://localhost:8087/api/) names it.
 export BELRORO_SMS_PORT="${BELRORO_SMS_PORT:-8087}"
+# The loyalty card service stand-in's port: the appSetting ManiBon.Url of the program's App.config names it.
+export BELRORO_LOYALTY_PORT="${BELRORO_LOYALTY_PORT:-8095}"
 # sqlcmd.exe, which the update switches start by name: the stand-in's launcher (stubs/SqlCmd/path).
 export PATH="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)/stubs/SqlCmd/path:$PATH"

@@ -178,6 +178,28 @@ if ! srunning; then
   srunning && grep -q listening "$srun.log" || { cat "$srun.log" >&2; exit 1; }
 fi
 
+# The loyalty card service stand-in (stubs/LoyaltyCardServer) on 127.0.0.1:$BELRORO_LOYALTY_PORT (the port of the
+# appSetting ManiBon.Url in the program's App.config); its cards and transactions stay in its folder's data file.
+# Built, copied to its own folder and started like the others; restarted when its build changed.
+dotnet build stubs/LoyaltyCardServer/LoyaltyCardServer.csproj -nologo -v:q -p:BaseIntermediateOutputPath=obj/services/ -p:BaseOutputPath=bin/services/ >obj/loyaltycard-build.log 2>&1 \
+  || { cat obj/loyaltycard-build.log >&2; exit 1; }
+lbuilt=stubs/LoyaltyCardServer/bin/services/Debug/net48
+lrun=$root/obj/loyaltycard
+lpidfile=$lrun.pid
+lrunning() { [ -f "$lpidfile" ] && grep -q LoyaltyCardServer.exe "/proc/$(cat "$lpidfile")/cmdline" 2>/dev/null; }
+if lrunning && ! diff -q "$lbuilt/LoyaltyCardServer.exe" "$lrun/LoyaltyCardServer.exe" >/dev/null 2>&1; then
+  pid=$(cat "$lpidfile"); kill "$pid"
+  for _ in $(seq 1 50); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
+  rm -f "$lpidfile"
+fi
+if ! lrunning; then
+  mkdir -p "$lrun"; cp "$lbuilt"/*.exe "$lbuilt"/*.dll "$lbuilt"/*.config "$lrun"/
+  LOYALTY_PORT="$BELRORO_LOYALTY_PORT" LOYALTY_DATA="$lrun/loyalty-data.json" setsid nohup mono "$lrun/LoyaltyCardServer.exe" >"$lrun.log" 2>&1 </dev/null &
+  echo $! >"$lpidfile"
+  for _ in $(seq 1 50); do grep -q listening "$lrun.log" 2>/dev/null && break; kill -0 "$(cat "$lpidfile")" 2>/dev/null || break; sleep 0.2; done
+  lrunning && grep -q listening "$lrun.log" || { cat "$lrun.log" >&2; exit 1; }
+fi
+
 # The program's connection setting, beside the program and the tests.
 for dir in 002_Belroronet/src/bin/Debug/net48 tests/Belroronet.Tests/bin/Debug/net48; do
   mkdir -p "$dir"
