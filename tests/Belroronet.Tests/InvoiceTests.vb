@@ -480,4 +480,40 @@ Public Class InvoiceTests
             Assert.Equal(PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.Sell2).Id, Shown)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A sale saved in the invoice window with a loyalty card whose balance was found goes to the card
+    ''' service the config's ManiBon.Url names, which changes the card's balance, and the transaction log
+    ''' keeps the card's new balance and the sale's amount.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleWithCardIsSentToTheCardAndLogged()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        ' The shop's code at the card service (the CRM setting) and a card of the service.
+        MySetting.SqlSaveSetting("Program.CRMAutorizeCode", "belroro-local-loyalty-code", MySetting.SettingType.Combine)
+        Const Card As String = "09120000001"
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            Dim Balance = Function() Task.Run(Function() Form.CRM.GetBalance(Card)).Result
+            Dim Before As Decimal = Balance()
+            ' As the card box leaves it once the card's balance is found; no print after the save.
+            Form.CRM.ID = Card : Form.CRM.SaveTransaction = True
+            CType(GetType(FactorForm).GetProperty("PrintActivateChk", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form), System.Windows.Forms.CheckBox).Checked = False
+            Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+            Form.Invoice = Inv
+            Save(Inv)
+            ' The window sends the sale after the save, and then starts a new invoice.
+            Dim Until = Now.AddSeconds(20)
+            Do While Form.Invoice Is Inv AndAlso Now < Until
+                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50)
+            Loop
+            Dim After As Decimal = Balance()
+            Assert.NotEqual(Before, After)
+            Assert.Equal(After, CDec(Sql("select TotalDedicatedCredit from DiscountTransactionTBL where FK_SerialInvoiceNo = @S and CardNo = @C and InvoiceAmount = @A",
+                                         "@S", Inv.InvoiceSerial, "@C", Card, "@A", Inv.TotalAmount)))
+        End Using
+    End Sub
 End Class
