@@ -301,18 +301,22 @@ Public Class ReportsTests
 
     ''' <summary>
     ''' The report of a print layout made in the program (PrintLayoutManagerForm's New: a blank
-    ''' report saved as a layout of the screen's grid), as ReportPrint builds it for printing.
+    ''' report saved as a layout of the screen's grid), or of layout LayoutId when one is given (0: the
+    ''' screen's own, as the lookup finds it), as ReportPrint builds it for printing.
     ''' </summary>
     Private Shared Function PrintedTables(ByVal Gim As GridInfosManager.GridInfosCLS, ByVal Guide As PrintReportGuidINT,
-                                          Optional ByVal Mode As GridLayoutManagerCTRL.PrintModeEnum = GridLayoutManagerCTRL.PrintModeEnum.GridAutoMode) As DataSet
+                                          Optional ByVal Mode As GridLayoutManagerCTRL.PrintModeEnum = GridLayoutManagerCTRL.PrintModeEnum.GridAutoMode,
+                                          Optional ByVal LayoutId As Integer = -1) As DataSet
         If AppVar.MainMIDIForm Is Nothing Then AppVar.MainMIDIForm = New MainForm
-        Dim Blank As New IO.MemoryStream
-        Call New DevExpress.XtraReports.UI.XtraReport().SaveLayout(Blank)
-        Dim LayoutId As Integer
-        Using Cmd As New CustomCommand("[STPAddPrintLayout]", Nothing, CommandType.StoredProcedure)
-            Cmd.Parameters("@FKID", Gim.Id, "@LayoutName", "test", "@Layout", Blank.ToArray, "@DefaultLayout", False, "@PreLayout", False, "@OldLayoutId", 0)
-            LayoutId = CInt(Cmd.ExecuteScalar())
-        End Using
+        Dim Made As Boolean = LayoutId < 0
+        If Made Then
+            Dim Blank As New IO.MemoryStream
+            Call New DevExpress.XtraReports.UI.XtraReport().SaveLayout(Blank)
+            Using Cmd As New CustomCommand("[STPAddPrintLayout]", Nothing, CommandType.StoredProcedure)
+                Cmd.Parameters("@FKID", Gim.Id, "@LayoutName", "test", "@Layout", Blank.ToArray, "@DefaultLayout", False, "@PreLayout", False, "@OldLayoutId", 0)
+                LayoutId = CInt(Cmd.ExecuteScalar())
+            End Using
+        End If
         ' A failing report shows its error in a message box: closed, so that the test fails instead of waiting.
         Dim CloseBoxes As New Threading.Timer(Sub()
                                                   SyncLock Windows.Forms.Application.OpenForms
@@ -327,7 +331,7 @@ Public Class ReportsTests
             Return CType(Report.Report.DataSource, DataSet)
         Finally
             CloseBoxes.Dispose()
-            Sql("delete from PrintLayoutTBL where ID = @I", "@I", LayoutId)
+            If Made Then Sql("delete from PrintLayoutTBL where ID = @I", "@I", LayoutId)
         End Try
     End Function
 
@@ -394,5 +398,47 @@ Public Class ReportsTests
         Finally
             Sql("delete from StockTbl where GoodSysCode = @G", "@G", Good)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A sale printed after its save (PrintFactorSystem) on a new database: the print order takes
+    ''' the screen's first layout, the seeded one, and the report gets the sale's header and both rows.
+    ''' </summary>
+    <Fact>
+    Public Sub SalePrintsItsHeaderAndRowsThroughTheScreensFirstLayout()
+        Dim Good = CInt(Sql("insert into StockTbl (Title, FstUnit) values (@T, 'pc') returning GoodSysCode", "@T", "sale " & Guid.NewGuid().ToString("N")))
+        Dim Serial = CInt(Sql("insert into InvoiceTbl (Type, InvoiceDate, InvoiceMiladiDate, FK_AccountSysCode, CustomerName) " &
+                              "values (1, '1405/09/01', FunShamsiToMiladi('1405/09/01'), @A, 'customer') returning InvoiceSerialNo", "@A", NewAccount(1, "customer")))
+        For Each Quantity In {2, 5}
+            Sql("insert into invoiceDetailTbl (FK_InvoiceSysCode, GoodSysCode, Quantity, Fee, UnitRate) values (@I, @G, @Q, 100, 1)", "@I", Serial, "@G", Good, "@Q", Quantity)
+        Next
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        Dim Sale As New InvoiceCls(Serial, 0)
+        Dim Gim = PrintFactorSystem.InvoiceGim(Sale)
+        Dim Order As LayoutPrintingSetting.PrintingOrder = New LayoutPrintingSetting(Gim).PrintOrderCollection(1)
+        Dim Printed = PrintedTables(Gim, New PrintFactorSystem(Sale), , Order.LayOutId)
+        Assert.Equal(Serial, CInt(Printed.Tables("Invoice").Rows.Cast(Of DataRow).Single()("InvoiceSerialNo")))
+        Assert.Equal({2D, 5D}, Printed.Tables("InvoiceDetail").Rows.Cast(Of DataRow).Select(Function(r) CDec(r("Quantity"))).OrderBy(Function(q) q))
+    End Sub
+
+    ''' <summary>
+    ''' Every screen the print classes print on (invoices, voucher, paid cheque, deposit slip, stock
+    ''' slips, transfer, counting, labels, price and distribution lists) has a default layout that
+    ''' loads with the Detail band an embedded grid prints in.
+    ''' </summary>
+    <Fact>
+    Public Sub EveryPrintScreenHasADefaultLayout()
+        Dim Screens As New List(Of GridInfosManager.GridInfosCLS) From {
+            PrintDocumentSystem.DocumentGim, PrintCheckOutSystem.CheckOutGim, New GridInfosManager("CheckInForPrint", Nothing).DefaultGridInfo,
+            PrintFastFactorSystem.InvoiceGim, PrintTransferWareHouseSystem.TransferGim, PrintWarehouseCountingSystem.WarehouseCountingGim,
+            PrintPricingSystem.PricingGim, PrintDistributionSystem.DistributionGim, PrintHavalehAnbar.HavalehGim, New GridInfosManager("Barcode").DefaultGridInfo,
+            PrintInventorySystem.InventoryGim(InventoryCls.InventoryTypeCST.TransferIn), PrintInventorySystem.InventoryGim(InventoryCls.InventoryTypeCST.TransferOut),
+            PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.Sell2, True), PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.Sell2, False, True)}
+        Screens.AddRange([Enum].GetValues(GetType(InvoiceCls.InvoiveTypeCST)).Cast(Of InvoiceCls.InvoiveTypeCST).Select(Function(t) PrintFactorSystem.InvoiceGim(t)))
+        For Each Gim In Screens
+            Dim Id = CInt(New ReportPrint(Gim, Nothing).PrintLayoutsList.Select("DefaultLayout = true").Single()("id"))
+            Dim Report As New CustomReport(New IO.MemoryStream(ReportPrint.GetPrintLayoutStream(Id, Gim.Id)))
+            Assert.NotNull(Report.Report.Bands("Detail"))
+        Next
     End Sub
 End Class
