@@ -124,12 +124,12 @@ Public Class DateBoxPro
         End Try
     End Function
 
-    Private Sub SetDate(ByVal Value As Date)
+    Private Sub SetDate(ByVal Value As Date, Optional ByVal ByUser As Boolean = False)
         Dim Changed As Boolean = Value.Date <> _MiladiDate.Date
         _MiladiDate = Value.Date
         ShowDate()
-        ' A form's designer sets the date before the form is built; only later changes are told.
-        If Changed AndAlso Created Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
+        ' Only a date the user typed is told: a date the code sets is the form's own default.
+        If Changed AndAlso ByUser Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
     End Sub
 
     Private Sub ShowDate()
@@ -150,7 +150,7 @@ Public Class DateBoxPro
         ElseIf Not TryShamsi(Box.Text, Typed) Then
             Exit Sub
         End If
-        If Typed.Date <> _MiladiDate.Date Then SetDate(Typed)
+        If Typed.Date <> _MiladiDate.Date Then SetDate(Typed, True)
     End Sub
 
     Private Sub Box_Validated(sender As Object, e As EventArgs) Handles Box.Validated

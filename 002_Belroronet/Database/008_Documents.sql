@@ -120,10 +120,11 @@ CREATE OR REPLACE VIEW VW_DocHeader AS
            coalesce(p.Title, '')::varchar AS ProjectName, d.Fk_TypeID, d.IsTemp, d.OpeningMoeinCode, d.Fk_YearId AS YearId
     FROM DocTbl d LEFT JOIN Users u ON u.UID = d.UserIDNO LEFT JOIN ProjectTbl p ON p.ID = d.Fk_ProjectID;
 
--- A row with the links other rows hold to it.
+-- A row with the links other rows hold to it; a settling row that a return row undid holds none.
 CREATE OR REPLACE VIEW VW_DocDetail AS
     SELECT r.*,
-           coalesce((SELECT min(x.Syscode) FROM DocDetailTbl x WHERE x.LinkFrom = r.Syscode), 0) AS LinkedTo,
+           coalesce((SELECT min(x.Syscode) FROM DocDetailTbl x WHERE x.LinkFrom = r.Syscode
+                     AND NOT EXISTS (SELECT 1 FROM DocDetailTbl y WHERE y.LinkRtnFrom = x.Syscode)), 0) AS LinkedTo,
            coalesce((SELECT min(x.Syscode) FROM DocDetailTbl x WHERE x.LinkRtnFrom = r.Syscode), 0) AS LinkRtnTo
     FROM DocDetailTbl r;
 
@@ -209,7 +210,7 @@ CREATE OR REPLACE FUNCTION FunDefaultMoeinOfAccount(AccountCode integer) RETURNS
         0)
 $$ LANGUAGE sql STABLE;
 
--- RETURN: the new row's code. A row that another row already settles cannot be settled again
+-- RETURN: the new row's code. A row that another row already settles (and no return row undid) cannot be settled again
 -- (error 50202, DocumentForm's RowLinkedBefore).
 CREATE OR REPLACE FUNCTION STPCreateDocDetail(DocCode integer, AccountCode integer, AmountIn numeric, AmountOut numeric,
     SndAccountCode integer, Comment varchar, Cur1Amount numeric, Cur2Amount numeric, Cur3Amount numeric,
@@ -218,7 +219,8 @@ CREATE OR REPLACE FUNCTION STPCreateDocDetail(DocCode integer, AccountCode integ
 RETURNS integer AS $$
 DECLARE NewCode integer;
 BEGIN
-    IF coalesce(LinkFrom, 0) <> 0 AND EXISTS (SELECT 1 FROM DocDetailTbl x WHERE x.LinkFrom = STPCreateDocDetail.LinkFrom) THEN
+    IF coalesce(LinkFrom, 0) <> 0 AND EXISTS (SELECT 1 FROM DocDetailTbl x WHERE x.LinkFrom = STPCreateDocDetail.LinkFrom
+                                             AND NOT EXISTS (SELECT 1 FROM DocDetailTbl y WHERE y.LinkRtnFrom = x.Syscode)) THEN
         RAISE EXCEPTION 'Msg 50202: %', 'row linked before';
     END IF;
     INSERT INTO DocDetailTbl (Fk_docSysCode, Fk_AccountSyscode, AmmountIN, AmmountOUT, UserRowNo, SndFk_AccountSyscode,

@@ -527,7 +527,7 @@ CREATE OR REPLACE FUNCTION STPEditPerson(AccountCode integer, Code bigint, Group
     UPDATE Users SET IsUpdatePersonTbl_InvoiceList = true, IsUpdatePersonTbl_DocList = true;
 $$ LANGUAGE sql;
 
--- The person of the account AccountCode, or when that is 0 the one with the user's code Code.
+-- The person of the account AccountCode, or when that is 0 the one with the user's code Code; with neither, none.
 CREATE OR REPLACE FUNCTION STPGetPerson(AccountCode integer, Code bigint)
 RETURNS TABLE (FK_AccountSysCode integer, Title varchar, SecurLevel integer, CreditLimit numeric, Code bigint,
                GroupId1 integer, GroupName1 varchar, GroupId2 integer, GroupName2 varchar, PersonKind integer,
@@ -554,7 +554,7 @@ RETURNS TABLE (FK_AccountSysCode integer, Title varchar, SecurLevel integer, Cre
     LEFT JOIN PersonGroup2Tbl g2 ON g2.GroupId = p.GroupId2
     LEFT JOIN PersonCommercialTBL pc ON pc.ID = p.FK_PersonCommercial
     LEFT JOIN PersonCustomerKindTbl ck ON ck.ID = p.FK_PersonCutomerKind
-    WHERE CASE WHEN coalesce($1, 0) <> 0 THEN p.FK_AccountSysCode = $1 ELSE p.Code = $2 END
+    WHERE CASE WHEN coalesce($1, 0) <> 0 THEN p.FK_AccountSysCode = $1 ELSE coalesce($2, 0) <> 0 AND p.Code = $2 END
     ORDER BY p.FK_AccountSysCode
     LIMIT 1
 $$ LANGUAGE sql;

@@ -737,6 +737,9 @@ INSERT INTO GridInfos (ID, RefrenceName, DisplayName, StpName, SortOrder) VALUES
     (211, 'TrialBalanceAccountLevel2', 'تراز معین', 'STPTreeList_TrialBalance', 0),
     (212, 'TrialBalanceAccountLevel3', 'تراز تفصیلی', 'STPTreeList_TrialBalance', 0)
 ON CONFLICT (ID) DO NOTHING;
+-- The deposit slip prints the rows its print procedure hands out (CheckInBeHesabPrint).
+UPDATE GridInfos SET PrintOutPut = true, printstpname = 'STPListCheckInForPrint', tableName = 'CheckInForPrint'
+WHERE ID = 209 AND coalesce(printstpname, '') = '';
 
 -- Showing and printing a voucher (DocShowForm, PrintDocumentSystem, grid "DocViewer"): the print procedure names the
 -- procedures of the report's tables, each of which gets @doccode; printing an issued cheque

@@ -153,11 +153,11 @@ Partial Public Class AllProgramSettingForm
         RatioPosBox.EditValue = ProgramSetting.Invoice.PosRatio
         POSBankAccountCode = ProgramSetting.Invoice.PosBankCode
         FillCheckInLayoutsList()
-        FillBanksList()
 
         ' The check-in layouts are loaded again into a field after the layout list has been
-        ' filled.
+        ' filled, and before the bank list, whose first bank shows its layout from them.
         CheckInLays = CheckInBeHesabPrint.LoadCheckInLayouts
+        FillBanksList()
 
         UserCashChk.Checked = ProgramSetting.Cash.EachUserOneCashAcc
 

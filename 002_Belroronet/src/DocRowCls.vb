@@ -191,23 +191,30 @@ Public Class DocRowCls
         End Set
     End Property
 
+    ''' <summary>
+    ''' The debit amount; setting it puts the sum on the debit side (a negative sum, such as an
+    ''' installment's discount for early payment, as its size).
+    ''' </summary>
     Public Property AmountIn As Decimal
         Get
             Return _AmountIn
         End Get
         Set(value As Decimal)
-            _AmountIn = value
+            _AmountIn = Math.Abs(value)
             _AmountOut = 0
             _AmountStatus = AmountStatusEnum.AmountIn
         End Set
     End Property
 
+    ''' <summary>
+    ''' The credit amount; setting it puts the sum on the credit side, as AmountIn does.
+    ''' </summary>
     Public Property AmountOut As Decimal
         Get
             Return _AmountOut
         End Get
         Set(value As Decimal)
-            _AmountOut = value
+            _AmountOut = Math.Abs(value)
             _AmountIn = 0
             _AmountStatus = AmountStatusEnum.AmountOut
         End Set
@@ -237,7 +244,9 @@ Public Class DocRowCls
     End Property
 
     ''' <summary>
-    ''' The row's amount, on the side AmountStatus gives.
+    ''' The row's amount, on the side AmountStatus gives. A negative amount is the other side's
+    ''' positive one: a cash row on the credit side set to a voucher's remain of -7,000 is 7,000
+    ''' on the debit side.
     ''' </summary>
     Public Property Amount As Decimal
         Get
@@ -245,7 +254,9 @@ Public Class DocRowCls
             Return _AmountOut
         End Get
         Set(value As Decimal)
-            If AmountStatus = AmountStatusEnum.AmountIn Then
+            If value < 0 Then
+                If AmountStatus = AmountStatusEnum.AmountIn Then AmountOut = -value Else AmountIn = -value
+            ElseIf AmountStatus = AmountStatusEnum.AmountIn Then
                 _AmountIn = value
                 _AmountOut = 0
             Else
