@@ -123,6 +123,120 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' A negative amount is the other side's positive one: an edited cash sale's cash row
+    ''' (DocTemplate.InvoiceToCash: credit side, then the voucher's remain) lands on the debit side
+    ''' with the new total, and an early settlement's negative surcharge put in AmountIn
+    ''' (DocPassGhestIn) is its discount on the debit side.
+    ''' </summary>
+    <Fact>
+    Public Sub NegativeAmountLandsOnTheOtherSide()
+        Dim Sale As New DocRowCls With {.AmountOut = 7000D}
+        Dim Cash As New DocRowCls With {.AmountOut = 5500D}
+        Dim D As New DocumentCls(Sale, Cash)
+        Cash.Amount = Nothing
+        Cash.AmountStatus = DocRowCls.AmountStatusEnum.AmountOut
+        Cash.Amount = D.Remain
+        Assert.Equal(7000D, Cash.AmountIn)
+        Assert.Equal(0D, Cash.AmountOut)
+        Assert.Equal(0D, D.Remain)
+
+        Dim Discount As New DocRowCls With {.AmountIn = -580D}
+        Assert.Equal(580D, Discount.AmountIn)
+        Assert.Equal(DocRowCls.AmountStatusEnum.AmountIn, Discount.AmountStatus)
+    End Sub
+
+    ''' <summary>
+    ''' Undoing a cheque's spend (DocTemplate.CheckInOutFromPerson's return row): the cheque has no
+    ''' link again and can be spent again, and the undone spend keeps its return, so its undo is not
+    ''' offered twice.
+    ''' </summary>
+    <Fact>
+    Public Sub ReturnedSpendCountsAsNoLink()
+        StartAccounting()
+        Dim Payee As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim DocIn As Integer = NewDoc(0), DocOut As Integer = NewDoc(0), DocBack As Integer = NewDoc(0)
+        Try
+            Dim Chk As New CheckInDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankName = "Mellat", .ACCNo = "R" & Serial}
+            Row(Chk, DocIn, 800D)
+            Dim Spend As DocRowCls = Row(New CheckInOutDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode}, DocOut, 800D)
+            Dim Back As New CheckInOutBackDocRow(New CheckInDocRow(Chk.DetailCode)) With {.LinkFrom = Nothing, .LinkRtnFrom = Spend.DetailCode, .LinkRtnMain = Chk.DetailCode}
+            Row(Back, DocBack, 800D)
+
+            Assert.Equal(0, New CheckInDocRow(Chk.DetailCode).LinkedTo)
+            Assert.NotEqual(0, New DocRowCls(Spend.DetailCode).LinkRtnTo)
+            Dim Again As DocRowCls = Row(New CheckInOutDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode}, DocOut, 800D)
+            Assert.Equal(Again.DetailCode, New CheckInDocRow(Chk.DetailCode).LinkedTo)
+        Finally
+            DeleteDocs(DocBack, DocOut, DocIn)
+            Payee.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A received cheque put in a bank (CheckInDocRow.CheckInToBank, as the received-cheque list's
+    ''' menu calls it) is in the bank with its clearing voucher and on that bank's deposit slip,
+    ''' whose grid info prints the slip's rows; taken back it is in hand without that voucher; put
+    ''' in again and cleared (DocTemplate.CheckInOutToBank) it is passed.
+    ''' </summary>
+    <Fact>
+    Public Sub ReceivedChequeGoesToTheBankAndIsClearedOrTakenBack()
+        StartAccounting()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        Dim Bank As New BankAccount With {.Title = "bank " & Guid.NewGuid().ToString("N"), .AccountNo = "1"}
+        Bank.Create()
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim DocIn As Integer = NewDoc(0)
+        Try
+            Dim Chk As New CheckInDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankName = "Melli", .ACCNo = "K" & Serial}
+            Row(Chk, DocIn, 700D)
+            CheckInDocRow.CheckInToBank(Chk.DetailCode, Bank.AccountCode, LocalSets.MYDate.ShamsiToMiladi(AppVar.StartYearDate), AppVar.StartYearDate)
+            Dim InBank As New CheckInDocRow(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.InBank, InBank.StatusID)
+            Assert.Equal(700D, New DocumentCls(InBank.BehesabDocCode).DocRows.Cast(Of DocRowCls)().Sum(Function(r) r.AmountIn))
+            Assert.True(Has(Fill("STPGridList_CheckIn_behesabByDate", "BankCode", Bank.AccountCode, "Startdate", AppVar.StartYearDate, "Enddate", AppVar.StartYearDate), "DetailCode", Chk.DetailCode))
+            Dim Slip = New GridInfosManager("CheckInForPrint", Nothing).DefaultGridInfo
+            Assert.True(Slip.PrintOutPut)
+            Assert.Equal("STPListCheckInForPrint", Slip.PrintStpName)
+
+            CheckInDocRow.CheckInToTempBankUnPass(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.Receive, New CheckInDocRow(Chk.DetailCode).StatusID)
+            Assert.Equal(0, Fill("STPGetDocumentHeader", "DocumentCode", InBank.BehesabDocCode).Rows.Count)
+
+            CheckInDocRow.CheckInToBank(Chk.DetailCode, Bank.AccountCode, LocalSets.MYDate.ShamsiToMiladi(AppVar.StartYearDate), AppVar.StartYearDate)
+            Dim Cleared As Integer = DocTemplate.CheckInOutToBank(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.Pass, New CheckInDocRow(Chk.DetailCode).StatusID)
+            DeleteDocs(Cleared, New CheckInDocRow(Chk.DetailCode).BehesabDocCode)
+        Finally
+            DeleteDocs(DocIn)
+            Bank.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The year closing window's defaults (CloseFiscalYearForm.LoadFormSetting): the new year starts
+    ''' the day after the old one ends, though the close date is set to today, and closing stays
+    ''' allowed; a close date the user types moves the new year's start with it.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingWindowStartsTheNewYearAfterTheOldOne()
+        StartAccounting()
+        Using Form As New CloseFiscalYearForm
+            Dim Control = Function(Name As String) GetType(CloseFiscalYearForm).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            Form.Show()
+            Form.LoadFormSetting()
+            Dim NewStart As DateBoxPro = Control("NewYearStartDate"), CloseDate As DateBoxPro = Control("CloseEndDateBox")
+            Assert.Equal(LocalSets.MYDate.MiladiToShamsi(AppVar.EndYearDateMiladi.AddDays(1)), NewStart.ShamsiDate)
+            Assert.True(CType(Control("CloseFiscalYearBtn"), System.Windows.Forms.Control).Enabled)
+
+            CloseDate.Text = AppVar.StartYearDate
+            Call CloseDate.MiladiDate.ToString()
+            Assert.Equal(AppVar.StartYearDate, NewStart.ShamsiDate)
+            Assert.False(CType(Control("CloseFiscalYearBtn"), System.Windows.Forms.Control).Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The simple receipt form takes a voucher of cheques and one person row, which it finds as row
     ''' type 0; a plain row out of the cheque account settles a cheque only when it links to one
     ''' (the bank voucher's rows do not).

@@ -79,6 +79,21 @@ Public Class PersonsTests
     End Sub
 
     ''' <summary>
+    ''' An invoice with no visitor, driver or distributor (ViewFactorForm asks for the person of
+    ''' account 0): no person is found, even when a person has the code 0.
+    ''' </summary>
+    <Fact>
+    Public Sub NoKeyFindsNoPerson()
+        Dim P As New PersonAccount With {.Title = "P" & Guid.NewGuid().ToString("N"), .Code = 0}
+        P.Create()
+        Try
+            Assert.ThrowsAny(Of Exception)(Function() New PersonAccount(0, 0L, False))
+        Finally
+            P.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The person pickers (PersonAccount.AccountsList) list every person with the persons policy,
     ''' only the customers with the customers policy alone, and none without either.
     ''' </summary>
