@@ -155,9 +155,11 @@ Partial Public Class AllProgramSettingForm
         FillCheckInLayoutsList()
 
         ' The check-in layouts are loaded again into a field after the layout list has been
-        ' filled, and before the bank list, whose first bank shows its layout from them.
+        ' filled, and before the bank list, whose first bank shows its layout from them once the
+        ' list has its values.
         CheckInLays = CheckInBeHesabPrint.LoadCheckInLayouts
         FillBanksList()
+        BanksList_SelectedIndexChanged(BanksList, EventArgs.Empty)
 
         UserCashChk.Checked = ProgramSetting.Cash.EachUserOneCashAcc
 

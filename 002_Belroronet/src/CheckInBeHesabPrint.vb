@@ -114,12 +114,12 @@ Public Class CheckInBeHesabPrint
         End Try
     End Sub
     ''' <summary>
-    ''' Reads the user setting as key;value pairs of bank code and layout ID. For example,
+    ''' Reads the setting the settings window saves (the company's) as key;value pairs of bank code and layout ID. For example,
     ''' "12;3;15;4" gives {12:3, 15:4}. Empty gives an empty map.
     ''' </summary>
     Public Shared Function LoadCheckInLayouts() As Dictionary(Of Integer, Integer)
         Dim LayOutDic As New Dictionary(Of Integer, Integer)()
-        Dim DicStr As String = CStr(SqlGetSetting("Program.CheckInLayouts", "", SettingType.User, Nothing))
+        Dim DicStr As String = CStr(SqlGetSetting("Program.CheckInLayouts", "", SettingType.CompanySetting, Nothing))
         If DicStr = String.Empty Then Return LayOutDic
         Dim ArrDic As String() = DicStr.Trim.Split(";")
         For i As Integer = 0 To ArrDic.Length - 1 Step 2
