@@ -524,7 +524,8 @@ Partial Public Class FactorForm
     End Function
 
     Private Sub FactorForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        FocusFirstObjectForNewInvoice()
+        ' A saved invoice opened for a change keeps its customer, visitors and receipt.
+        If Invoice.InvoiceSerial = 0 Then FocusFirstObjectForNewInvoice()
     End Sub
 
     Private Sub FactorForm_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus

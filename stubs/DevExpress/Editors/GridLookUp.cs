@@ -67,21 +67,30 @@ namespace DevExpress.XtraEditors.Repository
             {
                 grid = new GridControl { Dock = DockStyle.Fill };
                 grid.MainView = PopupView;
+                // The view has no focused row until the lookup has a value.
+                PopupView.FocusedRowHandle = GridControl.InvalidRowHandle;
                 grid.DataSource = DataSource;
+                FocusRowOf(OwnerEdit?.EditValue);
             }
             return grid;
         }
 
-        protected override void OnDataSourceChanged() { if (grid != null || DataSource != null) EnsureGrid().DataSource = DataSource; }
+        protected override void OnDataSourceChanged()
+        {
+            if (grid == null && DataSource == null) return;
+            EnsureGrid().DataSource = DataSource;
+            FocusRowOf(OwnerEdit?.EditValue);
+        }
 
         protected override BaseEdit CreateEditorInstance() => new GridLookUpEdit();
 
-        /// <summary>Makes the view's focused row the row of a key value.</summary>
+        /// <summary>Makes the view's focused row the row of a key value; no row is focused for no value
+        /// (or a value no row holds).</summary>
         internal void FocusRowOf(object keyValue)
         {
-            if (grid == null || !(PopupView is ColumnView v) || string.IsNullOrEmpty(ValueMember)) return;
-            int h = keyValue == null || keyValue is DBNull ? -1 : v.LocateByValue(ValueMember, keyValue);
-            if (h >= 0) v.FocusedRowHandle = h;
+            if (grid == null || !(PopupView is ColumnView v)) return;
+            int h = keyValue == null || keyValue is DBNull || string.IsNullOrEmpty(ValueMember) ? GridControl.InvalidRowHandle : v.LocateByValue(ValueMember, keyValue);
+            if (v.FocusedRowHandle != h) v.FocusedRowHandle = h;
         }
 
         /// <summary>The key value of the view's focused row.</summary>
@@ -212,6 +221,7 @@ namespace DevExpress.XtraEditors
             object value = accept ? key : EditValue;
             popup.Hide();
             ApplyTextFilter("");
+            FocusKeyValue(value);
             RaiseCloseEvents(value, accept);
             UpdateDisplay();
             Inner.Focus();

@@ -61,6 +61,7 @@ namespace DevExpress.XtraGrid.Views.Base
         GridColumn lastFocusedColumn;
         GridColumn focusedColumnNoGrid;
         int focusedHandleNoGrid = GridControl.InvalidRowHandle;
+        bool noFocusedRow;   // a negative handle was set: no row is focused until one is focused again
         readonly HashSet<int> selectedNoGrid = new HashSet<int>();
         readonly HashSet<object> modifiedRows = new HashSet<object>();
         bool suppressEvents;
@@ -415,6 +416,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             get
             {
+                if (noFocusedRow) return GridControl.InvalidRowHandle;
                 var g = Grid;
                 if (g != null && g.CurrentCell != null && g.CurrentCell.RowIndex >= 0 && g.CurrentCell.RowIndex < g.Rows.Count && g.Rows[g.CurrentCell.RowIndex].IsNewRow)
                     return GridControl.NewItemRowHandle;
@@ -431,7 +433,9 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 if (value == GridControl.AutoFilterRowHandle) { control?.FocusFilterRow(); return; }
                 if (value == GridControl.NewItemRowHandle) { var n = NewItemRow(); if (n != null) value = list.Count - 1; else { FocusNewItemPlaceholder(); return; } }
-                if (list == null || value < 0 || value >= list.Count) return;
+                if (value < 0) { noFocusedRow = true; CheckFocusedRowChanged(); return; }
+                if (list == null || value >= list.Count) return;
+                noFocusedRow = false;
                 var g = Grid;
                 if (g != null && g.IsCurrentCellInEditMode) control.Grid.PreCommit();
                 if (g != null && g.ColumnCount > 0 && value < g.Rows.Count)
@@ -450,6 +454,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var g = Grid;
             if (g == null || !g.AllowUserToAddRows || g.Rows.Count == 0) return;
+            noFocusedRow = false;
             int col = FirstVisibleGridColumn(g);
             if (col >= 0) try { g.CurrentCell = g[col, g.Rows.Count - 1]; } catch (InvalidOperationException) { }
             CheckFocusedRowChanged();
@@ -460,9 +465,18 @@ namespace DevExpress.XtraGrid.Views.Base
             return g.Columns.Cast<DataGridViewColumn>().Where(c => c.Visible).OrderBy(c => c.DisplayIndex).Select(c => c.Index).DefaultIfEmpty(-1).First();
         }
 
+        /// <summary>The user puts the focus on the grid's current row (a click or a move key), which ends a
+        /// time of no focused row.</summary>
+        internal void OnUserFocusedRow()
+        {
+            if (!noFocusedRow) return;
+            noFocusedRow = false;
+            CheckFocusedRowChanged();
+        }
+
         internal void CheckFocusedRowChanged()
         {
-            if (suppressEvents) return;
+            if (suppressEvents || IsMainView && !control.Displayed) return;
             int h = FocusedRowHandle;
             if (h == lastFocusedHandle) return;
             int prev = lastFocusedHandle;
@@ -621,6 +635,8 @@ namespace DevExpress.XtraGrid.Views.Base
             CloseEditor();
             int h = FocusedRowHandle;
             object item = GetRow(h);
+            // A new item nothing was typed into stays out of the data.
+            if (item != null && IsPendingNew(item) && !modifiedRows.Contains(item)) { CancelUpdateCurrentRow(); return true; }
             if (item != null && !ValidateRowCore(h, item)) return false;
             try { cm?.EndCurrentEdit(); }
             catch (Exception ex) when (ex is ConstraintException || ex is NoNullAllowedException || ex is ArgumentException || ex is InvalidConstraintException)
@@ -671,6 +687,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (list == null) return;
             CloseEditor();
+            noFocusedRow = false;
             if (cm != null)
             {
                 AddingNew = true;
