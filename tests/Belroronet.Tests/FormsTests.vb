@@ -118,4 +118,55 @@ Public Class FormsTests
             Assert.Equal(DocRowCls.AmountStatusEnum.AmountOut, Row.RowAmountStatus)
         Next
     End Sub
+    Private Shared Sub Run(Owner As Object, Name As String)
+        Owner.GetType().GetMethod(Name, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Owner, Nothing)
+    End Sub
+
+    ' A new good has the seller chosen in its list, and none while nothing is chosen.
+    <Fact>
+    Public Sub NewGoodHasTheChosenSellerOrNone()
+        Using Window = Make("AddKalaForm")
+            ' A new good, as the goods window opens for one (its parts follow the licence).
+            AppVar.LockInfo = New LockCls
+            Window.GetType().GetProperty("CurrentGood", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).SetValue(Window, New GoodCls)
+            Run(Window, "SetAccountCmb")
+            Dim Seller = CType(Field(Window, "SellerCmb"), DevExpress.XtraEditors.GridLookUpEdit)
+            Assert.Equal(0, CInt(Field(Window, "AccountCode")))
+            Dim Rows = CType(Seller.Properties.DataSource, DataTable).Rows
+            Dim Chosen = CInt(Rows(Rows.Count - 1)("AccountSysCode"))
+            Seller.EditValue = Chosen
+            Assert.Equal(Chosen, CInt(Field(Window, "AccountCode")))
+            Seller.EditValue = Nothing
+            Assert.Equal(0, CInt(Field(Window, "AccountCode")))
+        End Using
+    End Sub
+
+    ' A good's warehouse row keeps the chosen warehouse's code (GoodWareHouseTbl.Title) and shows its name.
+    <Fact>
+    Public Sub GoodWarehouseRowTakesTheWarehouseCode()
+        Using Window = Make("AddKalaForm")
+            Run(Window, "SetWareHouseCMB")
+            Dim Lookup = CType(Field(Window, "WareHouseLookUpCMB"), DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+            Dim First As DataRow = CType(Lookup.DataSource, DataTable).Rows(0)
+            Assert.Equal(CInt(First("SysCode")), CInt(Lookup.GetKeyValue(0)))
+            Assert.Equal(CStr(First("Title")), Lookup.GetDisplayText(First("SysCode")))
+        End Using
+    End Sub
+
+    ' The partners' row for a new item, entered and left empty, is not added when the window saves.
+    <Fact>
+    Public Sub PartnersUntouchedNewRowIsNotAdded()
+        Using Window = Make("PartnersFrm")
+            Run(Window, "SetPersonCMB")
+            Window.Show()
+            Application.DoEvents()
+            Dim View = CType(Field(Window, "PartnersView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim Table = CType(View.DataSource, DataView).Table
+            Dim Before = Table.Rows.Count
+            View.AddNewRow()
+            View.CloseEditor()
+            View.UpdateCurrentRow()
+            Assert.Equal(Before, Table.Rows.Count)
+        End Using
+    End Sub
 End Class
