@@ -36,7 +36,7 @@ Public Class PelvaVelTests
         Assert.Throws(Of CustomException)(Function() MYDate.IsitShamsiDate("1402/12/30"))
         Assert.Throws(Of CustomException)(Function() MYDate.IsitShamsiDate("1402/13/01"))
         Assert.Throws(Of CustomException)(Function() MYDate.IsitShamsiDate(""))
-        Assert.True(MYDate.IsitShamsiDate("", True))
+        Assert.Throws(Of CustomException)(Function() MYDate.IsitShamsiDate("", True))
     End Sub
 
     <Fact>

@@ -40,11 +40,11 @@ Namespace LocalSets
         End Function
 
         ''' <summary>
-        ''' True when DateStr is a Shamsi date (or empty, when AllowEmpty is set); otherwise throws
-        ''' a CustomException naming the text, so a caller's validation stops there.
+        ''' True when DateStr is a Shamsi date; otherwise (an empty text too: a cheque row nobody
+        ''' typed has no date) throws a CustomException naming the text, so a caller's validation
+        ''' stops there. RaiseError, which the validating callers pass, asks for just that.
         ''' </summary>
-        Public Function IsitShamsiDate(ByVal DateStr As String, Optional ByVal AllowEmpty As Boolean = False) As Boolean
-            If AllowEmpty AndAlso (DateStr Is Nothing OrElse DateStr.Trim = "") Then Return True
+        Public Function IsitShamsiDate(ByVal DateStr As String, Optional ByVal RaiseError As Boolean = False) As Boolean
             Dim Y, M, D As Integer
             If Not TryParseShamsi(DateStr, Y, M, D) Then Throw New MyObjects.CustomException(String.Format(My.Resources.NotValidShamsiDate, DateStr))
             Return True
