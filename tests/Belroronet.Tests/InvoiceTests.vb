@@ -400,6 +400,7 @@ Public Class InvoiceTests
         Dim Screen As Integer = PrintFactorSystem.InvoiceGim(InvoiceCls.InvoiveTypeCST.TransferIn).Id
         Dim Layout As Byte() = {1, 2, 3}
         Dim Id As Integer
+        Dim ScreensDefault = Sql("select ID from PrintLayoutTBL where FKID = @Screen and DefaultLayout", "@Screen", Screen)
         Using Cmd As New CustomCommand("[STPAddPrintLayout]", Nothing, CommandType.StoredProcedure)
             Cmd.Parameters("@FKID", Screen, "@LayoutName", "invoice " & Guid.NewGuid().ToString("N"), "@Layout", Layout, "@DefaultLayout", True, "@PreLayout", False, "@OldLayoutId", 0)
             Id = CInt(Cmd.ExecuteScalar())
@@ -409,6 +410,7 @@ Public Class InvoiceTests
             Assert.Equal(Layout, ReportPrint.GetPrintLayoutStream(Id, Screen))
         Finally
             Sql("delete from PrintLayoutTBL where ID = @Id", "@Id", Id)
+            Sql("update PrintLayoutTBL set DefaultLayout = true where ID = @Id", "@Id", If(ScreensDefault, 0))
         End Try
     End Sub
 
