@@ -19,5 +19,5 @@ SELECT g.ID, g.DisplayName, convert_to(
             xmlelement(name "Item2", xmlattributes('DetailBand' AS "ControlType", 'Detail' AS "Name"))))::text, 'UTF8'),
     true, true
 FROM GridInfos g
-WHERE (g.PrintOutPut OR g.RefrenceName = 'CheckInForPrint')
+WHERE g.PrintOutPut
   AND NOT EXISTS (SELECT 1 FROM PrintLayoutTBL l WHERE l.FKID = g.ID);
