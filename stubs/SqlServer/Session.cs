@@ -15,7 +15,7 @@
 //   a notice of SQLSTATE 'PRINT'     -> an information message (class 0), as PRINT sends
 // PostgreSQL's own errors get SQL Server's numbers and texts where the program reads them
 // (547 foreign key, 2627/2601 duplicate key (level 14), 515 null, 208/207 names, 2714 existing
-// object, 2812 missing procedure).
+// object, 2705 existing column, 2812 missing procedure). SET NOCOUNT ON leaves the row counts out.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -38,7 +38,7 @@ namespace SqlServer
         NpgsqlConnection pg;
         NpgsqlTransaction tx;
         string database;
-        bool fmtOnly, browse;
+        bool fmtOnly, browse, nocount;
         readonly byte[] txDescriptor = BitConverter.GetBytes(0x1000000000000001L);
         readonly Dictionary<string, FunctionInfo> functions = new Dictionary<string, FunctionInfo>();
         /// <summary>Databases whose SQL Server catalog views (sys.databases, sys.database_files) this run has made.</summary>
@@ -84,7 +84,7 @@ namespace SqlServer
         void ResetConnection()
         {
             if (tx != null) { try { tx.Rollback(); } catch { } tx = null; }
-            fmtOnly = browse = false;
+            fmtOnly = browse = nocount = false;
         }
 
         // ---------------------------------------------------------------- login
@@ -198,6 +198,7 @@ namespace SqlServer
         {
             if (name == "FMTONLY") fmtOnly = on;
             else if (name == "NO_BROWSETABLE") browse = on;
+            else if (name == "NOCOUNT") nocount = on;
         }
 
         class Param
@@ -361,7 +362,7 @@ namespace SqlServer
                 } while (rd.NextResult());
                 rd.Close();
                 if (rd.RecordsAffected >= 0 || !any)
-                    w.Done(doneToken, TdsWriter.DoneMore | (rd.RecordsAffected >= 0 ? TdsWriter.DoneCount : 0), Math.Max(0, rd.RecordsAffected), 0xC5);
+                    w.Done(doneToken, TdsWriter.DoneMore | (rd.RecordsAffected >= 0 && !nocount ? TdsWriter.DoneCount : 0), Math.Max(0, rd.RecordsAffected), 0xC5);
             }
         }
 
@@ -449,7 +450,7 @@ namespace SqlServer
                 w.Byte(0xD1);
                 for (int i = 0; i < n; i++) w.Value(types[i], row[i]);
             }
-            w.Done(doneToken, TdsWriter.DoneMore | TdsWriter.DoneCount, rows.Count);
+            w.Done(doneToken, TdsWriter.DoneMore | (nocount ? 0 : TdsWriter.DoneCount), rows.Count);
         }
 
         /// <summary>Columns of a table: name, part of the primary key, filled by the database.</summary>
@@ -818,6 +819,7 @@ namespace SqlServer
                 case "23502": return (515, $"Cannot insert the value NULL into column '{p.ColumnName}', table '{database}.{table}'; column does not allow nulls.");
                 case "42P01": return (208, "Invalid object name '" + Quoted(p.MessageText) + "'.");
                 case "42703": return (207, "Invalid column name '" + Quoted(p.MessageText) + "'.");
+                case "42701": return (2705, $"Column names in each table must be unique. Column name '{Quoted(p.MessageText)}' in table '{Regex.Match(p.MessageText, "relation \"([^\"]+)\"").Groups[1].Value}' is specified more than once.");
                 case "42P07": return (2714, "There is already an object named '" + Quoted(p.MessageText) + "' in the database.");
                 case "42883": return proc != null ? (2812, $"Could not find stored procedure '{proc}'.") : (195, p.MessageText);
                 case "22012": return (8134, "Divide by zero error encountered.");

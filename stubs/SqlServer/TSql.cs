@@ -197,7 +197,7 @@ namespace SqlServer
             return sb.ToString();
         }
 
-        static readonly Regex SetOption = new Regex(@"^\s*SET\s+(FMTONLY|NO_BROWSETABLE|NOCOUNT|ANSI_\w+|ARITHABORT|TEXTSIZE|QUOTED_IDENTIFIER|CONCAT_NULL_YIELDS_NULL|DATEFORMAT|XACT_ABORT|IMPLICIT_TRANSACTIONS|TRANSACTION\s+ISOLATION\s+LEVEL)\s+([\w ]+?|-?\d+)\s*(;|$)",
+        static readonly Regex SetOption = new Regex(@"^\s*SET\s+(FMTONLY|NO_BROWSETABLE|NOCOUNT|ANSI_\w+|ARITHABORT|TEXTSIZE|QUOTED_IDENTIFIER|CONCAT_NULL_YIELDS_NULL|DATEFORMAT|XACT_ABORT|IMPLICIT_TRANSACTIONS|TRANSACTION\s+ISOLATION\s+LEVEL)\s+([\w ]+?|-?\d+)\s*(;|\n|$)",
             RegexOptions.IgnoreCase);
 
         /// <summary>Takes leading SET option statements off a batch, reporting FMTONLY and NO_BROWSETABLE.</summary>

@@ -157,6 +157,21 @@ Public Class MaintenanceTests
         Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(CStr(UpdateLog.Rows(0)("Resault")), "\(1 rows affected\)").Count)
     End Sub
 
+<Fact>
+    Public Sub UpdateScriptsWithSetNocountAndAColumnThatIsThereRunClean()
+        Dim Table As String = "MaintNoCount" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Script("1.sql", "SET NOCOUNT ON" & vbCrLf & "CREATE TABLE " & Table & " (ID int)" & vbCrLf & "INSERT INTO " & Table & " (ID) VALUES (1), (2)")
+        Script("2.sql", "ALTER TABLE " & Table & " ADD ID int")
+        Script("3.sql", "DROP TABLE " & Table)
+
+        Switch("update", Folder)
+
+        ' 1.sql printed nothing; the column that is there is SQL Server's harmless 2705.
+        Assert.Equal({"2.sql"}, UpdateLog.Rows.Cast(Of DataRow).Select(Function(R) CStr(R("ScriptName"))).ToArray)
+        Assert.StartsWith("Msg 2705, Level 16", CStr(UpdateLog.Rows(0)("Resault")))
+        Assert.Equal("", UpdateLog.Rows(0)("ErrorType").ToString)
+    End Sub
+
 
     #Region "Helpers"
     ''' <summary>Runs a switch as the command line does (MyApplication.DoCommand).</summary>
