@@ -71,8 +71,8 @@ Partial Public Class AddKalaForm
             End If
             ' In add mode the dialog stays open for the next good. Only the name and picture are
             ' cleared, so every other field carries its values into the next good.
-            Me.CurrentGood = New GoodCls
             Me.AnySuccess = True
+            Me.CurrentGood = New GoodCls
             Me.NameBox.EditValue = System.String.Empty
             Me.PictureBox1.Image = Nothing
             Me.NameBox.Focus()

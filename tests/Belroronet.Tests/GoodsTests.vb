@@ -594,4 +594,34 @@ Public Class GoodsTests
             Run("delete from WarehouseCounting where Id = @I", "I", Id)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The goods add window (AddKalaForm, add mode) stays open after a save: the next good has an
+    ''' empty name and keeps the unit, group and seller of the first, and is saved with them.
+    ''' </summary>
+    <Fact>
+    Public Sub AddWindowKeepsUnitGroupAndSellerForTheNextGood()
+        Dim Tag As String = Guid.NewGuid().ToString("N")
+        Dim Group As Integer = CInt(Scalar("insert into stockGroup1Tbl (GroupName) values (@N) returning GroupId", "N", Tag))
+        Dim Seller As New PersonAccount With {.Title = "S" & Tag, .PersonKind = 3}
+        Seller.Create()
+        Dim Flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Using Window As AddKalaForm = CType(Activator.CreateInstance(GetType(AddKalaForm), True), AddKalaForm)
+            Dim Box = Function(Name As String) CType(GetType(AddKalaForm).GetProperty(Name, Flags).GetValue(Window), DevExpress.XtraEditors.BaseEdit)
+            Dim Save = Sub() GetType(AddKalaForm).GetMethod("SabtBtn_Click", Flags).Invoke(Window, {Nothing, EventArgs.Empty})
+            ' As CustomShow opens it for a new good.
+            GetType(AddKalaForm).GetProperty("CurrentGood", Flags).SetValue(Window, New GoodCls)
+            For Each Fill In {"FillTypeCmb", "SetAccountCmb", "SetGroups"}
+                GetType(AddKalaForm).GetMethod(Fill, Flags).Invoke(Window, Nothing)
+            Next
+            Box("NameBox").EditValue = "F" & Tag : Box("FstUnitBox").EditValue = "kg"
+            Box("Group1CMB").EditValue = Group : Box("SellerCmb").EditValue = Seller.AccountCode
+            Save()
+            Assert.Equal("", CStr(Box("NameBox").EditValue))
+            Box("NameBox").EditValue = "G" & Tag
+            Save()
+        End Using
+        Dim G As New GoodCls(CInt(Scalar("select GoodSysCode from StockTbl where Title = @T", "T", "G" & Tag)))
+        Assert.Equal({"kg", CStr(Group), CStr(Seller.AccountCode)}, {G.FstUnit, CStr(G.GroupId1), CStr(G.SellerId)})
+    End Sub
 End Class
