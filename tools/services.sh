@@ -37,12 +37,14 @@ for f in $(ls 002_Belroronet/Database/*.sql 2>/dev/null | sort); do
   psqlc -d "$db" -f "$f" >/dev/null
 done
 # The databases' data files (sys.database_files); emptydata.mdf, the empty database a new period
-# starts from (NewDatabaseForm), is the new database as the schema made it.
+# starts from (NewDatabaseForm), is the new database as the schema made it; the form takes it with
+# its log file beside it, emptydata_log.ldf, which stays empty (the stand-in attaches the .mdf alone).
 data=$root/obj/sqldata
 mkdir -p "$data"
 if [ -n "$newdb" ] || [ ! -f "$data/emptydata.mdf" ]; then
   "$pgbin/pg_dump" -h 127.0.0.1 -p "$BELRORO_PGPORT" -U postgres -Fc -f "$data/emptydata.mdf" "$db"
 fi
+touch "$data/emptydata_log.ldf"
 
 # The stand-in: built, copied to its own folder (so later builds don't touch the running copy)
 # and started in the background; restarted when its build changed.

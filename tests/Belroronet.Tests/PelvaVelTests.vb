@@ -1,4 +1,6 @@
+Imports PelvaVel
 Imports PelvaVel.LocalSets
+Imports PelvaVel.MySqlServer
 Imports PelvaVel.MyObjects
 Imports PelvaVel.myTools
 
@@ -60,6 +62,57 @@ Public Class PelvaVelTests
 
         PelvaVel.CacheLays.Remove(PelvaVel.CacheLays.PrintLay & 9001)
         Assert.Null(PelvaVel.CacheLays.GetDataTable(PelvaVel.CacheLays.PrintLay & 9001))
+    End Sub
+
+    <Fact>
+    Public Sub NewDatabaseFormMakesTheNewDatabaseFromTheEmptyOneInTheDataFolder()
+        ' The empty database and its log file lie in the server's data folder, so the form asks for no
+        ' file: it attaches them under the new name, restores the backup, runs DataTransfer's scripts
+        ' and makes the new database the default connection. Boxes are closed as they open.
+        Belroro.net.AppVar.SetConnection()
+        Dim Cnn As MyConnection = Belroro.net.AppVar.DefaultConnection
+        Dim Name As String = "newdb" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim Data As String = IO.Path.GetDirectoryName(Cnn.PhyisicalName)
+        Dim Scripts As String = IO.Path.Combine(Data, "DataTransfer")
+        Dim Backup As String = IO.Path.Combine(IO.Path.GetTempPath(), Name & ".mbk.bak")
+        Dim Settings() As String = MySetting.GetAllLocalSettingLines
+        Dim Tick As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler Tick.Tick, Sub()
+                                  For Each F As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToList
+                                      If TypeOf F IsNot NewDatabaseForm And F.Visible Then
+                                          F.Close()
+                                      ElseIf TypeOf F Is NewDatabaseForm And F.Tag Is Nothing Then
+                                          Dim Ctl = Function(N As String) F.GetType.GetProperty(N, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F)
+                                          F.Tag = Name
+                                          Ctl("DatabaseNameBox").EditValue = Name
+                                          Ctl("BackupPath").EditValue = Backup
+                                          F.BeginInvoke(Sub()
+                                                            Ctl("OkBtn").PerformClick()
+                                                            F.Close()
+                                                        End Sub)
+                                      End If
+                                  Next
+                              End Sub
+        Try
+            Call New BelroroBackup(Cnn).AutoBackup(Backup)
+            IO.Directory.CreateDirectory(Scripts)
+            IO.File.WriteAllText(IO.Path.Combine(Scripts, "1.sql"), "CREATE TABLE NewPeriodNote (ID int)" & vbCrLf & "GO" & vbCrLf)
+            Tick.Start()
+            Call New NewDatabaseForm().CustomShow(Cnn, Nothing)
+
+            Dim NewCnn As New MyConnection(Cnn.ComputerName, Cnn.ServerName, Name)
+            Using Cmd As New CustomCommand("SELECT COUNT(*) FROM NewPeriodNote", NewCnn, CommandType.Text)
+                Assert.Equal(0, CInt(Cmd.ExecuteScalar()))
+            End Using
+            Assert.Contains("Initial Catalog=" & Name & ";", MySetting.GetAllLocalSettingLines.First(Function(L) L.StartsWith("0*/cnnstring00/*")))
+            BelroroSqlSetting.DetachDB(Cnn.ServerName, Name)
+        Finally
+            Tick.Dispose()
+            MySetting.SaveAllLocalSettingLines(Settings)
+            IO.Directory.Delete(Scripts, True)
+            Array.ForEach(IO.Directory.GetFiles(Data, "*" & Name & "*"), AddressOf IO.File.Delete)
+            IO.File.Delete(Backup)
+        End Try
     End Sub
 
     <Fact>
