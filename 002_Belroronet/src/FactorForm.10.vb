@@ -393,6 +393,7 @@ Partial Public Class FactorForm
         End If
 
         CrateNewInvoice()
+        FillDiscountCard()
         Dim NewInvoice As New InvoiceCls(OldInvoiceNo, 0)
         If PrintActivateChk.Checked Then
             PrintFactorSystem.PrintFactor(NewInvoice, False, Nothing)

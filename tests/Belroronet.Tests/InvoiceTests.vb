@@ -486,7 +486,8 @@ Public Class InvoiceTests
     ''' <summary>
     ''' A sale saved in the invoice window with a loyalty card whose balance was found goes to the card
     ''' service the config's ManiBon.Url names, which changes the card's balance, and the transaction log
-    ''' keeps the card's new balance and the sale's amount.
+    ''' keeps the card's new balance and the sale's amount. The window then starts the next sale without the
+    ''' card: that sale, with no card typed, is sent to none.
     ''' </summary>
     <Fact>
     Public Sub SaleWithCardIsSentToTheCardAndLogged()
@@ -499,23 +500,30 @@ Public Class InvoiceTests
         NewCustomerAndGood(Account, Good)
         FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
         Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
-            Dim Balance = Function() Task.Run(Function() Form.CRM.GetBalance(Card)).Result
+            ' The window's card for the first sale (the window holds none once it starts the next).
+            Dim CRM As ManiBon = Form.CRM
+            Dim Balance = Function() Task.Run(Function() CRM.GetBalance(Card)).Result
             Dim Before As Decimal = Balance()
             ' As the card box leaves it once the card's balance is found; no print after the save.
             Form.CRM.ID = Card : Form.CRM.SaveTransaction = True
             CType(GetType(FactorForm).GetProperty("PrintActivateChk", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form), System.Windows.Forms.CheckBox).Checked = False
-            Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
-            Form.Invoice = Inv
-            Save(Inv)
-            ' The window sends the sale after the save, and then starts a new invoice.
-            Dim Until = Now.AddSeconds(20)
-            Do While Form.Invoice Is Inv AndAlso Now < Until
-                System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50)
-            Loop
+            ' A sale saved in the window: the window sends it after the save, and then starts a new invoice.
+            Dim Sale = Function()
+                           Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+                           Form.Invoice = Inv
+                           Save(Inv)
+                           Dim Until = Now.AddSeconds(20)
+                           Do While Form.Invoice Is Inv AndAlso Now < Until
+                               System.Windows.Forms.Application.DoEvents() : Threading.Thread.Sleep(50)
+                           Loop
+                           Return Inv
+                       End Function
+            Dim First = Sale()
             Dim After As Decimal = Balance()
             Assert.NotEqual(Before, After)
             Assert.Equal(After, CDec(Sql("select TotalDedicatedCredit from DiscountTransactionTBL where FK_SerialInvoiceNo = @S and CardNo = @C and InvoiceAmount = @A",
-                                         "@S", Inv.InvoiceSerial, "@C", Card, "@A", Inv.TotalAmount)))
+                                         "@S", First.InvoiceSerial, "@C", Card, "@A", First.TotalAmount)))
+            Assert.Equal(0, CInt(Sql("select count(*) from DiscountTransactionTBL where FK_SerialInvoiceNo = @S", "@S", Sale().InvoiceSerial)))
         End Using
     End Sub
 End Class
