@@ -133,6 +133,10 @@ Public Class MySetting
             .Parameters("@Pattern", KeyPattern, "@UserId", UIDSetting(Type))
             .Execute(False)
             .Dispose()
+            ' The cache keys of SqlGetSetting: the store's own, and the current user's read that fell
+            ' back to a value for all users.
+            If UIDSetting(Type) = 0 Then CacheSetting.SetSetting(KeyPattern & "@" & R_CurrentUserID, Nothing)
+            CacheSetting.SetSetting(KeyPattern & "@" & UIDSetting(Type), Nothing)
         End With
     End Sub
 
