@@ -140,6 +140,7 @@ Public Class SQLDataBaseUpdate
         ' Waits for sqlcmd to exit, because the output file is only complete after that.
         While Not Pr.HasExited
         End While
+        Pr.Dispose()
         ' Read with the system default code page.
         Dim Resault As String = IO.File.ReadAllText(CurFile, System.Text.Encoding.Default).Trim
         Return Resault
