@@ -19,8 +19,11 @@ Public Class AccountSelectFrm
             Next
 
             Dim cmd = New CustomCommand("[STPListUpAccount]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-            newFrm.SarFaslCmb.Properties.DataSource = cmd.Fill()
-            cmd.Dispose()
+            Try
+                newFrm.SarFaslCmb.Properties.DataSource = cmd.Fill()
+            Finally
+                cmd.Dispose()
+            End Try
 
             ' Called directly so the account list is filled before the user picks a group, using
             ' the still empty group value.
