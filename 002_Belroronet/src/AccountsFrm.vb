@@ -76,6 +76,7 @@ Public Class AccountsFrm
 
         Dim Cmd As New CustomCommand("stplistupaccountkind")
         KindCmb.DataSource = Cmd.Fill
+        Cmd.Dispose()
     End Sub
     Private Function LastCode0() As Integer
         Dim Cmd As New CustomCommand("[STPLastUsedCode0]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
@@ -124,12 +125,13 @@ Public Class AccountsFrm
             frm.Show()
             frm.LoadFormSetting()
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
 
     End Sub
     Private Sub Form_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Only modified rows trigger the prompt.
-        If AU.HasChange(DataRowState.Modified) Then
+        ' Added, deleted or modified rows trigger the prompt.
+        If AU.HasChange(DataRowState.Modified) OrElse AU.HasChange(DataRowState.Added) OrElse AU.HasChange(DataRowState.Deleted) Then
             Select Case MyMsgBox(My.Resources.SaveChangesMSG, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton3 + MsgBoxStyle.Question, "", Me.Text, "")
                 ' A failed save keeps the form open, and any answer other than Yes or No cancels
                 ' closing.
@@ -240,8 +242,7 @@ Public Class AccountsFrm
                     ' An unsaved row has no code to open sub-accounts for, so it must be saved and
                     ' reloaded first.
                     If MyMsgBox(My.Resources.AccountHasNotSavedYet_SaveToContinue, MsgBoxStyle.YesNo, "", Nothing, "") = MsgBoxResult.Yes Then
-                        Save()
-                        FillData()
+                        If Save() Then FillData()
                     End If
             End Select
         Catch ex As Exception
@@ -254,7 +255,7 @@ Public Class AccountsFrm
     End Sub
     Private Sub SaveBtn_Click(sender As Object, e As EventArgs) Handles SaveBtn.Click
         Try
-            Save()
+            If Save() = False Then Exit Sub
             FillData()
             MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
         Catch ex As Exception
