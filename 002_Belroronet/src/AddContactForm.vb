@@ -124,6 +124,9 @@ Friend Class AddContactForm
       AddBtn.Text = My.Resources.Resources.AddBtn_Add
     ElseIf FormMode = Mode.ReadMode Then
 
+      FillOstanAndCity()
+      FillZone()
+
       LoadEditingContactData()
 
       Me.Text = My.Resources.Resources.AddContactForm_ReadModeCaption
@@ -155,6 +158,7 @@ Friend Class AddContactForm
         Dim ms As MemoryStream = New MemoryStream
         Dim mbuffer As Byte() = ms.GetBuffer
         ms.Write(imageBytes, 0, imageBytes.Length)
+        ms.Position = 0
         Dim myBmp As Bitmap = New Bitmap(ms)
         PictureBox.Image = myBmp
       End If
@@ -382,7 +386,7 @@ Friend Class AddContactForm
       Dim m As New IO.MemoryStream
       ' The image is saved in the format it was loaded in.
       PictureBox.Image.Save(m, PictureBox.Image.RawFormat)
-      Dim pic() As Byte = m.GetBuffer
+      Dim pic() As Byte = m.ToArray
       Return pic
     End If
     Return Nothing
@@ -474,6 +478,7 @@ Friend Class AddContactForm
       Lat = MapForm.Latitude
       Lng = MapForm.Longitude
     End If
+    MapForm.Dispose()
   End Sub
 
 End Class
