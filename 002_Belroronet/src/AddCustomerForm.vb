@@ -26,6 +26,7 @@ Public Class AddCustomerForm
                 Me.CodeHesabBox.EditValue = _CurrentPerson.Code
                 Me.CommentBox.Text = _CurrentPerson.Comment
                 Me.Contact = _CurrentPerson.ContactInfo
+                Call FillContactBoxes()
                 Me.NameBox.Text = _CurrentPerson.Title
                 Me.MoarefBox.Text = _CurrentPerson.Introducer
             End If
@@ -252,6 +253,31 @@ Public Class AddCustomerForm
         NeedContact = True
     End Sub
 
+    Private Sub FillContactBoxes()
+        If Contact Is Nothing Then Exit Sub
+        Me.AddressTXT.Text = Contact.Address
+        If Contact.NoItems Is Nothing Then Exit Sub
+        For Each TelItem As TelNosCLS In Contact.NoItems
+            If TelItem Is Nothing Then Continue For
+            Select Case TelItem.KindCode
+                Case TelTypeCLS.TelTypeEnum.Mobile
+                    If Me.Mobile1TXT.Text.Trim = String.Empty Then Me.Mobile1TXT.Text = TelItem.Item Else Me.Mobile2TXT.Text = TelItem.Item
+                Case TelTypeCLS.TelTypeEnum.Tel
+                    If Me.Tel1TXT.Text.Trim = String.Empty Then Me.Tel1TXT.Text = TelItem.Item Else Me.Tel2TXT.Text = TelItem.Item
+                Case TelTypeCLS.TelTypeEnum.MeliCode
+                    Me.MeliCodeTXT.Text = TelItem.Item
+                Case TelTypeCLS.TelTypeEnum.ZipCode
+                    Me.ZipCodeTXT.Text = TelItem.Item
+                Case TelTypeCLS.TelTypeEnum.Name
+                    Me.FirstNameBox.Text = TelItem.Item
+                Case TelTypeCLS.TelTypeEnum.Family
+                    Me.LastNameBox.Text = TelItem.Item
+                Case TelTypeCLS.TelTypeEnum.FatherName
+                    Me.FatherNameBox.Text = TelItem.Item
+            End Select
+        Next
+    End Sub
+
     Private Sub Group1CMB_KeyUp(sender As Object, e As KeyEventArgs) Handles Group1CMB.KeyUp, Group2CMB.KeyUp
         If e.KeyCode = Keys.Delete Then
             ' Delete clears the group, which is saved as group 0.
@@ -349,8 +375,10 @@ Public Class AddCustomerForm
     End Sub
     Private Sub SaveFormSetting()
         Try
-            MySetting.SqlSaveSetting("Style.SendWelComMsgCHK", Me.SendWelComMsgCHK.Checked, MySetting.SettingType.Normal)
-            MySetting.SqlSaveSetting("Style.InsertToCustomerClubCHK", Me.InsertToCustomerClubCHK.Checked, MySetting.SettingType.Normal)
+            If _CurrentPerson Is Nothing OrElse _CurrentPerson.AccountCode = 0 OrElse AnySuccess Then
+                MySetting.SqlSaveSetting("Style.SendWelComMsgCHK", Me.SendWelComMsgCHK.Checked, MySetting.SettingType.Normal)
+                MySetting.SqlSaveSetting("Style.InsertToCustomerClubCHK", Me.InsertToCustomerClubCHK.Checked, MySetting.SettingType.Normal)
+            End If
             MySetting.SqlSaveSetting("Interface." & Me.Name & "Bound", MySetting.ConvertBoundToSrting(Me.Bounds), MySetting.SettingType.Normal)
         Catch ex As Exception
 
