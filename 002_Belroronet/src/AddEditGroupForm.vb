@@ -38,7 +38,7 @@ Class AddEditGroupForm
             End Try
         End Using
     End Function
-    Private Sub Save()
+    Private Function Save() As Boolean
         Try
             ' AddGroup returns the new id, which the policy and day-limit saves below then use.
             If _GroupId = 0 Then
@@ -53,10 +53,12 @@ Class AddEditGroupForm
 
 
             UsermanagerCls.SaveLimitedDayEdit(_GroupId, DocLimitEditDayBox.EditValue, InvoiceLimitEditDayBox.EditValue)
+            Return True
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
+            Return False
         End Try
-    End Sub
+    End Function
     Private Sub loadPolicyTree()
         Try
             With PolicysTree
@@ -209,7 +211,7 @@ Class AddEditGroupForm
                     CurrentPolicys(i).PolicyValue = Item.GetValue("Check")
                 Next
             End With
-            Save()
+            If Not Save() Then Exit Sub
             DialogResult = Windows.Forms.DialogResult.OK
             Close()
         Catch ex As Exception
