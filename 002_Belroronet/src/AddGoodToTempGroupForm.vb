@@ -16,10 +16,11 @@ Public Class AddGoodToTempGroupForm
     Private goodList As List(Of GoodOfTempGroupViewModel)
 
     Public Shared Sub CustomShow(tempGroup As TemporaryGroupViewModel)
-        Dim frm = New AddGoodToTempGroupForm()
-        frm.tempGroup = tempGroup
-        frm.eShopTempGroupService = New eShopTemporaryGroupService()
-        frm.ShowDialog()
+        Using frm = New AddGoodToTempGroupForm()
+            frm.tempGroup = tempGroup
+            frm.eShopTempGroupService = New eShopTemporaryGroupService()
+            frm.ShowDialog()
+        End Using
     End Sub
 
     Private Sub AddGoodToTempGroupForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -57,15 +58,19 @@ Public Class AddGoodToTempGroupForm
     End Sub
 
     Private Async Sub GetList()
-        goodList = Await eShopTempGroupService.GetGoodsOfTempGroupList(tempGroup.Id)
+        Try
+            goodList = Await eShopTempGroupService.GetGoodsOfTempGroupList(tempGroup.Id)
 
-        For Each item As GoodOfTempGroupViewModel In goodList
-            ' The button cell's value carries the row id, which DeleteButton reads back from
-            ' sender.EditValue.
-            item.operation = item.id
-        Next
+            For Each item As GoodOfTempGroupViewModel In goodList
+                ' The button cell's value carries the row id, which DeleteButton reads back from
+                ' sender.EditValue.
+                item.operation = item.id
+            Next
 
-        GoodGrid.DataSource = goodList
+            GoodGrid.DataSource = goodList
+        Catch ex As Exception
+            MyErrorMsgBox(ex, email:=EmailErrMsg(ex, GetCurrentMethod))
+        End Try
     End Sub
 
     Private Async Sub DeleteButton(sender As Object, e As ButtonPressedEventArgs)
