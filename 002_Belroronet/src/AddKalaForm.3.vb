@@ -195,13 +195,15 @@ Partial Public Class AddKalaForm
             ' itself as a duplicate.
             i2 = 0
             Try
-                ' The database check runs once per extra barcode. SysCode is 0 for a new good.
-                If IsBarcodeExist(SysCode, r1("Title")) Then
+                ' The database check runs once per extra barcode. SysCode is 0 for a new good. A
+                ' deleted row has no barcode to check.
+                If r1.RowState <> DataRowState.Deleted AndAlso IsBarcodeExist(SysCode, r1("Title")) Then
                     MyErrorMsgBox(My.Resources.Resources.e50401, Nothing, "")
                     Return False
                 End If
             Catch ex As Exception
-
+                MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+                Return False
             End Try
         Next
         Return True
@@ -221,7 +223,7 @@ Partial Public Class AddKalaForm
 
 
     ''' <summary>
-    ''' Commits pending grid edits, stamps each child row with the good's SysCode, then saves every
+    ''' Commits pending grid edits, stamps each new child row with the good's SysCode, then saves every
     ''' table. Returns True only when neither the colour table nor the size table holds row errors.
     ''' An exception also yields False.
     ''' </summary>
@@ -251,9 +253,9 @@ Partial Public Class AddKalaForm
         Dim dt As DataTable = CType(Me.ColorGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                ' Assignment errors on a row, for example on a deleted row, are ignored so the
-                ' loop goes on.
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                ' Only rows added since the last save are stamped. Assignment errors on a row are
+                ' ignored so the loop goes on.
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
         Next
@@ -261,7 +263,7 @@ Partial Public Class AddKalaForm
         dt = CType(Me.SizeGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
 
@@ -270,7 +272,7 @@ Partial Public Class AddKalaForm
         dt = CType(Me.VisitorGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
         Next
@@ -278,7 +280,7 @@ Partial Public Class AddKalaForm
         dt = CType(Me.GoodsGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
         Next
@@ -286,21 +288,21 @@ Partial Public Class AddKalaForm
         dt = CType(Me.PromotionGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
         Next
         dt = CType(Me.BarcodeGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
         Next
         dt = CType(Me.WareHouseGrid.DataSource, DataTable)
         For Each r As DataRow In dt.Rows
             Try
-                r("GoodSysCode") = Me.CurrentGood.SysCode
+                If r.RowState = DataRowState.Added Then r("GoodSysCode") = Me.CurrentGood.SysCode
             Catch ex As Exception
             End Try
         Next
@@ -449,6 +451,7 @@ Partial Public Class AddKalaForm
             Return Box.AnySuccess
 
         Catch ex As Exception
+            Box.Dispose()
             MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
 
