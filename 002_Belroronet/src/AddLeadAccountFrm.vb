@@ -27,6 +27,8 @@ Public Class AddLeadAccountFrm
 
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+        Finally
+            Frm.Dispose()
         End Try
     End Function
 
@@ -117,7 +119,7 @@ Public Class AddLeadAccountFrm
         ' This is the only place ParentAccount is set, so SetFields needs a group to have been
         ' chosen. The access level starts from the parent's.
         ParentAccount = New LeadAccountsCls(Me.cmbLeadAccount.EditValue)
-        Me.cmbSecurLevel.SelectedItem = ParentAccount.SecureLevel
+        Me.cmbSecurLevel.SelectedIndex = ParentAccount.SecureLevel
 
     End Sub
     Private Function IsValid() As Boolean
@@ -141,9 +143,9 @@ Public Class AddLeadAccountFrm
     End Function
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        ' Copies the fields before validation so IsValid sees the edited values.
-        SetFields()
         Try
+            ' Copies the fields before validation so IsValid sees the edited values.
+            SetFields()
 
             ' With And, both checks always run, so the duplicate-code message can appear alongside
             ' blank-field errors.
