@@ -97,8 +97,9 @@ Public Class AddPersonActivity
     End Sub
     Public Shared Sub CustomShow()
         Try
-            Dim TmpForm = New AddPersonActivity
-            TmpForm.ShowDialog()
+            Using TmpForm = New AddPersonActivity
+                TmpForm.ShowDialog()
+            End Using
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
@@ -122,11 +123,11 @@ Public Class AddPersonActivity
             CustomerKindView.CloseEditor()
             CustomerKindView.UpdateCurrentRow()
             CustomerKindAU.Save()
-            ' Only the activity table's row errors are checked here; the dialog closes whenever
-            ' that table has none.
-            If CType(ActivityGrid.DataSource, DataTable).HasErrors Then
-                Dim ErrNote As New Collection
-                For Each ErrRow As DataRow In CType(ActivityGrid.DataSource, DataTable).GetErrors
+            ' Row errors of all four tables are checked here; the dialog closes only when
+            ' none of them has any.
+            Dim ErrNote As New Collection
+            For Each Tbl As DataTable In New DataTable() {CType(ActivityGrid.DataSource, DataTable), CType(CostMountlyGrid.DataSource, DataTable), CType(CommercialGrid.DataSource, DataTable), CType(CustomerKindGrid.DataSource, DataTable)}
+                For Each ErrRow As DataRow In Tbl.GetErrors
                     ' These prefixes match SQL Server's English error text; any other error is
                     ' listed as the server sent it.
                     If ErrRow.RowError.StartsWith("Cannot insert the value NULL into column") Then
@@ -136,6 +137,8 @@ Public Class AddPersonActivity
                     End If
                     ErrNote.Add(ErrRow.RowError)
                 Next
+            Next
+            If ErrNote.Count > 0 Then
                 MyMsg.MyInfoBox(My.Resources.ErrorMsgDuringUpdateTable, ErrNote)
             Else
                 Me.Close()
