@@ -244,9 +244,7 @@ Partial Public Class AddPersonForm
             End If
             If _CurrentPerson.AccountCode = 0 Then
 
-                Dim shaTool As New SHA1CLS
-                CurrentPerson.IDCard1 = shaTool.passwordEncryptSHA(CurrentPerson.IDCard1)
-                CurrentPerson.IDCard2 = shaTool.passwordEncryptSHA(CurrentPerson.IDCard2)
+                ' card IDs of a new person are hashed below, once every check has passed
             Else
                 If CurrentPerson.IDCard1.Length <> 6 And CurrentPerson.IDCard2.Length <> 4 Then
 
@@ -269,6 +267,8 @@ Partial Public Class AddPersonForm
             If _CurrentPerson.AccountCode = 0 Then
                 Dim shaTool As New SHA1CLS
                 CurrentPerson.Pass = shaTool.passwordEncryptSHA(shaTool.PersianNumToEnglishNum(PasTXT.EditValue))
+                CurrentPerson.IDCard1 = shaTool.passwordEncryptSHA(CurrentPerson.IDCard1)
+                CurrentPerson.IDCard2 = shaTool.passwordEncryptSHA(CurrentPerson.IDCard2)
             Else
                 If CurrentPerson.Pass <> PasTXT.EditValue Then
                     Dim shaTool As New SHA1CLS
@@ -283,11 +283,14 @@ Partial Public Class AddPersonForm
 
     Private Function IsCardNoExist() As Boolean
         Dim comm As New MySqlServer.CustomCommand("STPIsCardTakhfifNoExist", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-        comm.Parameters("CardNo", CardNoTXT.EditValue, "AccountCode", _CurrentPerson.AccountCode)
-        comm.Parameter("Resault", 0, ParameterDirection.ReturnValue)
-        comm.Execute(False)
-        IsCardNoExist = (comm.Parameter("Resault") = 1)
-        comm.Dispose()
+        Try
+            comm.Parameters("CardNo", CardNoTXT.EditValue, "AccountCode", _CurrentPerson.AccountCode)
+            comm.Parameter("Resault", 0, ParameterDirection.ReturnValue)
+            comm.Execute(False)
+            IsCardNoExist = (comm.Parameter("Resault") = 1)
+        Finally
+            comm.Dispose()
+        End Try
     End Function
 
     Private Sub AddContactBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddContactBtn.Click
