@@ -22,7 +22,7 @@ Partial Public Class AllProgramSettingForm
 
             ' A new instance on each call means no control state carries over between openings of
             ' the dialog.
-            Dim FrmSetting As AllProgramSettingForm = New AllProgramSettingForm
+            Using FrmSetting As AllProgramSettingForm = New AllProgramSettingForm
             ' Boxes are filled before showing, so the dialog never appears with empty controls. If
             ' filling throws, the dialog is not shown at all.
             FrmSetting.FillAllBoxes()
@@ -30,6 +30,7 @@ Partial Public Class AllProgramSettingForm
             FrmSetting.CenterToScreen()
             ' ShowDialog is modal, so this call returns only after the user closes the dialog.
             FrmSetting.ShowDialog()
+            End Using
 
         Catch ex As Exception
             ' Any exception from filling or showing is reported here and not rethrown, so the
