@@ -42,7 +42,7 @@ Partial Public Class AllProgramSettingForm
         ' lookups can resolve and show the saved keys.
         SetCrmCostFactorSources()
 
-        CRMAutorizeCodeBox.EditValue = MySetting.SqlGetSetting("Program.CRMAutorizeCode", CRMAutorizeCodeBox.ToString)
+        CRMAutorizeCodeBox.EditValue = MySetting.SqlGetSetting("Program.CRMAutorizeCode", "")
         CostFactorCMB.EditValue = MySetting.SqlGetSetting("Program.CostFactor", InvoiceCostCrmCode.ToString)
         RatioCRMBox.EditValue = MySetting.SqlGetSetting("Program.RatioCRM", "1")
 
@@ -297,7 +297,7 @@ Partial Public Class AllProgramSettingForm
             ScdFollowMarjobeReceiverCmb.EditValue = UserManagerCls.GetUser(MySetting.SqlGetSetting("Style.ScdFollowMarjobeReceiverCmb", 1), "").UName
             ScdFollowMrjobeTitleBox.EditValue = MySetting.SqlGetSetting("Style.ScdFollowMrjobeTitleBox", Nothing)
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
         End Try
         Select Case ProgramSetting.Transfer.GoodTransferPriceOPT
             Case ProgramSetting.GoodTransferPrice.LastFee
