@@ -257,17 +257,18 @@ Partial Public Class AllProgramSettingForm
 
 
     Private Sub MoreSpeedBTN_Click(sender As Object, e As EventArgs) Handles MoreSpeedBTN.Click
+        Dim cCustomCommand = New CustomCommand("STPRebiuldAllIndex", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
         Try
 
 
-            Dim cCustomCommand = New CustomCommand("STPRebiuldAllIndex", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
             cCustomCommand.Parameters("@DBname", AppVar.DefaultConnection.DatabaseName)
             cCustomCommand.Execute(False)
-            cCustomCommand.Dispose()
             MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod(), ""))
 
+        Finally
+            cCustomCommand.Dispose()
         End Try
     End Sub
 
