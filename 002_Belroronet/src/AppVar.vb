@@ -207,15 +207,17 @@ Public Class AppVar
         AppVar.DateType = IIf(MYDate.MiladiDate, "miladi", "shamsi")
     End Sub
     ''' <summary>
-    ''' Each compared part must equal the running version's part as text. When Higher is True it may
-    ''' instead be numerically lower than that part. One failing part makes the whole result False.
+    ''' Parts are compared in order up to the first one that differs as text. The result is True when
+    ''' no part differs, or when Higher is True and that part is numerically lower than the running one.
     ''' </summary>
     Public Shared Function CheckVersion(Version As String, Higher As Boolean)
         Dim InvalidVersion = Version.Split(".")
         Dim CurrentVersion = My.Application.Info.Version.ToString.Split(".")
         CheckVersion = True
         For i = 0 To InvalidVersion.Length - 2
-            CheckVersion = CheckVersion And ((InvalidVersion(i) = CurrentVersion(i)) Or (Higher And Val(InvalidVersion(i)) < Val(CurrentVersion(i))))
+            If InvalidVersion(i) = CurrentVersion(i) Then Continue For
+            CheckVersion = Higher And Val(InvalidVersion(i)) < Val(CurrentVersion(i))
+            Exit For
         Next
     End Function
 
@@ -455,6 +457,8 @@ Public Class AppVar
             ' The exception is not rethrown, so callers go on with whatever year values were set
             ' before the failure.
             MyErrorMsgBox(My.Resources.FinancialYear_ErrorWhileGettingInfo, Nothing, "")
+        Finally
+            Cmd_FiscalYear.Dispose()
         End Try
     End Sub
     Public Shared Function IsAdmin() As Boolean
