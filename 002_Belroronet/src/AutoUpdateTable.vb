@@ -74,10 +74,13 @@ Public Class AutoUpdateTable
         StpName = StpName.TrimStart("[")
         StpName = StpName.TrimEnd("]")
         Dim MyCmnd As New CustomCommand("[STPGetParameter]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-        MyCmnd.Parameters("@StpName", StpName)
-        Dim RtnDT = MyCmnd.Fill
-        MyCmnd.Dispose()
-        Return RtnDT
+        Try
+            MyCmnd.Parameters("@StpName", StpName)
+            Dim RtnDT = MyCmnd.Fill
+            Return RtnDT
+        Finally
+            MyCmnd.Dispose()
+        End Try
     End Function
     ''' <summary>
     ''' Au is replaced by a new instance; whatever it held before is not disposed.
@@ -169,10 +172,11 @@ Public Class AutoUpdateTable
             ' update.
             Connection.Open()
             MouseCursor.MouseWait(Nothing)
-            DA.Update(Datasource)
+            Dim SaveDT As DataTable = Datasource()
+            DA.Update(SaveDT)
             ' Reset only after a successful update, so a failed save still reports pending
             ' changes.
-            TableFieldChanged = False
+            If Not SaveDT.HasErrors Then TableFieldChanged = False
         Catch ex As Exception
             Throw ex
         Finally
