@@ -42,9 +42,13 @@ Public Class BankAccount
             ContactInfo.AddContact(CurrentCMD)
         End If
         Dim Com2DB As New MySqlServer.CustomCommand("STPCreateBank", , , CurrentCMD)
-        Com2DB.Parameters("AccountCode", AccountCode, "Comment", Comment, "AccountNo", AccountNo, "Contactid", ContactId, "Manager", Manager, "CardNo", CardNo, "Iban", Iban, "PaySwitchNo", PaySwitchNo, "ShoppingNo", ShoppingNo, "TerminalNo", TerminalNo)
-        Com2DB.Execute()
-        Com2DB.Dispose()
+        Try
+            Com2DB.Parameters("AccountCode", AccountCode, "Comment", Comment, "AccountNo", AccountNo, "Contactid", ContactId, "Manager", Manager, "CardNo", CardNo, "Iban", Iban, "PaySwitchNo", PaySwitchNo, "ShoppingNo", ShoppingNo, "TerminalNo", TerminalNo)
+            Com2DB.Execute()
+        Finally
+            Com2DB.Dispose()
+        End Try
+        OldContactInfo = ContactInfo
     End Sub
     Private Sub Me_AfterEdit(CurrentCMD As MySqlServer.CustomCommand) Handles MyBase.AfterEdit
         ' The ContactId setter points both fields at the same loaded contact, so they match until
@@ -66,9 +70,13 @@ Public Class BankAccount
             End If
         End If
         Dim Com2DB As New MySqlServer.CustomCommand("STPEditBank", , , CurrentCMD)
-        Com2DB.Parameters("AccountCode", AccountCode, "Comment", Comment, "AccountNo", AccountNo, "Contactid", ContactId, "Manager", Manager, "CardNo", CardNo, "Iban", Iban, "PaySwitchNo", PaySwitchNo, "ShoppingNo", ShoppingNo, "TerminalNo", TerminalNo)
-        Com2DB.Execute()
-        Com2DB.Dispose()
+        Try
+            Com2DB.Parameters("AccountCode", AccountCode, "Comment", Comment, "AccountNo", AccountNo, "Contactid", ContactId, "Manager", Manager, "CardNo", CardNo, "Iban", Iban, "PaySwitchNo", PaySwitchNo, "ShoppingNo", ShoppingNo, "TerminalNo", TerminalNo)
+            Com2DB.Execute()
+        Finally
+            Com2DB.Dispose()
+        End Try
+        OldContactInfo = ContactInfo
     End Sub
 
     Private Sub Me_BeforeDelete(CurrentCMD As MySqlServer.CustomCommand) Handles MyBase.BeforeDelete
@@ -108,21 +116,24 @@ Public Class BankAccount
 
     Protected Overrides Sub GetInfo()
         Dim CurrentCMD As New MySqlServer.CustomCommand("STPGetBank")
-        CurrentCMD.Parameters("AccountCode", AccountCode)
+        Try
+            CurrentCMD.Parameters("AccountCode", AccountCode)
 
-        ' An unknown account code fails here instead of leaving an empty bank.
-        If CurrentCMD.Read = False Then Throw New MyObjects.CustomException(My.Resources.BankNotFoundException)
+            ' An unknown account code fails here instead of leaving an empty bank.
+            If CurrentCMD.Read = False Then Throw New MyObjects.CustomException(My.Resources.BankNotFoundException)
 
-        Comment = CurrentCMD.Field("Comment", "")
-        Manager = CurrentCMD.Field("Manager", "")
-        ContactId = CurrentCMD.Field("ContactId", 0)
-        AccountNo = CurrentCMD.Field("AccountNo", "")
-        CardNo = CurrentCMD.Field("CardNo", "")
-        Iban = CurrentCMD.Field("Iban", "")
-        PaySwitchNo = CurrentCMD.Field("PaySwitchNo", "")
-        ShoppingNo = CurrentCMD.Field("ShoppingNo", "")
-        TerminalNo = CurrentCMD.Field("TerminalNo", "")
-        CurrentCMD.Dispose()
+            Comment = CurrentCMD.Field("Comment", "")
+            Manager = CurrentCMD.Field("Manager", "")
+            ContactId = CurrentCMD.Field("ContactId", 0)
+            AccountNo = CurrentCMD.Field("AccountNo", "")
+            CardNo = CurrentCMD.Field("CardNo", "")
+            Iban = CurrentCMD.Field("Iban", "")
+            PaySwitchNo = CurrentCMD.Field("PaySwitchNo", "")
+            ShoppingNo = CurrentCMD.Field("ShoppingNo", "")
+            TerminalNo = CurrentCMD.Field("TerminalNo", "")
+        Finally
+            CurrentCMD.Dispose()
+        End Try
 
     End Sub
     Public Shared Function BankNameList() As DataTable
