@@ -147,7 +147,9 @@ End Sub
     End Property
 
     Private Sub EditAcc_Click(sender As Object, e As EventArgs) Handles EditAccount.Click
-        Dim X= AddBankForm.CustomShow(AccountCode())
+        Dim Code As Integer = AccountCode()
+        If Code < 1 Then Exit Sub
+        Dim X= AddBankForm.CustomShow(Code)
         If X Then RaiseEvent AccountChanged()
     End Sub
     ''' <summary>
