@@ -39,11 +39,14 @@ Public Class BankCashChart
     ''' </summary>
     Private Sub LoadData() Handles MyBase.RefreshData
         Dim waitHandle = ShowProgressPanel()
-        BanksChart.DataSource = ChartsProvider.GetTotalBank()
-        BanksChart.RefreshData()
-        CashsChart.DataSource = ChartsProvider.GetTotalCash()
-        CashsChart.RefreshData()
-        CloseProgressPanel(waitHandle)
+        Try
+            BanksChart.DataSource = ChartsProvider.GetTotalBank()
+            BanksChart.RefreshData()
+            CashsChart.DataSource = ChartsProvider.GetTotalCash()
+            CashsChart.RefreshData()
+        Finally
+            CloseProgressPanel(waitHandle)
+        End Try
     End Sub
 
     ''' <summary>
