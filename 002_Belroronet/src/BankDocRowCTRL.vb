@@ -212,10 +212,15 @@ Public Class BankDocRowCTRL
     End Sub
     Public Property Removable As Boolean Implements DocControl.Removable
         Get
-            Return DocPanel.Visible
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(ByVal value As Boolean)
-            DocPanel.Visibility = CType(CInt(value), DevExpress.XtraLayout.Utils.LayoutVisibility)
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
