@@ -74,9 +74,8 @@ Public Class BankListDocOB
         CMBCst.SetDefaultSettings()
     End Sub
     Private Sub LoadPartnerCMB()
-        ' This replaces the partner list passed to SetData, and the split in SetPartnerAmount uses
-        ' this list.
-        PartnerList = OpeningBalanceCls.GetPartners()
+        ' The partner list passed to SetData is kept; the split in SetPartnerAmount uses this list.
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners()
         'lookup edit settings
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
@@ -224,15 +223,18 @@ Public Class BankListDocOB
         Try
             ' The document is unlocked only for the save and locked again afterwards.
             Document.SetLock(False)
-            Document.Save(True)
-            Document.SetLock(True)
+            Try
+                Document.Save(True)
+            Finally
+                Document.SetLock(True)
+            End Try
             MyMsgBox(My.Resources.DataSavedSuccessfully)
             Return True
         Catch ex As EXPErrorInDocRowException
             Dim Row As DocRowCls = ex.DocRow
             If Document.ExistRow(Row) Then
-                ' Only CheckIn rows get a row error and focus in the grid.
-                If Row.Type = DocRowCls.DocRowTypeCst.CheckIn Then
+                ' Only Bank rows get a row error and focus in the grid.
+                If Row.Type = DocRowCls.DocRowTypeCst.Bank Then
                     Row.DocRowCTRL.RowError = ex.Message
                     FocusDatarowInGrid(Row.DocRowCTRL)
                 End If
