@@ -47,6 +47,7 @@ Public Class BenefitChart
     End Sub
     Sub LoadData() Handles Me.RefreshData
         Dim sp = ShowProgressPanel()
+        Try
         Dim SoodData As DataTable
         ' Clearing also drops the three series set up in the designer, so after a refresh the
         ' chart holds only one bar series per checked year.
@@ -64,7 +65,9 @@ Public Class BenefitChart
             Me.BenefitCharts.Series.Add(series1)
         Next
         Me.BenefitCharts.RefreshData()
+        Finally
         CloseProgressPanel(sp)
+        End Try
     End Sub
 
     Private Sub MainLayout_HideCustomization(sender As Object, e As EventArgs) Handles MainLayout.HideCustomization
