@@ -28,9 +28,12 @@ Public Class BranchContactForm
     Public Shared Function BranchContactList(AccountsysCode As Integer) As DataTable
 
         Dim cmd As New MySqlServer.CustomCommand("[STPBranchListContacts]")
-        cmd.Parameters("@UserID", AppVar.CurrentUser.SecureLevel, "@AccountSysCode", AccountsysCode)
-        BranchContactList = cmd.Fill()
-        cmd.Dispose()
+        Try
+            cmd.Parameters("@UserID", AppVar.CurrentUser.SecureLevel, "@AccountSysCode", AccountsysCode)
+            BranchContactList = cmd.Fill()
+        Finally
+            cmd.Dispose()
+        End Try
     End Function
     Private Sub CancelBtn_Click(sender As Object, e As EventArgs) Handles CancelBtn.Click
         Me.Close()
