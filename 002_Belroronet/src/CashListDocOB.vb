@@ -94,7 +94,7 @@ Partial Public Class CashListDocOB
     End Sub
 
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -263,8 +263,11 @@ Partial Public Class CashListDocOB
             ' The lock is cleared only around Save, and Save(True) runs while the document is
             ' unlocked.
             Document.SetLock(False)
-            Document.Save(True)
-            Document.SetLock(True)
+            Try
+                Document.Save(True)
+            Finally
+                Document.SetLock(True)
+            End Try
             MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
 
             Return True
