@@ -94,10 +94,21 @@ Public Class CategoryGoodsForm
         FormLayout.AddFormLayoutToDataBase(MainLayout, Name)
     End Sub
 
+    Private Function IsOwnOrDescendant(ByVal id As Integer) As Boolean
+        Dim p As Integer = ParentID
+        Dim seen As New HashSet(Of Integer)
+        While p <> 0 AndAlso seen.Add(p)
+            If p = id Then Return True
+            Dim g As New GoodsCatCLS(p)
+            p = g.PID
+        End While
+        Return False
+    End Function
+
     Private Sub EditBTN_Click(sender As Object, e As EventArgs) Handles EditBTN.Click
         ' CurrentID > 0 short-circuits; past it, And runs all three checks so every failing rule
         ' reports its error.
-        If CurrentID > 0 AndAlso (ValidImage() And CategoryValidation.Validate() And ValidLevel()) Then
+        If CurrentID > 0 AndAlso Not IsOwnOrDescendant(CurrentID) AndAlso (ValidImage() And CategoryValidation.Validate() And ValidLevel()) Then
             Dim G As New GoodsCatCLS(CurrentID)
             G.ID = CurrentID
             G.Title = TitleTXT.EditValue
