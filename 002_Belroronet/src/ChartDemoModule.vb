@@ -59,19 +59,22 @@ Public Class ChartDemoModule
                 Dim l_stream As New MemoryStream
                 BasefocusedChart.SaveToStream(l_stream)
                 l_stream.Seek(0, SeekOrigin.Begin)
-                Dim p As Byte() = l_stream.GetBuffer()
+                Dim p As Byte() = l_stream.ToArray()
 
                 Dim cmd As CustomCommand = New CustomCommand("[STPAddChartLayout]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-                ' Layouts are keyed by chart Name, current user UID and language "fa". Restore and
-                ' delete use the same three values, so renaming a chart orphans its saved layout.
-                cmd.Parameters("@ChartName", BasefocusedChart.Name, "@Xmldata", p, "@FK_UID", CurrentUser.UID, "@Lang", "fa")
-                cmd.Execute(False)
-                cmd.Dispose()
+                Try
+                    ' Layouts are keyed by chart Name, current user UID and language "fa". Restore and
+                    ' delete use the same three values, so renaming a chart orphans its saved layout.
+                    cmd.Parameters("@ChartName", BasefocusedChart.Name, "@Xmldata", p, "@FK_UID", CurrentUser.UID, "@Lang", "fa")
+                    cmd.Execute(False)
+                Finally
+                    cmd.Dispose()
+                End Try
                 MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
             End If
 
         Catch ex As Exception
-
+            MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
     Public Shared Sub RestoreChartLayoutFromDataBase(ByRef Chart As ChartControl)
@@ -82,8 +85,12 @@ Public Class ChartDemoModule
             Dim cmd As CustomCommand = Nothing
 
             cmd = New CustomCommand("[STPGetChartLayout]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-            cmd.Parameters("@ChartName", Chart.Name, "@FK_UID", CurrentUser.UID, "@Lang", "fa")
-            l_block = cmd.ExecuteScalar
+            Try
+                cmd.Parameters("@ChartName", Chart.Name, "@FK_UID", CurrentUser.UID, "@Lang", "fa")
+                l_block = cmd.ExecuteScalar
+            Finally
+                cmd.Dispose()
+            End Try
 
             ' With no stored row the chart keeps its designer layout unchanged.
             If l_block IsNot Nothing Then
@@ -104,9 +111,12 @@ Public Class ChartDemoModule
 
                 ' Removes only the current user's row for this chart and language.
                 cmd = New CustomCommand("delete ChartLayoutTBL where ChartName=@ChartName and FK_UID=@FK_UID and Lang=@Lang", Nothing, CommandType.Text, Nothing, False, False, 0)
-                cmd.Parameters("@ChartName", BasefocusedChart.Name, "@FK_UID", CurrentUser.UID, "@Lang", "fa")
-                cmd.Execute(False)
-                cmd.Dispose()
+                Try
+                    cmd.Parameters("@ChartName", BasefocusedChart.Name, "@FK_UID", CurrentUser.UID, "@Lang", "fa")
+                    cmd.Execute(False)
+                Finally
+                    cmd.Dispose()
+                End Try
                 MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
             End If
 
