@@ -144,9 +144,9 @@ Public Class CheckInBankListDoc
     End Sub
 
     Private Sub LoadPartnerCMB()
-        ' This replaces the PartnerList given to SetData, so SetPartnerAmount splits by the
-        ' partners returned here.
-        PartnerList = OpeningBalanceCls.GetPartners()
+        ' The PartnerList given to SetData is kept, so SetPartnerAmount splits by the partners
+        ' passed in.
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners()
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -470,7 +470,7 @@ Public Class CheckInBankListDoc
         Dim total As Decimal = 0
         If CheckTable.Rows.Count > 0 Then
             For Each DR As DataRow In CheckTable.Rows
-                total += DataTools.NullFilter(DR("Ammount"), 0)
+                If DR.RowState <> DataRowState.Deleted Then total += DataTools.NullFilter(DR("Ammount"), 0)
             Next
         End If
         Return total
