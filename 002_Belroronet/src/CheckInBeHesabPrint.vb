@@ -30,8 +30,9 @@ Public Class CheckInBeHesabPrint
         PrintBankForm(e.Item.Tag, e.Item.Caption)
     End Sub
     Public Shared Sub PrintBankForm(BankCode As Integer, BankName As String)
+        Dim CMD As MySqlServer.CustomCommand = Nothing
         Try
-            Dim CMD As New MySqlServer.CustomCommand("[STPGridList_CheckIn_behesabByDate]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+            CMD = New MySqlServer.CustomCommand("[STPGridList_CheckIn_behesabByDate]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
             Dim DateSpecForm As DateFilterForm = DateFilterForm.GetDateForm(Nothing, My.Resources.Resources.FilterDateInterval)
 
 
@@ -47,6 +48,7 @@ Public Class CheckInBeHesabPrint
             End If
             Dim CheckInDT As DataTable = CMD.Fill()
             CMD.Dispose()
+            CMD = Nothing
             Dim RowCount As Integer = 1 'check form row count 
             Dim LastCheckDate As String = String.Empty
             If CheckInDT.Rows.Count = 0 Then
@@ -82,6 +84,8 @@ Public Class CheckInBeHesabPrint
             PrintChecksForm(PrintLayoutID)
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
+        Finally
+            If CMD IsNot Nothing Then CMD.Dispose()
         End Try
     End Sub
     Private Shared Sub AddCheckForPrint(DR As DataRow, Radif As Integer)
