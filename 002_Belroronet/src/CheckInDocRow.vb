@@ -143,6 +143,7 @@ Public Class CheckInDocRow
             MyMsgBox(My.Resources.SuccecfulAction, , , , )
         Catch ex As Exception
             stp.Dispose()
+            Throw
         End Try
     End Sub
     Public Function GetSayadiInquryColor() As String
@@ -241,7 +242,7 @@ Public Class CheckInDocRow
     End Sub
     Public Shared Sub CheckInToTempBankUnPass(ByVal CheckCode As Integer)
         ' The reversing document is created before the status change. If the procedure then fails,
-        ' that document is deleted so no stray document remains. The error is not passed on to the
+        ' that document is deleted so no stray document remains. The error is then passed on to the
         ' caller.
         Dim BehesabCode As Integer = DocTemplate.CheckInBackFromBehesabDoc(CheckCode)
         Dim stp As New CustomCommand("STPCheckInUnPass", , CommandType.StoredProcedure)
@@ -255,6 +256,7 @@ Public Class CheckInDocRow
                 Dim BehesabDoc As New DocumentCls(BehesabCode)
                 BehesabDoc.DeleteDoc()
             End If
+            Throw
         Finally
             stp.Dispose()
         End Try
@@ -262,6 +264,7 @@ Public Class CheckInDocRow
 
     Protected Overrides Sub GetInfo()
         Dim Cmd1 As New CustomCommand("StpGetCheckIn", , CommandType.StoredProcedure)
+        Try
         Cmd1.Parameters("detailcode", Me.DetailCode)
         If Cmd1.Read = False Then
             Throw New CustomException(My.Resources.CheckNotFoundException)
@@ -294,7 +297,9 @@ Public Class CheckInDocRow
             LastDocCode = CInt(.Field("LastDocCode", 0))
             BehesabDocCode = CInt(.Field("BehesabDocCode", 0))
         End With
+        Finally
         Cmd1.Dispose()
+        End Try
     End Sub
     Public Overrides Function AutoComment() As String
         Return My.Resources.CheckInAutoComment & ToString()
