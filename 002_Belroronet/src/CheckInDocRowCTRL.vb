@@ -263,10 +263,15 @@ Public Overrides Function ToString() As String Implements DocControl.ToString
 
     Property Removable As Boolean Implements DocControl.Removable
         Get
-            Return DocPanel.Visibility
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = value
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
@@ -334,11 +339,12 @@ Public Overrides Function ToString() As String Implements DocControl.ToString
         End If
     End Sub
     Private Sub FillLastCheck()
+        Dim cmd As MySqlServer.CustomCommand = Nothing
         Try
             ' The procedure's return value is the last cheque's detail code; 0 or null means there
             ' is no previous cheque. Any failure is swallowed and leaves the loaded values in
             ' place.
-            Dim cmd = New MySqlServer.CustomCommand("[STPGetLastCheckInDetailCode]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+            cmd = New MySqlServer.CustomCommand("[STPGetLastCheckInDetailCode]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
             cmd.Parameter("R", 0, ParameterDirection.ReturnValue)
             cmd.Execute(False)
             If NullFilter(cmd.Parameter("R"), 0) > 0 Then
@@ -351,8 +357,9 @@ Public Overrides Function ToString() As String Implements DocControl.ToString
                 ' owner are not copied.
                 NumberBox.EditValue = ChkLast.SerialNo + 1
             End If
-            cmd.Dispose()
         Catch ex As Exception
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
     End Sub
 
