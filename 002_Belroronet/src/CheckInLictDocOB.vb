@@ -128,7 +128,7 @@ Public Class CheckInLictDocOB
     End Sub
 
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners()
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners()
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -298,11 +298,14 @@ Public Class CheckInLictDocOB
 
     Private Function SaveDocument() As Boolean
         Try
-            ' The document is kept locked. It is unlocked only for the save and locked again once
-            ' the save succeeds.
+            ' The document is kept locked. It is unlocked only for the save and locked again
+            ' afterwards, also when the save fails.
             Document.SetLock(False)
-            Document.Save(True)
-            Document.SetLock(True)
+            Try
+                Document.Save(True)
+            Finally
+                Document.SetLock(True)
+            End Try
 
             Call MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
             ' On any caught failure the function returns False, which makes the click handler exit
@@ -464,7 +467,9 @@ Public Class CheckInLictDocOB
         Dim total As Decimal = 0
         If CheckTable.Rows.Count > 0 Then
             For Each dr As DataRow In CheckTable.Rows
-                total += myTools.NullFilter(dr("Ammount"), 0)
+                If dr.RowState <> DataRowState.Deleted Then
+                    total += myTools.NullFilter(dr("Ammount"), 0)
+                End If
             Next
         End If
         Return total
