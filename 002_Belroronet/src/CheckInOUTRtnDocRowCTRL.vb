@@ -217,10 +217,15 @@ Public Class CheckInOUTRtnDocRowCTRL
 
     Public Property Removable As Boolean Implements DocControl.Removable
         Get
-            Return DocPanel.Visible
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = CType(value, DevExpress.XtraLayout.Utils.LayoutVisibility)
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
     ''' <summary>
@@ -238,8 +243,8 @@ Public Class CheckInOUTRtnDocRowCTRL
         ' The cheque cannot be changed after loading. The amount and status are also made
         ' read-only, so the AmountValue and RowAmountStatus setters do nothing from here on.
         CheckCmb.Enabled = False
-        PrivateInitialize()
         Hgt = DocPanel.Height + 2
+        PrivateInitialize()
         Me.Height = DocPanel.Height + 2
     End Sub
 
