@@ -43,7 +43,7 @@ Public Class CheckInOutBackDocRow
         CheckIn = New CheckInDocRow(LinkRtnMain)
     End Sub
     Public Overrides Function NewRow(MakeCopy As Boolean) As DocRowCls
-        Dim r As New CheckInOutDocRow()
+        Dim r As New CheckInOutBackDocRow()
         If MakeCopy Then
             Copy(r)
             r.Amount = 0
