@@ -100,6 +100,7 @@ Public Class CheckOUTDocRow
         Dim CMD As New MySqlServer.CustomCommand("StpGetCheckOut", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
         CMD.Parameters("detailcode", DetailCode)
         If Not CMD.Read() Then
+            CMD.Dispose()
             Throw New MyObjects.CustomException(My.Resources.Resources.CheckNotFoundException)
         End If
         With CMD
