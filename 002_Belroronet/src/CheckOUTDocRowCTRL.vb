@@ -288,10 +288,15 @@ Public Class CheckOUTDocRowCTRL
 
     Public Property Removable() As Boolean Implements DocControl.Removable
         Get
-            Return DocPanel.Visible
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = CType(CInt(value), DevExpress.XtraLayout.Utils.LayoutVisibility)
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
@@ -404,8 +409,9 @@ Public Class CheckOUTDocRowCTRL
     ''' fields stay as loaded.
     ''' </summary>
     Private Sub FillLastCheck()
+        Dim cmd As MySqlServer.CustomCommand = Nothing
         Try
-            Dim cmd As New MySqlServer.CustomCommand("[STPGetLastCheckOutDetailCode]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
+            cmd = New MySqlServer.CustomCommand("[STPGetLastCheckOutDetailCode]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
             cmd.Parameter("R", 0, ParameterDirection.ReturnValue)
             cmd.Execute(False)
             ' A null or zero return value means no earlier cheque exists, so nothing is prefilled.
@@ -421,9 +427,10 @@ Public Class CheckOUTDocRowCTRL
                 ' 1205.
                 NumberBox.EditValue = chqRow.SerialNo + 1
             End If
-            cmd.Dispose()
         Catch ex As Exception
 
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
         End Try
     End Sub
 
