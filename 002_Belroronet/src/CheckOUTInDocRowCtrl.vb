@@ -275,10 +275,15 @@ Public Class CheckOUTInDocRowCTRL
 
     Public Property Removable() As Boolean Implements DocControl.Removable
         Get
-            Return Me.DocPanel.Visible
+            For Each Btn As Object In Me.DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(ByVal value As Boolean)
-            Me.DocPanel.Visibility = value
+            For Each Btn As Object In Me.DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
@@ -296,10 +301,10 @@ Public Class CheckOUTInDocRowCTRL
             Me.AmountBox.Properties.ReadOnly = True
             Me.StatCMB.Properties.ReadOnly = True
         End If
-        Me.PrivateInitialize()
         ' Hgt keeps the expanded height plus 2 px; it is restored when the panel is expanded, and
         ' 40 is used when it is collapsed.
         Hgt = DocPanel.Height + 2
+        Me.PrivateInitialize()
         Me.Height = DocPanel.Height + 2
     End Sub
 
