@@ -16,7 +16,7 @@ Class CheckOutContextMenu
     ReadOnly Property DefaultAction As DefaultActionDefinition Implements SpecialMenuInterface.DefaultAction
         Get
             ' When LinkedTo is zero or less, there is no default action.
-            If DocR.LinkedTo > 0 Then
+            If DocR.LinkedTo > 0 AndAlso CheckPolicy(PolicyEnum.Documnet, True) Then
                 Return New DefaultActionDefinition(AddressOf ViewLink)
             End If
             Return Nothing
