@@ -101,6 +101,8 @@ Public Class CheckOutGridCustomiser
             End If
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
+        Finally
+            Frm.Dispose()
         End Try
 
     End Sub
