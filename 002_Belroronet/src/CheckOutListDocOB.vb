@@ -104,7 +104,7 @@ Public Class CheckOutListDocOB
     End Sub
 
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -278,7 +278,6 @@ Public Class CheckOutListDocOB
             ' afterwards.
             Document.SetLock(False)
             Document.Save(True)
-            Document.SetLock(True)
 
             MyMsg.MyMsgBox(My.Resources.DataSavedSuccessfully)
             Return True
@@ -295,6 +294,8 @@ Public Class CheckOutListDocOB
             MyMsg.MyErrorMsgBox(My.Resources.NotSaved, dr.ToString & vbNewLine + exp.Message)
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, My.Resources.NotSaved)
+        Finally
+            Document.SetLock(True)
         End Try
 
     End Function
@@ -443,7 +444,9 @@ Public Class CheckOutListDocOB
         If CheckTable.Rows.Count > 0 Then
             For Each dr As DataRow In CheckTable.Rows
                 ' Null amounts count as 0.
-                Sum += myTools.DataTools.NullFilter(dr("Ammount"), 0)
+                If dr.RowState <> DataRowState.Deleted Then
+                    Sum += myTools.DataTools.NullFilter(dr("Ammount"), 0)
+                End If
             Next
         End If
         Return Sum
