@@ -35,8 +35,11 @@ Public Class ChecksChart
     ''' </summary>
     Private Sub LoadData() Handles MyClass.RefreshData
         Dim waitHandle As Object = ShowProgressPanel()
-        CheckChart.DataSource = ChartsProvider.GetMonthlyChecks()
-        CheckChart.RefreshData()
-        CloseProgressPanel(CType(waitHandle, IOverlaySplashScreenHandle))
+        Try
+            CheckChart.DataSource = ChartsProvider.GetMonthlyChecks()
+            CheckChart.RefreshData()
+        Finally
+            CloseProgressPanel(CType(waitHandle, IOverlaySplashScreenHandle))
+        End Try
     End Sub
 End Class
