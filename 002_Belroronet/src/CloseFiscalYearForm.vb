@@ -57,6 +57,8 @@ Public Class CloseFiscalYearForm
     Sub LoadFormSetting()
         Try
             LoadFiscalYearList()
+            ' Today's date is the default for a fixed close date.
+            CloseEndDateBox.ShamsiDate = AppVar.TodayDate
             NewYearInfoLaySetting()
             ' Setting this index fires SelectedIndexChanged, which builds fiscalYearObj. It must
             ' come before MoeinPartnerRadioBtn, whose handler calls SetBenefitRow on
@@ -65,10 +67,8 @@ Public Class CloseFiscalYearForm
             CloseKindRadioBtn.SelectedIndex = 0
             MoeinPartnerRadioBtn.SelectedIndex = 0
             DateKindRadioBtn.SelectedIndex = 0
-            ' Today's date is the default for a fixed close date.
-            CloseEndDateBox.ShamsiDate = AppVar.TodayDate
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -111,11 +111,12 @@ Public Class CloseFiscalYearForm
 #Region "سال مالی جدید"
     Sub NewYearInfoLaySetting()
         If FiscalYearCls.GetLastFiscalId() = AppVar.YearId Then
-            ' The new year starts the day after the current year ends and runs 365 days. For
-            ' example, a start of 2014-03-21 gives an end of 2015-03-21.
+            ' The new year starts the day after the current year ends and runs one Shamsi year.
+            ' For example, a start of 1393/01/01 (2014-03-21) gives an end of 1393/12/29
+            ' (2015-03-20).
             NewYearStartDate.MiladiDate = AppVar.EndYearDateMiladi.AddDays(1)
             NewYearStartDate.ShamsiDate = PelvaVel.LocalSets.MYDate.MiladiToShamsi(NewYearStartDate.MiladiDate)
-            NewYearEndDate.MiladiDate = NewYearStartDate.MiladiDate.AddDays(365)
+            NewYearEndDate.MiladiDate = New Globalization.PersianCalendar().AddYears(NewYearStartDate.MiladiDate, 1).AddDays(-1)
             NewYearEndDate.ShamsiDate = PelvaVel.LocalSets.MYDate.MiladiToShamsi(NewYearEndDate.MiladiDate)
             ' The first four characters of the Shamsi date "yyyy/mm/dd" become the title, so
             ' "1393/05/06" gives "1393".
@@ -239,8 +240,8 @@ Public Class CloseFiscalYearForm
             End If
             ' Example: a benefit of 1,000,000 at 0.4 keeps 400,000, and 600,000 is shared among
             ' the partners.
-            SaveBenefitAmountBox.EditValue = benefit * SaveBenefitPerBox.EditValue
-            CalculatePartenrBenefit(benefit - SaveBenefitAmountBox.EditValue)
+            SaveBenefitAmountBox.EditValue = Math.Abs(benefit) * SaveBenefitPerBox.EditValue
+            CalculatePartenrBenefit(Math.Abs(benefit) - SaveBenefitAmountBox.EditValue)
         End If
 
     End Sub
@@ -286,15 +287,15 @@ Public Class CloseFiscalYearForm
     End Sub
     Private Sub SaveBenefitAmountBox_KeyUp(sender As Object, e As KeyEventArgs) Handles SaveBenefitAmountBox.KeyUp
         If e.KeyData = Keys.Enter Then
-            ' The amount is kept between 0 and benefit.
-            If SaveBenefitAmountBox.EditValue > benefit Or SaveBenefitAmountBox.EditValue < 0 Then
+            ' The amount is kept between 0 and the absolute benefit.
+            If SaveBenefitAmountBox.EditValue > Math.Abs(benefit) Or SaveBenefitAmountBox.EditValue < 0 Then
                 MyErrorMsgBox(My.Resources.FinancialYear_NotValidAmountBenefit, Nothing, "")
-                SaveBenefitAmountBox.EditValue = benefit
+                SaveBenefitAmountBox.EditValue = Math.Abs(benefit)
             End If
             ' The percentage box is kept in step with the amount. For example, 250,000 / 1,000,000
             ' = 0.25.
-            SaveBenefitPerBox.EditValue = SaveBenefitAmountBox.EditValue / benefit
-            CalculatePartenrBenefit(benefit - SaveBenefitAmountBox.EditValue)
+            If benefit <> 0 Then SaveBenefitPerBox.EditValue = SaveBenefitAmountBox.EditValue / Math.Abs(benefit)
+            CalculatePartenrBenefit(Math.Abs(benefit) - SaveBenefitAmountBox.EditValue)
         End If
     End Sub
 
