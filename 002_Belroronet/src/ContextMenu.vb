@@ -308,12 +308,12 @@ Friend Class CheckInContextMenu
         End Set
     End Property
     ''' <summary>
-    ''' Double-click opens the linked document only when LinkedTo &gt; 0. Otherwise no default
-    ''' action is offered.
+    ''' Double-click opens the linked document only when LinkedTo &gt; 0 and the user holds the
+    ''' Documnet policy, as the link item asks. Otherwise no default action is offered.
     ''' </summary>
     Public ReadOnly Property DefaultAction As FlexibleDetailContextMenu.DefaultActionDefinition Implements SpecialMenuInterface.DefaultAction
         Get
-            If DocR.LinkedTo > 0 Then
+            If DocR.LinkedTo > 0 AndAlso CheckPolicy(UsermanagerCls.PolicyEnum.Documnet, True) Then
                 Return New FlexibleDetailContextMenu.DefaultActionDefinition(AddressOf ViewLink)
             End If
             Return Nothing
@@ -368,7 +368,7 @@ Friend Class CheckInContextMenu
     End Sub
     Private Sub UnReject(sender As System.Object, e As System.EventArgs)
         Try
-            CheckInDocR.IsReject = True
+            CheckInDocR.IsReject = False
             CheckInDocR.SaveReject(CheckInDocR.RejectDate, False)
 
         Catch ex As Exception
@@ -437,10 +437,12 @@ Friend Class CheckInContextMenu
         CheckInDocR = New CheckInDocRow(DocR.DetailCode)
         ' A linked row gets only the linked-document actions. The add-policy actions below are
         ' used only for unlinked rows.
-        If DocR.LinkedTo > 0 And CheckPolicy(UsermanagerCls.PolicyEnum.Documnet) Then
-            Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuPassNashodKharj, Nothing, AddressOf PassNashodAzKharj))
-            Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuCheckViewLink, Nothing, AddressOf ViewLink))
-            Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuCheckInUpdatePassDate, Nothing, AddressOf UpdatePassDate))
+        If DocR.LinkedTo > 0 Then
+            If CheckPolicy(UsermanagerCls.PolicyEnum.Documnet) Then
+                Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuPassNashodKharj, Nothing, AddressOf PassNashodAzKharj))
+                Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuCheckViewLink, Nothing, AddressOf ViewLink))
+                Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuCheckInUpdatePassDate, Nothing, AddressOf UpdatePassDate))
+            End If
         Else
             If CheckPolicy(UsermanagerCls.PolicyEnum.Documnet_Add) Then
                 Lists.Add(New ToolStripMenuItem(My.Resources.FlexContextMenuCheckKharj, Nothing, AddressOf Kharj))
