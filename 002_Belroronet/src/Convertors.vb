@@ -1,11 +1,12 @@
 Imports System.IO
+Imports System.Drawing.Imaging
 
 Public Class Convertors
     Public Shared Function ArrayByteToImage(ArrayByte() As Byte)
 
-        Using ms As New MemoryStream(ArrayByte)
-            Return Image.FromStream(ms)
-        End Using
+        ' The stream stays open while the returned image uses it, as Image.FromStream requires.
+        Dim ms As New MemoryStream(ArrayByte)
+        Return Image.FromStream(ms)
 
     End Function
 
@@ -32,8 +33,8 @@ Public Class Convertors
         Dim ms As New MemoryStream()
         Try
             ' RawFormat keeps the image's own encoding, so the Base64 text holds the same file
-            ' format as the source.
-            image.Save(ms, image.RawFormat)
+            ' format as the source. Images made in memory have no file format and are saved as PNG.
+            image.Save(ms, If(image.RawFormat.Guid = ImageFormat.MemoryBmp.Guid, ImageFormat.Png, image.RawFormat))
             Dim imageBytes() As Byte = ms.ToArray()
             ImgStr = Convert.ToBase64String(imageBytes)
             Return ImgStr
