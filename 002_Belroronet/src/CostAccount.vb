@@ -38,6 +38,7 @@ Public Class CostAccount
         Else
             ' With no matching row this throws, rather than leaving the fields at their empty
             ' defaults.
+            MyCls.Dispose()
             Throw New MyObjects.CustomException(My.Resources.CostNotFoundException)
         End If
         MyCls.Dispose()
