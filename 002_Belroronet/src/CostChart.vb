@@ -37,6 +37,7 @@ Public Class CostChart
 
 
         Dim pnl = ShowProgressPanel()
+        Try
 
         ' Clear first: LoadData also runs on RefreshData, and without this each refresh would add
         ' another full set of year series.
@@ -59,7 +60,9 @@ Public Class CostChart
         Me.ChartTotalCost.DataSource = ChartsProvider.GetTotalCost()
         Me.ChartTotalCost.RefreshData()
 
+        Finally
         CloseProgressPanel(pnl)
+        End Try
     End Sub
 
     Private Sub MainLayout_HideCustomization(sender As Object, e As EventArgs) Handles MainLayout.HideCustomization
