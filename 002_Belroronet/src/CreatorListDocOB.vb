@@ -17,6 +17,7 @@ Public Class CreatorListDocOB
     Public MainList As DataTable
     Dim OpeningMoeinCode As Int32 = AppVar.PayableAccountMoeinCode
     Dim Comment As String = ""
+    Dim OpeningProjectId As Int32 = 0
     Public Sub New()
         InitializeComponent()
         MakeMainTable()
@@ -57,7 +58,7 @@ Public Class CreatorListDocOB
         c.SetDefaultSettings()
     End Sub
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners()
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners()
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -84,6 +85,7 @@ Public Class CreatorListDocOB
         Me.MoeinPartnerList = moeinPartnerList
         ' A project id of -1 is stored as 0.
         If projectId = -1 Then projectId = 0
+        OpeningProjectId = projectId
 
         SetACCDataSources()
         LoadPartnerCMB()
@@ -177,7 +179,7 @@ Public Class CreatorListDocOB
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-            Dim projectCode As Object
+            Dim projectCode As Object = OpeningProjectId
             Dim res = Loading.Show(Me)
             Try
                 SaveDocumentData()
@@ -185,10 +187,16 @@ Public Class CreatorListDocOB
                 ' form.
                 If SaveDocument() = False Then Exit Sub
                 Document = New DocumentCls(projectCode, OpeningMoeinCode, "")
+                Document.Comment = Comment
+                Document.DocDate = AppVar.StartYearDate
+                Document.Lock = True
                 ' After a save the grids are cleared and rebuilt, so their Handled flags and links
                 ' match the document.
                 DeleteRowsOfTables()
-                PrepareTable()
+                If Document.DocCode > 0 Then
+                    Document.Convert()
+                    PrepareTable()
+                End If
             Catch ex As Exception
                 MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, MethodInfo.GetCurrentMethod, ""))
 
@@ -212,8 +220,11 @@ Public Class CreatorListDocOB
         ' it.
         Try
             Document.SetLock(False)
-            Document.SaveMerge(True)
-            Document.SetLock(True)
+            Try
+                Document.SaveMerge(True)
+            Finally
+                Document.SetLock(True)
+            End Try
             MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
             Return True
         Catch EXPError As DocRowCls.EXPErrorInDocRowException
@@ -430,6 +441,7 @@ Public Class CreatorListDocOB
                 ' rows.
                 Controller.AddRowMainDataTable(MainTable)
             Catch ex As Exception
+                MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, MethodInfo.GetCurrentMethod, ""))
             Finally
                 Loading.Close(res)
             End Try
