@@ -34,8 +34,11 @@ Public Class Currency
 
     Shared Function CurrencySignList() As DataTable
         Dim cmd = New MySqlServer.CustomCommand("STPListCurrencySign", , , , , , 0)
-        CurrencySignList = cmd.Fill()
-        cmd.Dispose()
+        Try
+            CurrencySignList = cmd.Fill()
+        Finally
+            cmd.Dispose()
+        End Try
     End Function
 
     Public Shared Function CustomCurrencyInfo(CurID As Integer) As CultureInfo
@@ -73,8 +76,8 @@ Public Class Currency
                 "CurrencyID", CultureSignID)
             ' When no row comes back, nothing is cached, so the next call queries the database
             ' again.
-            If Not cmd.Read() Then Return 0
-            Dim z As String = cmd.Field("CultureName", "0")
+            If Not cmd.Read() Then Return CultureInfo.CurrentCulture.Name
+            Dim z As String = cmd.Field("CultureName", CultureInfo.CurrentCulture.Name)
             Cache.SetString("GetCurrencyName" & CultureSignID, z)
             Return z
         Catch exp As Exception
