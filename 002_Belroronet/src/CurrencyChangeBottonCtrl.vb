@@ -51,10 +51,10 @@ Public Class CurrencyChangeBottonCtrl
         Try
             CalMode = True
             ' Converts from the main amount as amount * Part2Rate / BaseRate, e.g. 100 * 3 / 2 =
-            ' 150. A zero base rate throws, and the catch then sets all three boxes to 0.
-            If DoNotCal <> 1 Then Cur1RepBox.EditValue = _MainCurrencyAmount * Cur1Part2Rate / Cur1BaseRate
-            If DoNotCal <> 2 Then Cur2RepBox.EditValue = _MainCurrencyAmount * Cur2Part2Rate / Cur2BaseRate
-            If DoNotCal <> 3 Then Cur3RepBox.EditValue = _MainCurrencyAmount * Cur3Part2Rate / Cur3BaseRate
+            ' 150. A zero base rate sets only that box to 0.
+            If DoNotCal <> 1 Then Cur1RepBox.EditValue = If(Cur1BaseRate <> 0, _MainCurrencyAmount * Cur1Part2Rate / Cur1BaseRate, 0D)
+            If DoNotCal <> 2 Then Cur2RepBox.EditValue = If(Cur2BaseRate <> 0, _MainCurrencyAmount * Cur2Part2Rate / Cur2BaseRate, 0D)
+            If DoNotCal <> 3 Then Cur3RepBox.EditValue = If(Cur3BaseRate <> 0, _MainCurrencyAmount * Cur3Part2Rate / Cur3BaseRate, 0D)
             If AmountBox IsNot Nothing Then AmountBox.EditValue = _MainCurrencyAmount
         Catch ex As Exception
             Cur1RepBox.EditValue = 0
