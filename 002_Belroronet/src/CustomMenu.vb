@@ -167,12 +167,9 @@ Public Class CustomRibbonControl
                         ' item with that caption gets the key.
                         If TypeOf subitem Is BarButtonItem And subitem.Caption = TmpSplit(index + 1) Then
 
-                            Dim tmp As New ToolStripMenuItem
-                            ' ToolStripMenuItem.ShortcutKeys rejects values that are not valid
-                            ' shortcuts. Any exception ends the load with the shortcuts already
-                            ' cleared.
-                            tmp.ShortcutKeys = Val(TmpSplit(index + 2))
-                            subitem.ItemShortcut = New BarShortcut(tmp.ShortcutKeys)
+                            ' The stored key goes straight to BarShortcut, so keys without a
+                            ' modifier are kept as well.
+                            subitem.ItemShortcut = New BarShortcut(CType(Val(TmpSplit(index + 2)), Keys))
                         End If
                     Next
                     index = index + 1
