@@ -38,7 +38,8 @@ Public Class CustomReport
                 dt = CType(value.DataSource, DataTable).Clone
                 Dim selectedIndices = gv.GetSelectedRows()
                 For Each selectedIndex In selectedIndices
-                    dt.Rows.Add(gv.GetDataRow(selectedIndex).ItemArray)
+                    Dim selectedRow As DataRow = gv.GetDataRow(selectedIndex)
+                    If selectedRow IsNot Nothing Then dt.Rows.Add(selectedRow.ItemArray)
                 Next
 
                 nGrid.DataSource = dt
@@ -128,6 +129,8 @@ Public Class CustomReport
         r.PageSize = Report.PageSize
         r.Bands.Add(New DetailBand)
         r.Bands(0).Controls.Add(New XRLabel)
+        r.PrintingSystem.ShowMarginsWarning = False
+        AddHandler r.PrintingSystem.StartPrint, AddressOf p_StartPrint
         Report = r
     End Sub
 
@@ -137,7 +140,7 @@ Public Class CustomReport
             Try
                 Dim CTable As DataTable = Cache.GetDataTable("STPGetPrintInfoDefault" & PrintLayId)
                 If CTable IsNot Nothing Then
-                    InfoTable = CTable
+                    InfoTable = CTable.Copy
                 Else
                     Cmd.Parameters("@LayId", PrintLayId, "@UserId", AppVar.CurrentUser.UID)
                     InfoTable = Cmd.Fill
