@@ -62,9 +62,9 @@ Public Class Customer
             Contact.Name = CustomerName
             Contact.TelegramID = ""
             Contact.TelegramMobile = ""
-            ' These strings are parsed with the current culture's number format.
-            Contact.Latitude = Convert.ToDecimal(LatLong(0))
-            Contact.Longitude = Convert.ToDecimal(LatLong(1))
+            ' These strings are parsed with the invariant culture's number format.
+            Contact.Latitude = Convert.ToDecimal(LatLong(0), System.Globalization.CultureInfo.InvariantCulture)
+            Contact.Longitude = Convert.ToDecimal(LatLong(1), System.Globalization.CultureInfo.InvariantCulture)
 
             Dim T As New TelNosCLS
             T.Item = Tel
