@@ -64,12 +64,13 @@ Public Class GridLookUpEditCustomizer
     End Sub
     Private Sub LoadLayoutFromFile()
         Try
-            Dim L As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.GridLayout, LayoutManager.GL.RefID)
+            Using L As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.GridLayout, LayoutManager.GL.RefID)
             L.NameBox.Enabled() = False
             If L.ShowDialog = DialogResult.OK Then
-                Dim pk1 As Integer = LayoutManager.GL.GridLayouts()(1).id
+                Dim pk1 As Integer = If(LayoutManager.GL.GridLayouts.Count > 0, LayoutManager.GL.GridLayouts()(1).id, 0)
                 PackageUpdatesform.GridLayout.AddLayoutFileToDataBase(L.PathBox.Text, LayoutManager.GL.RefID, L.NameBox.Text, True, True, False, pk1)
             End If
+            End Using
             ' This runs even when the dialog is cancelled.
             LayoutManager.RestoreDefaultLayout()
         Catch ex As Exception
