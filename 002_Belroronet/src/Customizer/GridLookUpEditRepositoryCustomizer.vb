@@ -35,7 +35,7 @@ Namespace Customizer
         Private Sub ShowCutomizatonForm()
             ' MainObj stays Nothing until an editor has been entered or opened, and this call is
             ' not inside a Try.
-            MainObj.Properties.View.ShowCustomization()
+            If MainObj IsNot Nothing Then MainObj.Properties.View.ShowCustomization()
         End Sub
         Private Sub SaveLayout()
             Dim MysStream As IO.Stream = Nothing
@@ -94,15 +94,16 @@ Namespace Customizer
         Private Sub LoadLayoutFromFile()
             Try
 
-                Dim Frm As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.GridLayout, LayoutManager.GL.RefID)
+                Using Frm As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.GridLayout, LayoutManager.GL.RefID)
 
-                ' The layout name cannot be edited, so whatever the form put in NameBox is what
-                ' gets stored.
-                Frm.NameBox.Enabled = False
-                If Frm.ShowDialog() = DialogResult.OK Then
-                    Dim id As Integer = LayoutManager.GL.GridLayouts()(1).id
-                    PelvaVel.PackageUpdatesform.GridLayout.AddLayoutFileToDataBase(Frm.PathBox.Text, LayoutManager.GL.RefID, Frm.NameBox.Text, True, True, False, id)
-                End If
+                    ' The layout name cannot be edited, so whatever the form put in NameBox is what
+                    ' gets stored.
+                    Frm.NameBox.Enabled = False
+                    If Frm.ShowDialog() = DialogResult.OK Then
+                        Dim id As Integer = If(LayoutManager.GL.GridLayouts().Count > 0, LayoutManager.GL.GridLayouts()(1).id, 0)
+                        PelvaVel.PackageUpdatesform.GridLayout.AddLayoutFileToDataBase(Frm.PathBox.Text, LayoutManager.GL.RefID, Frm.NameBox.Text, True, True, False, id)
+                    End If
+                End Using
                 ' Runs even after Cancel, putting the stored default layout back on the grid.
                 LayoutManager.RestoreDefaultLayout()
             Catch ex As Exception
@@ -183,7 +184,7 @@ Namespace Customizer
                 ' left from before.
                 MainObj.Properties.View.Columns.Item(_DefaultFocuseColumnName).SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
                 MainObj.Properties.View.Columns.Item(_DefaultFocuseColumnName).SortIndex = 0
-                MainObj.Properties.View.FocusedColumn = Combo.View.Columns(_DefaultFocuseColumnName)
+                MainObj.Properties.View.FocusedColumn = MainObj.Properties.View.Columns(_DefaultFocuseColumnName)
                 MainObj.Properties.View.ActiveFilterCriteria = Nothing
                 MainObj.Properties.View.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.None
             Catch
