@@ -85,7 +85,7 @@ Public Class DashboardDesignerCLS
 
             Return
         Catch ex As Exception
-            Return
+            Throw
         Finally : CMD.Dispose()
         End Try
     End Sub
@@ -101,7 +101,7 @@ Public Class DashboardDesignerCLS
             End If
             Return
         Catch ex As Exception
-            Return
+            Throw
         Finally
         End Try
     End Sub
@@ -153,8 +153,8 @@ Public Class DashboardDesignerCLS
             CMD.Execute(True)
             Return
         Catch ex As Exception
-            ' Failures are swallowed; the caller cannot tell whether the row was deleted.
-            Return
+            ' Failures go up to the caller, so it can tell whether the row was deleted.
+            Throw
         Finally : CMD.Dispose()
         End Try
     End Sub
@@ -166,7 +166,7 @@ Public Class DashboardDesignerCLS
             CMD.Execute(True)
             Return
         Catch ex As Exception
-            Return
+            Throw
         Finally : CMD.Dispose()
         End Try
     End Sub
@@ -178,7 +178,7 @@ Public Class DashboardDesignerCLS
             CMD.Execute(True)
             Return
         Catch ex As Exception
-            Return
+            Throw
         Finally : CMD.Dispose()
         End Try
     End Sub

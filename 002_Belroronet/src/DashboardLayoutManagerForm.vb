@@ -104,13 +104,17 @@ Friend Class DashboardLayoutManagerForm
     End Sub
 
     Private Sub LayoutList_DoubleClick(sender As Object, e As EventArgs) Handles LayoutList.DoubleClick
-        Dim DSH As New DashboardDesignerCLS(LayoutList.SelectedItems(0).Name)
-        ' An ID of 0 leaves the dialog open and the public DSH unchanged.
-        If DSH.ID <> 0 Then
-            Me.DSH = DSH
-            DialogResult = DialogResult.OK
-            Close()
-        End If
+        Try
+            Dim DSH As New DashboardDesignerCLS(LayoutList.SelectedItems(0).Name)
+            ' An ID of 0 leaves the dialog open and the public DSH unchanged.
+            If DSH.ID <> 0 Then
+                Me.DSH = DSH
+                DialogResult = DialogResult.OK
+                Close()
+            End If
+        Catch ex As Exception
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+        End Try
     End Sub
 
     Private Sub LayoutList_GotFocus(sender As Object, e As EventArgs) Handles LayoutList.GotFocus
