@@ -60,7 +60,7 @@ Friend Class DashboardLayoutManagerForm
 
     Private Sub PrintLayoutImport(sender As Object, e As EventArgs) Handles ImportBtn.Click
         Try
-            Dim ofd As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.Dashboard, 0)
+            Using ofd As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.Dashboard, 0)
             If ofd.ShowDialog = DialogResult.OK Then
 
                 Dim FS As Stream = Nothing
@@ -78,6 +78,7 @@ Friend Class DashboardLayoutManagerForm
                 DSH.Create()
                 FillList()
             End If
+            End Using
 
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
