@@ -80,7 +80,7 @@ Public Class DebtorListDocOB
     Private Sub LoadPartnerCMB()
         ' This replaces the partner list passed to SetData, and SetPartnerAmount splits the total
         ' over this list.
-        PartnerList = OpeningBalanceCls.GetPartners
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners
         Me.PartnerCMB.DataSource = PartnerList
         Me.PartnerCMB.DisplayMember = "Title"
         Me.PartnerCMB.ValueMember = "AccountSysCode"
@@ -219,8 +219,14 @@ Public Class DebtorListDocOB
             ' After a successful save, the document and grids are rebuilt so every row is Handled
             ' and linked again.
             Document = New DocumentCls(ProjectId, OpeningMoeinCode, "")
+            Document.Comment = Comment
+            Document.DocDate = AppVar.StartYearDate
+            Document.Lock = True
             DeleteRowsOfTables()
-            PrepareTable()
+            If Document.DocCode > 0 Then
+                Document.Convert()
+                PrepareTable()
+            End If
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
@@ -239,10 +245,13 @@ Public Class DebtorListDocOB
         Try
 
 
-            ' SetLock(True) runs only after SaveMerge has returned without an exception.
+            ' SetLock(True) runs whether or not SaveMerge throws.
             Document.SetLock(False)
-            Document.SaveMerge(True)
-            Document.SetLock(True)
+            Try
+                Document.SaveMerge(True)
+            Finally
+                Document.SetLock(True)
+            End Try
             MyMsgBox(My.Resources.DataSavedSuccessfully)
             Return True
         Catch ex As DocRowCls.EXPErrorInDocRowException
@@ -446,9 +455,10 @@ Public Class DebtorListDocOB
             Dim LoadingControl = Loading.Show(Me)
             Try
                 ' Imported rows are appended to MainTable with Handled at its default of False. An
-                ' exception here is caught and not shown.
+                ' exception here is caught and shown.
                 personRemainExel.AddRowMainDataTable(MainTable)
             Catch ex As Exception
+                MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
             Finally
                 Loading.Close(LoadingControl)
             End Try
