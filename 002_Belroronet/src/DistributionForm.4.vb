@@ -339,7 +339,7 @@ Partial Public Class DistributionForm
     ''' </summary>
     Private Sub Distribution_SaveCompleted(Sender As InvoiceCls)
         CrateNewDistribution()
-        If EditMode Then Me.Close()
+        If EditMode Then Me.Close() : Return
         FocusFirstObjectForNewInvoice()
     End Sub
 
