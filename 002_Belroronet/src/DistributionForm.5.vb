@@ -39,6 +39,7 @@ Partial Public Class DistributionForm
         Next
         '------------------------
         RemoveHandler MainGrid.KeyUp, AddressOf MaingridEnterPressed
+        AddHandler MainGrid.KeyUp, AddressOf MaingridEnterPressed
         '-------------------------
         Dim cnd As New DevExpress.XtraGrid.StyleFormatCondition
         ' Any row whose Error text is not empty is painted red. This is how duplicate marks become
@@ -325,13 +326,13 @@ CheckNextRow:
         Try
             Dim drRow = MainGridView.GetFocusedDataRow()
             ' A value starting with "=" is a total to split. In Fee, "=1000" with Quantity 4
-            ' stores 250. In Quantity, "=1000" with Fee 250 stores 4. FormatCurrency with -1
-            ' digits rounds to the regional currency decimals before converting back.
+            ' stores 250. In Quantity, "=1000" with Fee 250 stores 4. The fee's FormatCurrency with -1
+            ' digits rounds to the regional currency decimals; the quantity is not rounded.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "fee" Then
                 e.Value = CDbl(FormatCurrency(e.Value.ToString.ToString.Remove(0, 1) / drRow("Quantity"), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
             End If
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "quantity" Then
-                e.Value = CDec(FormatCurrency(e.Value.ToString.ToString.Remove(0, 1) / drRow("Fee"), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
+                e.Value = CDec(e.Value.ToString.ToString.Remove(0, 1) / drRow("Fee"))
             End If
         Catch ex As Exception
         End Try
@@ -427,13 +428,13 @@ CheckNextRow:
             PrintDistributionSystem.PrintDistribution(tmp, False, Nothing)
         End If
         '------------------------------------------------
-        If EditMode Then MyBase.Close()
+        If EditMode Then MyBase.Close() : Return
         FocusFirstObjectForNewInvoice()
     End Sub
 
     Private Sub OkBTN_ItemClick(sender As Object, e As ItemClickEventArgs) Handles OkBTN.ItemClick
         Try
-            If PublicTools.CheckPolicy(UsermanagerCls.PolicyEnum.DistributionList_Add, False) = False Then Exit Sub
+            If PublicTools.CheckPolicy(If(Distribution.DistributionSerial > 0, UsermanagerCls.PolicyEnum.DistributionList_Edit, UsermanagerCls.PolicyEnum.DistributionList_Add), False) = False Then Exit Sub
             If IsValidate() = False Then
                 MakeNewRow(True)
                 Exit Sub
