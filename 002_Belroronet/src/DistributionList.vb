@@ -36,7 +36,7 @@ Public Class DistributionList
                 GIM = New GridInfosManager(NameOf(DistributionList), Nothing).DefaultGridInfo
             End If
             Try
-                Dim tmp As PricingList = AppVar.MainMIDIForm.ActiveMdiChild
+                Dim tmp As DistributionList = AppVar.MainMIDIForm.ActiveMdiChild
                 If tmp.GridLayoutManagerCTRL1.GridInfoObject.Id <> GIM.Id Then
                     ' Forces the search through all open forms when the active child does not
                     ' match or cannot be cast.
@@ -44,7 +44,7 @@ Public Class DistributionList
                 End If
             Catch ex As Exception
                 Dim FC = PelvaVel.GDI.FindForm(My.Application.OpenForms, tmpForm, True)
-                For Each Frm As PricingList In FC
+                For Each Frm As DistributionList In FC
                     If Frm.GridLayoutManagerCTRL1.GridInfoObject.Id = GIM.Id Then
                         Frm.WindowState = FormWindowState.Normal
                         Frm.Show()
