@@ -27,6 +27,7 @@ Public Class DocPassGhestIn
                     BankListCmb.Items.Add(BNR("BankName"))
                 Next
             Catch ex As Exception
+                MyErrorMsgBox(ex, , , EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
 
             End Try
         End If
@@ -148,7 +149,9 @@ Public Class DocPassGhestIn
                     Frm.ShowDialog(AppVar.MainMIDIForm)
                     ' Only the modal path reports whether the user saved. The view and non-modal
                     ' paths fall through and return False.
-                    Return (Frm.DialogResult = Windows.Forms.DialogResult.OK)
+                    Dim Saved As Boolean = (Frm.DialogResult = Windows.Forms.DialogResult.OK)
+                    Frm.Dispose()
+                    Return Saved
                 End If
 
             End If
@@ -680,8 +683,8 @@ Public Class DocPassGhestIn
     Private Sub EditDocBTN_Click(sender As System.Object, e As System.EventArgs) Handles EditDocBTN.Click
         Dim CR As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         If CR Is Nothing Then Exit Sub
-        ' The installment is reloaded after EditDoc so edits made there show in the grid. Only the
-        ' amount total is refreshed afterwards.
+        ' The installment is reloaded after EditDoc so edits made there show in the grid. The
+        ' amount and surcharge totals are refreshed afterwards.
         Dim Gh As New GhestInDocRow(CR("DetailCode"))
         DocTemplate.EditDoc(Gh.DocCode)
         Gh = New GhestInDocRow(CR("DetailCode"))
@@ -697,6 +700,7 @@ Public Class DocPassGhestIn
         CR("Surcharge") = (CRowm.GhestIn.Amount * CRowm.GhestIn.BenefitPer / 30) * LateDay
         CR("GhestDate") = IIf(MYDate.MiladiDate, DBNull.Value, CRowm.GhestIn.GhestDate)
         FillGhestTotalBox()
+        FillSurchargeTotalBox()
     End Sub
 
     Private Sub PosCHK_CheckedChanged(sender As Object, e As EventArgs) Handles PosCHK.CheckedChanged
