@@ -281,10 +281,15 @@ Public Class DocRowCTRL
 
     Public Property Removable As Boolean Implements DocControl.Removable
         Get
-            Return DocPanel.Visible
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = value
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
