@@ -247,10 +247,15 @@ Public Class DocRowUpCTRL
 
     Public Property Removable As Boolean Implements DocControl.Removable
         Get
-            Return DocPanel.Visible
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Return Btn.Properties.Visible
+            Next
+            Return False
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = IIf(value, -1, 0)
+            For Each Btn As Object In DocPanel.CustomHeaderButtons
+                If Btn.Properties.Caption = "Close" Then Btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
@@ -342,7 +347,7 @@ Public Class DocRowUpCTRL
 
         Try
             ' EditValue is late-bound here. If it is DBNull or "", the comparison throws and lands
-            ' in the empty Catch, so DownAccCmb keeps its old list and value.
+            ' in the Catch, which clears DownAccCmb's list and value and enables it again.
             If SarFaslCmb.EditValue > 0 Then
 
                 Dim MoeinAccount As New LeadAccountsCls(SarFaslCmb.EditValue)
@@ -382,7 +387,10 @@ Public Class DocRowUpCTRL
                 End If
             End If
         Catch ex As Exception
-
+            If Not _ViewMode Then
+                SetDataSources(Nothing)
+                DownAccCmb.Enabled = True
+            End If
         Finally
             MouseCursor.MouseUnWait(Nothing)
         End Try
