@@ -33,9 +33,10 @@ Public Class DocShowForm
     ''' reported and no form is left open.
     ''' </summary>
     Public Shared Sub CustomShow(ByVal DocC As Integer, ByVal DetailC As Integer)
+        Dim Frm As DocShowForm = Nothing
         Try
             Dim Doc As New DocumentCls(DocC, DetailC)
-            Dim Frm As New DocShowForm
+            Frm = New DocShowForm
             ' Document must be set before RestoreDataSource, because the DataSourceChange handler
             ' reads it.
             Frm.Document = Doc
@@ -52,7 +53,10 @@ Public Class DocShowForm
             Frm.LoadFormSetting()
             Frm.Focus()
         Catch ex As Exception
-            ' A user cancel closes nothing and shows no message; other errors are reported.
+            ' The form is disposed; a user cancel shows no message, other errors are reported.
+            If Frm IsNot Nothing Then
+                Frm.Dispose()
+            End If
             If Not TypeOf ex Is UserCanceledException Then
                 MyErrorMsgBox(ex, "", , PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
             End If
@@ -102,6 +106,7 @@ Public Class DocShowForm
     Private Sub EditBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditBtn.Click
         ' The grid reloads only when EditDoc reports a change.
         If DocTemplate.EditDoc(Me.Document.DocCode, 0, NonModalDocs) Then
+            Me.Document = New DocumentCls(Me.Document.DocCode)
             GridLayoutManagerCTRL1.RefreshData()
         End If
     End Sub
