@@ -117,7 +117,9 @@ Public Class DocSimpleCashBankForm
                 Else
                     DocSimpleFormVar.IniTialize(DocVar)
                     DocSimpleFormVar.ShowDialog(MainMIDIForm)
-                    Return DocSimpleFormVar.DialogResult = DialogResult.OK
+                    Dim IsOk As Boolean = DocSimpleFormVar.DialogResult = DialogResult.OK
+                    DocSimpleFormVar.Dispose()
+                    Return IsOk
                 End If
             End If
         Catch ex As Exception
