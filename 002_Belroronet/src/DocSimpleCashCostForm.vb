@@ -141,7 +141,9 @@ Public Class DocSimpleCashCostForm
 
                     aFrm.IniTialize(DocVar)
                     aFrm.ShowDialog(AppVar.MainMIDIForm)
-                    Return aFrm.DialogResult = System.Windows.Forms.DialogResult.OK
+                    Dim IsOk As Boolean = aFrm.DialogResult = System.Windows.Forms.DialogResult.OK
+                    aFrm.Dispose()
+                    Return IsOk
                 End If
             End If
             Return False
