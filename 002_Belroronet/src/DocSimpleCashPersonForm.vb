@@ -131,7 +131,9 @@ Public Class DocSimpleCashPersonForm
 				Else
 					F.IniTialize(DocVar)
 					F.ShowDialog(AppVar.MainMIDIForm)
-					Return (F.DialogResult = Windows.Forms.DialogResult.OK)
+					Dim Saved As Boolean = (F.DialogResult = Windows.Forms.DialogResult.OK)
+					F.Dispose()
+					Return Saved
 				End If
 			End If
 
