@@ -93,13 +93,13 @@ Public Class DocSimpleCheckOUTForm
         Dim BankCode As Integer = 0
 
         For Each Dr As CheckOUTDocRow In CheckCol
-            ' A zero code on either side skips the comparison, and each row's codes replace the
-            ' tracked ones, zero included.
+            ' A zero code on either side skips the comparison, and only nonzero codes replace the
+            ' tracked ones.
             If AccountCode > 0 And Dr.Belongto > 0 And AccountCode <> Dr.Belongto Then Return False
             If BankCode > 0 And Dr.BankCode > 0 And BankCode <> Dr.BankCode Then Return False
 
-            AccountCode = Dr.Belongto
-            BankCode = Dr.BankCode
+            If Dr.Belongto > 0 Then AccountCode = Dr.Belongto
+            If Dr.BankCode > 0 Then BankCode = Dr.BankCode
 
         Next
         ' True only when there is a person row and every other row is a check row. Example: one
@@ -161,7 +161,9 @@ Public Class DocSimpleCheckOUTForm
                     DF.ShowDialog(AppVar.MainMIDIForm)
                     ' Only the modal path can return True. The view and non-modal paths return
                     ' False.
-                    Return DF.DialogResult = DialogResult.OK
+                    Dim Result As Boolean = DF.DialogResult = DialogResult.OK
+                    DF.Dispose()
+                    Return Result
                 End If
             End If
         Catch ex As Exception
@@ -636,22 +638,27 @@ Public Class DocSimpleCheckOUTForm
             CR.SerialNo = I + FirstCheckSerial.EditValue - 1
 
             ' The month is read from characters 6-7 of a yyyy/mm/dd string. Months 1-6 step 31
-            ' days and later months step 30, following Shamsi month lengths.
+            ' days, months 7-11 step 30 and month 12 steps its own length, following Shamsi month lengths.
             Dim Month As Integer = Mid(FR, 6, 2)
             If Month < 7 Then
                 FR = LocalSets.MYDate.AddToDate(FR, 31)
-            Else
+            ElseIf Month < 12 Then
                 FR = LocalSets.MYDate.AddToDate(FR, 30)
+            Else
+                FR = LocalSets.MYDate.AddToDate(FR, (New System.Globalization.PersianCalendar).GetDaysInMonth(CInt(Mid(FR, 1, 4)), 12))
             End If
 
 
-            ' The first check is written into the existing first grid row, so the table must
-            ' already hold one. The remaining checks are appended.
-            If I = 1 Then
+            ' The first check is written into the existing first grid row when the table holds
+            ' one. The remaining checks are appended.
+            If I = 1 AndAlso CheckTable.Rows.Count > 0 Then
 
                 Dim DR As DataRow = CheckTable.Rows(0)
                 CR.DocRowCTRL = DR
-                FillRowFromCheckRow(CR:=CR)
+                DR("Ammount") = CR.Amount
+                DR("CheckSerial") = CR.SerialNo
+                DR("Comment") = CR.CheckComment
+                DR("CheckDate") = IIf(LocalSets.MYDate.MiladiDate, LocalSets.MYDate.CCDate(CR.CheckDate), CR.CheckDate)
             Else
                 Dim DR As DataRow = CheckTable.NewRow
                 CR.DocRowCTRL = DR
