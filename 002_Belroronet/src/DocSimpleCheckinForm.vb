@@ -87,13 +87,13 @@ Public Class DocSimpleCheckinForm
         Dim DD = Doc.GetSpecialDocRow(0)
         Doc.GetSpecialDocRow(DocRowCls.DocRowTypeCst.CheckIn, CR)
         Dim LastBelong As Integer = 0
-        ' Positive Belongto values on consecutive check rows must match. A row with 0 is not
-        ' compared.
+        ' Positive Belongto values on check rows must match. A row with 0 is not compared and
+        ' does not replace the tracked value.
         For Each K As CheckInDocRow In CR
             If LastBelong > 0 And K.Belongto > 0 Then
                 If Not LastBelong = K.Belongto Then Return False
             End If
-            LastBelong = K.Belongto
+            If K.Belongto > 0 Then LastBelong = K.Belongto
         Next
         ' Valid only when the type 0 row exists and every other row is a check. For example, 4
         ' rows need exactly 3 checks.
@@ -163,7 +163,9 @@ Public Class DocSimpleCheckinForm
                     ' Only the modal path reports whether the document was saved. The non-modal
                     ' paths end with the default False.
                     CDF.ShowDialog(AppVar.MainMIDIForm)
-                    Return CDF.DialogResult = DialogResult.OK
+                    Dim Result As Boolean = CDF.DialogResult = DialogResult.OK
+                    CDF.Dispose()
+                    Return Result
                 End If
             End If
         Catch ex As Exception
