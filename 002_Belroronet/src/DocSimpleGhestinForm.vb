@@ -66,10 +66,10 @@ Public Class DocSimpleGhestinForm
         Doc.GetSpecialDocRow(DocRowCls.DocRowTypeCst.GhestIn, Ghests)
         Dim PreBelongtoCode As Integer = 0
         For Each Ghest As GhestInDocRow In Ghests
-            ' A Belongto of zero is ignored. Because it also resets PreBelongtoCode, 5, 0, 7
-            ' passes, while 5, 7 fails.
+            ' A Belongto of zero is ignored and keeps PreBelongtoCode, so 5, 0, 7 fails as 5, 7
+            ' does.
             If PreBelongtoCode > 0 And Ghest.Belongto > 0 And PreBelongtoCode <> Ghest.Belongto Then Return False
-            PreBelongtoCode = Ghest.Belongto
+            If Ghest.Belongto > 0 Then PreBelongtoCode = Ghest.Belongto
         Next
         ' And binds tighter than AndAlso, so SoodRow.AccountCode is read only when both special
         ' rows exist. Every row apart from the person row and the profit row must be an
@@ -258,12 +258,12 @@ Public Class DocSimpleGhestinForm
         ' CheckTableValues has already called AcceptChanges, so deleted grid rows are gone.
         ' Reading an item of a still-deleted row would throw.
         For Each DRow As DataRow In GhestTable.Rows
-            TotalGhestAmount += DRow.Item("Ammount")
+            TotalGhestAmount += NullFilter(DRow.Item("Ammount"), 0)
         Next
         ' Truncates the profit share to four decimals rather than rounding. For example, profit
         ' 1,000 over installments totalling 30,000 gives 0.03333…, then 333.33, which truncates to
         ' 333 and becomes 0.0333.
-        Dim BEnefitPer As Single = Fix(SoodRow.AmountOut / TotalGhestAmount * 10000) / 10000
+        Dim BEnefitPer As Single = If(TotalGhestAmount = 0, 0, Fix(SoodRow.AmountOut / TotalGhestAmount * 10000) / 10000)
         For Each GhestRow As GhestInDocRow In col
             GhestRow.BenefitPer = BEnefitPer
             FillGhestFromItsCtrl(GhestRow)
