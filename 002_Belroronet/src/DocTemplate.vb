@@ -396,8 +396,8 @@ Public Class DocTemplate
 
     End Function
     ''' <summary>
-    ''' The cost row comes from CostCode (AmountIn). The person side starts as the Person
-    ''' placeholder (AmountOut).
+    ''' The cost row comes from CostCode (AmountIn). The person side comes from PersonCode, or
+    ''' starts as the Person placeholder when PersonCode is zero or less (AmountOut).
     ''' </summary>
     Shared Function PersonToCost(ByVal CostCode As Integer, ByVal PersonCode As Integer, ByVal NonShowModal As Boolean) As Boolean
 
@@ -406,7 +406,7 @@ Public Class DocTemplate
 
             Dim accObj As DocRowCls = CreateDocRow(CostCode, DocRowCls.AmountStatusEnum.AmountIn, AccountCls.CSTAcountCode0.Cost)
 
-            Dim accObj2 As DocRowCls = CreateDocRow(0, DocRowCls.AmountStatusEnum.AmountOut, AccountCls.CSTAcountCode0.Person)
+            Dim accObj2 As DocRowCls = CreateDocRow(PersonCode, DocRowCls.AmountStatusEnum.AmountOut, AccountCls.CSTAcountCode0.Person)
 
             Dim doc As DocumentCls = New DocumentCls(New DocRowCls() {accObj, accObj2})
             R = DocumentForm.CustomShow(doc, False, NonShowModal, False)
@@ -1479,10 +1479,9 @@ Public Class DocTemplate
                 Dim BankDocrowObj As New BankDocRow
                 Dim InvoiceDocRowObject As New InvoiceDocRow(Invoice)
                 With BankDocrowObj
-                    ' Here the bank amount is the invoice row plus Maliat and Avarez as stored,
-                    ' with no currency conversion and no discount. For example, 1,000 + 90 + 10 =
-                    ' 1,100.
-                    .Amount = InvoiceDocRowObject.Amount + Invoice.InvoiceAmountMaliat + Invoice.InvoiceAmountAvarez
+                    ' Same formula as the other settlement paths: the invoice row plus Maliat and
+                    ' Avarez minus the discount, each converted when CurrencyID <> 0.
+                    .Amount = InvoiceDocRowObject.Amount + IIf(Invoice.CurrencyID = 0, Invoice.InvoiceAmountMaliat, Invoice.InvoiceAmountMaliat * Invoice.BaseRate / Invoice.CurRateDef) + IIf(Invoice.CurrencyID = 0, Invoice.InvoiceAmountAvarez, Invoice.InvoiceAmountAvarez * Invoice.BaseRate / Invoice.CurRateDef) - IIf(Invoice.CurrencyID = 0, Invoice.InvoiceTotalDiscountAmount, Invoice.InvoiceTotalDiscountAmount * Invoice.BaseRate / Invoice.CurRateDef)
                     .AmountStatus = Tools.NotStatus(InvoiceDocRowObject.AmountStatus)
                 End With
                 Dim D As New DocumentCls(New DocRowCls() {InvoiceDocRowObject, BankDocrowObj})
@@ -1685,9 +1684,12 @@ Public Class DocTemplate
                     CheckInDocRowObj = New CheckInDocRow(Checkcode(Index))
                     If CheckInDocRowObj.LinkedTo <> 0 Then
                         Dim CMD As New PelvaVel.MySqlServer.CustomCommand("[STPCheckInUpdatePassDate]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-                        CMD.Parameters("DocDetailCode", CheckInDocRowObj.DetailCode, "PassDate", Passdate, "PassMiladiDate", PassMiladidate)
-                        CMD.Execute(True)
-                        CMD.Dispose()
+                        Try
+                            CMD.Parameters("DocDetailCode", CheckInDocRowObj.DetailCode, "PassDate", Passdate, "PassMiladiDate", PassMiladidate)
+                            CMD.Execute(True)
+                        Finally
+                            CMD.Dispose()
+                        End Try
                     End If
 
                 End If
@@ -1786,7 +1788,8 @@ Public Class DocTemplate
                 doc.AddRow(CIOB)
             End If
 
-            Dim PersonaccountObj As DocRowCls = New DocRowCls(New PersonAccount(CII.Belongto, 0L, False))
+            Dim PersonaccountObj As DocRowCls = New DocRowCls(New PersonAccount)
+            If CII IsNot Nothing Then PersonaccountObj = New DocRowCls(New PersonAccount(CII.Belongto, 0L, False))
             With PersonaccountObj
                 .Amount = TotleAmmount
                 .AmountStatus = DocRowCls.AmountStatusEnum.AmountIn
