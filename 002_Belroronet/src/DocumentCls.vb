@@ -310,6 +310,7 @@ Public Class DocumentCls
         Type = cmd.Field("Fk_TypeID", 2)
         IsTemp = cmd.Field("IsTemp", False)
         OpeningMoeinCode = cmd.Field("OpeningMoeinCode", 0)
+        cmd.Dispose()
         cmd = New MySqlServer.CustomCommand("[STPGetDocDetailList]", Nothing, CommandType.StoredProcedure, OLDCMD)
         cmd.Parameters("@DocCode", DocCode)
         Dim tblDetail As DataTable = cmd.Fill
@@ -973,12 +974,13 @@ Public Class DocumentCls
             For Each Rowp In DocRows
                 If Rowp.Type = DocRowCls.DocRowTypeCst.Bank Then
                     Dim BNK As BankDocRow = Rowp
-                    If BNK.ISPos Then
+                    ' A row read back from a saved voucher has no terminal and keeps its comment.
+                    If BNK.ISPos AndAlso BNK.Pos IsNot Nothing Then
                         If BNK.MarkForDelete Then
 
 
                         Else
-                            BNK.Pos.Invoice = PosRow.Invoice
+                            If PosRow IsNot Nothing Then BNK.Pos.Invoice = PosRow.Invoice
                             ' Only the last non-deleted POS bank row is remembered. Its comment is
                             ' written after Commit through UpdateComment, outside the save
                             ' transaction.
@@ -1265,6 +1267,7 @@ Public Class DocumentCls
             MyErrorMsgBox(ex, , False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
         Finally
             CmdChild.Dispose()
+            cmd.Dispose()
         End Try
     End Sub
 
