@@ -262,7 +262,9 @@ Public Class DocumentForm
                 SetFormBounds(frm, frm.Name)
                 frm.MainPanel.Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top
                 frm.ShowDialog(AppVar.MainMIDIForm)
-                Return frm.DialogResult = DialogResult.OK
+                Dim DlgOK As Boolean = frm.DialogResult = DialogResult.OK
+                frm.Dispose()
+                Return DlgOK
             End If
 
             ' Only the MDI paths reach this point. The header fields get a tab stop here, and each
@@ -888,6 +890,9 @@ Public Class DocumentForm
     Private Sub متفرقهToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles متفرقهToolStripMenuItem.Click
         Dim LastUP As DocRowUpCTRL = Nothing
         Try
+            For Each DC As DocControl In DocRowCTRLs
+                If TypeOf DC Is DocRowUpCTRL Then LastUP = CType(DC, DocRowUpCTRL)
+            Next
             Dim UPDC As DocRowUpCTRL = AddDocRow(New DocRowCls)
 
             If LastUP IsNot Nothing Then
@@ -1069,6 +1074,7 @@ Public Class DocumentForm
             SaveDocRows()
             Doc.Comment = Me.CommentBox.EditValue
             Doc.DocDate = Me.DateBox.ShamsiDate
+            Doc.DocMiladiDate = Me.DateBox.MiladiDate
             Doc.StrCode = Me.StrCodeBox.EditValue
             Doc.NumCode = Me.NumCodeBox.EditValue
             Doc.CurBaseRate1 = CurrencyRateEditCtrl1.CurrencyBaseRate1
