@@ -57,6 +57,10 @@ Public Class DocumentListForm
                 Dim Af As DocumentListForm
                 Af = AppVar.MainMIDIForm.ActiveMdiChild
                 If Af.GridLayoutManagerCTRL1.GridInfoObject.Id <> GIM.Id Then Throw New Exception
+                Af.Show()
+                Af.Focus()
+                frm.Close()
+                Exit Sub
             Catch ex As Exception
                 Dim FList As Collection = GDI.FindForm(My.Application.OpenForms, frm, True)
                 For Each Fitm As DocumentListForm In FList
