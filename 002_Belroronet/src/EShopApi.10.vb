@@ -41,11 +41,11 @@ Partial Public Class EShopApi
                 result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(resultjson)
                 ' Option Compare Text makes this title check case-insensitive. Success needs both
                 ' status code 200 and the exact title, whatever the HTTP status.
-                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_REMOVE_DONE" Then
+                If result IsNot Nothing AndAlso result.statusCode = 200 AndAlso result.statusTitle = "TEMPORARY_GROUP_REMOVE_DONE" Then
                     Return True
                 Else
                     ' The id is logged as its JSON form, for example 42 becomes "42".
-                    LogService.CreatLog(siteName, False, "EShopApi", "RemoveTemporaryGroup", "", "", result.statusCode, result.statusTitle, result.description, "", Newtonsoft.Json.JsonConvert.SerializeObject(id), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "RemoveTemporaryGroup", "", "", If(result Is Nothing, Nothing, result.statusCode), If(result Is Nothing, Nothing, result.statusTitle), If(result Is Nothing, Nothing, result.description), "", Newtonsoft.Json.JsonConvert.SerializeObject(id), "")
                     Return False
                 End If
             End Using
@@ -66,6 +66,7 @@ Partial Public Class EShopApi
                     Dim result = New ResultViewModel
                     Dim resultjson = Await responseMessage.Content.ReadAsStringAsync()
                     result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(resultjson)
+                    If result Is Nothing Then result = New ResultViewModel
                     If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_MODIFY_DONE" Then
                         Return True
                     Else
@@ -94,6 +95,7 @@ Partial Public Class EShopApi
                 Dim result = New ResultViewModel
                 Dim resultjson = Await responseMessage.Content.ReadAsStringAsync()
                 result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(resultjson)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_CHANGE_ACTIVE_STATUS_DONE" Then
                     Return True
                 Else
