@@ -25,6 +25,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                     Dim responsString As String = Await response.Content.ReadAsStringAsync
                     result = JsonConvert.DeserializeObject(Of ResultViewModel)(responsString)
                     ' Option Compare Text makes this title comparison case-insensitive.
+                    If result Is Nothing Then result = New ResultViewModel
                     If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_PRODUCT_REMOVE_DONE" Then
                         Return True
                     Else
@@ -58,6 +59,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                     Dim result As New ResultViewModel
                     Dim responsString As String = Await response.Content.ReadAsStringAsync
                     result = JsonConvert.DeserializeObject(Of ResultViewModel)(responsString)
+                    If result Is Nothing Then result = New ResultViewModel
                     If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_PRODUCT_ADD_DONE" Then
                         Return True
                     Else
@@ -90,6 +92,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                 Dim result As New ResultViewModel
                 Dim responsString As Object = Await response.Content.ReadAsStringAsync
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(responsString)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_CHNAGE_ACTIVE_DONE" Then
 
                     Return True
@@ -121,6 +124,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(responsString)
                 ' A 200 with either this title or the one below returns True. Anything else is
                 ' logged and returns False.
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_REMOVE_DONE" Then
                     Return True
                 ElseIf result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_REMOVE_FAILED" Then
