@@ -32,6 +32,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                 Dim resultText = Await result.Content.ReadAsStringAsync()
                 resultViewModel = JsonConvert.DeserializeObject(Of ResultViewModel)(resultText)
                 ' Option Compare Text makes this title comparison case-insensitive.
+                If resultViewModel Is Nothing Then resultViewModel = New ResultViewModel
                 If resultViewModel IsNot Nothing And resultViewModel.statusCode = 200 And resultViewModel.statusTitle = "PRODUCT_IMAGE_ADD_DONE" Then
                     Return True
                 End If
@@ -62,6 +63,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                 Dim resultViewModel = New ResultViewModel()
                 Dim resultText = Await result.Content.ReadAsStringAsync()
                 resultViewModel = JsonConvert.DeserializeObject(Of ResultViewModel)(resultText)
+                If resultViewModel Is Nothing Then resultViewModel = New ResultViewModel
                 If resultViewModel IsNot Nothing And resultViewModel.statusCode = 200 And resultViewModel.statusTitle = "PRODUCT_IMAGE_MODIFY_DONE" Then
                     Return True
                 End If
@@ -85,6 +87,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                 Dim result As Object = httpClient.PostAsJsonAsync("ProductGallery/Remove", New RemoveImageGalerryViewModel With {.Id = id}).Result
                 Dim resultViewModel = New ResultViewModel()
                 resultViewModel = JsonConvert.DeserializeObject(Of ResultViewModel)(Await result.Content.ReadAsStringAsync())
+                If resultViewModel Is Nothing Then resultViewModel = New ResultViewModel()
                 If resultViewModel IsNot Nothing And resultViewModel.statusCode = 200 And resultViewModel.statusTitle = "PRODUCT_IMAGE_REMOVE_DONE" Then
                     Return True
                 ElseIf resultViewModel IsNot Nothing And resultViewModel.statusCode = 200 And resultViewModel.statusTitle = "PRODUCT_CATEGORY_REMOVE_FAILED" Then
@@ -140,6 +143,7 @@ Partial Public Class EShopApi : Implements IEShopApi
                 Dim resultViewModel = New ResultViewModel()
                 Dim resultText = Await result.Content.ReadAsStringAsync()
                 resultViewModel = JsonConvert.DeserializeObject(Of ResultViewModel)(resultText)
+                If resultViewModel Is Nothing Then resultViewModel = New ResultViewModel
                 If resultViewModel IsNot Nothing And resultViewModel.statusCode = 200 And resultViewModel.statusTitle = "PRODUCT_CATEGORY_IMAGE_ADD_BY_ACCOUNTING_ID_DONE" Then
                     Return True
                 End If
