@@ -23,6 +23,7 @@ Partial Public Class EShopApi
                 Dim result As New Belroro.net.ResultViewModel
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync)
                 ' Option Compare Text makes this title check ignore case.
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_IMAGE_MODIFY_DONE" Then
                     Return True
                 Else
@@ -53,9 +54,13 @@ Partial Public Class EShopApi
                 Dim result As New Belroro.net.ResultViewModel
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync)
                 ' The title checks here also ignore case.
-                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_IMAGE_REMOVE_DONE" Then
+                If result Is Nothing Then
+                    LogService.CreatLog(siteName, False, "EShopApi", "DeleteCategoryGallery", "", "", 0,
+                            "", "", "", JsonConvert.SerializeObject(id), "")
+                    Return False
+                ElseIf result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_IMAGE_REMOVE_DONE" Then
                     Return True
-                ElseIf result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_REMOVE_FAILED" Then
+                ElseIf result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_REMOVE_FAILED" Then
                     Return True
                 Else
                     LogService.CreatLog(siteName, False, "EShopApi", "DeleteCategoryGallery", "", "", result.statusCode,
