@@ -24,10 +24,10 @@ Partial Public Class EShopApi
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultInString)
                 ' Under Option Compare Text this title check ignores case. The code tested is the
                 ' one in the JSON body, not the HTTP status.
-                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "ACCOUNT_MODIFY_DONE" Then
+                If result IsNot Nothing AndAlso result.statusCode = 200 AndAlso result.statusTitle = "ACCOUNT_MODIFY_DONE" Then
                     Return True
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "SetAccountingCodeForUser", "", "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(user), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "SetAccountingCodeForUser", "", "", If(result Is Nothing, 0, result.statusCode), If(result Is Nothing, "", result.statusTitle), If(result Is Nothing, resultInString, result.description), "", JsonConvert.SerializeObject(user), "")
 
                 End If
             End Using
@@ -54,6 +54,7 @@ Partial Public Class EShopApi
 
                 resultInString = Await responseV.Content.ReadAsStringAsync()
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultInString)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "ACCOUNT_MODIFY_SUSPEND_DONE" Then
                     Return True
                 Else
@@ -106,14 +107,14 @@ Partial Public Class EShopApi
 
                 resultInString = Await responseV.Content.ReadAsStringAsync()
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultInString)
-                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "ACCOUNT_ADD_DONE" Then
+                If result IsNot Nothing AndAlso result.statusCode = 200 AndAlso result.statusTitle = "ACCOUNT_ADD_DONE" Then
                     Return result.responseId 'responseId is the userId
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "AddUser", "", "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(user), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "AddUser", "", "", If(result Is Nothing, 0, result.statusCode), If(result Is Nothing, "", result.statusTitle), If(result Is Nothing, resultInString, result.description), "", JsonConvert.SerializeObject(user), "")
                     ' This throw is caught by the handler below. A refused add is therefore logged
                     ' twice: once with the service's status and once with code 0. The exception is
                     ' then passed on to the caller.
-                    Throw New eShopAddUserExecption(result.description)
+                    Throw New eShopAddUserExecption(If(result Is Nothing, resultInString, result.description))
                 End If
             End Using
 
@@ -138,6 +139,7 @@ Partial Public Class EShopApi
 
                 resultInString = Await responseV.Content.ReadAsStringAsync()
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultInString)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "INVOICE_MODIFY_DETAIL_DONE" Then
                     Return True
                 Else
