@@ -29,6 +29,7 @@ Partial Public Class EShopApi
                 resultModel = JsonConvert.DeserializeObject(Of ResultViewModel)(result)
                 ' Under Option Compare Text the title comparison ignores case. Success depends on
                 ' the statusCode in the body, not on the HTTP status of the response.
+                If resultModel Is Nothing Then resultModel = New ResultViewModel
                 If (resultModel IsNot Nothing And resultModel.statusCode = 200 And resultModel.statusTitle = "INVOICE_STATUS_UPDATE_DONE") Then Return True
 
                 LogService.CreatLog(siteName, False, "EShopApi", "SetInvoiceStatus", "", "", resultModel.statusCode, resultModel.statusTitle, resultModel.description, "", JsonConvert.SerializeObject(invoice), "")
@@ -53,9 +54,10 @@ Partial Public Class EShopApi
                 Dim resultModel = New ResultViewModel()
                 Dim result As Object = Await response.Content.ReadAsStringAsync()
                 resultModel = JsonConvert.DeserializeObject(Of ResultViewModel)(result)
+                If resultModel Is Nothing Then resultModel = New ResultViewModel
                 If (resultModel IsNot Nothing And resultModel.statusCode = 200 And resultModel.statusTitle = "THIRDPARTY_MEHRACCOUNTING_MODIFY_DONE") Then Return True
 
-                LogService.CreatLog(siteName, False, "EShopApi", "SetInsideServerInfo", "", "", 0, resultModel.statusCode, resultModel.statusTitle, "", JsonConvert.SerializeObject(info), "")
+                LogService.CreatLog(siteName, False, "EShopApi", "SetInsideServerInfo", "", "", resultModel.statusCode, resultModel.statusTitle, resultModel.description, "", JsonConvert.SerializeObject(info), "")
                 Return False
             End Using
         Catch ex As Exception
@@ -101,6 +103,7 @@ Partial Public Class EShopApi
                 resultModel = JsonConvert.DeserializeObject(Of ResultViewModel)(result)
                 ' The success title is matched as written, SILDER spelling included, so it must
                 ' keep matching what the service sends.
+                If resultModel Is Nothing Then resultModel = New ResultViewModel
                 If (resultModel IsNot Nothing And resultModel.statusCode = 200 And resultModel.statusTitle = "SILDER_REMOVE_DONE") Then Return True
 
                 LogService.CreatLog(siteName, False, "EShopApi", "RemoveSlider", "", "", resultModel.statusCode, resultModel.statusTitle, resultModel.description, "", JsonConvert.SerializeObject(id), "")
@@ -125,6 +128,7 @@ Partial Public Class EShopApi
                 Dim result As Object = Await response.Content.ReadAsStringAsync()
                 resultModel = JsonConvert.DeserializeObject(Of ResultViewModel)(result)
 
+                If resultModel Is Nothing Then resultModel = New ResultViewModel
                 If (resultModel IsNot Nothing And resultModel.statusCode = 200 And resultModel.statusTitle = "SILDER_ADD_DONE") Then Return True
 
                 LogService.CreatLog(siteName, False, "EShopApi", "AddSlider", "", "", resultModel.statusCode, resultModel.statusTitle, resultModel.description, "", JsonConvert.SerializeObject(slider), "")
