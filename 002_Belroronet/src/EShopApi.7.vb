@@ -26,12 +26,12 @@ Partial Public Class EShopApi
 				result = JsonConvert.DeserializeObject(Of ResultViewModel)(response)
 				' Option Compare Text makes this title comparison case-insensitive. Success is
 				' judged from the JSON body alone: statusCode 200 plus the expected title.
-				If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "CONTENT_CHANGE_ACTIVE_STATUS_DONE" Then
+				If Not result Is Nothing AndAlso result.statusCode = 200 AndAlso result.statusTitle = "CONTENT_CHANGE_ACTIVE_STATUS_DONE" Then
 					Return True
 				Else
 					' The serialized request is logged with the service's own code, title and
 					' description so the rejected call can be traced.
-					LogService.CreatLog(siteName, False, "EShopApi", "SliderChangeActiveStatus",, "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(statusModel), "")
+					LogService.CreatLog(siteName, False, "EShopApi", "SliderChangeActiveStatus",, "", If(result Is Nothing, 0, result.statusCode), If(result Is Nothing, "", result.statusTitle), If(result Is Nothing, "", result.description), "", JsonConvert.SerializeObject(statusModel), "")
 					Return False
 				End If
 			End Using
@@ -110,6 +110,7 @@ Partial Public Class EShopApi
 				Dim response = Await responseTask.Content.ReadAsStringAsync()
 				result = JsonConvert.DeserializeObject(Of ResultViewModel)(response)
 				' The title is compared case-insensitively, as in SliderChangeActiveStatus.
+				If result Is Nothing Then result = New ResultViewModel
 				If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_ADD_TO_SECTION_DONE" Then
 					Return True
 				Else
@@ -140,6 +141,7 @@ Partial Public Class EShopApi
 				result = JsonConvert.DeserializeObject(Of ResultViewModel)(response)
 				' The success title names removal by accounting id, matching what the service
 				' returns for this call.
+				If result Is Nothing Then result = New ResultViewModel
 				If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_REMOVE_BY_ACCOUNTINGID_DONE" Then
 					Return True
 				Else
