@@ -82,10 +82,10 @@ Partial Public Class EShopApi
                 ' Success needs both status code 200 and this exact title. Under Option Compare
                 ' Text the title match ignores case. Any other reply is logged with the shop's
                 ' code, title and description, and is reported as False rather than thrown.
-                If (statusResult IsNot Nothing) And (statusResult.statusCode = 200) And (statusResult.statusTitle = "DISCOUNT_COUPEN_ADD_DONE") Then
+                If (statusResult IsNot Nothing) AndAlso (statusResult.statusCode = 200) AndAlso (statusResult.statusTitle = "DISCOUNT_COUPEN_ADD_DONE") Then
                     Return True
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "AddDiscountCoupen", "", "", statusResult.statusCode, statusResult.statusTitle, statusResult.description, "", JsonConvert.SerializeObject(data), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "AddDiscountCoupen", "", "", If(statusResult Is Nothing, 0, statusResult.statusCode), statusResult?.statusTitle, statusResult?.description, "", JsonConvert.SerializeObject(data), "")
                     Return False
                 End If
 
@@ -112,6 +112,7 @@ Partial Public Class EShopApi
 
                 ' This follows the same rule as adding a coupon, but the expected title is
                 ' DISCOUNT_COUPEN_MODIFY_DONE.
+                If statusResult Is Nothing Then statusResult = New ResultViewModel
                 If (statusResult IsNot Nothing) And (statusResult.statusCode = 200) And (statusResult.statusTitle = "DISCOUNT_COUPEN_MODIFY_DONE") Then
                     Return True
                 Else
