@@ -31,12 +31,12 @@ Partial Public Class EShopApi
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultJsonString)
                 ' Success needs both status 200 and this exact title; under Option Compare Text
                 ' the title match ignores case.
-                If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "IMAGE_REMOVE_DONE" Then
+                If Not result Is Nothing AndAlso result.statusCode = 200 AndAlso result.statusTitle = "IMAGE_REMOVE_DONE" Then
                     Return True
                 End If
                 ' A refusal from the server is logged with its own status and returned as False
                 ' rather than thrown.
-                LogService.CreatLog(siteName, , "EShopApi", "RemoveImage", , , result.statusCode, result.statusTitle, result.description, , JsonConvert.SerializeObject(id))
+                LogService.CreatLog(siteName, , "EShopApi", "RemoveImage", , , If(result?.statusCode, 0), result?.statusTitle, result?.description, , JsonConvert.SerializeObject(id))
                 Return False
             End Using
         Catch ex As Exception
@@ -60,6 +60,7 @@ Partial Public Class EShopApi
                 resultJsonString = Await response.Content.ReadAsStringAsync()
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultJsonString)
                 ' Under Option Compare Text the title match ignores case.
+                If result Is Nothing Then result = New ResultViewModel
                 If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "IMAGE_CHANGE_ACTIVE_STATUS_DONE" Then
                     Return True
                 End If
@@ -113,6 +114,7 @@ Partial Public Class EShopApi
                 resultJsonString = Await response.Content.ReadAsStringAsync()
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(resultJsonString)
                 ' Under Option Compare Text the title match ignores case.
+                If result Is Nothing Then result = New ResultViewModel
                 If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "TEMPORARY_GROUP_ADD_DONE" Then
                     Return True
                 End If
