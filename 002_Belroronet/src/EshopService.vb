@@ -20,7 +20,7 @@ Public Class EShopService
                 ' The first row reports 0.
                 RaiseEvent ProgressChanged(i)
                 i += 1
-                imageBytes = r!Images
+                imageBytes = If(IsDBNull(r!Images), Nothing, r!Images)
                 code = r!Fk_GoodSysCode
                 If imageBytes IsNot Nothing Then
                     ' Path C:\out, user ali, code 42 gives C:\out\ali_42.jpg; a repeated code
@@ -28,7 +28,9 @@ Public Class EShopService
                     System.IO.File.WriteAllBytes(String.Format("{0}\{1}_{2}.jpg", _path, _userName, code), imageBytes)
                 End If
             Next
+            Return True
         Catch
+            Return False
         End Try
     End Function
 
