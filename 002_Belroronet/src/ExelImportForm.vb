@@ -165,6 +165,7 @@ Public Class ExelImportForm
             TypeCMB.EditValue = ImportModel.SelectedTypeId
         Else
             TypeLay.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
+            LoadData()
         End If
 
         ' SaveBtn_Click needs the worker, which exists only after Load has run.
