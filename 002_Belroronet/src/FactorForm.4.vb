@@ -17,6 +17,8 @@ Partial Public Class FactorForm
 
 #Region "------------------------------------------   Invoice   ----------------------------------------"
 
+    Private CostGridHiddenWhenEmpty As Boolean
+
     Public Property Invoice As InvoiceCls
         Get
             Return _Invoice
@@ -79,15 +81,20 @@ Partial Public Class FactorForm
 
             End If
             MainGrid.DataSource = _Invoice.InvoiceBody
-            ' Once the cost grid is hidden because an invoice has no cost rows, this setter
-            ' neither rebinds nor shows it again for later invoices.
-            If Not OtherGridLay.Visibility = LayoutVisibility.Never Then
+            ' The cost grid is hidden while an invoice has no cost rows and shown again when a
+            ' later invoice has them.
+            If Not OtherGridLay.Visibility = LayoutVisibility.Never OrElse CostGridHiddenWhenEmpty Then
                 OtherGrid.DataSource = _Invoice.InvoiceCost
                 If _Invoice.InvoiceCost.Rows.Count = 0 Then
                     OtherGridLay.Visibility = LayoutVisibility.Never
                     OtherTotalLay.Visibility = LayoutVisibility.Never
                     OtherTotalTXT.Visible = False
-
+                    CostGridHiddenWhenEmpty = True
+                ElseIf CostGridHiddenWhenEmpty Then
+                    OtherGridLay.Visibility = LayoutVisibility.Always
+                    OtherTotalLay.Visibility = LayoutVisibility.Always
+                    OtherTotalTXT.Visible = True
+                    CostGridHiddenWhenEmpty = False
                 End If
             End If
 
@@ -453,8 +460,8 @@ Partial Public Class FactorForm
         Else
             MainGridView.Columns("Unit").OptionsColumn.AllowFocus = False
         End If
-        ' The second unit is preselected only when SndUnitDefault is on and the rate is not 1.
-        UnitCmbEditor.Fill(Unit, IIf(ProgramSetting.Invoice.SndUnitDefault And Not _CurrentGood.UnitRate = 1, 1, 0))
+        ' The second unit is preselected only when SndUnitDefault is on and a second unit is offered.
+        UnitCmbEditor.Fill(Unit, IIf(ProgramSetting.Invoice.SndUnitDefault And Unit.Length > 1, 1, 0))
 
     End Sub
 
