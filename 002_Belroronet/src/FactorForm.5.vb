@@ -317,7 +317,7 @@ Partial Public Class FactorForm
             ' a field missing from a saved layout still appears.
             If AddvanceFlowPanel.Controls.Count + ExpandedHeaderPanel.Controls.Count <> AllHeaderField.Count Then
                 For Each x As HeaderObjectItem In AllHeaderField
-                    If Not str.Contains(x.Panel.Name & ";") AndAlso Not str.Contains(x.Panel.Name & ";") Then
+                    If Not str.Contains(x.Panel.Name & ";") AndAlso Not ExpandedHeaderPanel.Controls.Contains(x.Panel) Then
                         ExpandedHeaderPanel.Controls.Add(x.Panel)
                         x.Tabstop = True
                     End If
