@@ -269,6 +269,7 @@ Partial Public Class FactorForm
     ''' base-unit quantity, numbered from RowNO + 1.
     ''' </summary>
     Public Sub PromotionCheck(GoodSysCode As Integer, QTY As Double, RowNO As Integer)
+        Dim SavedGoodCode As Integer = CurrentGooodCode
         Try
             For i As Integer = 0 To MainGridView.RowCount - 1
                 Dim PromotionCode As Object = Nothing
@@ -369,7 +370,9 @@ Partial Public Class FactorForm
             MakeNewRow(True)
 
         Catch ex As Exception
-
+            MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, MethodBase.GetCurrentMethod(), String.Format("GoodSysCode : {0}", GoodSysCode)))
+        Finally
+            CurrentGooodCode = SavedGoodCode
         End Try
     End Sub
 
