@@ -366,7 +366,7 @@ GoToNext:
         Try
             ' If the combo no longer shows the account that was chosen, the account, the combo and
             ' the name are all cleared together, so they never disagree.
-            If AccountCode.ToString <> AccountsCmb.EditValue.ToString And AccountCode > 0 Then
+            If AccountCode.ToString <> Convert.ToString(AccountsCmb.EditValue) And AccountCode > 0 Then
                 AccountsCmb.EditValue = 0
                 AccountCode = 0
                 NameBox.Text = ""
