@@ -74,9 +74,9 @@ Partial Public Class FactorForm
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "fee" Then
                 e.Value = CDbl(FormatCurrency((e.Value.ToString.ToString.Remove(0, 1) / fowRow("Quantity"))))
             End If
-            ' The same rule for the Quantity column: the total is divided by Fee.
+            ' The same rule for the Quantity column: the total is divided by Fee, with no currency rounding.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "quantity" Then
-                e.Value = CDec(FormatCurrency((e.Value.ToString.ToString.Remove(0, 1) / fowRow("Fee"))))
+                e.Value = CDec(e.Value.ToString.ToString.Remove(0, 1) / fowRow("Fee"))
             End If
         Catch ex As Exception
 
@@ -375,6 +375,7 @@ Partial Public Class FactorForm
                 Exit Sub
             End If
             FillInvoiceItems()
+            If Not IsValidateInventory() Then Exit Sub
             If Not DocTemplate.InvoiceToBank(Invoice) Then MakeNewRow(True)
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
@@ -399,6 +400,7 @@ Partial Public Class FactorForm
                 Exit Sub
             End If
             FillInvoiceItems()
+            If Not IsValidateInventory() Then Exit Sub
             If PosDevice.BanckCode = 0 Then
                 MyMsgBox(My.Resources.NotSelectBankForPos)
                 Exit Sub
