@@ -89,6 +89,10 @@ Public Class FactorListForm
 				' layout id.
 				Dim FF As FactorListForm = AppVar.MainMIDIForm.ActiveMdiChild
 				If FF.GridLayoutManagerCTRL1.GridInfoObject.Id <> GIM.Id Then Throw New Exception
+				FF.Show()
+				FF.Focus()
+				NF.Close()
+				Exit Sub
 
 			Catch ex As Exception
 				' If another open invoice list already shows this layout id, that window is
@@ -330,17 +334,24 @@ Public Class FactorListForm
 			' InvoiceSerialForHavaleh is emptied first, so it holds only this selection's serials
 			' when the slip is printed.
 			Dim Cmd As New PelvaVel.MySqlServer.CustomCommand("delete from InvoiceSerialForHavaleh ", Nothing, CommandType.Text, Nothing, False, False, 0)
-			Cmd.Execute(False)
+			Try
+				Cmd.Execute(False)
+			Finally
+				Cmd.Dispose()
+			End Try
 
 			For i = 0 To MainGridView.GetSelectedRows.GetUpperBound(0)
 				Dim A As Integer = DataTools.NullFilter(MainGridView.GetRowCellValue(MainGridView.GetSelectedRows(i), "InvoiceSerialNo"), 0)
 				' A null or zero serial is skipped, because NullFilter turns a null into 0.
 				If A > 0 Then
 					Cmd = New PelvaVel.MySqlServer.CustomCommand("insert into InvoiceSerialForHavaleh ([InvoiceSerial]) values(" + A.ToString + ")", Nothing, CommandType.Text, Nothing, False, False, 0)
-					Cmd.Execute(True)
+					Try
+						Cmd.Execute(True)
+					Finally
+						Cmd.Dispose()
+					End Try
 				End If
 			Next
-			Cmd.Dispose()
 			PrintHavalehAnbar.PrintHavaleh(Nothing)
 		Catch ex As Exception
 			MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
