@@ -85,11 +85,12 @@ Friend Class FiltersManagerForm
 
     Private Sub ImportBtn_Click(sender As Object, e As EventArgs) Handles ImportBtn.Click
         Try
-            Dim LBackup As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.Filter, LayOutId)
+            Using LBackup As New LayoutBackupRestoreForm(LayoutBackupRestoreForm.LayoutKind.Filter, LayOutId)
             If LBackup.ShowDialog = DialogResult.OK Then
                 PackageUpdatesform.GridLayout.ImportFilterToFile(LayOutId, LBackup.PathBox.Text, LBackup.NameBox.Text, False)
                 FillList()
             End If
+            End Using
         Catch ex As Exception
             ex.MyErrorMsgBox("", False, EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
