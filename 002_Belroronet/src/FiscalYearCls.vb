@@ -573,7 +573,7 @@ Public Class FiscalYearCls
             MyErrorMsgBox(My.Resources.FinancialYear_ErrorWhileGettingInfo)
             Return Nothing
         Finally
-
+            cmd.Dispose()
         End Try
         Return Nothing
     End Function
@@ -589,7 +589,7 @@ Public Class FiscalYearCls
             MyErrorMsgBox(My.Resources.FinancialYear_ErrorWhileGettingInfo)
             Return 0
         Finally
-
+            cmd.Dispose()
         End Try
     End Function
 
@@ -653,6 +653,9 @@ Public Class FiscalYearCls
     ''' </summary>
     Public Shared Function IsValidDate(fiscal As FiscalYearInfoViewModel) As Boolean
         Dim minAmdMax As FiscalMinAndMaxDateViewModel = GetMinAndMaxDateOfFiscalYear(fiscal.Id)
+        If minAmdMax Is Nothing Then
+            Return False
+        End If
         ' No records yet means any range is accepted.
         If minAmdMax.minDate = "0000/00/00" Then
             Return True
@@ -674,8 +677,9 @@ Public Class FiscalYearCls
             Return cmd.Fill()
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
+            Throw
         Finally
-
+            cmd.Dispose()
         End Try
         Return Nothing
     End Function
@@ -688,8 +692,9 @@ Public Class FiscalYearCls
             Return cmd.Fill()
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
+            Throw
         Finally
-
+            cmd.Dispose()
         End Try
         Return Nothing
     End Function
@@ -723,8 +728,9 @@ Public Class FiscalYearCls
             Return cmd.Fill()
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
+            Throw
         Finally
-
+            cmd.Dispose()
         End Try
         Return Nothing
     End Function
@@ -768,7 +774,7 @@ FROM     dbo.FunGoodDetailRemainByDate(@EndDate,@YearId,@ProjectId) AS FunGoodDe
         Dim amount As Decimal = 0
         ' The FIFO fee is computed once per good from its total remaining quantity and then joined
         ' onto each detail row. The right join keeps every detail row.
-        Dim cmd As New CustomCommand("SELECT T.GoodSysCode, T.Fee, FunGoodDetailRemainByDate_1.Remain, FunGoodDetailRemainByDate_1.Color, FunGoodDetailRemainByDate_1.Size, FunGoodDetailRemainByDate_1.SerialNo, FunGoodDetailRemainByDate_1.WareHouse, 
+        Dim cmd As New CustomCommand("SELECT FunGoodDetailRemainByDate_1.GoodSysCode, ISNULL(T.Fee,0) AS Fee, FunGoodDetailRemainByDate_1.Remain, FunGoodDetailRemainByDate_1.Color, FunGoodDetailRemainByDate_1.Size, FunGoodDetailRemainByDate_1.SerialNo, FunGoodDetailRemainByDate_1.WareHouse, 
                   FunGoodDetailRemainByDate_1.DateExpire
 FROM     (SELECT GoodSysCode, dbo.FunFIFOFeeByDate(GoodSysCode, Remain, @EndDate, 0, @YearId, @ProjectId) AS Fee
                   FROM      dbo.FunGoodRemainByDate(@EndDate, @YearId, @ProjectId) AS FunGoodRemainByDate_1) AS T RIGHT OUTER JOIN
