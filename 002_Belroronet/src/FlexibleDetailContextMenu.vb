@@ -65,6 +65,7 @@ Public Class FlexibleDetailContextMenu
         DetailCode = 0
         FactorCode = 0
         DocCode = 0
+        AccountCode = 0
         TransferCode = 0
         WarehouseCountingCode = 0
         PricingCode = 0
@@ -220,6 +221,8 @@ Public Class FlexibleDetailContextMenu
         End If
     End Sub
     Private Sub ClearMenu()
+        ' A cleared menu drops the default actions its groups added.
+        DefaultGridActions = New ArrayList
         If ActiveMenu.Equals(ContMenu) Then
             ContMenu.Items.Clear()
         Else
@@ -247,6 +250,7 @@ Public Class FlexibleDetailContextMenu
                 Exit For
             End If
         Next
+        If Dr1 Is Nothing Then Exit Sub
         For Each DR As DocRowCls In Doc.DocRows
             If DR.AccountCode = Dr1.SeccondAccount Then
                 If Dr2 IsNot Nothing Then
