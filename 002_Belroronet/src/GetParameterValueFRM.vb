@@ -81,7 +81,7 @@ Public Class GetParameterValueFRM
             P.MakeRepository(DT, P.RepositoryList)
             P.DataSource = DT
             P.ShowDialog()
-            If P.DialogResult <> DialogResult.OK Then Return False
+            If P.DialogResult <> DialogResult.OK Then P.Dispose() : Return False
             FillCMD(CMD, DT)
             P.Dispose()
             DTOLD = DT
@@ -511,6 +511,7 @@ Public Class GetParameterValueFRM
         Panel1.Controls.Add(GC)
 
         Dim C As Control = GetControl(DataTools.NullFilter(R("PARAMETER_EDITOR"), ""), DataTools.NullFilter(R("DATA_TYPE"), ""))
+        If C Is Nothing Then C = DefaultEditor()
         C.Dock = DockStyle.Fill
         GC.Controls.Add(C)
 
