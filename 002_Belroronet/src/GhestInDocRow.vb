@@ -83,6 +83,7 @@ Public Class GhestInDocRow
         Dim CMD As New MySqlServer.CustomCommand("StpGetGhestIn", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
         CMD.Parameters("detailcode", DetailCode)
         If Not CMD.Read() Then
+            CMD.Dispose()
             Throw New MyObjects.CustomException(My.Resources.Resources.GhestNotFoundException)
         End If
         With CMD
