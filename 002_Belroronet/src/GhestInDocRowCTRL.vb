@@ -258,7 +258,9 @@ Public Class GhestInDocRowCTRL
             Return DocPanel.Visible
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = value
+            For Each btn As DevExpress.XtraEditors.ButtonPanel.IBaseButton In DocPanel.CustomHeaderButtons
+                If btn.Properties.Caption = "Close" Then btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
