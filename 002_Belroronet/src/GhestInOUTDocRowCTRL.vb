@@ -259,7 +259,9 @@ Public Class GhestInOUTDocRowCTRL
             Return DocPanel.Visible
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = value
+            For Each btn As DevExpress.XtraEditors.ButtonPanel.IBaseButton In DocPanel.CustomHeaderButtons
+                If btn.Properties.Caption = "Close" Then btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
@@ -278,9 +280,9 @@ Public Class GhestInOUTDocRowCTRL
             StatCMB.Properties.ReadOnly = True
         End If
 
-        PrivateInitialize()
         ' Hgt keeps the expanded height, which the mouse handler restores.
         Hgt = DocPanel.Height + 2
+        PrivateInitialize()
         Height = DocPanel.Height + 2
     End Sub
 
