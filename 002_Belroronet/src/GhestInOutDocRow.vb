@@ -52,6 +52,7 @@ Public Class GhestInOutDocRow
         Return My.Resources.Resources.GhestInOutAutoComment & Me.ToString()
     End Function
     Public Overrides Function ToString() As String
+        If GhestIn Is Nothing Then Return String.Empty
         Return GhestIn.ToString()
     End Function
     Public Overrides ReadOnly Property Type As DocRowTypeCst
