@@ -1318,7 +1318,7 @@ Partial Class GoodCardForm
         Me.GridColumn35.Name = "GridColumn35"
         Me.GridColumn35.OptionsColumn.AllowEdit = False
         Me.GridColumn35.OptionsColumn.AllowFocus = False
-        Me.GridColumn35.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "TotalFeeNoMaliat", "{0:c}")})
+        Me.GridColumn35.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "RealQty", "{0:f}")})
         Me.GridColumn35.Visible = True
         Me.GridColumn35.VisibleIndex = 7
         Me.GridColumn35.Width = 62
