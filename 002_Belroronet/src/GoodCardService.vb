@@ -383,6 +383,7 @@ Public Class GoodCardService
             item.Fk_InvoiceSerial = DataTools.NullFilter(row("Fk_InvoiceSerial"), 0)
             item.Fk_TransferSerial = DataTools.NullFilter(row("Fk_TransferSerial"), 0)
             item.NetQuantity = row("NetQuantity")
+            InventoryDetailList.Add(item)
         Next
     End Sub
 
