@@ -141,7 +141,7 @@ Public Class GoodCls
         RemainLoaded = True
         Dim Cmd As New CustomCommand("[STPGetGoodSummary]")
         Cmd.Parameters("GoodSysCode", SysCode)
-        If Not Cmd.Read Then Exit Sub
+        If Not Cmd.Read Then Cmd.Dispose() : Exit Sub
 
         _AvgFee = Cmd.Field("AvgFee", 0)
         _LastDate = Cmd.Field("LastDate", "")
@@ -158,7 +158,7 @@ Public Class GoodCls
     Public Sub GetPerAndFeeVisitorRow(ByVal InvoiceType As Integer, ByVal VisitorSysCode As Integer)
         Dim Cmd As New CustomCommand("[STPGetPerAndFeeVisitorRow]")
         Cmd.Parameters("GoodSysCode", SysCode, "VisitorSysCode", VisitorSysCode, "InvoiceType", InvoiceType)
-        If Not Cmd.Read Then Exit Sub
+        If Not Cmd.Read Then Cmd.Dispose() : Exit Sub
 
         VisitorRowFee = Cmd.Field("VisitorRowFee", 0)
         VisitorRowPer = Cmd.Field("VisitorRowPer", 0)
@@ -194,7 +194,7 @@ Public Class GoodCls
             If CheckPolicy(PolicyEnum.Anbar_Access_SalePrice3, True) Then List.Add(SalePrice3)
             If CheckPolicy(PolicyEnum.Anbar_Access_SalePrice4, True) Then List.Add(SalePrice4)
             If CheckPolicy(PolicyEnum.Anbar_Access_SalePrice5, True) Then List.Add(SalePrice5)
-            Return NullFilter(List.Max(), 0)
+            Return If(List.Count = 0, 0D, List.Max())
         End Get
     End Property
     Public ReadOnly Property LastSeller As String
@@ -458,9 +458,11 @@ Public Class GoodCls
                 End With
             End If
         Catch ex As Exception
-
+            Cmd.Dispose()
+            Return False
         End Try
 
+        Cmd.Dispose()
         Cmd = New CustomCommand("select count(GoodSysCode) as RC from TransferWareHoseDetailTbl where GoodSysCode=" & SysCode & " and UnitRate<>1", , CommandType.Text)
         Try
             If Not Cmd.Read Then
@@ -519,7 +521,7 @@ Public Class GoodCls
             Cmd.Parameters("Unit", FstUnit)
             Cmd.Execute(False)
         Catch ex As Exception
-
+            MyErrorMsgBox(ex,, False, EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
         Finally
             Cmd.Dispose()
         End Try
@@ -530,7 +532,7 @@ Public Class GoodCls
             Cmd.Parameters("Unit", FstUnit)
             Cmd.Execute(False)
         Catch ex As Exception
-
+            MyErrorMsgBox(ex,, False, EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
         Finally
             Cmd.Dispose()
         End Try
@@ -541,7 +543,7 @@ Public Class GoodCls
             Cmd.Parameters("Unit", SecUnit)
             Cmd.Execute(False)
         Catch ex As Exception
-
+            MyErrorMsgBox(ex,, False, EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
         Finally
             Cmd.Dispose()
         End Try
@@ -552,7 +554,7 @@ Public Class GoodCls
             Cmd.Parameters("Unit", SecUnit)
             Cmd.Execute(False)
         Catch ex As Exception
-
+            MyErrorMsgBox(ex,, False, EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
         Finally
             Cmd.Dispose()
         End Try
@@ -654,13 +656,15 @@ Public Class GoodCls
         Return Tbl
     End Function
     Public Shared Function WareHouseList(Optional ByVal SysCode As Integer = 0, Optional forceLoad As Boolean = False) As DataTable
-        Dim Tbl As DataTable = Cache.GetDataTable("WareHouseList")
+        ' Only the list of all warehouses is cached (the warehouse list reloads it after edits); a
+        ' good's list is read each time.
+        Dim Tbl As DataTable = If(SysCode = 0, Cache.GetDataTable("WareHouseList"), Nothing)
         If Tbl IsNot Nothing And forceLoad = False Then Return Tbl
         Dim Cmd As New CustomCommand("[STPListWareHouse]")
         Cmd.Parameters("GoodSysCode", SysCode)
         Try
             Tbl = Cmd.Fill
-            Cache.SetDataTable("WareHouseList", Tbl)
+            If SysCode = 0 Then Cache.SetDataTable("WareHouseList", Tbl)
             For i As Integer = 0 To Tbl.Rows.Count - 1
                 If CheckPolicy(PolicyEnum.WareHouses + Tbl.Rows(i).Item("syscode"), True) = False Then Tbl.Rows(i).Delete()
             Next
