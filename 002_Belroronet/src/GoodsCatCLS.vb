@@ -93,7 +93,7 @@ Public Class GoodsCatCLS
                    ImageURL = CMD.Field("CatImageURL", "")
                End If
            Catch ex As Exception
-
+               PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
 		Finally
 			CMD.Dispose()
 		End Try
@@ -110,6 +110,7 @@ Public Class GoodsCatCLS
                ' object holds its real ID.
                _id = CMD.Parameter("ID")
            Catch ex As Exception
+               Throw
 
            Finally
                CMD.Dispose()
@@ -128,6 +129,7 @@ Public Class GoodsCatCLS
                CMD.Parameter("@CatImage", IIf(_imageByte IsNot Nothing, _imageByte, DBNull.Value), SqlDbType.Image)
                CMD.Execute(False)
            Catch ex As Exception
+               Throw
 
            Finally
                CMD.Dispose()
@@ -146,6 +148,7 @@ Public Class GoodsCatCLS
                CMD.Parameters("@ID", _id)
                CMD.Execute(False)
            Catch ex As Exception
+               PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
 
            Finally
                CMD.Dispose()
@@ -162,6 +165,7 @@ Public Class GoodsCatCLS
                If CMD.Read Then
                    i = CMD.Field("Row", 0)
                End If
+               CMD.Dispose()
                CMD = New MySqlServer.CustomCommand(String.Format("Select isnull(Count(*),0) as Row From GoodsCategoryTBL  Where PID={0}", Me.ID), Nothing, CommandType.Text, Nothing, False, False, 0)
                If CMD.Read Then
                    i += CMD.Field("Row", 0)
@@ -212,6 +216,7 @@ Public Class GoodsCatCLS
                CMD.Parameters("@CatImageURL", _ImageURL, "@ID", _id)
                CMD.Execute(False)
            Catch ex As Exception
+               PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
 
            Finally
                CMD.Dispose()
