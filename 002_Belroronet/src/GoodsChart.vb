@@ -30,6 +30,7 @@ Public Class GoodsChart
 
     Private Sub LoadData() Handles MyBase.RefreshData
         Dim SplashHandle = ShowProgressPanel()
+        Try
 
         ' SelectedIndex follows the item order in TypeReportRB: 0 is weighted average, 1 is FIFO.
         GoodsG1Chart.DataSource = ChartsProvider.GetGoodsG1Benefit(TypeReportRB.SelectedIndex, StartDate.ShamsiDate, EndDateBox.ShamsiDate)
@@ -46,7 +47,9 @@ Public Class GoodsChart
         GoodsQTYChart.DataSource = ChartsProvider.GetGoodsTop10Qty(StartDate.ShamsiDate, EndDateBox.ShamsiDate)
         GoodsQTYChart.RefreshData()
 
-        CloseProgressPanel(SplashHandle)
+        Finally
+            CloseProgressPanel(SplashHandle)
+        End Try
     End Sub
 
     ''' <summary>
