@@ -259,9 +259,9 @@ Partial Public Class GoodsListDocOB
         Else
             MainGridView.Columns("Unit").OptionsColumn.AllowFocus = False
         End If
-        ' Index 1, the second unit, is the default only when the setting asks for it and the rate
-        ' is not 1.
-        UnitCmbEditor.Fill(Items, CInt(IIf(ProgramSetting.Invoice.SndUnitDefault And Not _CurrentGood.UnitRate = 1, 1, 0)))
+        ' Index 1, the second unit, is the default only when the setting asks for it and the
+        ' second unit is offered.
+        UnitCmbEditor.Fill(Items, CInt(IIf(ProgramSetting.Invoice.SndUnitDefault And Items.Length > 1, 1, 0)))
     End Sub
 
     Private Sub FillWareHouse()
