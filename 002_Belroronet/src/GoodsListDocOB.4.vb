@@ -82,13 +82,16 @@ Partial Public Class GoodsListDocOB
             Select Case LCase(e.Column.FieldName)
                 Case "goodsyscode", "goodcode"
                     Try
-                        ' A non-numeric code throws and is swallowed, so the row stays unfilled.
+                        ' A non-numeric or unknown code throws, so the row is reverted and reported.
                         CurrentGooodCode = CInt(e.Value)
                         If CurrentGooodCode > 0 Then
                             FillRow()
                             MakeNewRow(True)
                         End If
                     Catch ex As Exception
+                        rw.Row.RejectChanges()
+                        CurrentGooodCode = RowGoodCode(rw)
+                        Throw
                     End Try
                 Case "fee"
                     ' A negative fee is divided by the unit rate and made positive. For example,
@@ -225,7 +228,7 @@ Partial Public Class GoodsListDocOB
         Catch ex As GoodCls.EXCGoodNotFound
             ' An empty value is silently reverted. A message is shown only when something was
             ' actually entered.
-            If (e.Value IsNot Nothing) AndAlso (e.Value <> "") Then
+            If CStr(DataTools.NullFilter(e.Value, "")) <> "" Then
                 MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, MethodInfo.GetCurrentMethod, ""))
             End If
             rw.Row.RejectChanges()
