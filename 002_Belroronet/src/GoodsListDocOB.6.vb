@@ -17,12 +17,14 @@ Partial Public Class GoodsListDocOB
     ''' </summary>
     Private Sub MainGridView_ValidateRow(sender As Object, e As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs) _
         Handles MainGridView.ValidateRow
-        ' An exception in any check ends the pass with no message. Errors added or removed before
-        ' that point stay as they are.
+        ' An exception in any check ends the pass and rejects the row with the exception message.
+        ' Errors added or removed before that point stay as they are.
         Try
+            ' A row without a good is not checked.
+            If Not IsRowFilled(e.Row) Then Exit Sub
             ' The good is reloaded only when the row holds a different good. Rows of the same good
             ' reuse the loaded object and its Remain and prices.
-            If CurrentGood.SysCode <> e.Row.Item("GoodSysCode") Then _
+            If CurrentGood Is Nothing OrElse CurrentGood.SysCode <> e.Row.Item("GoodSysCode") Then _
                 CurrentGood = New GoodCls(e.Row.Item("GoodSysCode"))
 
             CheckDuplicate()
@@ -264,7 +266,8 @@ Partial Public Class GoodsListDocOB
 
 
         Catch ex As Exception
-
+            e.Valid = False
+            e.ErrorText = ex.Message
         End Try
     End Sub
 
