@@ -150,8 +150,8 @@ Partial Public Class GoodsListDocOB
             ' through FormatCurrency, so it is rounded to the regional currency's decimal places.
             ' Any failure, such as a zero divisor, keeps the typed value.
             If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "fee" Then e.Value = CDbl(FormatCurrency(e.Value.ToString().ToString().Remove(0, 1) / DR("Quantity")))
-            ' Same rule for quantity: "=1000" with a fee of 250 gives a quantity of 4.
-            If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "quantity" Then e.Value = CDec(FormatCurrency(e.Value.ToString().ToString().Remove(0, 1) / DR("Fee")))
+            ' Same rule for quantity, with no currency rounding: "=1000" with a fee of 250 gives 4.
+            If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "quantity" Then e.Value = CDec(e.Value.ToString().ToString().Remove(0, 1) / DR("Fee"))
         Catch ex As Exception
         End Try
     End Sub
@@ -184,7 +184,7 @@ Partial Public Class GoodsListDocOB
         PartnerTable.Columns.Add(Col)
     End Sub
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -361,8 +361,10 @@ Partial Public Class GoodsListDocOB
                     DRC.DocRowCTRL.RowError = exd.Message
                 End If
             End If
+            Document.SetLock(True)
             MyMsg.MyErrorMsgBox(My.Resources.NotSaved, DRC.ToString & vbCrLf & exd.Message)
         Catch ex As Exception
+            Document.SetLock(True)
             MyMsg.MyErrorMsgBox(ex, My.Resources.NotSaved, False)
         End Try
     End Function
