@@ -153,6 +153,7 @@ Partial Class GoodsQuotaForm
         Me.GoodsGridLookUp.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.Insert)
         Me.GoodsGridLookUp.DisplayMember = "Title"
         Me.GoodsGridLookUp.Name = "GoodsGridLookUp"
+        Me.GoodsGridLookUp.PopupView = Me.RepositoryItemGridLookUpEdit1View
         Me.GoodsGridLookUp.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.GoodsGridLookUp.ValueMember = "GoodSyscode"
         '
