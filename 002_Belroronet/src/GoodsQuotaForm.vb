@@ -196,7 +196,7 @@ Public Class GoodsQuotaForm : Implements IMDIChildWithDefaultRibbonPageWhenMerge
             M.MdiParent = AppVar.MainMIDIForm
             M.Show()
         Catch ex As Exception
-
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
         End Try
     End Sub
     Private Sub CancelBtn_Click(sender As Object, e As EventArgs) Handles CancelBTN.ItemClick
@@ -213,9 +213,10 @@ Public Class GoodsQuotaForm : Implements IMDIChildWithDefaultRibbonPageWhenMerge
             Dim enddate As Date = New Date
 
             For Each dr As DataRow In dt.Rows
+                If dr.RowState = DataRowState.Deleted Then Continue For
                 Try
-                    ' A row whose dates fail to convert is skipped by the empty Catch and keeps
-                    ' its old Miladi values.
+                    ' A row whose dates fail to convert shows the error and stops the whole save
+                    ' before AU.Save.
                     stdate = LocalSets.MYDate.CCDate(CStr(dr("SartDateShamsi")))
                     enddate = LocalSets.MYDate.CCDate(CStr(dr("EndDateShamsi")))
                     ' The first row with start after end stops the whole save before AU.Save.
@@ -227,7 +228,9 @@ Public Class GoodsQuotaForm : Implements IMDIChildWithDefaultRibbonPageWhenMerge
                         dr("StartDateMiladi") = stdate
                         dr("EndDateMiladi") = enddate
                     End If
-                Catch
+                Catch ex As Exception
+                    MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
+                    Exit Sub
                 End Try
 
             Next
@@ -281,7 +284,7 @@ Public Class GoodsQuotaForm : Implements IMDIChildWithDefaultRibbonPageWhenMerge
 
                 End Select
             Catch ex As Exception
-
+                MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodInfo.GetCurrentMethod, ""))
             End Try
         End Using
     End Sub
