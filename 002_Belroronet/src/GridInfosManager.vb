@@ -255,6 +255,7 @@ Public Class GridInfosManager
         For Each layout As GridInfosCLS In GridInfos
             Item.Name = layout.DisplayName
             Item.Tag = layout
+            RemoveHandler Item.ItemClick, AddressOf item_ItemClick
             AddHandler Item.ItemClick, AddressOf item_ItemClick
         Next
     End Sub
