@@ -86,12 +86,12 @@ Public Class GridLayoutController
             LayoutStream = Cmd.ExecuteScalar
             Cache.SetByte("GetGridLayoutByID" & Layout.ID, LayoutStream)
         End If
+        Cmd.Dispose()
         If LayoutStream Is Nothing Then
             Dim SqlConnectionException As New CustomException(My.Resources.ErrLayoutIdNotFound)
             Throw SqlConnectionException
 
         End If
-        Cmd.Dispose()
         Return LayoutStream
     End Function
     Private Sub SetGridLayout(Layout() As Byte)
@@ -130,6 +130,7 @@ Public Class GridLayoutController
         ' Cached entries for this grid are dropped before the write, so the next read goes to the
         ' database.
         ClearCache()
+        If OldLayOutID <> 0 Then Cache.Remove("GetGridLayoutByID" & OldLayOutID)
         Return PackageUpdatesform.GridLayout.AddGridLayoutToDataBase(stream, RefID, LayoutName, DefaultLayout, PreLayout, OldLayOutID)
     End Function
     Sub ClearCache()
