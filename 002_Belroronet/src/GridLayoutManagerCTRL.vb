@@ -489,7 +489,13 @@ Public Class GridLayoutManagerCTRL
 
         AddHandler Cmd.OutputParameterChanged, AddressOf CheckOutPutParams
 
-        Dt = Cmd.SmartFill(Nothing)
+        Try
+            Dt = Cmd.SmartFill(Nothing)
+        Catch
+            RemoveHandler Cmd.OutputParameterChanged, AddressOf CheckOutPutParams
+            Cmd.Dispose()
+            Throw
+        End Try
 
         Cmd.Dispose()
         MouseCursor.MouseWait(Nothing)
@@ -544,7 +550,8 @@ Public Class GridLayoutManagerCTRL
             End If
 
         Catch ex As Exception
-
+            MouseCursor.MouseUnWait(Nothing)
+            Throw
         End Try
 
         Cmd.Dispose()
@@ -877,8 +884,8 @@ L0:
         Try
             Dim myDialog As New SaveFileDialog
             myDialog.FileName = ParentForm.Text
-            myDialog.Filter = "Word file (*.doc)|*.doc"
-            myDialog.DefaultExt = "doc"
+            myDialog.Filter = "Word file (*.docx)|*.docx"
+            myDialog.DefaultExt = "docx"
             myDialog.Title = My.Resources.ExportGrid
             Dim myResult As DialogResult = myDialog.ShowDialog()
 
