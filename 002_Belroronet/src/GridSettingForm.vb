@@ -135,9 +135,13 @@ Partial Friend Class GridSettingForm
     ''' Saves a copy of the shown view's options under a name the user types.
     ''' </summary>
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
-        Dim newgridview As New GridView
-        copyGridproperty(GridPropertyGrid.SelectedObject, newgridview)
-        GridColection.Add(newgridview, MyInput.MyInputBox("grid name", "", Nothing, Nothing, Nothing))
+        Try
+            Dim newgridview As New GridView
+            copyGridproperty(GridPropertyGrid.SelectedObject, newgridview)
+            GridColection.Add(newgridview, MyInput.MyInputBox("grid name", "", Nothing, Nothing, Nothing))
+        Catch ex As Exception
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod, ""))
+        End Try
     End Sub
 
     ''' <summary>
@@ -226,8 +230,12 @@ Partial Friend Class GridSettingForm
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         ' The typed name must belong to a saved grid preset; a column preset under that name can't
         ' be used as a GridView.
-        Dim gv = GridColection.Item(MyInput.MyInputBox("grid name", "", Nothing, Nothing, Nothing))
-        copyGridproperty(gv, GridPropertyGrid.SelectedObject)
+        Try
+            Dim gv = GridColection.Item(MyInput.MyInputBox("grid name", "", Nothing, Nothing, Nothing))
+            copyGridproperty(gv, GridPropertyGrid.SelectedObject)
+        Catch ex As Exception
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod, ""))
+        End Try
     End Sub
 
     ''' <summary>
@@ -235,22 +243,30 @@ Partial Friend Class GridSettingForm
     ''' presets.
     ''' </summary>
     Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles SimpleButton4.Click
-        Dim newgridview As New GridColumn
-        CopyColProperty(CollPropertyGrid.SelectedObject, newgridview)
-        GridColection.Add(newgridview, MyInput.MyInputBox("colname", "", Nothing, Nothing, Nothing))
+        Try
+            Dim newgridview As New GridColumn
+            CopyColProperty(CollPropertyGrid.SelectedObject, newgridview)
+            GridColection.Add(newgridview, MyInput.MyInputBox("colname", "", Nothing, Nothing, Nothing))
+        Catch ex As Exception
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod, ""))
+        End Try
     End Sub
 
     Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
         ' Applies the named column preset to every column shown in the property grid.
-        If CollPropertyGrid.SelectedObjects IsNot Nothing Then
-            Dim col As GridColumn = GridColection.Item(MyInput.MyInputBox("colname", "", Nothing, Nothing, Nothing))
-            For Each prop As GridColumn In CollPropertyGrid.SelectedObjects
-                CopyColProperty(col, prop)
-            Next
-        Else
-            If CollPropertyGrid.SelectedObject Is Nothing Then Exit Sub
-            CopyColProperty(GridColection.Item(MyInput.MyInputBox("colname", "", Nothing, Nothing, Nothing)), CollPropertyGrid.SelectedObject)
-        End If
+        Try
+            If CollPropertyGrid.SelectedObjects IsNot Nothing Then
+                Dim col As GridColumn = GridColection.Item(MyInput.MyInputBox("colname", "", Nothing, Nothing, Nothing))
+                For Each prop As GridColumn In CollPropertyGrid.SelectedObjects
+                    CopyColProperty(col, prop)
+                Next
+            Else
+                If CollPropertyGrid.SelectedObject Is Nothing Then Exit Sub
+                CopyColProperty(GridColection.Item(MyInput.MyInputBox("colname", "", Nothing, Nothing, Nothing)), CollPropertyGrid.SelectedObject)
+            End If
+        Catch ex As Exception
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod, ""))
+        End Try
     End Sub
 
     ''' <summary>
