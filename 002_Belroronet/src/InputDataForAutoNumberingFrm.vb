@@ -19,6 +19,7 @@ Public Class InputDataForAutoNumberingFrm
                 MsgBox(ex)
             Finally
                 .Close()
+                .Dispose()
             End Try
         End With
 
