@@ -53,7 +53,7 @@ Public Class InventoryCls
     Dim OnlyHeaderSaved As Boolean
     Public Event SaveCompleted(ByVal Sender As InventoryCls)
     ''' <summary>
-    ''' This copies NewInventorySerial, set at the start of Save or of the opening-remain methods,
+    ''' This copies NewInventorySerial, set at the commit in Save or at the start of the opening-remain methods,
     ''' into InventorySerial, then raises SaveCompleted.
     ''' </summary>
     Public Sub Completed()
@@ -111,7 +111,7 @@ Public Class InventoryCls
         End Try
     End Function
     Public Sub RemoveNullValues()
-        For Each DR As DataRow In InventoryBody.Rows
+        For Each DR As DataRow In InventoryBody.Select()
             ' Rows with no good or good code 0 are dropped. AcceptChanges commits the deletions so
             ' CreateDetail never sees them, and marks all other rows Unchanged.
             If DR("GoodSysCode") Is DBNull.Value OrElse DR("GoodSysCode") = 0 Then DR.Delete()
@@ -352,10 +352,9 @@ Public Class InventoryCls
         End If
     End Sub
     Public Sub Save()
-        ' When both links are set, only the message is shown and neither detail check runs before
-        ' the save goes on.
+        ' When both links are set, the save stops with this error before anything is written.
         If FK_InvoiceSerial > 0 And Fk_TransferSerial > 0 Then
-            MyErrorMsgBox(My.Resources.CanNotInsertInvoiceSerialaAndTransferSerialErr)
+            Throw New CustomException(My.Resources.CanNotInsertInvoiceSerialaAndTransferSerialErr)
         ElseIf FK_InvoiceSerial > 0 Then
             CheckInviceGoodDetail()
         ElseIf Fk_TransferSerial > 0 Then
@@ -371,7 +370,8 @@ Public Class InventoryCls
         Dim Cmd As New CustomCommand("", , CommandType.StoredProcedure)
         Cmd.BeginTrans()
         Try
-            ' NewInventorySerial keeps the serial from before the save, 0 for a new slip. If the
+            ' NewInventorySerial keeps the serial from before the save, 0 for a new slip, until the
+            ' commit, when it takes the saved serial. If the
             ' save fails, this lets the catch put InventorySerial back to 0 after
             ' CreateInventoryHeader has set it, so the next Save inserts again instead of editing
             ' a row that was rolled back.
@@ -406,6 +406,7 @@ Public Class InventoryCls
             End If
             CreateDetail(Cmd)
             Cmd.Commit()
+            NewInventorySerial = InventorySerial
         Catch ex As Exception
             Cmd.RollBack()
             Cmd.Dispose()
@@ -616,9 +617,12 @@ Public Class InventoryCls
                 CheckPolicy(UsermanagerCls.PolicyEnum.Inventory_TransferOut_Delete, False)
         End Select
         Dim Cmd As New CustomCommand("[STPDeleteInventory]", , CommandType.StoredProcedure, CurrentCmd)
-        Cmd.Parameters("SysCode", InventorySerial)
-        Cmd.Execute()
-        Cmd.Dispose()
+        Try
+            Cmd.Parameters("SysCode", InventorySerial)
+            Cmd.Execute()
+        Finally
+            Cmd.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' The AddTemp policy is checked here, and Save then applies its own add or edit check as well.
