@@ -41,8 +41,12 @@ Partial Public Class InventoryForm
 
         With CType(sender, DevExpress.XtraEditors.ComboBoxEdit)
             ' If a different combo raises the event, the cached list belongs to another control,
-            ' so it is dropped and this combo starts fresh.
+            ' so that control gets its full list back, the cache is dropped and this combo starts fresh.
             If Not comboboxSource Is Nothing And Not ReferenceEquals(comboboxSource, sender) Then
+                comboboxSource.Properties.Items.Clear()
+                For Each cached In Values
+                    comboboxSource.Properties.Items.Add(cached)
+                Next
                 comboboxSource = Nothing
                 Values = Nothing
             End If
