@@ -78,8 +78,7 @@ Partial Public Class InventoryForm
         If InventoryPrintRbTS.Checked = True Then PrintInventorySystem.PrintInventory(ttinv, False, Nothing)
 
         ' An edit session ends once the save completes.
-        If EditMode Then Me.Close()
-        FocusFirstObjectForNewInventory()
+        If EditMode Then Me.Close() Else FocusFirstObjectForNewInventory()
         ' Barcodes print only when the box is checked and the licence includes the barcode
         ' feature.
         If BarcodePrintCHK.Checked And AppVar.LockInfo.CheckFeature(LockCls.Feature.Kala_Barcode) Then BarcodeFrm.CustomShowINV(OldInventoryNo)
@@ -458,7 +457,7 @@ Partial Public Class InventoryForm
                     ' An existing entry may reuse a transfer only when the transfer already points
                     ' to it.
                     If (transfer.InventoryOutSerial > 0 And Inventory.InventorySerial = 0) Or
-                        (Inventory.InventorySerial > 0 And Not Inventory.Fk_TransferSerial = transfer.InventoryOutSerial) Then
+                        (Inventory.InventorySerial > 0 And Not Inventory.InventorySerial = transfer.InventoryOutSerial) Then
                         ' Red marks a rejected serial and green an accepted one.
                         TransferSerialBox.BackColor = Color.FromArgb(255, 192, 192)
                         MyErrorMsgBox(My.Resources.InventoryOutTransferSerialIsbeforeRegister, Nothing, "")
@@ -473,7 +472,7 @@ Partial Public Class InventoryForm
                     TransferSerialBox.BackColor = Color.FromArgb(192, 255, 192)
                 Case InventoryCls.InventoryTypeCST.TransferIn
                     If (transfer.InventoryInSerial > 0 And Inventory.InventorySerial = 0) Or
-                        (Inventory.InventorySerial > 0 And Not Inventory.Fk_TransferSerial = transfer.InventoryInSerial) Then
+                        (Inventory.InventorySerial > 0 And Not Inventory.InventorySerial = transfer.InventoryInSerial) Then
                         TransferSerialBox.BackColor = Color.FromArgb(255, 192, 192)
                         MyErrorMsgBox(My.Resources.InventoryInTransferSerialIsbeforeRegister, Nothing, "")
                         Exit Sub
