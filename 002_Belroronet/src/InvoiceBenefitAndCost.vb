@@ -10,6 +10,7 @@ Public Class InvoiceBenefitAndCost
             If CMD.Read() Then Result = CMD.Field("CostPersent")
             Return Result
         Catch ex As Exception
+        Finally
             CMD.Dispose()
         End Try
     End Function
