@@ -13,7 +13,7 @@ Public Class InvoiceStatus
     Dim _StatusList As DataTable
 #Region "Form Method"
     ''' <summary>
-    ''' Edits are made on the invoice object passed in. Errors while opening are ignored.
+    ''' Edits are made on the invoice object passed in. Errors while opening are shown to the user.
     ''' </summary>
     Public Shared Sub CustomeShow(ByRef Invoice As InvoiceCls)
         Dim frm As New InvoiceStatus()
@@ -23,7 +23,9 @@ Public Class InvoiceStatus
             frm.Text = My.Resources.InvoiceStatus & " " & Invoice.ToString
             frm.ShowDialog()
         Catch ex As Exception
-
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
+        Finally
+            frm.Dispose()
         End Try
     End Sub
 
@@ -148,8 +150,8 @@ Public Class InvoiceStatus
     Public Sub SendSMS()
         If chkSendSMS.Checked Then
             Try
-                ' Passes the template text as typed, not the output of Message.
-                SMSsendCls.InvoiceStatusSMS(_Invoice.FK_AccountSysCode, CStr(Me.txtFormatString.Text), _Invoice.Mobile)
+                ' Passes the formatted output of Message.
+                SMSsendCls.InvoiceStatusSMS(_Invoice.FK_AccountSysCode, Me.Message, _Invoice.Mobile)
             Catch ex As Exception
             End Try
         End If
@@ -163,6 +165,7 @@ Public Class InvoiceStatus
             cc.Parameters("@SendSms", chkSendSMS.Checked, "@SendNotification", chkSendNotification.Checked, "@FormatString", CStr(txtFormatString.Text), "@ID", lueStatus.EditValue)
             cc.Execute()
         Catch ex As Exception
+            MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
             cc.Dispose()
             ' Reloads the status table so switching status later reads the saved template.
@@ -182,6 +185,7 @@ Public Class InvoiceStatus
             ' Reasons are reloaded only when the reason form returns OK.
             LoadResonData()
         End If
+        frm.Dispose()
     End Sub
 
 #End Region
