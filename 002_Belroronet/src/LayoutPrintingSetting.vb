@@ -150,7 +150,7 @@ Public Class LayoutPrintingSetting
 
             Dim PO As New Belroro.net.LayoutPrintingSetting.PrintingOrder With {
                   .PrinterName = "",
-                  .LayOutId = IIf(dtist.Rows.Count > 0, NullFilter(dtist.Rows(0)("ID"), 0), 0),
+                  .LayOutId = If(dtist.Rows.Count > 0, NullFilter(dtist.Rows(0)("ID"), 0), 0),
                   .SelectPrinter = False,
                   .ShowPreview = False
                 }
