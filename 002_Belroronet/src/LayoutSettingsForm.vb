@@ -90,7 +90,8 @@ Public Class LayoutSettingsForm
     End Sub
 
     Private Sub RemoveBackGroundBTN_Click(sender As Object, e As EventArgs) Handles RemoveBackGroundBTN.Click
-        DialogResult = DialogResult.Cancel
+        MySetting.SqlSaveSetting("Interface.BackGround", "", MySetting.SettingType.General)
+        DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
 End Class
