@@ -81,6 +81,7 @@ Public Class LeadAccountsCls
                 TypeTitle = PelvaVel.myTools.NullFilter(dbM.Field("TypeTitle", Nothing), "")
                 IsTemp = PelvaVel.myTools.NullFilter(dbM.Field("IsTemp", Nothing), True)
             Catch ex As Exception
+                Throw
             End Try
         End Using
     End Sub
@@ -109,7 +110,7 @@ Public Class LeadAccountsCls
                 AccountID = dbM.Parameter("Resault")
                 Return True
             Catch ex As Exception
-                Return False
+                Throw
             End Try
         End Using
     End Function
@@ -133,7 +134,7 @@ Public Class LeadAccountsCls
                 dbM.Execute(True)
                 Return True
             Catch ex As Exception
-                Return False
+                Throw
             End Try
         End Using
     End Function
@@ -412,9 +413,9 @@ Public Class LeadAccountsCls
                     Return False
                 End If
             Catch ex As Exception
-                ' After an error is shown, execution falls through to the final Return False, so
-                ' the code is reported as free.
+                ' After an error is shown, the code is reported as taken.
                 PelvaVel.MyMsg.MyErrorMsgBox(ex.Message, Nothing, "")
+                Return True
             End Try
         End Using
 
