@@ -5,7 +5,11 @@ Public Class LockDocumentForm
     Private Sub SabtBtn_Click(sender As Object, e As EventArgs) Handles SabtBtn.Click
 
         ' Dates are passed as Shamsi strings.
-        EditDocLock(True, FromDateBox.ShamsiDate, ToDateBox.ShamsiDate, FromCodeBox.EditValue, ToCodeBox.EditValue)
+        Try
+            EditDocLock(True, FromDateBox.ShamsiDate, ToDateBox.ShamsiDate, FromCodeBox.EditValue, ToCodeBox.EditValue)
+        Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+        End Try
 
     End Sub
 
@@ -30,16 +34,21 @@ Public Class LockDocumentForm
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        EditDocLock(False, FromDateBox.ShamsiDate, ToDateBox.ShamsiDate, FromCodeBox.EditValue, ToCodeBox.EditValue)
+        Try
+            EditDocLock(False, FromDateBox.ShamsiDate, ToDateBox.ShamsiDate, FromCodeBox.EditValue, ToCodeBox.EditValue)
+        Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
+        End Try
 
     End Sub
     ''' <summary>
     ''' Shows a new instance modally rather than this one, and blocks until that dialog closes.
     ''' </summary>
     Public Sub CustomShow()
-        Dim LockDocument As New LockDocumentForm
-        LockDocument.CenterToScreen()
-        LockDocument.ShowDialog()
+        Using LockDocument As New LockDocumentForm
+            LockDocument.CenterToScreen()
+            LockDocument.ShowDialog()
+        End Using
     End Sub
 
 End Class
