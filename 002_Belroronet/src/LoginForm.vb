@@ -77,7 +77,9 @@ Partial Friend Class LoginForm
             ' This relative path resolves against the current working directory, not the
             ' application folder used for Language.inf.
             If System.IO.File.Exists("belroro.net.lg") Then
-                Me.BackgroundImage = Image.FromFile("belroro.net.lg")
+                Using img = Image.FromFile("belroro.net.lg")
+                    Me.BackgroundImage = New Bitmap(img)
+                End Using
                 Me.BackgroundImageLayout = ImageLayout.Stretch
             End If
 
@@ -116,6 +118,10 @@ Partial Friend Class LoginForm
         Next
 
 
+    End Sub
+
+    Private Sub LoginForm_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
     End Sub
 
     Private Sub LoginForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -166,8 +172,10 @@ Partial Friend Class LoginForm
                         Return LoginResault.Successful
                     End If
                 Case DialogResult.Cancel
+                    frm.Dispose()
                     Return LoginResault.Canceled
                 Case DialogResult.Retry
+                    frm.Dispose()
                     Return LoginResault.RequestToChangeDB
             End Select
         Catch ex As Exception
