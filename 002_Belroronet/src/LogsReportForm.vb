@@ -16,6 +16,7 @@ Public Class LogsReportForm
             If findedF IsNot Nothing Then
                 F.Close()
                 findedF.Focus()
+                Return True
             Else
                 F.MdiParent = AppVar.MainMIDIForm
                 F.Show()
@@ -30,6 +31,7 @@ Public Class LogsReportForm
             F.LogGridLayoutManagerCTRL.RestoreDataSource()
 
             F.FormLoadSetting()
+            Return True
         Catch ex As Exception
             ' Errors are shown to the user, not rethrown, so the caller only sees the default
             ' False result.
