@@ -130,7 +130,7 @@ Partial Public Class MainForm
         Try
             BackupForm.CustomShow(AppVar.DefaultConnection, Me)
         Catch ex As Exception
-
+            PelvaVel.MyMsg.MyErrorMsgBox(ex, "", , EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
         End Try
 
     End Sub
@@ -436,7 +436,7 @@ Partial Public Class MainForm
         Try
             Dim NotViewScdCount As Integer = Scadule.NotViewCountScd
             If NotViewScdCount > 0 Then
-                NewTaskBTN.Visibility = BarItemVisibility.Never
+                NewTaskBTN.Visibility = BarItemVisibility.Always
                 ' The unread count goes into the caption through ScdNotViewTXT. At zero the
                 ' caption keeps its last text.
                 NewTaskBTN.Caption = String.Format(My.Resources.ScdNotViewTXT, NotViewScdCount)
