@@ -138,9 +138,10 @@ Partial Public Class MainForm
             End
         End Try
     End Sub
+    Private FirstSetupFailed As Boolean = False
     Public Sub FirstSetup()
-        ' Every exception is swallowed, so a failing step silently skips the steps after it,
-        ' including the lock form.
+        ' A failing step is reported and skips the steps after it, including the lock form; the
+        ' first-run flag is then kept so the setup runs again on the next start.
         Try
             FiscalYearCls.SetupDatesForFirstTime()
             InitialSettings.SqlErrorMessageExecute()
@@ -151,7 +152,8 @@ Partial Public Class MainForm
                 ShowLockInfoForm.CustomShow(True)
             End If
         Catch ex As Exception
-
+            FirstSetupFailed = True
+            MyErrorMsgBox(ex, , , EmailErrMsg(ex, MethodBase.GetCurrentMethod()))
         End Try
     End Sub
 
@@ -370,8 +372,10 @@ Partial Public Class MainForm
             SaveFormSettings()
         End If
         ' This runs whether or not CheckExit allowed the close, so first-time setup is not
-        ' repeated on the next start either way.
-        AppVar.SetFirstTimeAppOpenConfig(False)
+        ' repeated on the next start either way, unless it failed in this session.
+        If Not FirstSetupFailed Then
+            AppVar.SetFirstTimeAppOpenConfig(False)
+        End If
     End Sub
     Private Sub AccountMonitor_AccountModified(Account As AccountCls, State As DocumentCls.DocStatus) Handles AccountMonitor.AccountModified
         Try
