@@ -121,6 +121,7 @@ Partial Public Class MainForm
         Try
             If CheckPolicy(UsermanagerCls.PolicyEnum.Account_CheckOut, True) = False Then Exit Sub
             Dim Rcmd As New CustomCommand("[STPList_CheckOutForScadule]")
+            Try
             ' n is the look-ahead in days. With n = 3 every cheque due up to today + 3 is listed,
             ' and the caption names the 3. With n = 0 the "today" wording is used instead.
             Dim n As Integer = SqlGetSetting("Style.CheckDaysToDate", 0, SettingType.User)
@@ -136,7 +137,9 @@ Partial Public Class MainForm
                     CheckOutAlarmBTN.Caption = String.Format(My.Resources.ChrckOutFor_n_ScaduleMSG, CheckOutDT.Rows.Count, n)
                 End If
             End If
-            Rcmd.Dispose()
+            Finally
+                Rcmd.Dispose()
+            End Try
         Catch ex As Exception
 
         End Try
@@ -145,6 +148,7 @@ Partial Public Class MainForm
         Try
             If CheckPolicy(UsermanagerCls.PolicyEnum.Account_CheckIn, True) = False Then Exit Sub
             Dim Rcmd As New CustomCommand("[STPList_CheckInForScadule]")
+            Try
             ' Same pattern as CheckOutForScadules, with its own day setting and captions.
             Dim n As Integer = SqlGetSetting("Style.CheckInDaysToDateBox", 0, SettingType.User)
             Rcmd.Parameters("@today", MYDate.AddToDate(AppVar.TodayDate, n))
@@ -157,7 +161,9 @@ Partial Public Class MainForm
                     CheckResiveAlaramBTN.Caption = String.Format(My.Resources.ChrckInFor_n_ScaduleMSG1, CheckInDT.Rows.Count, n)
                 End If
             End If
-            Rcmd.Dispose()
+            Finally
+                Rcmd.Dispose()
+            End Try
         Catch ex As Exception
 
         End Try
@@ -166,6 +172,7 @@ Partial Public Class MainForm
         Try
             If CheckPolicy(UsermanagerCls.PolicyEnum.Account_GhestIn, True) = False Then Exit Sub
             Dim Rcmd As New CustomCommand("[STPList_GhestInForScadule]")
+            Try
             ' Same pattern again for instalments, driven by Style.GhestDaysToDateBox.
             Dim n As Integer = SqlGetSetting("Style.GhestDaysToDateBox", 0, SettingType.User)
             Rcmd.Parameters("@today", MYDate.AddToDate(AppVar.TodayDate, n))
@@ -178,7 +185,9 @@ Partial Public Class MainForm
                     GhestAlarmBTN.Caption = String.Format(My.Resources.GhestInFor_n_ScaduleMSG1, GhestDT.Rows.Count, n)
                 End If
             End If
-            Rcmd.Dispose()
+            Finally
+                Rcmd.Dispose()
+            End Try
         Catch ex As Exception
 
         End Try
@@ -413,6 +422,7 @@ Partial Public Class MainForm
         If F.DialogResult = DialogResult.OK Then
 
         End If
+        F.Dispose()
     End Sub
 
     Private Sub GridColorSettingBTN_ItemClick(sender As Object, e As ItemClickEventArgs) Handles GridColorSettingBTN.ItemClick
