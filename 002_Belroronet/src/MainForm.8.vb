@@ -350,11 +350,17 @@ Partial Public Class MainForm
         DistributionForm.CustomShow()
     End Sub
 
+    Private Sub RemoveOldCharts(Content As Control, ChartType As Type)
+        For i As Integer = Content.Controls.Count - 1 To 0 Step -1
+            If ChartType.IsInstanceOfType(Content.Controls(i)) Then Content.Controls(i).Dispose()
+        Next
+    End Sub
     ''' <summary>
-    ''' This handles ItemPressed despite its name. Each call creates a new chart and adds it to the
-    ''' tab's content controls.
+    ''' This handles ItemPressed despite its name. Each call disposes the tab's old chart and adds
+    ''' a new one to the tab's content controls.
     ''' </summary>
     Private Sub CostBST_SelectedChanged(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles CostBST.ItemPressed
+        RemoveOldCharts(CostBST.ContentControl, GetType(CostChart))
         Dim CostCTRL As New CostChart
         ' Dock Fill makes the chart take up the whole content area of the backstage tab.
         CostCTRL.Dock = DockStyle.Fill
@@ -370,6 +376,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub BankAndCashBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles BankAndCashBST.ItemPressed
+        RemoveOldCharts(BankAndCashBST.ContentControl, GetType(BankCashChart))
         Dim chart As New BankCashChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = BankCashBackStageVC
@@ -377,6 +384,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SalesBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles SalesBST.ItemPressed
+        RemoveOldCharts(SalesBST.ContentControl, GetType(SalesChart))
         Dim chart As New SalesChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = SaleBackStageVC
@@ -384,6 +392,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ChecksBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles ChecksBST.ItemPressed
+        RemoveOldCharts(ChecksBST.ContentControl, GetType(ChecksChart))
         Dim chart As New ChecksChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = ChecksBackStageVC
@@ -391,6 +400,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub BenefitBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles BenefitBST.ItemPressed
+        RemoveOldCharts(BenefitBST.ContentControl, GetType(BenefitChart))
         Dim chart As New BenefitChart
         chart.Dock = DockStyle.Fill
         ' BenefitChart is given BankCashBackStageVC as its BackstageView.
@@ -399,6 +409,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub VisitorBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles VisitorBST.ItemPressed
+        RemoveOldCharts(VisitorBST.ContentControl, GetType(VisitorsChart))
         Dim chart As New VisitorsChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = VisitorBackstageVC
@@ -406,6 +417,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub GoodsBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles GoodsBST.ItemPressed
+        RemoveOldCharts(GoodsBST.ContentControl, GetType(GoodsChart))
         Dim chart As New GoodsChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = GoodsBackstageVC
@@ -413,6 +425,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PersonBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles PersonBST.ItemPressed
+        RemoveOldCharts(PersonBST.ContentControl, GetType(PersonChart))
         Dim chart As New PersonChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = PersonBackstageVC
@@ -420,6 +433,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub StateCityZoneBST_ItemPressed(sender As Object, e As Ribbon.BackstageViewItemEventArgs) Handles StateCityZoneBST.ItemPressed
+        RemoveOldCharts(StateCityZoneBST.ContentControl, GetType(StateCityZoneChart))
         Dim chart As New StateCityZoneChart
         chart.Dock = DockStyle.Fill
         chart.BackstageView = SateCityZoneBackstageVC
@@ -434,6 +448,7 @@ Partial Public Class MainForm
         Dim frm As New CategoryGoodsForm
         ' The category form is opened modally, so the main form is blocked until it closes.
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
     Private Sub MainDashboardBTN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles MainDashboardBTN.ItemClick
