@@ -37,10 +37,10 @@ Partial Public Class MainForm
 	Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
 	''' <summary>
-	''' DoWork returns at the first Await, so the worker reports completion before the sync
-	''' finishes.
+	''' DoWork waits for the sync to finish, so the worker reports completion only after the
+	''' sync ends.
 	''' </summary>
-	Private Async Sub bgwEshopAutoSync_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwEshopAutoSync.DoWork
+	Private Sub bgwEshopAutoSync_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwEshopAutoSync.DoWork
 
 		Try
 			'----syncAutomaticaly
@@ -73,10 +73,11 @@ Partial Public Class MainForm
 				' interval before the next attempt.
 				MySetting.SqlSaveSetting("eShop.LastAutoSyncDateTime", lastsyncdate_en, MySetting.SettingType.General)
 
-				Await sync.Sync()
+				sync.Sync().GetAwaiter().GetResult()
 
 			End If
 		Catch ex As Exception
+			LogManager.GetCurrentClassLogger().Error(ex, "eShop auto sync failed.")
 		End Try
 
 	End Sub
