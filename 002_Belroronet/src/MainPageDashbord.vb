@@ -106,7 +106,7 @@ Public Class MainPageDashbord
                 DashboardList.DataSource = DashboardDesignerCLS.List
             End If
         Catch ex As Exception
-
+            MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
 
     End Sub
