@@ -221,18 +221,18 @@ Public Class MaliatReportForm
             End If
             Dim str As String = Me.Label1.Text
             ' The Jet 4.0 provider opens only .mdb files and runs only in a 32-bit process.
-            Dim cn_Acc As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str)
+            Using cn_Acc As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str)
 
             ' Every row the view shows is written, one insert per row, with no transaction. If a
             ' row fails, the rows before it stay in the file and the success message is skipped.
             For i = 0 To GridView1.RowCount - 1
                 ' Type 1 or 3 goes to Foroush_Detail. Every other Type value, including an empty
                 ' cell, goes to Kharid_Detail.
-                If GridView1.GetRowCellValue(i, "Type") = 1 OrElse GridView1.GetRowCellValue(i, "Type") = 3 Then
+                If Not IsDBNull(GridView1.GetRowCellValue(i, "Type")) AndAlso (GridView1.GetRowCellValue(i, "Type") = 1 OrElse GridView1.GetRowCellValue(i, "Type") = 3) Then
                     ' OLE DB ignores parameter names and binds by position, so the AddWithValue
                     ' calls must follow the VALUES list exactly. The last placeholder, @Tajmiee,
                     ' fills the Sarjam column.
-                    Dim cmd1 As New OleDb.OleDbCommand("INSERT INTO Foroush_Detail(KalaKhadamatName,KalaCode,BargashtType,Price,MaliatArzeshAfzoodeh,AvarezArzeshAfzoodeh,HCKharidarTypeCode,KharidarPostCode,KharidarTell,KharidarAddress,KharidarName,KharidarLastNameSherkatName,KharidarEconomicNO,KharidarNationalCode,HCKharidarType1Code,StateCode,CityCode,Sarjam)Values(@KalaKhadamatName,@KalaCode,@BargashtType,@Price,@MaliatArzeshAfzoodeh,@AvarezArzeshAfzoodeh,@HCKharidarTypeCode,@KharidarPostCode,@KharidarTell,@KharidarAddress,@KharidarName,@KharidarLastNameSherkatName,@KharidarEconomicNO,@KharidarNationalCode,@HCKharidarType1Code,@StateCode,@CityCode,@Tajmiee)", cn_Acc)
+                    Using cmd1 As New OleDb.OleDbCommand("INSERT INTO Foroush_Detail(KalaKhadamatName,KalaCode,BargashtType,Price,MaliatArzeshAfzoodeh,AvarezArzeshAfzoodeh,HCKharidarTypeCode,KharidarPostCode,KharidarTell,KharidarAddress,KharidarName,KharidarLastNameSherkatName,KharidarEconomicNO,KharidarNationalCode,HCKharidarType1Code,StateCode,CityCode,Sarjam)Values(@KalaKhadamatName,@KalaCode,@BargashtType,@Price,@MaliatArzeshAfzoodeh,@AvarezArzeshAfzoodeh,@HCKharidarTypeCode,@KharidarPostCode,@KharidarTell,@KharidarAddress,@KharidarName,@KharidarLastNameSherkatName,@KharidarEconomicNO,@KharidarNationalCode,@HCKharidarType1Code,@StateCode,@CityCode,@Tajmiee)", cn_Acc)
                     cmd1.Parameters.AddWithValue("KalaKhadamatName", GridView1.GetRowCellValue(i, "KalaKhadamatName"))
                     cmd1.Parameters.AddWithValue("KalaCode", GridView1.GetRowCellValue(i, "KalaCode"))
                     cmd1.Parameters.AddWithValue("BargashtType", GridView1.GetRowCellValue(i, "BargashtType"))
@@ -256,8 +256,9 @@ Public Class MaliatReportForm
                     cn_Acc.Open()
                     cmd1.ExecuteNonQuery()
                     cn_Acc.Close()
+                    End Using
                 Else
-                    Dim cmd1 As New OleDb.OleDbCommand("INSERT INTO Kharid_Detail(KalaKhadamatName,KalaCode,BargashtType,Price,MaliatArzeshAfzoodeh,AvarezArzeshAfzoodeh,HCForoushandeTypeCode,ForoushandePostCode,ForoushandeTell,ForoushandeAddress,ForoushandeName,ForoushandeLastNameSherkatName,ForoushandeEconomicNO,ForoushandeNationalCode,HCForoushandeType1Code,StateCode,CityCode,Sarjam)Values(@KalaKhadamatName,@KalaCode,@BargashtType,@Price,@MaliatArzeshAfzoodeh,@AvarezArzeshAfzoodeh,@HCForoushandeTypeCode,@ForoushandePostCode,@ForoushandeTell,@ForoushandeAddress,@ForoushandeName,@ForoushandeLastNameSherkatName,@ForoushandeEconomicNO,@ForoushandeNationalCode,@HCForoushandeType1Code,@StateCode,@CityCode,@Tajmiee)", cn_Acc)
+                    Using cmd1 As New OleDb.OleDbCommand("INSERT INTO Kharid_Detail(KalaKhadamatName,KalaCode,BargashtType,Price,MaliatArzeshAfzoodeh,AvarezArzeshAfzoodeh,HCForoushandeTypeCode,ForoushandePostCode,ForoushandeTell,ForoushandeAddress,ForoushandeName,ForoushandeLastNameSherkatName,ForoushandeEconomicNO,ForoushandeNationalCode,HCForoushandeType1Code,StateCode,CityCode,Sarjam)Values(@KalaKhadamatName,@KalaCode,@BargashtType,@Price,@MaliatArzeshAfzoodeh,@AvarezArzeshAfzoodeh,@HCForoushandeTypeCode,@ForoushandePostCode,@ForoushandeTell,@ForoushandeAddress,@ForoushandeName,@ForoushandeLastNameSherkatName,@ForoushandeEconomicNO,@ForoushandeNationalCode,@HCForoushandeType1Code,@StateCode,@CityCode,@Tajmiee)", cn_Acc)
                     cmd1.Parameters.AddWithValue("KalaKhadamatName", GridView1.GetRowCellValue(i, "KalaKhadamatName"))
                     cmd1.Parameters.AddWithValue("KalaCode", GridView1.GetRowCellValue(i, "KalaCode"))
                     cmd1.Parameters.AddWithValue("BargashtType", GridView1.GetRowCellValue(i, "BargashtType"))
@@ -282,9 +283,11 @@ Public Class MaliatReportForm
                     cn_Acc.Open()
                     cmd1.ExecuteNonQuery()
                     cn_Acc.Close()
+                    End Using
 
                 End If
             Next
+            End Using
             MessageBox.Show("عملیات با موفقیت انجام شد")
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
