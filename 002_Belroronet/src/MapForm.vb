@@ -53,15 +53,16 @@ Public Class MapForm
     Private WithEvents VisitorTimer As New Timers.Timer(60000)
     Public resources As New System.ComponentModel.ComponentResourceManager(GetType(MapForm))
     ''' <summary>
-    ''' The search for an already open MapForm runs only when the cast throws, that is, when the
-    ''' active MDI child is another form type. With no active child, or a MapForm active, a new form
-    ''' is opened.
+    ''' The search for an already open MapForm runs on every call, whatever the active MDI child is.
+    ''' A new form is opened only when no open MapForm is found.
     ''' </summary>
     Public Shared Sub CustomShow(ByVal Gim As GridInfosManager.GridInfosCLS)
         Dim ts As New MapForm
         Try
             Try
                 Dim frm = CType(AppVar.MainMIDIForm.ActiveMdiChild, MapForm)
+                ' An active MapForm, or no active child, also goes through the search below.
+                Throw New InvalidCastException()
             Catch ex As Exception
                 Dim frm = CType(GDI.FindForm(My.Application.OpenForms, ts, False), MapForm)
                 If frm Is Nothing Then
@@ -125,7 +126,7 @@ Public Class MapForm
         End If
     End Sub
     ''' <summary>
-    ''' Any failure is swallowed. The markers added before the failure stay in CustomerOverlay.
+    ''' Any failure is reported. The markers added before the failure stay in CustomerOverlay.
     ''' </summary>
     Private Sub SetMarkerforCustomer()
         Try
@@ -144,6 +145,7 @@ Public Class MapForm
             Next
             Me.GMC.Overlays.Add(CustomerOverlay)
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
     Private Sub ShowCustomerCHK_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ShowCustomerCHK.CheckedChanged
@@ -240,6 +242,10 @@ Public Class MapForm
         '--------------------Global Setting When Close
         MySetting.SqlSaveSetting("Interface." & Fname & "ViewZoneSettingCHK", ViewZoneSettingCHK.Checked, MySetting.SettingType.Software)
         MySetting.SqlSaveSetting("Interface." & Fname & "ViewVisitorControlCHK", ViewVisitorControlCHK.Checked, MySetting.SettingType.Software)
+    End Sub
+    Private Sub MapForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        VisitorTimer.Stop()
+        VisitorTimer.Dispose()
     End Sub
     Private Sub VisitorView_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles VisitorView.RowStyle
         Try
@@ -372,6 +378,7 @@ Public Class MapForm
     End Sub
     Private Sub SetZoneCancelBTN_Click(sender As Object, e As EventArgs) Handles SetZoneCancelBTN.Click
         IsPolygon = False
+        ZoneOverlay.Markers.Clear()
         ZonePolygonLstBox.Items.Clear()
     End Sub
     ''' <summary>
@@ -387,6 +394,7 @@ Public Class MapForm
                 ' When the procedure returns no row, the method leaves with the list cleared and
                 ' edit mode unchanged.
                 If Not Cmd.Read Then
+                    Cmd.Dispose()
                     Exit Sub
                 End If
                 Dim str As String = Cmd.Field("PolygonStr", "")
@@ -427,10 +435,11 @@ Public Class MapForm
                 For Each Row As DataRow In Dt.Rows
                     Dim Cmd = New CustomCommand("[StpGetPolygonOfZone]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
                     Cmd.Parameters("ID", Row("ID"))
-                    ' A zone for which Read returns False ends the whole method, so zones after it
-                    ' in the data source are not drawn.
+                    ' A zone for which Read returns False is skipped, and the zones after it in the
+                    ' data source are still drawn.
                     If Not Cmd.Read Then
-                        Exit Sub
+                        Cmd.Dispose()
+                        Continue For
                     End If
                     Dim str As String = Cmd.Field("PolygonStr", "")
                     Cmd.Dispose()
@@ -491,12 +500,11 @@ Public Class MapForm
         frm.GetAllPersonLocation_Click(Nothing, Nothing)
     End Sub
     ''' <summary>
-    ''' Elapsed fires every minute on a thread-pool thread, not the UI thread. Each tick starts one
-    ''' more thread to run LastVisitorLocation, so refreshes are not serialised against each other.
+    ''' Elapsed fires every minute on a thread-pool thread, not the UI thread. Each tick queues
+    ''' LastVisitorLocation onto the UI thread, so refreshes run one after another.
     ''' </summary>
     Private Sub LastVisitorLocationWithTimer() Handles VisitorTimer.Elapsed
-        Dim newThread As New System.Threading.Thread(AddressOf LastVisitorLocation)
-        newThread.Start()
+        Me.BeginInvoke(New MethodInvoker(AddressOf LastVisitorLocation))
     End Sub
     ''' <summary>
     ''' Rebuilds the latest-position markers from the rows bound to VisitorGrid and the service's
@@ -516,13 +524,16 @@ Public Class MapForm
                         Dim Marker As GMap.NET.WindowsForms.GMapMarker
                         ' A stored visitor image is scaled to 64x64 for the marker. If the bytes
                         ' cannot be read as a bitmap, the Catch uses the ribbon icon instead.
-                        If VisitorDR("Images") IsNot Nothing Then
+                        If VisitorDR("Images") IsNot Nothing AndAlso Not IsDBNull(VisitorDR("Images")) Then
                             Try
                                 Dim imgBytes() As Byte = VisitorDR("Images")
                                 Dim ms As New System.IO.MemoryStream()
                                 ms.Write(imgBytes, 0, imgBytes.Length)
+                                ms.Position = 0
                                 Dim bm As Image = New Bitmap(ms)
                                 Marker = New GMap.NET.WindowsForms.Markers.GMarkerGoogle(Mposition, New Bitmap(bm, New Size(64, 64)))
+                                bm.Dispose()
+                                ms.Dispose()
                                 Marker.ToolTipText = VisitorDR("Title") + Environment.NewLine + myDetails.TrackingDate + Environment.NewLine + myDetails.TrackingHour.ToString + ":" + myDetails.TrackingMinute.ToString
                                 Marker.ToolTip.Font = New Font(New FontFamily("Tahoma"), 12)
                             Catch ex As Exception
