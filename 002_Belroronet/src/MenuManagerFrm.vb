@@ -17,6 +17,7 @@ Public Class MenuManagerFrm
             Frm.FillList(ToolBar)
 
             Frm.ShowDialog()
+            Frm.Dispose()
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
@@ -31,7 +32,7 @@ Public Class MenuManagerFrm
     End Sub
 
     Private Sub OKBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OKBtn.Click
-        If Lists.SelectedItem Is Nothing Then Exit Sub
+        If Lists.SelectedItem Is Nothing OrElse Lists.SelectedItem.value Is Nothing Then Exit Sub
         ' The list doesn't record which bar an item came from, so removal is attempted on both.
         VarSideBar.Items.Remove(Lists.SelectedItem.value)
         VarToolBar.Items.Remove(Lists.SelectedItem.value)
