@@ -11,7 +11,7 @@ Public Class MenuShortCutsManagerFrm
     ''' </summary>
     Public Sub CustomShow(ByVal Menu As CustomMenuStrip)
         Try
-            Dim Frm As New MenuShortCutsManagerFrm
+            Using Frm As New MenuShortCutsManagerFrm
             Frm.FillNodes(Menu)
             Frm.TreeView1.ExpandAll()
             Frm.CenterToScreen()
@@ -19,6 +19,7 @@ Public Class MenuShortCutsManagerFrm
             Frm._Menu = Menu
             Frm.ShowDialog()
             Menu.SaveUserShortCuts()
+            End Using
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
@@ -40,7 +41,7 @@ Public Class MenuShortCutsManagerFrm
     Private Function FillNode(ByVal Menu As ToolStripMenuItem) As TreeNode()
         Dim Nodes() As TreeNode = {}
         For Each M In Menu.DropDownItems
-            If TypeOf M Is ToolStripMenuItem AndAlso M.ShowShortcutKeys And CType(M, ToolStripMenuItem).Available Then
+            If TypeOf M Is ToolStripMenuItem AndAlso M.ShowShortcutKeys AndAlso CType(M, ToolStripMenuItem).Available Then
                 Dim Nod As TreeNode
                 If M.HasDropDownItems Then
                     Nod = New TreeNode(IIf(M.Text <> "", M.text, M.ToolTipText), FillNode(M))
