@@ -47,8 +47,8 @@ Public Class MovadianInvoiceForm
 
     End Sub
     Private Sub FormLoadSetting()
-        ' Errors here are swallowed, so a failed layout restore or first load leaves the form open
-        ' with empty grids and no message.
+        ' Errors here are reported in a message, and a failed layout restore or first load leaves
+        ' the form open with empty grids.
         Try
             '' // MainLayout
             FormLayout.RestoreFormLayoutFromDataBase(MainLayout, Me.Name)
@@ -58,7 +58,7 @@ Public Class MovadianInvoiceForm
             TaxInvoiceNotSendLoadData()
 
         Catch ex As Exception
-
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
 
@@ -206,9 +206,10 @@ Public Class MovadianInvoiceForm
 
     Private Sub InvoiceListTab_Shown(sender As Object, e As EventArgs) Handles InvoiceListTab.Shown
         Try
-            ' Reloads each time the tab is shown. Failures are ignored silently.
+            ' Reloads each time the tab is shown. Failures are reported in a message.
             TaxInvoiceLoadData()
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
     Private Sub PreapearBtn_Click(sender As Object, e As EventArgs) Handles PreapearBtn.Click
@@ -325,6 +326,7 @@ Public Class MovadianInvoiceForm
         Try
             TaxInvoiceNotSendLoadData()
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
 #End Region
@@ -356,6 +358,7 @@ Public Class MovadianInvoiceForm
         Try
             TaxInvoiceWaitingLoadData()
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
     Private Sub InqueryBtn_Click(sender As Object, e As EventArgs) Handles InqueryBtn.Click
@@ -418,6 +421,7 @@ Public Class MovadianInvoiceForm
         Try
             TaxInvoiceHasErrorLoadData()
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
     Private Sub ReSendBtn_Click(sender As Object, e As EventArgs) Handles ReSendBtn.Click
@@ -476,6 +480,7 @@ Public Class MovadianInvoiceForm
         Try
             TaxInvoiceConfirmedLoadData()
         Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
 #End Region
