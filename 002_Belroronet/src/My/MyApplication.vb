@@ -238,7 +238,7 @@ Namespace My
                             If Update(Param) Then
                                 PackageUpdatesform.GridLayout.UpdateGridLays(Param, DefaultConnection, False, True, False)
                                 PackageUpdatesform.GridLayout.UpdatePrintLays(Param, DefaultConnection, False, True, False)
-                                PackageUpdatesform.GridLayout.UpdateFilters(Param, DefaultConnection, False, True, True)
+                                PackageUpdatesform.GridLayout.UpdateFilters(Param, DefaultConnection, False, True, False)
                             End If
                         End If
                     Catch ex As Exception
@@ -399,18 +399,17 @@ Namespace My
             ' success message appears only when all three exports finish.
             Try
                 CC = New MySqlServer.CustomCommand("[GetAllGridLayouts]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-                dt = CC.Fill
+                dt = FillAndDispose(CC)
                 For Each r As DataRow In dt.Rows
                     LayoutManagerForm.ExportLayoutToFile(r("id"), Path & r("LayoutName") & "." & Format(r("fkid"), "000"), r("fkid"))
                 Next
                 CC = New MySqlServer.CustomCommand("[GetAllPrintLayouts]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-                dt = CC.Fill
+                dt = FillAndDispose(CC)
                 For Each r As DataRow In dt.Rows
                     PrintLayoutManagerForm.ExportPrintLayoutToFile(r("id"), Path & r("LayoutName") & ".p" & Format(r("fkid"), "000"), r("fkid"))
                 Next
                 CC = New MySqlServer.CustomCommand("[GetAllFilterLayouts]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-                dt = CC.Fill
-                CC.Dispose()
+                dt = FillAndDispose(CC)
                 For Each r As DataRow In dt.Rows
                     Dim f As New GridFilter.Filter(r("DisplayText"), r("SysCode"))
                     GridFilter.ExportFilterToFile(f, Path & r("DisplayText") & ".f" & Format(r("LayoutId"), "000"))
@@ -420,6 +419,14 @@ Namespace My
                 MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
             End Try
         End Sub
+
+        Private Function FillAndDispose(CC As MySqlServer.CustomCommand) As DataTable
+            Try
+                Return CC.Fill
+            Finally
+                CC.Dispose()
+            End Try
+        End Function
 #End Region
 
 #Region "Update methods"
