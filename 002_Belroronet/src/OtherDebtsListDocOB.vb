@@ -91,13 +91,13 @@ Public Class OtherDebtsListDocOB
         MoeinAccountCmb.ValueMember = "AccountId"
 
         Dim MoeinFocusField As String = MySetting.SqlGetSetting("Interface.DocFormAccountCmbFocusField", "Title", MySetting.SettingType.General, Nothing)
-        Dim MoeinCMBCustomizer = New GridLookUpEditRepositoryCustomizer(MoeinPartnerCMB, FocusField)
+        Dim MoeinCMBCustomizer = New GridLookUpEditRepositoryCustomizer(MoeinAccountCmb, MoeinFocusField)
         MoeinCMBCustomizer.LoadLayout("DocFormAccountCMBLookupGrid")
 
 
     End Sub
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -253,8 +253,11 @@ Public Class OtherDebtsListDocOB
     Private Function SaveDocument() As Boolean
         Try
             Document.SetLock(False)
-            Document.Save(True)
-            Document.SetLock(True)
+            Try
+                Document.Save(True)
+            Finally
+                Document.SetLock(True)
+            End Try
             MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
             Return True
         Catch ex As DocRowCls.EXPErrorInDocRowException
@@ -627,6 +630,7 @@ Public Class OtherDebtsListDocOB
 
         Next
         RemoveHandler MainGrid.KeyUp, AddressOf MaingridEnterPressed
+        AddHandler MainGrid.KeyUp, AddressOf MaingridEnterPressed
 
     End Sub
 
