@@ -12,7 +12,6 @@ Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraSplashScreen
 
-Imports PelvaVel
 Imports PelvaVel.LocalSets
 Imports PelvaVel.myTools
 Imports PelvaVel.MyMsg
@@ -124,13 +123,13 @@ Public Class OtherWelthListDocOB
         MoeinAccountCmb.DisplayMember = "Title"
         MoeinAccountCmb.ValueMember = "AccountId"
         Dim FirstSortedCol2 As String = PelvaVel.MySetting.SqlGetSetting("Interface.DocFormAccountCmbFocusField", "Title")
-        Dim sps2 As New Belroro.net.Customizer.GridLookUpEditRepositoryCustomizer(MoeinPartnerCMB, FirstSortedCol)
+        Dim sps2 As New Belroro.net.Customizer.GridLookUpEditRepositoryCustomizer(MoeinAccountCmb, FirstSortedCol2)
         sps2.LoadLayout("DocFormAccountCMBLookupGrid")
 
     End Sub
 
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
@@ -303,7 +302,6 @@ Public Class OtherWelthListDocOB
             ' set again.
             Document.SetLock(False)
             Document.Save(True)
-            Document.SetLock(True)
             MyMsgBox(My.Resources.DataSavedSuccessfully)
             SaveDocument = True
         Catch excp As DocRowCls.EXPErrorInDocRowException
@@ -320,6 +318,8 @@ Public Class OtherWelthListDocOB
 
         Catch excp As Exception
             MyErrorMsgBox(excp, My.Resources.NotSaved)
+        Finally
+            Document.SetLock(True)
         End Try
     End Function
     Private Sub GridControl1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MainGrid.KeyUp
@@ -692,6 +692,7 @@ Public Class OtherWelthListDocOB
         Next
         'بالاخرد خواستن ورود به خانه بعد
         RemoveHandler MainGrid.KeyUp, AddressOf MaingridEnterPressed
+        AddHandler MainGrid.KeyUp, AddressOf MaingridEnterPressed
     End Sub
 
     Private Sub MaingridEnterPressed(ByVal sender As Object, ByVal e As KeyEventArgs)
