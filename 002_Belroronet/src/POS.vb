@@ -255,6 +255,7 @@ Public Class POS
         Using cmd As New PelvaVel.MySqlServer.CustomCommand($"update PosTransactionTBL set DocCode={BankRow.DocCode},DetailCode={BankRow.DetailCode},InvoiceSerial={NullFilter(Invoice.InvoiceSerial, 0)},InvoiceNo={NullFilter(Invoice.InvoiceNo, 0)} where SysCode={ID}", Nothing, CommandType.Text, Nothing, False, False, 0)
             Try
                 cmd.Execute(False)
+                Return True
             Catch ex As Exception
 
             End Try
