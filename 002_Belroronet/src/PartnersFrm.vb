@@ -49,12 +49,13 @@ Public Class PartnersFrm
 
         Try
 
-            Dim Frm As New PartnersFrm
-            ' Set up before ShowDialog, so the lookup already has its list when Load binds the
-            ' grid.
-            Frm.SetPersonCMB()
+            Using Frm As New PartnersFrm
+                ' Set up before ShowDialog, so the lookup already has its list when Load binds the
+                ' grid.
+                Frm.SetPersonCMB()
 
-            Frm.ShowDialog()
+                Frm.ShowDialog()
+            End Using
 
         Catch ex As Exception
 
