@@ -394,8 +394,9 @@ Public Class PersonAccount
 
     Public Shared Function PriceNoList() As DataTable
         ' Rows are returned in ascending order of value.
-        Dim cmd As New CustomCommand("select * from InfoPersonPriceNoTbl order by value", Nothing, CommandType.Text)
-        Return cmd.Fill()
+        Using cmd As New CustomCommand("select * from InfoPersonPriceNoTbl order by value", Nothing, CommandType.Text)
+            Return cmd.Fill()
+        End Using
     End Function
 
     Private Sub PersonAccount_AfterCreate(CurrentCMD As CustomCommand) Handles Me.AfterCreate
