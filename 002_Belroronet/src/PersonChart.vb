@@ -39,11 +39,14 @@ Public Class PersonChart
         ' This also runs on the base RefreshData event, which reloads both charts for the current
         ' range.
         Dim progressHandle As Object = ShowProgressPanel()
-        PersonBenefitChart.DataSource = ChartsProvider.GetPersonTop20Benefit(StartDate.ShamsiDate, EndDateBox.ShamsiDate)
-        PersonBenefitChart.RefreshData()
-        PersonSalesChart.DataSource = ChartsProvider.GetPersonTop20SalesPrice(StartDate.ShamsiDate, EndDateBox.ShamsiDate)
-        PersonSalesChart.RefreshData()
-        CloseProgressPanel(progressHandle)
+        Try
+            PersonBenefitChart.DataSource = ChartsProvider.GetPersonTop20Benefit(StartDate.ShamsiDate, EndDateBox.ShamsiDate)
+            PersonBenefitChart.RefreshData()
+            PersonSalesChart.DataSource = ChartsProvider.GetPersonTop20SalesPrice(StartDate.ShamsiDate, EndDateBox.ShamsiDate)
+            PersonSalesChart.RefreshData()
+        Finally
+            CloseProgressPanel(progressHandle)
+        End Try
     End Sub
 
 
