@@ -366,4 +366,43 @@ Public Class PersonsTests
             Assert.Equal(1, CInt(Scalar("select count(*) from ZoneTBL where Zone = @Z", "@Z", Name)))
         Next
     End Sub
+
+    ''' <summary>
+    ''' A new discount-card holder (AddPersonForm) saved again after a mistyped password repeat
+    ''' keeps the card's ids hashed once, so the card still matches them.
+    ''' </summary>
+    <Fact>
+    Public Sub CardHolderKeepsItsCardIdsAfterAMistypedPassword()
+        Dim CardNo As String = "6037" & (Date.Now.Ticks Mod 1000000000000L).ToString("000000000000")
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Using F As New AddPersonForm
+            Dim Box = Function(Name As String) CType(GetType(AddPersonForm).GetProperty(Name, Flags).GetValue(F), DevExpress.XtraEditors.BaseEdit)
+            Dim Validate = Function() CBool(GetType(AddPersonForm).GetMethod("IsValidate", Flags).Invoke(F, Nothing))
+            F.CurrentPerson = New PersonAccount
+            Box("NameBox").EditValue = "K" & Guid.NewGuid().ToString("N")
+            Box("PersonKindCMB").EditValue = 4
+            Box("CardNoTXT").EditValue = CardNo
+            ' The ids the card reader gives for this card number.
+            F.CurrentPerson.IDCard1 = String.Concat({15, 10, 14, 13, 11, 12}.Select(Function(I) CardNo(I)))
+            F.CurrentPerson.IDCard2 = String.Concat({13, 15, 12, 14}.Select(Function(I) CardNo(I)))
+            Box("PasTXT").EditValue = "1234"
+            Box("RepetPassTXT").EditValue = "1243"
+            ' The password error shows in a message box, closed here.
+            Dim Tick As New Windows.Forms.Timer With {.Interval = 300}
+            AddHandler Tick.Tick, Sub()
+                                      For Each M In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(W) W.GetType().Name.Contains("MessageBox")).ToList()
+                                          M.Close()
+                                      Next
+                                  End Sub
+            Tick.Start()
+            Try
+                Assert.False(Validate())
+            Finally
+                Tick.Dispose()
+            End Try
+            Box("RepetPassTXT").EditValue = "1234"
+            Assert.True(Validate())
+            Assert.True(F.CurrentPerson.CheckCardNo(CardNo, F.CurrentPerson.IDCard1, F.CurrentPerson.IDCard2))
+        End Using
+    End Sub
 End Class
