@@ -405,4 +405,40 @@ Public Class PersonsTests
             Assert.True(F.CurrentPerson.CheckCardNo(CardNo, F.CurrentPerson.IDCard1, F.CurrentPerson.IDCard2))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' A group added in the account groups window (AccountsFrm), which is then closed with its
+    ''' save question answered Yes, is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountGroupAddedIsSavedWhenTheWindowIsClosed()
+        Dim Title As String = "G" & Guid.NewGuid().ToString("N")
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim Asked As Boolean = False
+        Dim Tick As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler Tick.Tick, Sub()
+                                  For Each M In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(W) W.GetType().Name.Contains("MessageBox")).ToList()
+                                      Dim Yes = M.Controls.OfType(Of Windows.Forms.Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                                      Asked = Asked OrElse Yes IsNot Nothing
+                                      If Yes IsNot Nothing Then Yes.PerformClick() Else M.Close()
+                                  Next
+                              End Sub
+        Try
+            Using F As New AccountsFrm
+                F.Show()
+                GetType(AccountsFrm).GetMethod("FillData", Flags).Invoke(F, Nothing)
+                Dim DT = CType(CType(GetType(AccountsFrm).GetProperty("Grid", Flags).GetValue(F), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+                Dim R As DataRow = DT.NewRow()
+                R("Title") = Title
+                DT.Rows.Add(R)
+                Tick.Start()
+                F.Close()
+            End Using
+            Assert.True(Asked)
+            Assert.Equal(1, CInt(Scalar("select count(*) from CodeMNGUPTbl where Title = @T", "T", Title)))
+        Finally
+            Tick.Dispose()
+            Scalar("delete from CodeMNGUPTbl where Title = @T", "T", Title)
+        End Try
+    End Sub
 End Class
