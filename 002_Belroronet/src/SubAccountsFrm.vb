@@ -64,7 +64,7 @@ Public Class SubAccountsFrm
     End Sub
 
     Private Sub Form_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If AU.HasChange(DataRowState.Modified) Then
+        If AU.HasChange(DataRowState.Modified) OrElse AU.HasChange(DataRowState.Added) OrElse AU.HasChange(DataRowState.Deleted) Then
             ' Choosing No closes without saving. Yes closes only if Save succeeds. Any other
             ' answer keeps the form open.
             Dim dr As MsgBoxResult = MyMsgBox(My.Resources.SaveChangesMSG, MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton3, , Me.Text)
