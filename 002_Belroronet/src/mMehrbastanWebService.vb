@@ -14,6 +14,7 @@ Public Class Picture_Helper
         Dim imageBytes As Byte() = Convert.FromBase64String(base64Image)
         Dim ms As New MemoryStream(imageBytes, 0, imageBytes.Length)
         ms.Write(imageBytes, 0, imageBytes.Length)
+        ms.Position = 0
         Dim img As System.Drawing.Image = System.Drawing.Image.FromStream(ms, True)
         Return img
     End Function
@@ -236,7 +237,7 @@ Public Class RestWebService
         Dim stream As New MemoryStream()
         ' Saving with RawFormat keeps the image in the format the service returned.
         objBmp.Image.Save(stream, objBmp.Image.RawFormat)
-        Dim imageBytes As Byte() = stream.GetBuffer()
+        Dim imageBytes As Byte() = stream.ToArray()
         Using sqlComm As New PelvaVel.MySqlServer.CustomCommand("STPCreateQRcodeImages", Nothing, CommandType.StoredProcedure)
             sqlComm.BeginTrans()
             Try
