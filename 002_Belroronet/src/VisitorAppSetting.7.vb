@@ -276,7 +276,7 @@ Partial Public Class VisitorAppSetting
             ' The image is written in its own RawFormat, so the logo keeps the format it was
             ' loaded in.
             LogoImageBox.Image.Save(imageStream, LogoImageBox.Image.RawFormat)
-            Dim byteImage As Byte() = imageStream.GetBuffer()
+            Dim byteImage As Byte() = imageStream.ToArray()
             Return byteImage
         Else
             ' Returns Nothing when there is no logo, and that is what gets saved as ImgbyteArray.
