@@ -237,6 +237,24 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' The year closing window's new year runs one Shamsi year: after the seeded year 1405 it ends on
+    ''' 1406/12/29, the day before 1407 starts, though that year holds a 29 February.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingWindowEndsTheNewYearTheDayBeforeTheNextOne()
+        StartAccounting()
+        Using Form As New CloseFiscalYearForm
+            Dim Control = Function(Name As String) GetType(CloseFiscalYearForm).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            Form.Show()
+            Form.LoadFormSetting()
+            Dim NewStart As DateBoxPro = Control("NewYearStartDate"), NewEnd As DateBoxPro = Control("NewYearEndDate")
+            Dim Persian As New Globalization.PersianCalendar
+            Assert.Equal(Persian.GetYear(NewStart.MiladiDate), Persian.GetYear(NewEnd.MiladiDate))
+            Assert.Equal(Persian.GetYear(NewStart.MiladiDate) + 1, Persian.GetYear(NewEnd.MiladiDate.AddDays(1)))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The simple receipt form takes a voucher of cheques and one person row, which it finds as row
     ''' type 0; a plain row out of the cheque account settles a cheque only when it links to one
     ''' (the bank voucher's rows do not).
