@@ -255,6 +255,35 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' A loss of 1,000 with 40% kept in accumulated profit and loss (the percentage box, Enter): 400
+    ''' is kept and the partner takes 600, and the closing entries add up to the loss.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingWindowSplitsALossAmongThePartners()
+        StartAccounting()
+        Using Form As New CloseFiscalYearForm
+            Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Dim Control = Function(Name As String) GetType(CloseFiscalYearForm).GetProperty(Name, Flags).GetValue(Form)
+            Form.Show()
+            Form.LoadFormSetting()
+            Dim Year As FiscalYearCls = GetType(CloseFiscalYearForm).GetField("fiscalYearObj", Flags).GetValue(Form)
+            Year.BenefitAmount = -1000D
+            GetType(CloseFiscalYearForm).GetField("benefit", Flags).SetValue(Form, -1000D)
+            GetType(CloseFiscalYearForm).GetField("IsBenefit", Flags).SetValue(Form, 0D)
+            Dim Partners As New DataTable
+            Partners.Columns.Add("StockPer", GetType(Decimal)) : Partners.Columns.Add("Amount", GetType(Decimal)) : Partners.Columns.Add("AccountSysCode", GetType(Integer))
+            Partners.Rows.Add(1D, 0D, AppVar.CashAccoutCode)
+            GetType(CloseFiscalYearForm).GetField("partnerList", Flags).SetValue(Form, Partners)
+            CType(Control("SaveBenefitPerBox"), DevExpress.XtraEditors.TextEdit).EditValue = 0.4D
+            GetType(CloseFiscalYearForm).GetMethod("SaveBenefitPerBox_KeyUp", Flags).Invoke(Form, {Nothing, New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+
+            Assert.Equal(400D, CDec(CType(Control("SaveBenefitAmountBox"), DevExpress.XtraEditors.TextEdit).EditValue))
+            Assert.Equal(600D, CDec(Partners.Rows(0)("Amount")))
+            Assert.Equal(1000D, Year.PartnerBenefitList.Sum(Function(x) x.remain))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The simple receipt form takes a voucher of cheques and one person row, which it finds as row
     ''' type 0; a plain row out of the cheque account settles a cheque only when it links to one
     ''' (the bank voucher's rows do not).
