@@ -282,7 +282,6 @@ Public Class TankhahListDocOB
             ' The document is kept locked, so the lock is lifted only around the save.
             Document.SetLock(False)
             Document.Save(True)
-            Document.SetLock(True)
             MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
             Return True
         Catch ex As DocRowCls.EXPErrorInDocRowException
@@ -297,6 +296,8 @@ Public Class TankhahListDocOB
             MyErrorMsgBox(My.Resources.NotSaved, i.ToString & vbNewLine & ex.Message, "")
         Catch ex As Exception
             MyErrorMsgBox(ex, My.Resources.NotSaved, False, "")
+        Finally
+            Document.SetLock(True)
         End Try
     End Function
 
