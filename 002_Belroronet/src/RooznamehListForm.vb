@@ -204,6 +204,10 @@ Public Class RooznamehListForm
             Try
                 Dim MIF = CType(AppVar.MainMIDIForm.ActiveMdiChild, RooznamehListForm)
                 If MIF.GridLayoutManagerCTRL1.GridInfoObject.Id <> GIM.Id Then Throw New Exception()
+                MIF.Show()
+                MIF.Focus()
+                RooznamehListForm.Close()
+                Exit Sub
             Catch ex As Exception
                 Dim Forms = My.Application.OpenForms.FindForm(RooznamehListForm, True)
                 For Each F As RooznamehListForm In Forms
