@@ -33,6 +33,7 @@ Partial Public Class EShopApi
                 ' An HTTP success alone is not enough: the reply body must also carry statusCode
                 ' 200 and this exact title. Option Compare Text makes the title comparison
                 ' case-insensitive.
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "INVOICE_COST_ADD_DONE" Then
 
                     Return True
@@ -73,6 +74,7 @@ Partial Public Class EShopApi
                 Dim result As New ResultViewModel
                 Dim readStr = Await postTaskResult.Content.ReadAsStringAsync()
                 result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(readStr)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "INVOICE_COST_MODIFY_DONE" Then
 
                     Return True
@@ -108,6 +110,7 @@ Partial Public Class EShopApi
                 Dim result As New ResultViewModel
                 Dim readStr = Await postTaskResult.Content.ReadAsStringAsync()
                 result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(readStr)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_ADD_DONE" Then
 
                     Return True
@@ -138,6 +141,7 @@ Partial Public Class EShopApi
                 Dim result As New ResultViewModel
                 Dim readStr = Await postTaskResult.Content.ReadAsStringAsync()
                 result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(readStr)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CATEGORY_IMAGE_DONE" Then
 
                     Return True
@@ -171,6 +175,7 @@ Partial Public Class EShopApi
                 Dim result As New ResultViewModel
                 Dim readStr = Await postTaskResult.Content.ReadAsStringAsync()
                 result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of ResultViewModel)(readStr)
+                If result Is Nothing Then result = New ResultViewModel
                 If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_IMAGE_DONE" Then
 
                     Return True
