@@ -26,9 +26,9 @@ Partial Public Class EShopApi
                 Dim response As Object = client.PostAsJsonAsync("Product/RemoveByAccountingId", RemoveGoodViemModel).Result
                 Dim resault = New ResultViewModel
                 resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
-                ' And evaluates every operand, so a null body still reads statusCode and lands in
-                ' the catch block, not Else. Under Option Compare Text the title match ignores
-                ' case.
+                ' A null body is taken as an empty reply and lands in Else. Under Option Compare
+                ' Text the title match ignores case.
+                If resault Is Nothing Then resault = New ResultViewModel
                 If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "PRODUCT_REMOVE_BY_ACCOUNTINGID_DONE" Then
                     Return True
                 Else
@@ -61,6 +61,7 @@ Partial Public Class EShopApi
                 Dim response As Object = client.PostAsJsonAsync("Product/ChangeActiveStatusByAccountingId", GoodChangeActiveStatusViemModel).Result
                 Dim resault = New ResultViewModel
                 resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                If resault Is Nothing Then resault = New ResultViewModel
                 If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "PRODUCT_CHANGE_ACTIVE_STATUS_BY_ACCOUNTING_ID_DONE" Then
                     Return True
                 Else
@@ -85,6 +86,7 @@ Partial Public Class EShopApi
                 Dim response As Object = client.PostAsJsonAsync("Image", image).Result
                 Dim resault = New ResultViewModel
                 resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                If resault Is Nothing Then resault = New ResultViewModel
                 If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "IMAGE_ADD_DONE" Then
                     Return True
                 Else
@@ -106,6 +108,7 @@ Partial Public Class EShopApi
                 Dim response As Object = client.PostAsJsonAsync("Image/Modify", image).Result
                 Dim resault = New ResultViewModel
                 resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                If resault Is Nothing Then resault = New ResultViewModel
                 If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "IMAGE_ADD_DONE" Then
                     Return True
                 Else
