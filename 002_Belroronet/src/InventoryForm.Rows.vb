@@ -363,7 +363,7 @@ Partial Public Class InventoryForm
             Units(1).DisplayValue = _CurrentGood.SecUnit & " = " & _CurrentGood.UnitRate.ToString & "  " & _CurrentGood.FstUnit
             Units(1).EditValue = _CurrentGood.SecUnit : Units(1).GridValue = _CurrentGood.UnitRate
         End If
-        UnitCmbEditor.Fill(Units, IIf(ProgramSetting.Invoice.SndUnitDefault And _CurrentGood.UnitRate <> 1, 1, 0))
+        UnitCmbEditor.Fill(Units, IIf(ProgramSetting.Invoice.SndUnitDefault And Units.Length > 1, 1, 0))
         ColorCmbEditor.Fill(_CurrentGood.ColorList, "Title", "SysCode")
         SizeCmbEditor.Fill(_CurrentGood.SizeList, "Title", "SysCode")
         SerialCmbEditor.Fill(If(_CurrentGood.SerialNo, _CurrentGood.SerialNoList, Nothing), "title", "title")
