@@ -348,7 +348,7 @@ Partial Public Class WarehouseCountingFrm
             MainGridView.Columns("Unit").OptionsColumn.AllowFocus = False
         End If
 
-        UnitCmbEditor.Fill(myArr, IIf(ProgramSetting.Invoice.SndUnitDefault And _CurrentGood.UnitRate <> 1, 1, 0))
+        UnitCmbEditor.Fill(myArr, IIf(ProgramSetting.Invoice.SndUnitDefault And myArr.Length > 1, 1, 0))
     End Sub
 
     Private Sub FillWareHouse()
