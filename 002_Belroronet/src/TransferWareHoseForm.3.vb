@@ -411,7 +411,7 @@ Partial Public Class TransferWareHoseForm
         Else
             MainGridView.Columns("Unit").OptionsColumn.AllowFocus = False
         End If
-        UnitCmbEditor.Fill(temp, IIf(ProgramSetting.Invoice.SndUnitDefault And _CurrentGood.UnitRate <> 1, 1, 0))
+        UnitCmbEditor.Fill(temp, IIf(ProgramSetting.Invoice.SndUnitDefault And temp.Length > 1, 1, 0))
 
     End Sub
 
