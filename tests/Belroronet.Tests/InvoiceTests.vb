@@ -441,6 +441,35 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' A serial-numbered good with a second unit, picked in a row while the second unit is the
+    ''' default (FactorForm.FillUnit): the good offers only its first unit, so the row takes that
+    ''' unit at rate 1.
+    ''' </summary>
+    <Fact>
+    Public Sub SerialGoodRowTakesItsOnlyUnit()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Sql("update StockTbl set SecUnit = 'box', UnitRate = 12, SerialNo = true where GoodSysCode = @G", "@G", Good)
+        Dim SndUnitDefault As Boolean = ProgramSetting.Invoice.SndUnitDefault
+        ProgramSetting.Invoice.SndUnitDefault = True
+        Try
+            FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+            Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+                Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(FactorForm).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+                View.FocusedRowHandle = 0
+                View.SetRowCellValue(0, "GoodCode", Good)
+                Dim Row As DataRow = Form.Invoice.InvoiceBody.Rows(0)
+                Assert.Equal("pc", Row("Unit").ToString())
+                Assert.Equal(1.0, CDbl(Row("UnitRate")))
+            End Using
+        Finally
+            ProgramSetting.Invoice.SndUnitDefault = SndUnitDefault
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A new invoice window shows its currency's rates (1 for the main currency), which the save
     ''' reads as numbers.
     ''' </summary>
