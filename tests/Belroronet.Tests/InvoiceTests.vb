@@ -470,6 +470,32 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' A row's quantity typed as "=" and the row's total (FactorForm's ValidatingEditor): the total
+    ''' divided by the fee, so the row comes to the total typed: "=1000" at a fee of 300.
+    ''' </summary>
+    <Fact>
+    Public Sub QuantityTypedAsTotalGivesThatTotal()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(FactorForm).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            View.FocusedRowHandle = 0
+            View.SetRowCellValue(0, "GoodCode", Good)
+            Dim Row As DataRow = Form.Invoice.InvoiceBody.Rows(0)
+            Row("Fee") = 300
+            View.FocusedRowHandle = 0
+            View.HideEditor()
+            View.FocusedColumn = View.Columns("Quantity")
+            Dim Typed As New DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs("=1000")
+            GetType(FactorForm).GetMethod("MainGridView_ValidatingEditor", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form, New Object() {View, Typed})
+            Assert.Equal(1000D, Math.Round(CDec(Typed.Value) * 300D, 2))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A new invoice window shows its currency's rates (1 for the main currency), which the save
     ''' reads as numbers.
     ''' </summary>
