@@ -496,6 +496,41 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' A sale row of a good with a promotion (FactorForm.PromotionCheck, on the quantity typed): the
+    ''' free good's row is added, and the edited row stays on its own good, so clearing its discount
+    ''' gives its own good's discount (5%), not the free good's (20%).
+    ''' </summary>
+    <Fact>
+    Public Sub PromotionRowLeavesTheEditedRowOnItsGood()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good, Free As Integer
+        NewCustomerAndGood(Account, Good)
+        NewCustomerAndGood(Account, Free)
+        Sql("update StockTbl set HasPromotion = true, DiscontPer = 0.05 where GoodSysCode = @G", "@G", Good)
+        Sql("update StockTbl set DiscontPer = 0.2 where GoodSysCode = @G", "@G", Free)
+        Sql("insert into PromotionTBL (GoodSysCode, Title, BuyQuantity, PromotionQuantity) values (@G, @F, 2, 1)", "@G", Good, "@F", Free)
+        Dim AutoInsert As Boolean = ProgramSetting.Invoice.PromotionGoodsAutoInsert
+        ProgramSetting.Invoice.PromotionGoodsAutoInsert = True
+        Try
+            FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+            Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+                Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(FactorForm).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+                View.FocusedRowHandle = 0
+                View.SetRowCellValue(0, "GoodCode", Good)
+                View.SetRowCellValue(0, "Quantity", 4)
+                Dim Rows = Form.Invoice.InvoiceBody.Rows.Cast(Of DataRow)()
+                Assert.Contains(Rows, Function(r) Not IsDBNull(r("GoodSysCode")) AndAlso CInt(r("GoodSysCode")) = Free)
+                Dim Row As DataRow = Rows.First(Function(r) Not IsDBNull(r("GoodSysCode")) AndAlso CInt(r("GoodSysCode")) = Good)
+                View.SetRowCellValue(Form.Invoice.InvoiceBody.Rows.IndexOf(Row), "DiscountPercent", DBNull.Value)
+                Assert.Equal(0.05, CDbl(Row("DiscountPercent")), 4)
+            End Using
+        Finally
+            ProgramSetting.Invoice.PromotionGoodsAutoInsert = AutoInsert
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A new invoice window shows its currency's rates (1 for the main currency), which the save
     ''' reads as numbers.
     ''' </summary>
