@@ -119,6 +119,26 @@ Public Class MaintenanceTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' A grid's layout saved again over itself (GridLayoutController.SaveCurrentLayout with the
+    ''' layout's id, as the layout menu's save does): the grid reads the new layout back, not the one
+    ''' it read before.
+    ''' </summary>
+    <Fact>
+    Public Sub LayoutSavedOverItselfIsReadBackNew()
+        Dim OldId As Integer = PackageUpdatesform.GridLayout.AddGridLayoutToDataBase(New MemoryStream(Text.Encoding.UTF8.GetBytes("<old />")), 1238, Name, False, False, 0)
+        Dim Layout As New GridLayoutController.GridLayoutCls(Name, OldId, False, False, False)
+        Assert.Equal("<old />", Text.Encoding.UTF8.GetString(GridLayoutController.GetLayoutStream(Layout, 1238)))
+        Dim View As New DevExpress.XtraGrid.Views.Grid.GridView(New DevExpress.XtraGrid.GridControl)
+        View.Columns.AddVisible("Title")
+        Dim Saved As New MemoryStream
+        View.SaveLayoutToStream(Saved, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+
+        Assert.Equal(OldId, New GridLayoutController(View, 1238).SaveCurrentLayout(Name, False, False, True, OldId))
+
+        Assert.Equal(Saved.ToArray, GridLayoutController.GetLayoutStream(Layout, 1238))
+    End Sub
+
 <Fact>
     Public Sub UpdateAsksAtAPrintedWarningAndStopsAtAPrintedCriticalOne()
         Dim Table As String = "MaintMark" & Guid.NewGuid.ToString("N").Substring(0, 8)
