@@ -94,4 +94,40 @@ Public Class OpeningBalanceTests
             End Using
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The goods list of the opening balance (GoodsListDocOB): a good with serial numbers is offered
+    ''' its first unit only, so with the second unit as the default a row of it still gets the first
+    ''' unit at rate 1.
+    ''' </summary>
+    <Fact>
+    Public Sub SerialGoodRowGetsItsFirstUnitWhenTheSecondIsTheDefault()
+        AccountingTests.StartAccounting()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        ' The list's print report takes its title from the main window.
+        If AppVar.MainMIDIForm Is Nothing Then AppVar.MainMIDIForm = New MainForm
+        Dim Title As String = Guid.NewGuid().ToString("N")
+        Dim Good As New GoodCls With {.Title = Title, .FstUnit = "pc", .SecUnit = "box", .UnitRate = 12, .SerialNo = True, .Code = "S" & Title.Substring(0, 8), .IgnorIfDuplicate = True}
+        Good.Create()
+        Dim SndUnitDefault As Boolean = ProgramSetting.Invoice.SndUnitDefault
+        ProgramSetting.Invoice.SndUnitDefault = True
+        Try
+            Using Window As New System.Windows.Forms.Form, List As New GoodsListDocOB
+                Window.Controls.Add(List)
+                Window.Show()
+                List.SetData(0, "", OpeningBalanceCls.GetPartners(), LeadAccountsCls.MoeinAccountsListByLevel0(3))
+                ' The list's controls are Friend to the program.
+                Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(GoodsListDocOB).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(List)
+                View.FocusedRowHandle = 0
+                View.SetRowCellValue(0, "GoodSysCode", Good.SysCode)
+                Dim Row As DataRow = View.GetDataRow(0)
+                Assert.Equal("pc", Row("Unit"))
+                Assert.Equal(1.0, CDbl(Row("UnitRate")))
+            End Using
+        Finally
+            ProgramSetting.Invoice.SndUnitDefault = SndUnitDefault
+            Good.Delete()
+        End Try
+    End Sub
 End Class
