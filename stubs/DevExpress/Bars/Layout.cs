@@ -1025,6 +1025,7 @@ namespace DevExpress.XtraLayout
         {
             foreach (var b in g.CustomHeaderButtons)
             {
+                if (!b.Visible) continue;
                 string caption = ButtonCaption(b);
                 int w = Math.Max(20, TextRenderer.MeasureText(caption, Font).Width + 8);
                 var br = take(w);
