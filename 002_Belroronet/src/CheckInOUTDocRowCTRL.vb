@@ -299,7 +299,9 @@ Public Class CheckInOUTDocRowCTRL
             Return Me.DocPanel.Visible
         End Get
         Set(ByVal value As Boolean)
-            Me.DocPanel.Visibility = value
+            For Each btn As DevExpress.XtraEditors.ButtonPanel.IBaseButton In DocPanel.CustomHeaderButtons
+                If btn.Properties.Caption = "Close" Then btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
