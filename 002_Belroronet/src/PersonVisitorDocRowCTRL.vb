@@ -364,7 +364,9 @@ Public Class PersonVisitorDocRowCTRL
             Return DocPanel.Visible
         End Get
         Set(value As Boolean)
-            DocPanel.Visibility = CBool(value)
+            For Each btn As DevExpress.XtraEditors.ButtonPanel.IBaseButton In DocPanel.CustomHeaderButtons
+                If btn.Properties.Caption = "Close" Then btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
