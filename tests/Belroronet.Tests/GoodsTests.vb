@@ -212,6 +212,49 @@ Public Class GoodsTests
     End Sub
 
     ''' <summary>
+    ''' A stored receipt that came from a warehouse transfer, opened again (InventoryForm), takes that
+    ''' transfer back in its transfer box: the box is accepted (green), not refused as taken by
+    ''' another slip.
+    ''' </summary>
+    <Fact>
+    Public Sub AStoredReceiptTakesBackItsOwnTransfer()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Receipt As InventoryCls = NewSlip(InventoryCls.InventoryTypeCST.TransferIn, Good.SysCode, 2)
+        Dim Transfers As New List(Of Integer)
+        ' A refusal shows its error in a message box: closed, so that the test fails instead of waiting.
+        Dim CloseBoxes As New Threading.Timer(Sub()
+                                                  For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                      Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                  Next
+                                              End Sub, Nothing, 5000, 2000)
+        Try
+            Receipt.Save()
+            ' The transfer's serial differs from the slip's, as it does once either list has grown.
+            Do
+                Transfers.Add(CInt(Scalar("insert into TransferWareHoseTbl (TransferDate, DateAndTime) values ('1403/07/01', LOCALTIMESTAMP) returning SysCode")))
+            Loop While Transfers.Last() = Receipt.InventorySerial
+            Dim Transfer As Integer = Transfers.Last()
+            Run("update InventoryTBL set Fk_TransferSerial = @T where InventorySerial = @R", "T", Transfer, "R", Receipt.InventorySerial)
+            Dim Flags = BindingFlags.NonPublic Or BindingFlags.Instance
+            Using Frm As New InventoryForm
+                GetType(InventoryForm).GetProperty("Inventory", Flags).SetValue(Frm, New InventoryCls(Receipt.InventorySerial))
+                Dim Box = CType(GetType(InventoryForm).GetProperty("TransferSerialBox", Flags).GetValue(Frm), DevExpress.XtraEditors.ButtonEdit)
+                Box.EditValue = CStr(Transfer)
+                GetType(InventoryForm).GetMethod("TransferSerialBox_ButtonClick", Flags).Invoke(Frm, {Nothing, Nothing})
+                Assert.Equal(Drawing.Color.FromArgb(192, 255, 192).ToArgb(), Box.BackColor.ToArgb())
+            End Using
+        Finally
+            CloseBoxes.Dispose()
+            Run("delete from InventoryDetailTbl where GoodSysCode = @G", "G", Good.SysCode)
+            Run("delete from InventoryTBL where InventorySerial = @R", "R", Receipt.InventorySerial)
+            For Each T In Transfers
+                Run("delete from TransferWareHoseTbl where SysCode = @T", "T", T)
+            Next
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Barcode labels from a stock slip (BarcodeFrm.CustomShowINV): one row a line of the slip, with
     ''' the good's code and as many labels as base units, listed for the label grid.
     ''' </summary>
