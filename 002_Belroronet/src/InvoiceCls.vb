@@ -200,7 +200,7 @@ Public Class InvoiceCls
     End Function
     Public Sub RemoveNullValues()
         Dim R As DataRow
-        For Each R In InvoiceBody.Rows
+        For Each R In InvoiceBody.Select()
             If R("GoodSysCode") Is DBNull.Value Then
                 R.Delete()
             ElseIf R("GoodSysCode") = 0 Then
