@@ -46,7 +46,7 @@ Public Class DistributionCls
     End Function
 
     Public Sub RemoveNullValues()
-        For Each row As DataRow In DistributionBody.Rows
+        For Each row As DataRow In DistributionBody.Select()
             ' Rows with no invoice (DBNull or 0) are marked deleted. AcceptChanges then
             ' removes them from the table.
             If row.Item("InvoiceSerialCode") Is DBNull.Value OrElse row.Item("InvoiceSerialCode") = 0 Then
