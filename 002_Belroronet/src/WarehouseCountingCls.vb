@@ -165,7 +165,7 @@ Public Class WarehouseCountingCls
         Next
     End Sub
     Public Sub RemoveNullValues()
-        For Each R As DataRow In Body.Rows
+        For Each R As DataRow In Body.Select()
             If R("GoodSysCode") Is DBNull.Value OrElse R("GoodSysCode") = 0 Then
                 R.Delete()
             End If
