@@ -99,7 +99,7 @@ Public Class WareHouseTransfer
     ''' </summary>
     Public Function IsTransferValidate(Optional ByVal Silent As Boolean = False) As Boolean
         Try
-            For Each newr As DataRow In TransBody.Rows
+            For Each newr As DataRow In TransBody.Select()
                 If newr("GoodSysCode") Is System.DBNull.Value OrElse newr("GoodSysCode") = 0 Then newr.Delete()
             Next
             TransBody.AcceptChanges()
