@@ -153,6 +153,24 @@ Public Class FormsTests
         End Using
     End Sub
 
+    ' The appearance window's "remove background" button clears the saved background, so the main
+    ' window's own look comes back.
+    <Fact>
+    Public Sub RemovingTheBackgroundClearsTheSavedOne()
+        Using Window = Make("LayoutSettingsForm")
+            Dim Before = CStr(PelvaVel.MySetting.SqlGetSetting("Interface.BackGround", "", PelvaVel.MySetting.SettingType.General))
+            Try
+                PelvaVel.MySetting.SqlSaveSetting("Interface.BackGround", "background.jpg", PelvaVel.MySetting.SettingType.General)
+                Window.GetType().GetMethod("RemoveBackGroundBTN_Click", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, {Nothing, EventArgs.Empty})
+                Using Cmd As New PelvaVel.MySqlServer.CustomCommand("select KeyValue from DataBaseSetting where UserId = 0 and KeyName = 'interface.background'", Nothing, CommandType.Text)
+                    Assert.Equal("", CStr(Cmd.ExecuteScalar()))
+                End Using
+            Finally
+                PelvaVel.MySetting.SqlSaveSetting("Interface.BackGround", Before, PelvaVel.MySetting.SettingType.General)
+            End Try
+        End Using
+    End Sub
+
     ' The partners' row for a new item, entered and left empty, is not added when the window saves.
     <Fact>
     Public Sub PartnersUntouchedNewRowIsNotAdded()
