@@ -139,6 +139,18 @@ Public Class MaintenanceTests
         Assert.Equal(Saved.ToArray, GridLayoutController.GetLayoutStream(Layout, 1238))
     End Sub
 
+    <Fact>
+    Public Sub PackageNewLeavesAFilterOfATitleTheLayoutHasAlone()
+        PackageUpdatesform.GridLayout.CreateFilter(1238, Name, {"Title"}, {"old"})
+        Script("1.sql", "SELECT 1 AS One")
+        File.WriteAllText(Path.Combine(Folder, Name & ".f1238"), "/*" & Name & "/*" & vbCrLf & "Title" & vbCrLf & Name & vbCrLf & "new" & vbCrLf)
+
+        Switch("packagenew", Folder)
+
+        Dim Filters = Fill("[StpListGridLayoutFilter]", "@LayoutId", 1238).Rows.Cast(Of DataRow).Where(Function(R) CStr(R("DisplayText")) = Name).ToList
+        Assert.Equal("old", GridFilter.FilterDT(CInt(Filters.Single()("SysCode"))).Rows(0)("FilterText"))
+    End Sub
+
 <Fact>
     Public Sub UpdateAsksAtAPrintedWarningAndStopsAtAPrintedCriticalOne()
         Dim Table As String = "MaintMark" & Guid.NewGuid.ToString("N").Substring(0, 8)
