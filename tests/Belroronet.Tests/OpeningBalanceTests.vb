@@ -130,4 +130,43 @@ Public Class OpeningBalanceTests
             Good.Delete()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The other wealth list (OtherWelthListDocOB) unlocks its opening voucher only around the save:
+    ''' a save the document refuses (here its date is outside the year) leaves the voucher locked.
+    ''' </summary>
+    <Fact>
+    Public Sub RefusedSaveOfOtherWealthLeavesItsVoucherLocked()
+        Dim Code As Integer
+        Using Cmd As New CustomCommand("insert into DocTbl (DocDate, Comment, Lock) values (@DocDate, @Comment, @Lock) returning SysCode", Nothing, CommandType.Text)
+            Cmd.Parameters("DocDate", "1300/01/01", "Comment", "opening voucher", "Lock", True)
+            Code = CInt(Cmd.ExecuteScalar())
+        End Using
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        Dim FreeDocs = LockCls.FreeDocNo
+        ' The refusal is shown in a message box: closed, so that the test goes on.
+        Dim CloseBoxes As New Threading.Timer(Sub()
+                                                  For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                      Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                  Next
+                                              End Sub, Nothing, 2000, 1000)
+        Try
+            Using List As New OtherWelthListDocOB
+                Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                GetType(OtherWelthListDocOB).GetField("Document", Flags).SetValue(List, New DocumentCls With {.DocCode = Code, .DocDate = "1300/01/01"})
+                Assert.False(CBool(GetType(OtherWelthListDocOB).GetMethod("SaveDocument", Flags).Invoke(List, Nothing)))
+            End Using
+            Using Cmd As New CustomCommand("select Lock from DocTbl where SysCode = @Code", Nothing, CommandType.Text)
+                Cmd.Parameters("Code", Code)
+                Assert.True(CBool(Cmd.ExecuteScalar()))
+            End Using
+        Finally
+            CloseBoxes.Dispose()
+            LockCls.FreeDocNo = FreeDocs
+            Using Cmd As New CustomCommand("delete from DocTbl where SysCode = @Code", Nothing, CommandType.Text)
+                Cmd.Parameters("Code", Code)
+                Cmd.Execute()
+            End Using
+        End Try
+    End Sub
 End Class
