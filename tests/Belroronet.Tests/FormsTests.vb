@@ -187,4 +187,17 @@ Public Class FormsTests
             Assert.Equal(Before, Table.Rows.Count)
         End Using
     End Sub
+
+    ' The shortcut manager lists a menu's items with their sub items; a separator among them is left out.
+    <Fact>
+    Public Sub ShortcutManagerListsAMenuWithASeparator()
+        Using Window = Make("MenuShortCutsManagerFrm")
+            Dim Menu As New ToolStripMenuItem("File")
+            Menu.DropDownItems.Add(New ToolStripMenuItem("Open"))
+            Menu.DropDownItems.Add(New ToolStripSeparator)
+            Menu.DropDownItems.Add(New ToolStripMenuItem("Close"))
+            Dim Nodes = CType(Window.GetType().GetMethod("FillNode", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, {Menu}), TreeNode())
+            Assert.Equal({"Open", "Close"}, Nodes.Select(Function(N) N.Text).ToArray)
+        End Using
+    End Sub
 End Class
