@@ -308,6 +308,28 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' The simple cheque-issue form shows one bank for all the cheques of a voucher and saves them
+    ''' all on it (DocSimpleCheckOUTForm.CheckDoc): a voucher of cheques on two banks is left to the
+    ''' full voucher form, also when a cheque with no bank lies between them.
+    ''' </summary>
+    <Fact>
+    Public Sub ChequesOnTwoBanksAreNotTakenByTheSimpleIssueForm()
+        StartAccounting()
+        Assert.True(DocSimpleCheckOUTForm.CheckDoc(IssuedCheques(5, 0, 5)))
+        Assert.False(DocSimpleCheckOUTForm.CheckDoc(IssuedCheques(5, 7)))
+        Assert.False(DocSimpleCheckOUTForm.CheckDoc(IssuedCheques(5, 0, 7)))
+    End Sub
+
+    Private Shared Function IssuedCheques(ByVal ParamArray Banks As Integer()) As DocumentCls
+        Dim Rows As New List(Of DocRowCls)
+        For Each Bank In Banks
+            Rows.Add(New CheckOUTDocRow With {.BankCode = Bank})
+        Next
+        Rows.Add(New DocRowCls(New AccountCls(AccountCls.CSTAcountCode0.Person, "", False)))
+        Return New DocumentCls(Rows.ToArray())
+    End Function
+
+    ''' <summary>
     ''' Closing the year (FiscalYearCls): a project's open received cheque is carried with its
     ''' details, and its accounts' balances net to zero with the income and expense ones marked to
     ''' close; a cheque spent by the closing date is not carried.
