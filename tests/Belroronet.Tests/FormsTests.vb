@@ -200,4 +200,35 @@ Public Class FormsTests
             Assert.Equal({"Open", "Close"}, Nodes.Select(Function(N) N.Text).ToArray)
         End Using
     End Sub
+
+    ' A series of issued cheques made in the simple cheque-issue window while its cheque grid is
+    ' empty: every cheque of the series becomes a row and goes into the voucher.
+    <Fact>
+    Public Sub ChequeSeriesOnAnEmptyGridGoesWholeIntoTheVoucher()
+        PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection = PelvaVel.BelroroSqlSetting.GetDefaultConnection(False)
+        AppVar.DefaultConnection = PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection
+        AccountingTests.StartAccounting()
+        AppVar.LockInfo = New LockCls
+        ' The window takes the first bank account for its cheques.
+        Dim Bank As New BankAccount With {.Title = "bank " & Guid.NewGuid().ToString("N"), .AccountNo = "1"}
+        Bank.Create()
+        Try
+            Using Window As New DocSimpleCheckOUTForm
+                Dim Doc As New DocumentCls(New DocRowCls(New AccountCls(AccountCls.CSTAcountCode0.Person, "", False)))
+                Window.GetType().GetMethod("IniTialize", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, New Object() {Doc})
+                CType(Field(Window, "FirstCheckDate"), PelvaVel.DateBoxPro).ShamsiDate = "1405/02/05"
+                CType(Field(Window, "NumbersBox"), DevExpress.XtraEditors.TextEdit).EditValue = 3
+                CType(Field(Window, "AmountBox"), DevExpress.XtraEditors.CalcEdit).EditValue = 1000D
+                CType(Field(Window, "FirstCheckSerial"), DevExpress.XtraEditors.TextEdit).EditValue = 100
+                Window.GetType().GetMethod("SabtCheckBtn_Click", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, New Object() {Nothing, EventArgs.Empty})
+                Run(Window, "SaveDocumentData")
+                Dim Cheques As New Collection
+                Doc.GetSpecialDocRow(DocRowCls.DocRowTypeCst.CheckOut, Cheques)
+                Assert.Equal({100L, 101L, 102L}, Cheques.Cast(Of CheckOUTDocRow)().Select(Function(c) c.SerialNo).OrderBy(Function(n) n).ToArray())
+                Assert.Equal(3000D, Cheques.Cast(Of CheckOUTDocRow)().Sum(Function(c) c.Amount))
+            End Using
+        Finally
+            Bank.Delete()
+        End Try
+    End Sub
 End Class
