@@ -325,9 +325,9 @@ Public Class CheckInOUTDocRowCTRL
             Me.AmountBox.Properties.ReadOnly = True
             Me.StatCMB.Properties.ReadOnly = True
         End If
-        PrivateInitialize()
         ' Hgt keeps the expanded height plus 2 so a later click can restore it.
         Hgt = DocPanel.Height + 2
+        PrivateInitialize()
         Me.Height = DocPanel.Height + 2
     End Sub
 
