@@ -11,9 +11,9 @@ Class CheckInOutContextMenu
 
     ReadOnly Property DefaultAction As DefaultActionDefinition Implements SpecialMenuInterface.DefaultAction
         Get
-            ' The default action is always ViewLink. Only the menu item is gated by the Documnet
-            ' policy.
-            Return New DefaultActionDefinition(AddressOf ViewLink)
+            ' The default action is ViewLink, gated by the Documnet policy like its menu item.
+            If CheckPolicy(PolicyEnum.Documnet, True) Then Return New DefaultActionDefinition(AddressOf ViewLink)
+            Return Nothing
         End Get
     End Property
 
