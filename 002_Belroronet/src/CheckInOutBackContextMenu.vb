@@ -15,9 +15,9 @@ Class CheckInOutBackContextMenu
 
     ReadOnly Property DefaultAction As DefaultActionDefinition Implements SpecialMenuInterface.DefaultAction
         Get
-            ' The default action is always ViewLink, whether or not the Documnet policy allows the
-            ' menu item.
-            Return New DefaultActionDefinition(AddressOf ViewLink)
+            ' The default action is ViewLink, gated by the Documnet policy like its menu item.
+            If CheckPolicy(PolicyEnum.Documnet, True) Then Return New DefaultActionDefinition(AddressOf ViewLink)
+            Return Nothing
         End Get
     End Property
 
