@@ -24,7 +24,7 @@ Class GhestInContextMenu
     ''' </summary>
     Public ReadOnly Property DefaultAction As FlexibleDetailContextMenu.DefaultActionDefinition Implements SpecialMenuInterface.DefaultAction
         Get
-            If DocR.LinkedTo > 0 Then
+            If DocR.LinkedTo > 0 AndAlso PublicTools.CheckPolicy(UsermanagerCls.PolicyEnum.Documnet, True) Then
                 Return New FlexibleDetailContextMenu.DefaultActionDefinition(AddressOf ViewLink)
             End If
             Return Nothing
@@ -111,10 +111,11 @@ Class GhestInOutContextMenu
     Private Lists As New Collection
     Dim DocR As DocRowCls
     ''' <summary>
-    ''' This always returns the link view, whatever the policy checks in the constructor decided.
+    ''' The link view, offered only with the Documnet policy, as in the constructor.
     ''' </summary>
     Public ReadOnly Property DefaultAction As FlexibleDetailContextMenu.DefaultActionDefinition Implements SpecialMenuInterface.DefaultAction
         Get
+            If Not PublicTools.CheckPolicy(UsermanagerCls.PolicyEnum.Documnet, True) Then Return Nothing
             Return New FlexibleDetailContextMenu.DefaultActionDefinition(AddressOf ViewLink)
         End Get
     End Property
