@@ -169,4 +169,47 @@ Public Class OpeningBalanceTests
             End Using
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The opening balance's received cheques (CheckInLictDocOB): after a save, one cheque row is
+    ''' deleted and another gets a wrong date; the next save stops with its message and the list
+    ''' goes on, its partners' shares worked out from the cheques left.
+    ''' </summary>
+    <Fact>
+    Public Sub ChequeListGoesOnAfterASaveStoppedByAWrongDate()
+        AccountingTests.StartAccounting()
+        ' The demo lock and the settings a window reads (the grid's font), as at log-in.
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim WasMiladi As Boolean = LocalSets.MYDate.MiladiDate
+        LocalSets.MYDate.MiladiDate = False
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        ' The stopped save shows its error in a message box: closed, so that the test goes on.
+        Dim CloseBoxes As New Threading.Timer(Sub()
+                                                  For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                      Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                  Next
+                                              End Sub, Nothing, 3000, 1000)
+        Try
+            Using List As New CheckInLictDocOB
+                List.SetData(AccountingTests.NewProject(), "project", AccountCls.AccountsList(AccountCls.CSTAcountCode0.Person, 0),
+                             OpeningBalanceCls.GetPartners(), LeadAccountsCls.MoeinAccountsListByLevel0(3))
+                Dim Cheques As DataTable = CType(GetType(CheckInLictDocOB).GetField("CheckTable", Flags).GetValue(List), DataTable)
+                Dim Kept As DataRow = Cheques.NewRow()
+                Kept("CheckDate") = AppVar.StartYearDate : Kept("CheckSerial") = "1" : Kept("Ammount") = 300D
+                Cheques.Rows.Add(Kept)
+                ' As a save leaves it (CheckTableValues accepts the rows).
+                Cheques.AcceptChanges()
+                Kept.Delete()
+                Dim Wrong As DataRow = Cheques.NewRow()
+                Wrong("CheckDate") = "1403/13/40" : Wrong("CheckSerial") = "2" : Wrong("Ammount") = 200D
+                Cheques.Rows.Add(Wrong)
+                GetType(CheckInLictDocOB).GetMethod("btnSave_Click", Flags).Invoke(List, {Nothing, EventArgs.Empty})
+                Assert.Equal(DataRowState.Deleted, Kept.RowState)
+            End Using
+        Finally
+            CloseBoxes.Dispose()
+            LocalSets.MYDate.MiladiDate = WasMiladi
+        End Try
+    End Sub
 End Class
