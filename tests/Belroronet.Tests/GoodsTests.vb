@@ -334,6 +334,33 @@ Public Class GoodsTests
     End Sub
 
     ''' <summary>
+    ''' The category window (CategoryGoodsForm): a category moved under its own child is not saved,
+    ''' so the tree keeps its root and no loop of parents is stored.
+    ''' </summary>
+    <Fact>
+    Public Sub CategoryIsNotMovedUnderItsOwnChild()
+        Dim Parent As New GoodsCatCLS With {.Title = "P" & Guid.NewGuid().ToString("N"), .PID = 0, .Img = Nothing}
+        Parent.Save()
+        Dim Child As New GoodsCatCLS With {.Title = "C" & Guid.NewGuid().ToString("N"), .PID = Parent.ID}
+        Child.Save()
+        Dim Flags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+        Try
+            Using Window As New CategoryGoodsForm
+                Window.Show()
+                ' As picking the parent in the tree and its own child in the parent box.
+                GetType(CategoryGoodsForm).GetField("CurrentID", Flags).SetValue(Window, Parent.ID)
+                CType(GetType(CategoryGoodsForm).GetProperty("TitleTXT", Flags).GetValue(Window), DevExpress.XtraEditors.BaseEdit).EditValue = Parent.Title
+                Window.ParentID = Child.ID
+                GetType(CategoryGoodsForm).GetMethod("EditBTN_Click", Flags).Invoke(Window, {Nothing, EventArgs.Empty})
+            End Using
+            Assert.Equal(0, New GoodsCatCLS(Parent.ID).PID)
+            Assert.Equal(Parent.ID, New GoodsCatCLS(Child.ID).PID)
+        Finally
+            Run("delete from GoodsCategoryTBL where ID in (@P, @C)", "P", Parent.ID, "C", Child.ID)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The goods stock card (GoodCardForm through GoodCardService): a final warehouse count of the
     ''' good shows in the card's count totals and in its remains per warehouse.
     ''' </summary>
