@@ -101,7 +101,7 @@ Public Class TankhahListDocOB
     End Sub
 
     Private Sub LoadPartnerCMB()
-        PartnerList = OpeningBalanceCls.GetPartners()
+        If PartnerList Is Nothing Then PartnerList = OpeningBalanceCls.GetPartners()
         PartnerCMB.DataSource = PartnerList
         PartnerCMB.DisplayMember = "Title"
         PartnerCMB.ValueMember = "AccountSysCode"
