@@ -299,7 +299,9 @@ Public Class CheckInOUTDocRowCTRL
             Return Me.DocPanel.Visible
         End Get
         Set(ByVal value As Boolean)
-            Me.DocPanel.Visibility = value
+            For Each btn As DevExpress.XtraEditors.ButtonPanel.IBaseButton In DocPanel.CustomHeaderButtons
+                If btn.Properties.Caption = "Close" Then btn.Properties.Visible = value
+            Next
         End Set
     End Property
 
@@ -323,9 +325,9 @@ Public Class CheckInOUTDocRowCTRL
             Me.AmountBox.Properties.ReadOnly = True
             Me.StatCMB.Properties.ReadOnly = True
         End If
-        PrivateInitialize()
         ' Hgt keeps the expanded height plus 2 so a later click can restore it.
         Hgt = DocPanel.Height + 2
+        PrivateInitialize()
         Me.Height = DocPanel.Height + 2
     End Sub
 

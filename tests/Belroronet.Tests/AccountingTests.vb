@@ -237,6 +237,53 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' The year closing window's new year runs one Shamsi year: after the seeded year 1405 it ends on
+    ''' 1406/12/29, the day before 1407 starts, though that year holds a 29 February.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingWindowEndsTheNewYearTheDayBeforeTheNextOne()
+        StartAccounting()
+        Using Form As New CloseFiscalYearForm
+            Dim Control = Function(Name As String) GetType(CloseFiscalYearForm).GetProperty(Name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            Form.Show()
+            Form.LoadFormSetting()
+            Dim NewStart As DateBoxPro = Control("NewYearStartDate"), NewEnd As DateBoxPro = Control("NewYearEndDate")
+            Dim Persian As New Globalization.PersianCalendar
+            Assert.Equal(Persian.GetYear(NewStart.MiladiDate), Persian.GetYear(NewEnd.MiladiDate))
+            Assert.Equal(Persian.GetYear(NewStart.MiladiDate) + 1, Persian.GetYear(NewEnd.MiladiDate.AddDays(1)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A loss of 1,000 with 40% kept in accumulated profit and loss (the percentage box, Enter): 400
+    ''' is kept and the partner takes 600, and the closing entries add up to the loss.
+    ''' </summary>
+    <Fact>
+    Public Sub YearClosingWindowSplitsALossAmongThePartners()
+        StartAccounting()
+        Using Form As New CloseFiscalYearForm
+            Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Dim Control = Function(Name As String) GetType(CloseFiscalYearForm).GetProperty(Name, Flags).GetValue(Form)
+            Form.Show()
+            Form.LoadFormSetting()
+            Dim Year As FiscalYearCls = GetType(CloseFiscalYearForm).GetField("fiscalYearObj", Flags).GetValue(Form)
+            Year.BenefitAmount = -1000D
+            GetType(CloseFiscalYearForm).GetField("benefit", Flags).SetValue(Form, -1000D)
+            GetType(CloseFiscalYearForm).GetField("IsBenefit", Flags).SetValue(Form, 0D)
+            Dim Partners As New DataTable
+            Partners.Columns.Add("StockPer", GetType(Decimal)) : Partners.Columns.Add("Amount", GetType(Decimal)) : Partners.Columns.Add("AccountSysCode", GetType(Integer))
+            Partners.Rows.Add(1D, 0D, AppVar.CashAccoutCode)
+            GetType(CloseFiscalYearForm).GetField("partnerList", Flags).SetValue(Form, Partners)
+            CType(Control("SaveBenefitPerBox"), DevExpress.XtraEditors.TextEdit).EditValue = 0.4D
+            GetType(CloseFiscalYearForm).GetMethod("SaveBenefitPerBox_KeyUp", Flags).Invoke(Form, {Nothing, New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter)})
+
+            Assert.Equal(400D, CDec(CType(Control("SaveBenefitAmountBox"), DevExpress.XtraEditors.TextEdit).EditValue))
+            Assert.Equal(600D, CDec(Partners.Rows(0)("Amount")))
+            Assert.Equal(1000D, Year.PartnerBenefitList.Sum(Function(x) x.remain))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The simple receipt form takes a voucher of cheques and one person row, which it finds as row
     ''' type 0; a plain row out of the cheque account settles a cheque only when it links to one
     ''' (the bank voucher's rows do not).
@@ -259,6 +306,28 @@ Public Class AccountingTests
             Person.Delete()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The simple cheque-issue form shows one bank for all the cheques of a voucher and saves them
+    ''' all on it (DocSimpleCheckOUTForm.CheckDoc): a voucher of cheques on two banks is left to the
+    ''' full voucher form, also when a cheque with no bank lies between them.
+    ''' </summary>
+    <Fact>
+    Public Sub ChequesOnTwoBanksAreNotTakenByTheSimpleIssueForm()
+        StartAccounting()
+        Assert.True(DocSimpleCheckOUTForm.CheckDoc(IssuedCheques(5, 0, 5)))
+        Assert.False(DocSimpleCheckOUTForm.CheckDoc(IssuedCheques(5, 7)))
+        Assert.False(DocSimpleCheckOUTForm.CheckDoc(IssuedCheques(5, 0, 7)))
+    End Sub
+
+    Private Shared Function IssuedCheques(ByVal ParamArray Banks As Integer()) As DocumentCls
+        Dim Rows As New List(Of DocRowCls)
+        For Each Bank In Banks
+            Rows.Add(New CheckOUTDocRow With {.BankCode = Bank})
+        Next
+        Rows.Add(New DocRowCls(New AccountCls(AccountCls.CSTAcountCode0.Person, "", False)))
+        Return New DocumentCls(Rows.ToArray())
+    End Function
 
     ''' <summary>
     ''' Closing the year (FiscalYearCls): a project's open received cheque is carried with its

@@ -153,6 +153,24 @@ Public Class FormsTests
         End Using
     End Sub
 
+    ' The appearance window's "remove background" button clears the saved background, so the main
+    ' window's own look comes back.
+    <Fact>
+    Public Sub RemovingTheBackgroundClearsTheSavedOne()
+        Using Window = Make("LayoutSettingsForm")
+            Dim Before = CStr(PelvaVel.MySetting.SqlGetSetting("Interface.BackGround", "", PelvaVel.MySetting.SettingType.General))
+            Try
+                PelvaVel.MySetting.SqlSaveSetting("Interface.BackGround", "background.jpg", PelvaVel.MySetting.SettingType.General)
+                Window.GetType().GetMethod("RemoveBackGroundBTN_Click", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, {Nothing, EventArgs.Empty})
+                Using Cmd As New PelvaVel.MySqlServer.CustomCommand("select KeyValue from DataBaseSetting where UserId = 0 and KeyName = 'interface.background'", Nothing, CommandType.Text)
+                    Assert.Equal("", CStr(Cmd.ExecuteScalar()))
+                End Using
+            Finally
+                PelvaVel.MySetting.SqlSaveSetting("Interface.BackGround", Before, PelvaVel.MySetting.SettingType.General)
+            End Try
+        End Using
+    End Sub
+
     ' The partners' row for a new item, entered and left empty, is not added when the window saves.
     <Fact>
     Public Sub PartnersUntouchedNewRowIsNotAdded()
@@ -168,5 +186,49 @@ Public Class FormsTests
             View.UpdateCurrentRow()
             Assert.Equal(Before, Table.Rows.Count)
         End Using
+    End Sub
+
+    ' The shortcut manager lists a menu's items with their sub items; a separator among them is left out.
+    <Fact>
+    Public Sub ShortcutManagerListsAMenuWithASeparator()
+        Using Window = Make("MenuShortCutsManagerFrm")
+            Dim Menu As New ToolStripMenuItem("File")
+            Menu.DropDownItems.Add(New ToolStripMenuItem("Open"))
+            Menu.DropDownItems.Add(New ToolStripSeparator)
+            Menu.DropDownItems.Add(New ToolStripMenuItem("Close"))
+            Dim Nodes = CType(Window.GetType().GetMethod("FillNode", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, {Menu}), TreeNode())
+            Assert.Equal({"Open", "Close"}, Nodes.Select(Function(N) N.Text).ToArray)
+        End Using
+    End Sub
+
+    ' A series of issued cheques made in the simple cheque-issue window while its cheque grid is
+    ' empty: every cheque of the series becomes a row and goes into the voucher.
+    <Fact>
+    Public Sub ChequeSeriesOnAnEmptyGridGoesWholeIntoTheVoucher()
+        PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection = PelvaVel.BelroroSqlSetting.GetDefaultConnection(False)
+        AppVar.DefaultConnection = PelvaVel.MySqlServer.CustomCommand.R_DefaultConnection
+        AccountingTests.StartAccounting()
+        AppVar.LockInfo = New LockCls
+        ' The window takes the first bank account for its cheques.
+        Dim Bank As New BankAccount With {.Title = "bank " & Guid.NewGuid().ToString("N"), .AccountNo = "1"}
+        Bank.Create()
+        Try
+            Using Window As New DocSimpleCheckOUTForm
+                Dim Doc As New DocumentCls(New DocRowCls(New AccountCls(AccountCls.CSTAcountCode0.Person, "", False)))
+                Window.GetType().GetMethod("IniTialize", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, New Object() {Doc})
+                CType(Field(Window, "FirstCheckDate"), PelvaVel.DateBoxPro).ShamsiDate = "1405/02/05"
+                CType(Field(Window, "NumbersBox"), DevExpress.XtraEditors.TextEdit).EditValue = 3
+                CType(Field(Window, "AmountBox"), DevExpress.XtraEditors.CalcEdit).EditValue = 1000D
+                CType(Field(Window, "FirstCheckSerial"), DevExpress.XtraEditors.TextEdit).EditValue = 100
+                Window.GetType().GetMethod("SabtCheckBtn_Click", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Window, New Object() {Nothing, EventArgs.Empty})
+                Run(Window, "SaveDocumentData")
+                Dim Cheques As New Collection
+                Doc.GetSpecialDocRow(DocRowCls.DocRowTypeCst.CheckOut, Cheques)
+                Assert.Equal({100L, 101L, 102L}, Cheques.Cast(Of CheckOUTDocRow)().Select(Function(c) c.SerialNo).OrderBy(Function(n) n).ToArray())
+                Assert.Equal(3000D, Cheques.Cast(Of CheckOUTDocRow)().Sum(Function(c) c.Amount))
+            End Using
+        Finally
+            Bank.Delete()
+        End Try
     End Sub
 End Class

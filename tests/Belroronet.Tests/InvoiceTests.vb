@@ -441,6 +441,96 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' A serial-numbered good with a second unit, picked in a row while the second unit is the
+    ''' default (FactorForm.FillUnit): the good offers only its first unit, so the row takes that
+    ''' unit at rate 1.
+    ''' </summary>
+    <Fact>
+    Public Sub SerialGoodRowTakesItsOnlyUnit()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Sql("update StockTbl set SecUnit = 'box', UnitRate = 12, SerialNo = true where GoodSysCode = @G", "@G", Good)
+        Dim SndUnitDefault As Boolean = ProgramSetting.Invoice.SndUnitDefault
+        ProgramSetting.Invoice.SndUnitDefault = True
+        Try
+            FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+            Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+                Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(FactorForm).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+                View.FocusedRowHandle = 0
+                View.SetRowCellValue(0, "GoodCode", Good)
+                Dim Row As DataRow = Form.Invoice.InvoiceBody.Rows(0)
+                Assert.Equal("pc", Row("Unit").ToString())
+                Assert.Equal(1.0, CDbl(Row("UnitRate")))
+            End Using
+        Finally
+            ProgramSetting.Invoice.SndUnitDefault = SndUnitDefault
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A row's quantity typed as "=" and the row's total (FactorForm's ValidatingEditor): the total
+    ''' divided by the fee, so the row comes to the total typed: "=1000" at a fee of 300.
+    ''' </summary>
+    <Fact>
+    Public Sub QuantityTypedAsTotalGivesThatTotal()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+        Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(FactorForm).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+            View.FocusedRowHandle = 0
+            View.SetRowCellValue(0, "GoodCode", Good)
+            Dim Row As DataRow = Form.Invoice.InvoiceBody.Rows(0)
+            Row("Fee") = 300
+            View.FocusedRowHandle = 0
+            View.HideEditor()
+            View.FocusedColumn = View.Columns("Quantity")
+            Dim Typed As New DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs("=1000")
+            GetType(FactorForm).GetMethod("MainGridView_ValidatingEditor", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Form, New Object() {View, Typed})
+            Assert.Equal(1000D, Math.Round(CDec(Typed.Value) * 300D, 2))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A sale row of a good with a promotion (FactorForm.PromotionCheck, on the quantity typed): the
+    ''' free good's row is added, and the edited row stays on its own good, so clearing its discount
+    ''' gives its own good's discount (5%), not the free good's (20%).
+    ''' </summary>
+    <Fact>
+    Public Sub PromotionRowLeavesTheEditedRowOnItsGood()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good, Free As Integer
+        NewCustomerAndGood(Account, Good)
+        NewCustomerAndGood(Account, Free)
+        Sql("update StockTbl set HasPromotion = true, DiscontPer = 0.05 where GoodSysCode = @G", "@G", Good)
+        Sql("update StockTbl set DiscontPer = 0.2 where GoodSysCode = @G", "@G", Free)
+        Sql("insert into PromotionTBL (GoodSysCode, Title, BuyQuantity, PromotionQuantity) values (@G, @F, 2, 1)", "@G", Good, "@F", Free)
+        Dim AutoInsert As Boolean = ProgramSetting.Invoice.PromotionGoodsAutoInsert
+        ProgramSetting.Invoice.PromotionGoodsAutoInsert = True
+        Try
+            FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing)
+            Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+                Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(FactorForm).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)
+                View.FocusedRowHandle = 0
+                View.SetRowCellValue(0, "GoodCode", Good)
+                View.SetRowCellValue(0, "Quantity", 4)
+                Dim Rows = Form.Invoice.InvoiceBody.Rows.Cast(Of DataRow)()
+                Assert.Contains(Rows, Function(r) Not IsDBNull(r("GoodSysCode")) AndAlso CInt(r("GoodSysCode")) = Free)
+                Dim Row As DataRow = Rows.First(Function(r) Not IsDBNull(r("GoodSysCode")) AndAlso CInt(r("GoodSysCode")) = Good)
+                View.SetRowCellValue(Form.Invoice.InvoiceBody.Rows.IndexOf(Row), "DiscountPercent", DBNull.Value)
+                Assert.Equal(0.05, CDbl(Row("DiscountPercent")), 4)
+            End Using
+        Finally
+            ProgramSetting.Invoice.PromotionGoodsAutoInsert = AutoInsert
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A new invoice window shows its currency's rates (1 for the main currency), which the save
     ''' reads as numbers.
     ''' </summary>
