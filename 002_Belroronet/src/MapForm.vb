@@ -59,23 +59,17 @@ Public Class MapForm
     Public Shared Sub CustomShow(ByVal Gim As GridInfosManager.GridInfosCLS)
         Dim ts As New MapForm
         Try
-            Try
-                Dim frm = CType(AppVar.MainMIDIForm.ActiveMdiChild, MapForm)
-                ' An active MapForm, or no active child, also goes through the search below.
-                Throw New InvalidCastException()
-            Catch ex As Exception
-                Dim frm = CType(GDI.FindForm(My.Application.OpenForms, ts, False), MapForm)
-                If frm Is Nothing Then
-                Else
-                    frm.WindowState = FormWindowState.Normal
-                    frm.Show()
-                    frm.Focus()
-                    ' An existing form was found and brought forward, so the spare instance is
-                    ' closed and nothing more is set up.
-                    ts.Close()
-                    Exit Sub
-                End If
-            End Try
+            Dim frm = CType(GDI.FindForm(My.Application.OpenForms, ts, False), MapForm)
+            If frm Is Nothing Then
+            Else
+                frm.WindowState = FormWindowState.Normal
+                frm.Show()
+                frm.Focus()
+                ' An existing form was found and brought forward, so the spare instance is
+                ' closed and nothing more is set up.
+                ts.Close()
+                Exit Sub
+            End If
             ts.MdiParent = AppVar.MainMIDIForm
             ts.GridLayoutManagerCTRL1.GridInfoObject = Gim
             ts.GridLayoutManagerCTRL1.RestoreDefaultLayout()
