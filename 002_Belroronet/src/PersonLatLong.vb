@@ -1,6 +1,7 @@
 Imports PelvaVel
 Imports PelvaVel.MySqlServer
 Imports Belroro.net.AccountType
+Imports System.Globalization
 ''' <summary>
 ''' Applies a "lat,long" position from the app to an existing account, found by AccountSysCode.
 ''' </summary>
@@ -20,7 +21,7 @@ Public Class PersonLatLong
             ' When a contact is already linked, only its two coordinate columns in TelBook change.
             ' Otherwise a new contact is attached and saved through Edit.
             If Person.ContactInfo IsNot Nothing Then
-                Dim Cmd As New CustomCommand(String.Format("UPDATE TelBook set Latitude={0},Longitude={1} where ID={2}", Convert.ToDecimal(LL(0)), Convert.ToDecimal(LL(1)), Person.ContactInfo.ContactID), Nothing, CommandType.Text, Nothing, False, False, 0)
+                Dim Cmd As New CustomCommand(String.Format(CultureInfo.InvariantCulture, "UPDATE TelBook set Latitude={0},Longitude={1} where ID={2}", Convert.ToDecimal(LL(0), CultureInfo.InvariantCulture), Convert.ToDecimal(LL(1), CultureInfo.InvariantCulture), Person.ContactInfo.ContactID), Nothing, CommandType.Text, Nothing, False, False, 0)
                 Cmd.Execute(False)
             Else
                 Dim NewContact As New ContactCLS(0, True)
@@ -34,8 +35,8 @@ Public Class PersonLatLong
                 NewContact.Comment = ""
                 NewContact.Zone = 0
                 NewContact.Address = ""
-                NewContact.Latitude = Convert.ToDecimal(LL(0))
-                NewContact.Longitude = Convert.ToDecimal(LL(1))
+                NewContact.Latitude = Convert.ToDecimal(LL(0), CultureInfo.InvariantCulture)
+                NewContact.Longitude = Convert.ToDecimal(LL(1), CultureInfo.InvariantCulture)
                 Person.ContactInfo = NewContact
                 Person.Edit()
             End If
