@@ -29,6 +29,8 @@ Public Class PricingList
                 ' The throw, like a failed cast when the active child is another form type, sends
                 ' control to the Catch, which searches all open PricingList windows.
                 If Not x.GridLayoutManagerCTRL1.GridInfoObject.Id = GIM.Id Then Throw New Exception()
+                f.Close()
+                Exit Sub
             Catch
                 Dim MyChildList As Collection = PelvaVel.GDI.FindForm(My.Application.OpenForms, f, True)
                 For Each child As PricingList In MyChildList
