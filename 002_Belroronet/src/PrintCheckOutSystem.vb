@@ -37,9 +37,13 @@ Public Class PrintCheckOutSystem
         Try
             Dim DS As New DataSet
             Dim Cmd As New CustomCommand("[STPGetCheckOut_Print]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-            Cmd.Parameters("@DetailCode", DetailCode)
-            Dim Dt = Cmd.Fill
-            Cmd.Dispose()
+            Dim Dt As DataTable
+            Try
+                Cmd.Parameters("@DetailCode", DetailCode)
+                Dt = Cmd.Fill
+            Finally
+                Cmd.Dispose()
+            End Try
             Dt.TableName = RefrenceName
             DS.Tables.Add(Dt)
             Report.DataSource = DS
