@@ -1,5 +1,6 @@
 Option Compare Text
 
+Imports System.Collections.Generic
 Imports PelvaVel
 Imports PelvaVel.MySqlServer
 
@@ -18,6 +19,8 @@ Public Class PrintFastFactorSystem
     Public Gim As GridInfosManager.GridInfosCLS
     Public RP As ReportPrint
     Private _PrintReportGuid As PrintReportGuidINT
+    Private _Reports As New Dictionary(Of Integer, CustomReport)
+    Private _SpecificLayouID As Integer
 
 
     Public Sub New(_Invoice As InvoiceCls,
@@ -34,10 +37,11 @@ Public Class PrintFastFactorSystem
 
         ' A positive SpecificLayouID replaces the layout id of every order entry.
         If SpecificLayouID > 0 Then PrintSetting.SelectLayouts = False
-        ' This loop uses the P field. A report is built for each order entry, but Report keeps
-        ' only the last one, and P is left on the last entry.
+        _SpecificLayouID = SpecificLayouID
+        ' This loop uses the P field. A report is built for each order entry's layout and kept in
+        ' _Reports; Report holds the last one, and P is left on the last entry.
         For Each P In PrintSetting.PrintOrderCollection
-            Report = New ReportPrint(Gim, Nothing, _PrintReportGuid, GridLayoutManagerCTRL.PrintModeEnum.GridAutoMode).GetReport(IIf(SpecificLayouID = 0, P.LayOutId, SpecificLayouID), False)
+            Report = EntryReport(P)
         Next
     End Sub
 
@@ -93,17 +97,31 @@ Public Class PrintFastFactorSystem
         Report.DataSource = DS
 
         Try
-            ' The one report kept by the constructor is printed with each entry's printer
+            ' Each entry's report built by the constructor is printed with that entry's printer
             ' settings, CopyCount times each. For example, 2 entries and 3 copies give 6 prints.
+            ' The order is read again here, so its entries may differ from the constructor's.
             For Each P In PrintSetting.PrintOrderCollection
+                Dim EntryRep As CustomReport = EntryReport(P)
+                EntryRep.DataSource = DS
                 For index = 1 To PrintSetting.CopyCount()
-                    Report.Print(P.PrinterName, P.ShowPreview, P.SelectPrinter, False)
+                    EntryRep.Print(P.PrinterName, P.ShowPreview, P.SelectPrinter, False)
                 Next
             Next
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The report of the entry's layout (or of the specific layout), built on first use and kept.
+    ''' </summary>
+    Private Function EntryReport(P As LayoutPrintingSetting.PrintingOrder) As CustomReport
+        Dim LayoutId As Integer = IIf(_SpecificLayouID = 0, P.LayOutId, _SpecificLayouID)
+        If Not _Reports.ContainsKey(LayoutId) Then
+            _Reports(LayoutId) = New ReportPrint(Gim, Nothing, _PrintReportGuid, GridLayoutManagerCTRL.PrintModeEnum.GridAutoMode).GetReport(LayoutId, False)
+        End If
+        Return _Reports(LayoutId)
+    End Function
 
     ''' <summary>
     ''' This goes through PrintFactorSystem, so it uses the layouts stored for the invoice type
