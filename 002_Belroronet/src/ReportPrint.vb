@@ -55,6 +55,7 @@ Public Class ReportPrint
     Private Sub SetDataSources(Report As CustomReport)
         Dim DS As New DataSet
         Dim Cmd As CustomCommand = Nothing
+        Try
         If _GIM.MultiTable Then
             Dim ShTable As DataTable
             Cmd = New CustomCommand(_GIM.PrintStpName, Nothing, CommandType.StoredProcedure)
@@ -64,11 +65,14 @@ Public Class ReportPrint
             ShTable = Cmd.SmartFill
             For Each row As DataRow In ShTable.Rows
                 Dim NewCMD As CustomCommand = New CustomCommand(row.Item("stpname"), Nothing, CommandType.StoredProcedure)
-                RaiseEvent ReportDataSourceChange(Me, NewCMD)
-                Dim NewTable As DataTable = NewCMD.SmartFill()
-                NewTable.TableName = row.Item("tablename")
-                DS.Tables.Add(NewTable)
-                NewCMD.Dispose()
+                Try
+                    RaiseEvent ReportDataSourceChange(Me, NewCMD)
+                    Dim NewTable As DataTable = NewCMD.SmartFill()
+                    NewTable.TableName = row.Item("tablename")
+                    DS.Tables.Add(NewTable)
+                Finally
+                    NewCMD.Dispose()
+                End Try
             Next
 
         ElseIf (_GIM.PrintStpName = "" Or ReportPrintingMode = GridLayoutManagerCTRL.PrintModeEnum.ReportFileMode) And Grid IsNot Nothing AndAlso Grid.DataSource IsNot Nothing Then
@@ -94,7 +98,9 @@ Public Class ReportPrint
         End If
 
         Report.DataSource = DS
-        If Cmd IsNot Nothing Then Cmd.Dispose()
+        Finally
+            If Cmd IsNot Nothing Then Cmd.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' Any error is shown to the user and Nothing is returned, so callers must check the result.
@@ -127,6 +133,7 @@ Public Class ReportPrint
     Shared Function GetPrintLayoutStream(LayoutID As Integer, RefId As Integer) As Byte()
         Dim Cmd As CustomCommand
         Cmd = New CustomCommand("GetPrintLayoutByID", Nothing, CommandType.StoredProcedure)
+        Try
 
         ' As for grid layouts, the cache key holds only the layout ID.
         Dim CachedReport = Cache.GetByte("GetPrintLayoutByID" & LayoutID)
@@ -144,8 +151,10 @@ Public Class ReportPrint
             Throw SqlConnectionException
         End If
 
-        Cmd.Dispose()
-        Return LayoutStream
+            Return LayoutStream
+        Finally
+            Cmd.Dispose()
+        End Try
     End Function
     Private Function CreatePrintReport(Layout() As Byte) As CustomReport
         Dim LayoutStream As System.IO.Stream = New System.IO.MemoryStream(Layout)
