@@ -6,13 +6,14 @@ Public Class RibbonShortCutsManagerFrm
     Private _Ribbon As CustomRibbonControl
     Public Shadows Sub CustomShow(Ribbon As CustomRibbonControl)
         Try
-            Dim X As New RibbonShortCutsManagerFrm
+            Using X As New RibbonShortCutsManagerFrm
             X.FillNodes(Ribbon)
             X.TreeView1.ExpandAll()
             X.CenterToScreen()
             ' The button handlers use _Ribbon, so it must be set before ShowDialog.
             X._Ribbon = Ribbon
             X.ShowDialog()
+            End Using
             ' Shortcuts are saved after the dialog closes, however it was closed. Edits were
             ' already written to the ribbon items while it was open.
             Ribbon.SaveUserShortCuts()
