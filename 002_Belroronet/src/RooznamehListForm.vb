@@ -294,10 +294,14 @@ Public Class RooznamehListForm
         End If
 
 
-        ' In Miladi mode FromDate is parsed with CDate, so it must be a parseable date string.
+        ' In Miladi mode a non-empty FromDate is parsed with CDate, so it must be a parseable date string.
         Select Case LocalSets.MYDate.MiladiDate
             Case True
-                Cmd.Parameters("@FromDate", LocalSets.MYDate.ConvertToDBDate(CDate(FromDate)))
+                If FromDate = "" Then
+                    Cmd.Parameters("@FromDate", FromDate)
+                Else
+                    Cmd.Parameters("@FromDate", LocalSets.MYDate.ConvertToDBDate(CDate(FromDate)))
+                End If
             Case False
                 Cmd.Parameters("@FromDate", FromDate)
         End Select
