@@ -187,7 +187,7 @@ Public Class SMSsendCls
         Dim command As PelvaVel.MySqlServer.CustomCommand
         Dim ListResult As New List(Of String)
         Dim ListResult2 As New List(Of String)
-        Dim Str1 As Object = MySetting.SqlGetSetting("Style.CheckinSmsTxt", My.Resources.GhestinSMSdefaultTxt)
+        Dim Str1 As Object = MySetting.SqlGetSetting("Style.CheckinSmsTxt", My.Resources.CheckinSMSdefaultTxt)
         ' There is no confirmation dialog here, and an empty result returns an empty list instead
         ' of Nothing.
         command = New PelvaVel.MySqlServer.CustomCommand("STPListCheckInCurrentDayForSMS")
