@@ -36,11 +36,14 @@ Public Class SalesChart
     ''' </summary>
     Private Sub LoadData() Handles MyBase.RefreshData
         Dim spl = ShowProgressPanel()
-        ' The series read Title, SalesAmount, SalesReturnAmount and NetSales from each row of this
-        ' source.
-        SaleChart.DataSource = ChartsProvider.GetMonthlySales
-        SaleChart.RefreshData()
-        CloseProgressPanel(spl)
+        Try
+            ' The series read Title, SalesAmount, SalesReturnAmount and NetSales from each row of this
+            ' source.
+            SaleChart.DataSource = ChartsProvider.GetMonthlySales
+            SaleChart.RefreshData()
+        Finally
+            CloseProgressPanel(spl)
+        End Try
     End Sub
 
     Public Sub New()
