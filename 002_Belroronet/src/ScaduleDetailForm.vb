@@ -225,12 +225,15 @@ Public Class ScaduleDetailForm
         Dim ScdList As Scadule() = Nothing
         Try
             Dim cmd As New CustomCommand("[STPListScadule]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-            ' MaxDate always comes from AppVar.TodayDate, and NotViwed is always False here.
-            cmd.Parameters("@userId", SendUser, "@Finished", Finished, "@NotViwed", False, "@MaxDate", AppVar.TodayDate _
-                           , "@ReceiveUserID", ReceiveUser, "@All", All, "@Today", Today)
-            Dim dt As DataTable = cmd.Fill()
-            cmd.Dispose()
-            Return dt
+            Try
+                ' MaxDate always comes from AppVar.TodayDate, and NotViwed is always False here.
+                cmd.Parameters("@userId", SendUser, "@Finished", Finished, "@NotViwed", False, "@MaxDate", AppVar.TodayDate _
+                               , "@ReceiveUserID", ReceiveUser, "@All", All, "@Today", Today)
+                Dim dt As DataTable = cmd.Fill()
+                Return dt
+            Finally
+                cmd.Dispose()
+            End Try
         Catch ex As Exception
             MyErrorMsgBox(ex, My.Resources.ScaduleLoadErrMsg)
             Return Nothing
