@@ -14,7 +14,7 @@ Public Class SelectHeaderObjectFrm
     End Sub
 
     Public Shared Function CustomShow(AllObjectsCollection As Collection, AccessiblesCollection As Collection, NormalKey As String, ExpandKey As String) As DialogResult
-        Dim f As New SelectHeaderObjectFrm
+        Using f As New SelectHeaderObjectFrm
 
         f._AllObjectsCollection = AllObjectsCollection
         f._AccessiblesCollection = AccessiblesCollection
@@ -28,6 +28,7 @@ Public Class SelectHeaderObjectFrm
             Return DialogResult.OK
         End If
         Return DialogResult.Cancel
+        End Using
     End Function
     Private Sub SaveSettings(NormalKey As String, ExpandKey As String)
         Dim NormalsPanels As String = ""
