@@ -8,7 +8,7 @@ Public Class SelectPrintLayoutFrm
         Return List
     End Function
     Public Shared Function CustomShow(GIM As GridInfosManager.GridInfosCLS) As Collection
-        Dim FRM As New SelectPrintLayoutFrm()
+        Using FRM As New SelectPrintLayoutFrm()
         For Each item As PelvaVel.MyObjects.ComboItem In FRM.LayoutLists(GIM)
             FRM.Lists.Items.Add(item)
         Next
@@ -29,6 +29,7 @@ Public Class SelectPrintLayoutFrm
         Else
             Return Nothing
         End If
+        End Using
     End Function
 
     Private Sub Lists_DoubleClick(sender As Object, e As EventArgs) Handles Lists.DoubleClick
