@@ -40,9 +40,14 @@ Public Class SettingsForm
         If IsakoPath.Text = "" Then
             Exit Sub
         End If
-        Call MouseWait()
-        My.Application.DoCommand("irankhodro", IsakoPath.Text)
-        Call MouseUnWait()
+        Try
+            Call MouseWait()
+            My.Application.DoCommand("irankhodro", IsakoPath.Text)
+        Catch ex As Exception
+            MyErrorMsgBox(ex, , , EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod()))
+        Finally
+            Call MouseUnWait()
+        End Try
     End Sub
 
     Private Sub IsakoPath_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles IsakoPath.ButtonClick
@@ -98,9 +103,14 @@ Public Class SettingsForm
         If ProgramUploadEditbox.Text = "" Then
             Exit Sub
         End If
-        Call MouseWait()
-        My.Application.DoCommand("uploadfiles", ProgramUploadEditbox.Text)
-        Call MouseUnWait()
+        Try
+            Call MouseWait()
+            My.Application.DoCommand("uploadfiles", ProgramUploadEditbox.Text)
+        Catch ex As Exception
+            MyErrorMsgBox(ex, , , EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod()))
+        Finally
+            Call MouseUnWait()
+        End Try
     End Sub
 
     Private Sub EnteghalBtn_Click(sender As Object, e As EventArgs) Handles EnteghalBtn.Click
