@@ -83,7 +83,7 @@ Friend Class CMBItem
     End Function
 
     Public Function GetTypeCode() As TypeCode Implements IConvertible.GetTypeCode
-        Return CInt(Value.EditValue)
+        Return Convert.GetTypeCode(Value.EditValue)
     End Function
 
     Public Function ToBoolean(provider As IFormatProvider) As Boolean Implements IConvertible.ToBoolean
@@ -217,7 +217,7 @@ Friend Class RepositoryComboBox
 
     Public Function GetEditValue(ByVal GridValue As Object) As Object
         For Each itm As CMBItem In Items
-            If itm.Value.EditValue = GridValue Then
+            If itm.Value.GridValue = GridValue Then
                 Return itm.Value.EditValue
             End If
         Next
