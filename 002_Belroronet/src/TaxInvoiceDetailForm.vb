@@ -16,6 +16,7 @@ Public Class TaxInvoiceDetailForm
             ' Loading runs after the form is shown and sized. Any failure, including one in
             ' RefreshForm, is reported here instead of propagating to the caller.
             Call fm.RefreshForm(id)
+            Return True
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
