@@ -340,7 +340,7 @@ Public Class TaxInvoiceService
 
     ''' <summary>
     ''' Returns 1 when confirmed, 0 when marked with errors, and -1 when there is no token, no
-    ''' result, or no response with data.
+    ''' result, no response with data, or the status update fails.
     ''' </summary>
     Public Function InquirySingleInvoice(detail As TaxInvoiceDetailService) As Integer
         Try
@@ -403,10 +403,13 @@ Public Class TaxInvoiceService
                     End If
 
                     If updateList.Any Then
-                        For Each item In updateList
-                            repository.DeleteInvoiceDoc(item.InvoiceUid)
-                        Next
-                        repository.UpdateStatus(updateList)
+                        If repository.UpdateStatus(updateList) Then
+                            For Each item In updateList
+                                repository.DeleteInvoiceDoc(item.InvoiceUid)
+                            Next
+                        Else
+                            result = -1
+                        End If
                     End If
                 End If
             End If
