@@ -11,12 +11,16 @@ Public Class TelTypeCLS
     Public Property Type() As String
         Get
 
-            If Not IsLoaded Then LoadTelType()
+            If Not IsLoaded Then
+                T = LoadTelType()
+                IsLoaded = True
+            End If
 
             Return T
         End Get
         Set(value As String)
             T = value
+            IsLoaded = True
         End Set
     End Property
 
@@ -387,6 +391,7 @@ Public Class ContactCLS
             CCMD.Commit()
         Catch ex As Exception
             CCMD.RollBack()
+            CCMD.Dispose()
             Throw ex
         End Try
         CCMD.Dispose()
@@ -502,7 +507,7 @@ Public Class ContactCLS
             CMD.Execute(True)
             CMD.Dispose()
         Else
-            CMD = New MySqlServer.CustomCommand($"Delete ContactImagesTBL Where FK_TelBookID={ContactID}", Nothing, CommandType.Text)
+            CMD = New MySqlServer.CustomCommand($"Delete ContactImagesTBL Where FK_TelBookID={ContactID}", Nothing, CommandType.Text, CCMD)
 
             CMD.Execute()
             CMD.Dispose()
@@ -550,6 +555,7 @@ Public Class ContactCLS
             CCMD.Commit()
         Catch ex As Exception
             CCMD.RollBack()
+            CCMD.Dispose()
             Throw ex
         End Try
         CCMD.Dispose()
@@ -610,6 +616,7 @@ Public Class ContactCLS
                 ' IsLoaded is reset so that a later getter tries the load again instead of
                 ' returning empty fields.
                 IsLoaded = False
+                CMD.Dispose()
                 Throw New EXPContactNotFoundException(ContactID)
             End If
             CMD.Dispose()
@@ -634,10 +641,10 @@ Public Class ContactCLS
         F.FormStartUpSetting()
         F.ShowDialog()
         If F.DialogResult = DialogResult.OK Then
-            Return F.Contact
-        Else
-            Return C
+            C = F.Contact
         End If
+        F.Dispose()
+        Return C
     End Function
 
     ''' <summary>
