@@ -275,17 +275,24 @@ Public Class TransferWareHouseList
             ' The table is emptied first, so it holds only the serials selected now when
             ' PrintHavaleh is called.
             Dim Cmd As New CustomCommand("delete from InvoiceSerialForHavaleh ", Nothing, CommandType.Text, Nothing, False, False, 0)
-            Cmd.Execute(False)
+            Try
+                Cmd.Execute(False)
+            Finally
+                Cmd.Dispose()
+            End Try
             For i = 0 To MainGridView.GetSelectedRows.GetUpperBound(0)
                 ' A null serial becomes 0 and is skipped by the test below.
                 Dim TransferCode As Integer = CInt(DataTools.NullFilter(MainGridView.GetRowCellValue(MainGridView.GetSelectedRows(i), "TransferSerialNo"), 0))
                 If TransferCode > 0 Then
                     ' TransferCode is an Integer, so the SQL text holds only digits.
                     Cmd = New CustomCommand("insert into InvoiceSerialForHavaleh ([InvoiceSerial]) values(" & TransferCode.ToString & ")", Nothing, CommandType.Text, Nothing, False, False, 0)
-                    Cmd.Execute(True)
+                    Try
+                        Cmd.Execute(True)
+                    Finally
+                        Cmd.Dispose()
+                    End Try
                 End If
             Next
-            Cmd.Dispose()
             PrintHavalehAnbar.PrintHavaleh(Nothing)
         Catch ex As Exception
             Global.PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
