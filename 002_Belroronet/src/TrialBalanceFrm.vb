@@ -89,7 +89,7 @@ Public Class TrialBalanceFrm
         Level2Grid.DataSource = If(Level2Filter.Length > 0, Level2Filter.CopyToDataTable(), _Table.Clone())
         Level3Grid.DataSource = If(Level3Filter.Length > 0, Level3Filter.CopyToDataTable(), _Table.Clone())
       Catch ex As Exception
-
+        MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
       End Try
     End Using
   End Sub
@@ -126,7 +126,9 @@ Public Class TrialBalanceFrm
     Try
       Level1LoadData()
     Catch ex As Exception
+      MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
     Finally
+      Level1View.HideLoadingPanel()
     End Try
   End Sub
 
@@ -146,7 +148,9 @@ Public Class TrialBalanceFrm
     Try
       Level2LoadData()
     Catch ex As Exception
+      MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
     Finally
+      Level2View.HideLoadingPanel()
     End Try
   End Sub
 
@@ -165,7 +169,9 @@ Public Class TrialBalanceFrm
     Try
       Level3LoadData()
     Catch ex As Exception
+      MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
     Finally
+      Level3View.HideLoadingPanel()
     End Try
   End Sub
 
