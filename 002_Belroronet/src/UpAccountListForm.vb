@@ -245,8 +245,8 @@ Public Class UpAccountListForm
             ' replace the remembered one.
             If Me.WindowState = FormWindowState.Normal Then SqlSaveSetting("Interface." & ID & "Bound", ConvertBoundToSrting(Me.Bounds))
 
-            SqlSaveSetting("Interface." & ID & "Spliter", GridSpliter.SplitterDistance)
-            SqlSaveSetting("Interface." & ID & "ShowListHesab", ShowListHesabM.Checked)
+            SqlSaveSetting("Interface." & ID & ".Spliter", GridSpliter.SplitterDistance)
+            SqlSaveSetting("Interface." & ID & ".ShowListHesab", ShowListHesabM.Checked)
         Catch ex As Exception
 
         End Try
