@@ -84,7 +84,7 @@ Friend Class UserDefineDocManagerFrm
             ' Any failing row makes the result False; a document with no rows passes.
             result = result And xRow.CanUseForUserDefine
         Next
-        If result = False Then MyMsg.MyMsgBox(My.Resources.Resources.DocIsNotValidForUserDefine, MsgBoxStyle.OkOnly, "", Nothing, "")
+        If result = False And ShowMsg Then MyMsg.MyMsgBox(My.Resources.Resources.DocIsNotValidForUserDefine, MsgBoxStyle.OkOnly, "", Nothing, "")
         Return result
     End Function
 
