@@ -111,7 +111,7 @@ Public Class UserLoginManager
 
         Else
             Dim CurrPol = UsermanagerCls.Policys.Empty
-            UserPolicy.TryGetValue(PolicyId, CurrPol)
+            If Not UserPolicy.TryGetValue(PolicyId, CurrPol) Then CurrPol = UsermanagerCls.Policys.Empty
 
             Return CurrPol
         End If
