@@ -190,7 +190,7 @@ Public Class ViewFactorForm
     Dim PromotionGoodsCellCSF = New StyleFormatCondition()
     PromotionGoodsCellCSF.Condition = FormatConditionEnum.NotEqual
     PromotionGoodsCellCSF.Column = GridView1.Columns("PromotionGoodSysCode")
-    PromotionGoodsCellCSF.Value1 = Nothing
+    PromotionGoodsCellCSF.Value1 = 0
     PromotionGoodsCellCSF.Value2 = 0
     PromotionGoodsCellCSF.ApplyToRow = True
     PromotionGoodsCellCSF.Appearance.Options.UseBackColor = True
