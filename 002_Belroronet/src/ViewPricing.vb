@@ -141,10 +141,13 @@ Public Class ViewPricing
             ' Any answer other than No goes on to re-price.
             If MyMsgBox(My.Resources.RePricingGoodsAlarm, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "", Nothing, "") = MsgBoxResult.No Then Exit Sub
             Dim C As New CustomCommand("[STPRePricingGoods]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
-            C.Parameters("ID", _Pricing.PricingSerial)
-            ' The success message only appears if the stored procedure call does not throw.
-            C.Execute(False)
-            C.Dispose()
+            Try
+                C.Parameters("ID", _Pricing.PricingSerial)
+                ' The success message only appears if the stored procedure call does not throw.
+                C.Execute(False)
+            Finally
+                C.Dispose()
+            End Try
             MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
