@@ -57,12 +57,11 @@ Public Class VisitScaduleForm
         Dim frmobj As New VisitScaduleForm
         Try
             Try
-                ' The cast throws when the active child is some other form; only then are open
-                ' forms searched for an existing instance, which is brought forward while the new
-                ' one is closed.
-                Dim fm As VisitScaduleForm = AppVar.MainMIDIForm.ActiveMdiChild
-            Catch ex As Exception
-                Dim fm As VisitScaduleForm = PelvaVel.GDI.FindForm(My.Application.OpenForms, frmobj, False)
+                ' When the active child is not an instance of this form, open forms are searched
+                ' for an existing instance; one found is brought forward while the new one is
+                ' closed.
+                Dim fm As VisitScaduleForm = TryCast(AppVar.MainMIDIForm.ActiveMdiChild, VisitScaduleForm)
+                If fm Is Nothing Then fm = PelvaVel.GDI.FindForm(My.Application.OpenForms, frmobj, False)
                 If fm IsNot Nothing Then
                     fm.WindowState = FormWindowState.Normal
                     fm.Show()
@@ -70,11 +69,12 @@ Public Class VisitScaduleForm
                     frmobj.Close()
                     Exit Sub
                 End If
+            Catch ex As Exception
             End Try
             frmobj.MdiParent = AppVar.MainMIDIForm
             frmobj.Show()
         Catch ex As Exception
-
+            PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
 
@@ -94,7 +94,9 @@ Public Class VisitScaduleForm
             For Each r As DataRow In DT.Rows
                 ' Every row's stored date is recomputed from its ShamsiDate text just before
                 ' saving, so edits made in the date column reach the database.
-                r("date") = LocalSets.MYDate.CCDate(r("ShamsiDate"))
+                If r.RowState <> DataRowState.Deleted Then
+                    r("date") = LocalSets.MYDate.CCDate(r("ShamsiDate"))
+                End If
             Next
             AU.SetDatatable(DT)
             AU.Save()
@@ -177,7 +179,7 @@ Public Class VisitScaduleForm
                         AU.ContinueWithError = True
                 End Select
             Catch ex As Exception
-
+                PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
             End Try
         End Using
 
