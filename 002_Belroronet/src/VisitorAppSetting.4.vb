@@ -98,7 +98,7 @@ Partial Public Class VisitorAppSetting
                         MS.Policys_Update(DT, DongleCode)
                     End If
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "Policys"))
                 End Try
             End If
 
@@ -109,12 +109,11 @@ Partial Public Class VisitorAppSetting
                     DT = DataProvider.GroupPolicys_GetAll()
                     DT.TableName = "GroupPolicys"
                     If Not DT Is Nothing AndAlso DT.Rows.Count > 0 Then
-                        ' A failure here leaves no entry in SendDataErrList, so the final summary
-                        ' can still report success.
+                        ' A failure here adds an entry to SendDataErrList for the final summary.
                         MS.GroupPolicys_Update(DT, DongleCode)
                     End If
                 Catch ex As Exception
-
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "GroupPolicys"))
                 End Try
             End If
 
@@ -165,7 +164,7 @@ Partial Public Class VisitorAppSetting
                 UpdateStock(False, SendDataErrList)
             End If
 
-            ' There is no progress step before this block, and a failure here does not reach the
+            ' There is no progress step before this block, and a failure here is listed in the
             ' summary.
             If GoodsCategoryCHK.Checked Then
                 Try
@@ -186,7 +185,7 @@ Partial Public Class VisitorAppSetting
                         MS.GoodsCategory_Update(DT, DongleCode)
                     End If
                 Catch ex As Exception
-
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "Category"))
                 End Try
             End If
 
@@ -208,10 +207,10 @@ Partial Public Class VisitorAppSetting
                 Try
                     DT = DataProvider.PersonGroup2_GetAll()
                     DT.TableName = "PersonGroup1"
-                    ' A failure here does not reach the summary.
+                    ' A failure here is listed in the summary.
                     MS.PersonGroup2_Update(DT, DongleCode)
                 Catch ex As Exception
-
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "PersonGroup2"))
                 End Try
             End If
 
