@@ -61,7 +61,7 @@ Partial Public Class VisitorAppSetting
                     CodeMNGDWN_UpdateConfirm(dtQuery)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(CodeMNGDWN)))
             End Try
 
             Try
@@ -226,8 +226,8 @@ Partial Public Class VisitorAppSetting
     ''' </summary>
     Public Sub UpdateStock(Optional SendNotification As Boolean = True, Optional ByRef ErrList As List(Of String) = Nothing)
         Try
-            ' StockTimer is stopped while sending and restarted in Finally. This holds even on an
-            ' early exit or an exception.
+            ' StockTimer is stopped while sending and, when AutoStockUpdateCHK is checked, restarted
+            ' in Finally. This holds even on an early exit or an exception.
             If SendNotification = True Then
                 StockTimer.Enabled = False
             End If
@@ -244,10 +244,13 @@ Partial Public Class VisitorAppSetting
             Dim dt As DataTable
             Dim Status As String
 
-            ' This fetch has no Try of its own. If it throws, every later stock step is skipped
-            ' and no notification is sent.
-            dtQuery = Stock_GetAll()
-            dtQuery.TableName = NameOf(Stock)
+            ' If this fetch throws, the error is recorded and the stock batches are skipped.
+            Try
+                dtQuery = Stock_GetAll()
+                dtQuery.TableName = NameOf(Stock)
+            Catch ex As Exception
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(Stock)))
+            End Try
 
             If dtQuery IsNot Nothing AndAlso dtQuery.Rows.Count > 0 Then
                 Dim TotalCount = 0
@@ -273,8 +276,8 @@ Partial Public Class VisitorAppSetting
                         If Status = "1" Then
                             Stock_UpdateConfirm(dt)
                         Else
-                            Status = MS.Stock_Update_WithoutDeleteV3(dt, DongleCode, dt.Rows.Count, True)
                             Threading.Thread.Sleep(2000)
+                            Status = MS.Stock_Update_WithoutDeleteV3(dt, DongleCode, dt.Rows.Count, True)
                             If Status = "1" Then
                                 Stock_UpdateConfirm(dt)
                             Else
@@ -431,7 +434,7 @@ Partial Public Class VisitorAppSetting
         Catch ex As Exception
         Finally
             If SendNotification = True Then
-                StockTimer.Enabled = True
+                StockTimer.Enabled = AutoStockUpdateCHK.Checked
             End If
         End Try
     End Sub
@@ -448,7 +451,7 @@ Partial Public Class VisitorAppSetting
     End Sub
 
     ''' <summary>
-    ''' UpdateStock re-enables StockTimer in its Finally without reading this checkbox.
+    ''' UpdateStock re-enables StockTimer in its Finally only when this checkbox is checked.
     ''' </summary>
     Private Sub AutoStockUpdateCHK_CheckedChanged(sender As Object, e As EventArgs) Handles AutoStockUpdateCHK.CheckedChanged
         If AutoStockUpdateCHK.Checked Then
