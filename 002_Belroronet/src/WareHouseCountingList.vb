@@ -59,6 +59,9 @@ Public Class WareHouseCountingList
                 Dim CurChild As WareHouseCountingList = AppVar.MainMIDIForm.ActiveMdiChild
                 If Not CurChild.GridLayoutManagerCTRL1.GridInfoObject.Id = GIM.Id Then
                     Throw New Exception
+                Else
+                    NewForm.Close()
+                    Exit Sub
                 End If
             Catch ex As Exception
 
