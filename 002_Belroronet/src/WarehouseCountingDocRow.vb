@@ -89,6 +89,7 @@ Public Class WarehouseCountingDocRow
         ' cleared.
         If Me.RecentAdd Then
             Instance.DocSysCodeIn = 0
+            Instance.DocSysCodeOut = 0
         End If
 
     End Sub
