@@ -29,8 +29,9 @@ Public Class ZoneForm
 
     Public Shared Sub CustomShow()
         Try
-            Dim CheckT As New ZoneForm
-            CheckT.ShowDialog()
+            Using CheckT As New ZoneForm
+                CheckT.ShowDialog()
+            End Using
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
