@@ -171,6 +171,10 @@ Public Class eShopImageCategoryGalleryForm
         loadResult = Loading.Show(Me)
         Try
             If Validation() = False Then Exit Sub
+            If selectedItem Is Nothing Then
+                MyMsg.Dev_Warning(My.Resources.eshop_GoodGallery_NotSelectItemAlarm, "")
+                Exit Sub
+            End If
             If MyMsg.Dev_Question(My.Resources.eshop_GoodGallery_UpdateAlarm, "") <> DialogResult.Yes Then Exit Sub
 
             Dim result = Await eshopProductService.UpdateCategoryGallery(GetUpdateModelData())
