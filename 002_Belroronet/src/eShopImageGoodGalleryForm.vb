@@ -144,6 +144,10 @@ Public Class eShopImageGoodGalleryForm
         Try
             ' Validation runs before the confirmation, so an invalid image never prompts.
             If Not Validation() Then Return
+            If selectedItem Is Nothing Then
+                MyMsg.Dev_Warning(My.Resources.eshop_GoodGallery_NotSelectItemAlarm, "")
+                Return
+            End If
             If MyMsg.Dev_Question(My.Resources.eshop_GoodGallery_UpdateAlarm, "") <> DialogResult.Yes Then Return
 
             Dim result = Await eshopProductService.UpdateImageFromGallery(GetUpdateModelData())
