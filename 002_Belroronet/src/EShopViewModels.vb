@@ -76,6 +76,7 @@ Public Class InvoiceListViewModel
     Public Property detailCount As Integer
     Public Property bankGatewayTransaction As BankGatewayTransactionViewModel
     Public Property paymentDoc As PaymentDocViewModel
+    Public Property paymentDocId As String
 End Class
 
 Public Class ImageListViewModel

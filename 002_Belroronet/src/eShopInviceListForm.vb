@@ -18,6 +18,7 @@ Public Class eShopInviceListForm
             If _OpenForm IsNot Nothing Then
                 _MyForm.Close()
                 _OpenForm.Focus()
+                Exit Function
             Else
                 _MyForm.MdiParent = AppVar.MainMIDIForm
                 _MyForm.Show()
@@ -70,7 +71,7 @@ Public Class eShopInviceListForm
                     .invoiceId = item.invoiceId,
                     .postalCode = item.address.postalCode,
                     .addressId = item.addressId,
-                    .paymentDocId = .paymentDocId,
+                    .paymentDocId = item.paymentDocId,
                     .cardNumber = item.bankGatewayTransaction.cardNumber,
                     .payGatehasPaid = item.bankGatewayTransaction.hasPaid,
                     .payGateRefId = item.bankGatewayTransaction.refId,

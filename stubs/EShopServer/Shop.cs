@@ -56,7 +56,7 @@ namespace EShopServer
     }
     class Invoice
     {
-        public string InvoiceId, InvoiceDate, AccountId, AddressId, Comment;
+        public string InvoiceId, InvoiceDate, AccountId, AddressId, PaymentDocId, Comment;
         public Address Address = new Address();
         public Payment BankGatewayTransaction = new Payment();
         public PaymentDoc PaymentDoc = new PaymentDoc();
@@ -334,7 +334,7 @@ namespace EShopServer
                         bool down = string.Equals(r.Q("IsDownload"), "true", StringComparison.OrdinalIgnoreCase);
                         int page = Math.Max(1, r.QInt("Page", 1)), count = Math.Max(1, r.QInt("Count", 20));
                         return Json(s.Invoices.Where(x => x.IsDownload == down).OrderBy(x => x.InvoiceDate).Skip((page - 1) * count).Take(count)
-                            .Select(x => new { x.InvoiceId, x.InvoiceDate, x.AccountId, x.AddressId, x.Address, x.Comment, DetailCount = x.Products.Count, x.BankGatewayTransaction, x.PaymentDoc }));
+                            .Select(x => new { x.InvoiceId, x.InvoiceDate, x.AccountId, x.AddressId, x.Address, x.Comment, DetailCount = x.Products.Count, x.BankGatewayTransaction, x.PaymentDocId, x.PaymentDoc }));
                     }
                 case "GET invoice/getbyinvoiceid":
                     {
