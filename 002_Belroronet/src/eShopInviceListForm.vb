@@ -186,12 +186,14 @@ Public Class eShopInviceListForm
         Dim _Loading = Loading.Show(Me)
         Try
             ' With no selection nothing is done and no message is shown. A False result from
-            ' SaveInvoice also shows nothing here.
+            ' SaveInvoice shows an error.
             If InvoiceGridView.SelectedRowsCount > 0 Then
                 Dim invoiceServ As New eShopInvoiceService(InvoiceGridView)
                 Dim doneSuccessfuly = Await invoiceServ.SaveInvoice()
                 If doneSuccessfuly Then
                     PelvaVel.MyMsg.MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
+                Else
+                    PelvaVel.MyMsg.MyErrorMsgBox(My.Resources.eShop_SomeRowHasError, Nothing, "")
                 End If
 
 

@@ -122,18 +122,23 @@ Public Class eShopInvoiceService
             selectedAccounting.Add(gridView.GetRow(rowNum))
         Next
         Try
+            Dim flag As Boolean = True
             For Each account In selectedAccounting
                 If IsExistsInvoiceId(account.invoiceId) Then
                     Dim result = Await eShopApi.ChangeInvoiceStatus(account.invoiceId, True)
+                    If Not result Then flag = False
                 Else
                     Dim invoice = Await GetInvoiceById(account.invoiceId)
                     If CreateInvoiceCls(invoice) Then
                         Dim result = Await eShopApi.ChangeInvoiceStatus(account.invoiceId, True)
+                        If Not result Then flag = False
+                    Else
+                        flag = False
                     End If
 
                 End If
             Next
-            Return True
+            Return flag
         Catch ex As Exception
             Throw ex
         End Try
