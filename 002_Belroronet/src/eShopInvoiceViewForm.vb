@@ -15,6 +15,7 @@ Public Class eShopInvoiceViewForm
             Dim openedForm As Form = PelvaVel.GDI.FindForm(My.Application.OpenForms, frm, False)
             If IsNothing(openedForm) = False Then
                 frm.Close()
+                frm = DirectCast(openedForm, eShopInvoiceViewForm)
                 openedForm.Focus()
             Else
                 frm.MdiParent = MainMIDIForm
@@ -32,8 +33,10 @@ Public Class eShopInvoiceViewForm
 
             frm.SetData()
             frm.FormLoadSetting()
+            Return True
         Catch ex As Exception
             PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodInfo.GetCurrentMethod, ""))
+            Return False
         End Try
     End Function
 
