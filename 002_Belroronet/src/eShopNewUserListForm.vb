@@ -13,6 +13,7 @@ Public Class eShopNewUserListForm
             If Not MyForm Is Nothing Then
                 curFrm.Close()
                 MyForm.Focus()
+                Exit Function
             Else
                 curFrm.MdiParent = AppVar.MainMIDIForm
                 curFrm.Show()
