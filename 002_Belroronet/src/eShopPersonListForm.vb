@@ -119,8 +119,12 @@ Public Class eShopPersonListForm
 
             If SelectionIsValid() = True Then
                 Dim dr As DataRow = PersonGridView.GetDataRow(PersonGridView.GetSelectedRows(0))
+                Dim eShopId As String = CStr(NullFilter(dr.Item("eShopId"), ""))
+                If eShopId = "" Then
+                    MyErrorMsgBox(My.Resources.eShop_ThisPersonNotRegisterErr, Nothing, "")
+                    Exit Sub
+                End If
                 openLoading = Loading.Show(Me)
-                Dim eShopId As String = CStr(dr.Item("eShopId"))
                 Dim newBuyUser As New eShopUserService(eShopId)
                 ' The suspend state comes from the service object for this id, not from the grid
                 ' row.
@@ -148,8 +152,12 @@ Public Class eShopPersonListForm
         Try
             If SelectionIsValid() = True Then
                 Dim dr As DataRow = PersonGridView.GetDataRow(PersonGridView.GetSelectedRows(0))
+                Dim eShopId As String = CStr(NullFilter(dr.Item("eShopId"), ""))
+                If eShopId = "" Then
+                    MyErrorMsgBox(My.Resources.eShop_ThisPersonNotRegisterErr, Nothing, "")
+                    Exit Sub
+                End If
                 openLoading = Loading.Show(Me)
-                Dim eShopId As String = CStr(dr.Item("eShopId"))
                 Dim newBuyUser As New eShopUserService(eShopId)
                 If newBuyUser.user.isSuspend = False Then
 
