@@ -18,6 +18,7 @@ Partial Public Class eShopSettingForm
             If tmp IsNot Nothing Then
                 NewForm.Close()
                 tmp.Focus()
+                Exit Function
             Else
                 NewForm.MdiParent = AppVar.MainMIDIForm
                 NewForm.Show()
@@ -170,13 +171,13 @@ Partial Public Class eShopSettingForm
             ' AutoSyncProgressBar updates on the form's thread. This needs WorkerReportsProgress
             ' to be set on AutoSyncBGWorker.
             AddHandler service.ProgressChanged, AddressOf AutoSyncBGWorker.ReportProgress
-            ' Disabled before the run starts so the button cannot queue another run.
-            StartSyncBTN.Enabled = False
             ' The time is formatted and then converted back to a Date, so seconds are dropped: a
             ' click at 14:05:37 stores 14:05. It is saved before the worker starts, so it records
             ' when the run began and is updated even if the sync later fails.
             Dim LastSync As Date = Date.Now.ToString("yyyy-MM-dd HH:mm", Globalization.CultureInfo.GetCultureInfo("en-us", "en"))
             PelvaVel.MySetting.SqlSaveSetting("eShop.LastAutoSyncDateTime", LastSync, PelvaVel.MySetting.SettingType.Server)
+            ' Disabled before the run starts so the button cannot queue another run.
+            StartSyncBTN.Enabled = False
             AutoSyncBGWorker.RunWorkerAsync()
 
 
