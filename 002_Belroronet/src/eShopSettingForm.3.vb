@@ -145,6 +145,9 @@ Select Fk_AccountSysCode,'Person','update',GETDATE(),'galneno' from PersonTBL wh
     Private Sub AutoSyncBGWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles AutoSyncBGWorker.RunWorkerCompleted
         ' The sync button is enabled again only once the worker reports completion.
         StartSyncBTN.Enabled = True
+        If e.Error IsNot Nothing Then
+            MyMsg.MyErrorMsgBox(e.Error, "", False, EmailErrMsg(e.Error, System.Reflection.MethodBase.GetCurrentMethod))
+        End If
     End Sub
 
     Private Sub ImagePathBtn_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles ImagePathBtn.ButtonClick
@@ -158,11 +161,11 @@ Select Fk_AccountSysCode,'Person','update',GETDATE(),'galneno' from PersonTBL wh
         End Try
     End Sub
 
-    Private Async Sub AutoSyncBGWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles AutoSyncBGWorker.DoWork
+    Private Sub AutoSyncBGWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles AutoSyncBGWorker.DoWork
         Try
-            Dim state = Await service.Sync
+            Dim state = service.Sync.GetAwaiter().GetResult()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     Private Sub btneShopSettingHelp_Click(sender As Object, e As EventArgs) Handles btneShopSettingHelp.Click
