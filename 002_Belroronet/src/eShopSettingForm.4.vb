@@ -25,7 +25,7 @@ Partial Public Class eShopSettingForm
             serverInfo.belroroPassword = InsideBelroroPasswordBox.EditValue
             Dim successfulAction = Await shopApi.SetInsideServerInfo(serverInfo)
             ' Settings are stored locally only after the shop service accepts them. If it returns
-            ' False, nothing is saved and no message is shown.
+            ' False, nothing is saved and an error message is shown.
             If successfulAction Then
                 SqlSaveSetting("eShop.InsideUrl", InsideUrlBox.EditValue, MySetting.SettingType.General)
                 SqlSaveSetting("eShop.InsideUserId", InsideUserIdBox.EditValue, MySetting.SettingType.General)
@@ -35,6 +35,8 @@ Partial Public Class eShopSettingForm
                 SqlSaveSetting("eShop.InsideBelroroPassword", InsideBelroroPasswordBox.EditValue, MySetting.SettingType.General)
 
                 MyMsgBox(My.Resources.SuccecfulAction, MsgBoxStyle.OkOnly, "", Nothing, "")
+            Else
+                MyErrorMsgBox(My.Resources.NotSuccecfulAction, Nothing, "")
             End If
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod(), ""))
@@ -49,13 +51,17 @@ Partial Public Class eShopSettingForm
     ''' arrives.
     ''' </summary>
     Private Async Sub GetSliderList()
-        Dim sliderList = Await eshopSliderService.GetList
-        For Each slider In sliderList
-            ' The row button handlers read the slider id from the editor's EditValue. Copying id
-            ' into operation gives a column bound to operation that id.
-            slider.operation = slider.id
-        Next
-        SliderGrid.DataSource = sliderList
+        Try
+            Dim sliderList = Await eshopSliderService.GetList
+            For Each slider In sliderList
+                ' The row button handlers read the slider id from the editor's EditValue. Copying id
+                ' into operation gives a column bound to operation that id.
+                slider.operation = slider.id
+            Next
+            SliderGrid.DataSource = sliderList
+        Catch ex As Exception
+            MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod(), ""))
+        End Try
     End Sub
 
     Private Async Sub DeleteButton(sender As Object, e As ButtonPressedEventArgs)
