@@ -86,6 +86,7 @@ Public Class eShopUserService
             Else
                 _contactId = cmd.Field("ID", 0)
                 If _contactId > 0 Then
+                    cmd.Dispose()
                     cmd = New CustomCommand($"select FK_AccountSysCode from PersonTbl where ContactId={_contactId}")
                     If cmd.Read Then _accountSysCode = cmd.Field("FK_AccountSysCode", 0)
                 End If
