@@ -22,12 +22,14 @@ Public Class LayImgViewerFrm
             If List.Length = 0 Then
                 Exit Sub
             End If
-            Dim frm As New LayImgViewerFrm
-            frm.PicList = List
-            ' CurrentImgIndex starts at -1, so this first step shows index 0.
-            frm.ShowNextImg()
-            frm.PrevBtn.Enabled = False
-            frm.ShowDialog()
+            Using frm As New LayImgViewerFrm
+                frm.PicList = List
+                ' CurrentImgIndex starts at -1, so this first step shows index 0.
+                frm.ShowNextImg()
+                frm.PrevBtn.Enabled = False
+                frm.ShowDialog()
+                If frm.IMG.Image IsNot Nothing Then frm.IMG.Image.Dispose()
+            End Using
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicFunctions.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod(), ""))
         End Try
@@ -38,13 +40,17 @@ Public Class LayImgViewerFrm
     Private Sub ShowNextImg()
         CurrentImgIndex += 1
         If CurrentImgIndex >= PicList.Length Then CurrentImgIndex = PicList.Length - 1
+        Dim OldImg As System.Drawing.Image = IMG.Image
         IMG.Image = System.Drawing.Image.FromFile(PicList(CurrentImgIndex))
+        If OldImg IsNot Nothing Then OldImg.Dispose()
         NextBtn.Enabled = Not (CurrentImgIndex = PicList.Length - 1)
     End Sub
     Private Sub ShowPrevImg()
         CurrentImgIndex -= 1
         If CurrentImgIndex < 0 Then CurrentImgIndex = 0
+        Dim OldImg As System.Drawing.Image = IMG.Image
         IMG.Image = System.Drawing.Image.FromFile(PicList(CurrentImgIndex))
+        If OldImg IsNot Nothing Then OldImg.Dispose()
         PrevBtn.Enabled = CurrentImgIndex > 0
     End Sub
 End Class
