@@ -23,11 +23,13 @@ Public Class NewDatabaseForm
             F.BackupPath.EditValue = MySetting.RegGetSetting("BackUpPath", "c:\", MySetting.SettingType.SharedReg, Nothing)
 
             F.ShowDialog(OwnerForm)
-            Return F.DialogResult <> Windows.Forms.DialogResult.None
+            Return F.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicFunctions.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
             F.Close()
             Return False
+        Finally
+            F.Dispose()
         End Try
     End Function
 
@@ -89,10 +91,10 @@ Public Class NewDatabaseForm
         Try
             NewCnn = New MyConnection(CurrentCnn.ComputerName, CurrentCnn.ServerName, DatabaseNameBox.EditValue, CurrentCnn.ConnectionTimeOut, False, False, False, 30, 0)
 
-            ' Returns without touching settings, but the database stays attached and restored.
+            ' Throws without touching settings, but the database stays attached and restored.
             If NewCnn.TestConectivity <> MyConnection.ConectionConectivityEnum.Conected Then
                 MyMsg.MyErrorMsgBox(EXCNewConnectionHasProblem, Nothing, "")
-                Exit Sub
+                Throw New NullException
             End If
             CurrentCnnString = NewCnn.CnnStringDisplay
             AllOldCnnStrings = MySetting.GetAllLocalSettingLines
@@ -128,8 +130,11 @@ Public Class NewDatabaseForm
             Next
             MySetting.SaveAllLocalSettingLines(NewAllOldCnn)
 
+        Catch ex As NullException
+            Throw
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, PublicFunctions.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
+            Throw New NullException
         End Try
 
     End Sub
