@@ -64,13 +64,20 @@ Friend Class ServerSelectForm
                     Me.DialogResult = DialogResult.OK
                     Me.Hide()
                 Else
-                    ' These credentials are Shared, so they stay set for later connections after
-                    ' this dialog closes. They must be assigned before the master connection below
+                    ' These credentials are Shared, so the previous values are put back once the
+                    ' user has been made. They must be assigned before the master connection below
                     ' is built.
+                    Dim OldUserName As String = MyConnection.R_ConnectionUserName
+                    Dim OldUserPass As String = MyConnection.R_ConnectionUserPass
                     MyConnection.R_ConnectionUserName = "sa"
                     MyConnection.R_ConnectionUserPass = My.Settings.Sa_SqlUserPass
-                    Dim UserConnectionDatabaseMaster2 As New MyConnection(CompuresBox.Text, ServersBox.Text, "master", ConnectionTimeOutTxt.EditValue, False, False, False, 30, 0)
-                    BelroroSqlSetting.MakeDatabaseUser(UserConnectionDatabaseMaster2, False, True)
+                    Try
+                        Dim UserConnectionDatabaseMaster2 As New MyConnection(CompuresBox.Text, ServersBox.Text, "master", ConnectionTimeOutTxt.EditValue, False, False, False, 30, 0)
+                        BelroroSqlSetting.MakeDatabaseUser(UserConnectionDatabaseMaster2, False, True)
+                    Finally
+                        MyConnection.R_ConnectionUserName = OldUserName
+                        MyConnection.R_ConnectionUserPass = OldUserPass
+                    End Try
                     Dim UserConnectionDatabase2 As New MyConnection(CompuresBox.Text, ServersBox.Text, DatabasesBox.Text, ConnectionTimeOutTxt.EditValue, False, False, False, 30, 0)
 
                     If UserConnectionDatabase2.TestConectivity = MyConnection.ConectionConectivityEnum.Success Then
@@ -124,6 +131,7 @@ Friend Class ServerSelectForm
             Return Nothing
         Finally
             Cur.Release()
+            FN.Dispose()
         End Try
     End Function
 
@@ -201,12 +209,12 @@ Friend Class ServerSelectForm
         If ServersBox.Text.Trim.Contains("\") Then
 
             ' "pc1\sql" gives PCName "pc1" and ServerName "sql". Without a backslash, the computer
-            ' name is empty.
+            ' name comes from the computer box.
             ServerName = ServersBox.Text.Split("\"c)(1)
             PCName = ServersBox.Text.Split("\"c)(0)
         Else
             ServerName = ServersBox.Text
-            PCName = ""
+            PCName = CompuresBox.Text
         End If
 
         SqlEnginesInfo.FillDatabases(PCName.Trim, ServerName.Trim, DatabasesBox, True)
