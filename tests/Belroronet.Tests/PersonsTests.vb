@@ -185,6 +185,29 @@ Public Class PersonsTests
     End Sub
 
     ''' <summary>
+    ''' An edit that drops a contact's picture runs in the caller's transaction (as PersonAccount's
+    ''' edit does), so rolling that transaction back keeps the picture.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactPictureStaysWhenTheEditIsRolledBack()
+        Dim C As ContactCLS = NewContact("T" & Guid.NewGuid().ToString("N"), "09120000002")
+        C.Image = New Byte() {4, 5, 6}
+        C.AddContact()
+        Dim Loaded As New ContactCLS(C.ContactID, True)
+        Loaded.Image = Nothing
+        Using CCMD As New CustomCommand("")
+            CCMD.BeginTrans()
+            Loaded.EditContact(CCMD)
+            CCMD.RollBack()
+        End Using
+        Using Cmd As New CustomCommand("STPGetContactImage")
+            Cmd.Parameters("ContactID", C.ContactID)
+            Assert.Equal(New Byte() {4, 5, 6}, CType(Cmd.ExecuteScalar(), Byte()))
+        End Using
+        C.RemoveContact()
+    End Sub
+
+    ''' <summary>
     ''' Defining a bank (AddBankForm through BankAccount): the account and its bank record load
     ''' back and edit.
     ''' </summary>
