@@ -208,6 +208,31 @@ Public Class PersonsTests
     End Sub
 
     ''' <summary>
+    ''' A position from the visitor app ("lat,long" with a point) is stored as sent for a person with
+    ''' a contact, also where the culture's decimal separator is a comma.
+    ''' </summary>
+    <Fact>
+    Public Sub AppPositionIsStoredAsSentUnderACommaCulture()
+        Dim C As ContactCLS = NewContact("L" & Guid.NewGuid().ToString("N"), "09120000003")
+        C.AddContact()
+        Dim Account = CInt(Scalar("insert into CodeMNGDWNTbl (FK_AccountSysCode0, Title) values (1, @T) returning AccountSysCode", "T", C.Name))
+        Scalar("insert into PersonTbl (FK_AccountSysCode, ContactId) values (@A, @C)", "A", Account, "C", C.ContactID)
+        Dim Old = Threading.Thread.CurrentThread.CurrentCulture
+        Dim CI = CType(Globalization.CultureInfo.InvariantCulture.Clone(), Globalization.CultureInfo)
+        CI.NumberFormat.NumberDecimalSeparator = "," : CI.NumberFormat.NumberGroupSeparator = "."
+        Threading.Thread.CurrentThread.CurrentCulture = CI
+        Try
+            Call New PersonLatLong(New VisitorAndroidService.PersonLatLang With {.AccountSysCode = Account, .LatLang = "35.6892,51.389"}).Save()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Old
+        End Try
+        Assert.Equal(35.6892D, CDec(Scalar("select Latitude from TelBook where ID = @Id", "Id", C.ContactID)))
+        Scalar("delete from PersonTbl where FK_AccountSysCode = @A", "A", Account)
+        Scalar("delete from CodeMNGDWNTbl where AccountSysCode = @A", "A", Account)
+        C.RemoveContact()
+    End Sub
+
+    ''' <summary>
     ''' Defining a bank (AddBankForm through BankAccount): the account and its bank record load
     ''' back and edit.
     ''' </summary>
