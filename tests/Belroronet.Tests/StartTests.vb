@@ -100,4 +100,41 @@ Public Class StartTests
             Assert.False(Enabled("eShopSettingBtn"))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The start's server dialog (ServerSelectForm): a database that is not there makes it try the
+    ''' "sa" fallback; the right database typed next connects with the program's own login.
+    ''' </summary>
+    <Fact>
+    Public Sub TheServerDialogConnectsWithTheProgramsLoginAfterAWrongDatabase()
+        Dim Cnn As MyConnection = BelroroSqlSetting.GetDefaultConnection(False)
+        Dim Settings() As String = MySetting.GetAllLocalSettingLines
+        Dim Tries As Integer = 0
+        Dim Tick As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler Tick.Tick, Sub()
+                                  Dim Shown = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.Visible).ToList
+                                  ' Message boxes are closed first; the dialog is filled only when it is alone.
+                                  If Shown.Any(Function(F) F.GetType.Name <> "ServerSelectForm") Then Shown.ForEach(Sub(F) If F.GetType.Name <> "ServerSelectForm" Then F.Close()) : Exit Sub
+                                  For Each F In Shown
+                                      Dim Ctl = Function(N As String) CType(F.GetType.GetProperty(N, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(F), Windows.Forms.Control)
+                                      Tries += 1
+                                      If Tries > 2 Then F.Close() : Exit For
+                                      Ctl("CompuresBox").Text = Cnn.ComputerName
+                                      Ctl("ServersBox").Text = Cnn.ServerName
+                                      Ctl("DatabasesBox").Text = If(Tries = 1, "nosuchdb", Cnn.DatabaseName)
+                                      F.BeginInvoke(Sub() CType(Ctl("OKBTN"), Windows.Forms.Button).PerformClick())
+                                  Next
+                              End Sub
+        Try
+            Tick.Start()
+            Dim Chosen As MyConnection = BelroroSqlSetting.NewConnectionSetting(Cnn)
+            Assert.Equal(BelroroSqlSetting.mehrusername(), MyConnection.R_ConnectionUserName)
+            Assert.NotSame(Cnn, Chosen)
+        Finally
+            Tick.Dispose()
+            MyConnection.R_ConnectionUserName = BelroroSqlSetting.mehrusername()
+            MyConnection.R_ConnectionUserPass = BelroroSqlSetting.mehruserpass()
+            MySetting.SaveAllLocalSettingLines(Settings)
+        End Try
+    End Sub
 End Class
