@@ -602,4 +602,22 @@ Public Class AccountingTests
             MySetting.R_CurrentUserID = 0
         End Try
     End Sub
+
+    ''' <summary>
+    ''' In Miladi mode an account list opened without a start date (RooznamehListForm, as the bank,
+    ''' person and cost lists open it) asks its procedure with no date instead of failing to load.
+    ''' </summary>
+    <Fact>
+    Public Sub MiladiListWithoutAStartDateAsksWithNoDate()
+        Dim Miladi As Boolean = LocalSets.MYDate.MiladiDate
+        LocalSets.MYDate.MiladiDate = True
+        Try
+            Using F As New RooznamehListForm, Cmd As New CustomCommand("", Nothing, CommandType.Text)
+                GetType(RooznamehListForm).GetMethod("GridLayoutManagerCTRL1_DataSourceChange", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(F, {Cmd, False})
+                Assert.Equal("", Cmd.Parameter("@FromDate"))
+            End Using
+        Finally
+            LocalSets.MYDate.MiladiDate = Miladi
+        End Try
+    End Sub
 End Class
