@@ -22,6 +22,7 @@ Public Class MovadianInvoiceForm
             If Not openForm Is Nothing Then
                 NewForm.Close()
                 openForm.Focus()
+                Exit Function
             Else
                 NewForm.MdiParent = AppVar.MainMIDIForm
                 NewForm.Show()
