@@ -246,6 +246,7 @@ Public Class DocumentForm
                     If [Of] IsNot Nothing Then
                         frm.Close()
                         [Of].Focus()
+                        Return False
                     Else
                         frm._NotShowModal = True
                         frm.ChildFormProperties = New FormTools.ChildFormProperties(frm, FormTools.FormTypeEnum.MdiSizeable, Nothing)
