@@ -229,6 +229,16 @@ Public Class EShopTests
         Assert.Contains(marked, Function(b) b.Contains(Tag))
     End Sub
 
+    <Fact>
+    Public Sub AnOrderTheShopDoesNotMarkDownloadedIsNotReportedSaved()
+        Dim Tag = Guid.NewGuid().ToString("N")
+        Sql("insert into InvoiceTbl (Type, InvoiceDate, ShopToken) values (1, '1405/01/01', @T)", "@T", Tag)
+        SignIn()
+        Replies("Invoice/SetDownloadStatus") = Function(r) "{""statusCode"":404,""statusTitle"":""INVOICE_NOT_FOUND""}"
+        Dim Service As New eShopInvoiceService(SelectedOrder(Tag))
+        Assert.False(Task.Run(Function() Service.SaveInvoice()).Result)
+    End Sub
+
     ''' <summary>
     ''' eShop customers (eShopPersonListForm's register button): a person of the list is added to the
     ''' shop with its mobile, and keeps the account id the shop gave it.
