@@ -67,6 +67,7 @@ Partial Public Class TransferWareHoseForm
             ' is never shown for it.
             If WarehouseCountingCls.IsExistsAfterDate(F.Transfer.DateAndTime) Then
                 MyMsg.MyErrorMsgBox(My.Resources.TransferWarehouseBeforeWarehousecountingEditErr, Nothing, "")
+                F.Dispose()
                 Exit Sub
             End If
             F.EditMode = True
