@@ -44,6 +44,7 @@ Public Class WareHouseTransfer
                 For i As Integer = 0 To TransBody.Columns.Count - 1
                     MyR(i) = NewR(i)
                 Next
+                If MyR("Quantity") < 0 Then MyR("Quantity") = -MyR("Quantity")
                 TransBody.Rows.Add(MyR)
             End If
         Next
