@@ -61,9 +61,9 @@ Partial Public Class WarehouseCountingFrm
         If (WatchingCombo Is Nothing) And (ComboEditor.Properties.Items.Count = 0) Then Exit Sub
         ' Until a filter has started, edits without "*" are ignored. This exit also guarantees
         ' ColComboValues is set whenever the restore branch below runs.
-        If (WatchingCombo Is Nothing) And Not ComboEditor.EditValue.ToString.Contains("*") Then Exit Sub
+        If (WatchingCombo Is Nothing) AndAlso Not Convert.ToString(ComboEditor.EditValue).Contains("*") Then Exit Sub
 
-        Dim searchString As String = ComboEditor.EditValue.ToString
+        Dim searchString As String = Convert.ToString(ComboEditor.EditValue)
         If searchString.Contains("*") Then
             If WatchingCombo Is Nothing Then
                 WatchingCombo = ComboEditor
