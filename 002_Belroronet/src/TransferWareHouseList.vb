@@ -42,6 +42,8 @@ Public Class TransferWareHouseList
                 ' another form type or there is none. The catch then looks through all open
                 ' windows for one already showing the same grid info.
                 If Not Parent.GridLayoutManagerCTRL1.GridInfoObject.Id = GIM.Id Then Throw New Exception
+                Frm.Close()
+                Exit Sub
             Catch ex As Exception
                 Dim col As Collection = CType(Global.PelvaVel.GDI.FindForm(My.Application.OpenForms, Frm, True), Collection)
                 For Each CF As TransferWareHouseList In col
