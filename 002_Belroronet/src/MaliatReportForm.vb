@@ -29,6 +29,8 @@ Public Class MaliatReportForm
             Try
                 Dim CF = CType(AppVar.MainMIDIForm.ActiveMdiChild, MaliatReportForm)
                 If Not CF.GridLayoutManagerCTRL1.GridInfoObject.Id = GIM.Id Then Throw New Exception
+                MyNewForm.Close()
+                Exit Sub
             Catch ex As Exception
                 Dim cols = GDI.FindForm(My.Application.OpenForms, MyNewForm, True)
                 For Each F As MaliatReportForm In cols
