@@ -41,6 +41,9 @@ Public Class DistributionList
                     ' Forces the search through all open forms when the active child does not
                     ' match or cannot be cast.
                     Throw New Exception
+                Else
+                    tmpForm.Close()
+                    Exit Sub
                 End If
             Catch ex As Exception
                 Dim FC = PelvaVel.GDI.FindForm(My.Application.OpenForms, tmpForm, True)
