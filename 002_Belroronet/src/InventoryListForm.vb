@@ -71,6 +71,9 @@ Public Class InventoryListForm
                 Dim t As InventoryListForm = CType(AppVar.MainMIDIForm.ActiveMdiChild, InventoryListForm)
                 If t.GridLayoutManagerCTRL1.GridInfoObject.Id <> GIM.Id Then
                     Throw New Exception()
+                Else
+                    frm.Close()
+                    Return
                 End If
             Catch
                 Dim GC As Collection = PelvaVel.GDI.FindForm(My.Application.OpenForms, frm, True)
