@@ -118,9 +118,9 @@ Partial Public Class TransferWareHoseForm
         If LastEditor Is Nothing And editor.Properties.Items.Count = 0 Then Exit Sub
         ' With no snapshot and no wildcard the list has never been filtered, so there is nothing
         ' to restore.
-        If LastEditor Is Nothing And Not editor.EditValue.ToString.Contains("*") Then Exit Sub
+        If LastEditor Is Nothing AndAlso Not Convert.ToString(editor.EditValue).Contains("*") Then Exit Sub
 
-        Dim txt As String = editor.EditValue.ToString
+        Dim txt As String = Convert.ToString(editor.EditValue)
         If txt.Contains("*") Then
             ' The full list is copied only on the first wildcard, so later patterns filter the
             ' original items, not the already narrowed ones.
