@@ -56,8 +56,8 @@ Partial Public Class FactorForm
         ' Until a list has been saved, only a value containing "*" starts filtering; plain
         ' typing leaves the items alone.
         If sd Is Nothing And comboEditor.Properties.Items.Count = 0 Then Exit Sub
-        If sd Is Nothing And comboEditor.EditValue.ToString.Contains("*") = False Then Exit Sub
-        Dim KeyWord As String = comboEditor.EditValue.ToString
+        If sd Is Nothing AndAlso Convert.ToString(comboEditor.EditValue).Contains("*") = False Then Exit Sub
+        Dim KeyWord As String = Convert.ToString(comboEditor.EditValue)
         If KeyWord.Contains("*") Then
             ' The full item list is saved only once per filtering session, so narrowing the
             ' pattern again filters the original list, not an already filtered one.
