@@ -54,10 +54,10 @@ Partial Public Class InventoryForm
             ' cached list needs restoring.
             If comboboxSource Is Nothing And .Properties.Items.Count = 0 Then
                 Return
-            ElseIf comboboxSource Is Nothing And Not .EditValue.ToString.Contains("*") Then
+            ElseIf comboboxSource Is Nothing AndAlso Not Convert.ToString(.EditValue).Contains("*") Then
                 Return
             End If
-            Dim str As String = CStr(.EditValue.ToString)
+            Dim str As String = CStr(Convert.ToString(.EditValue))
             If str.Contains("*") Then
                 ' The full list is copied only on the first wildcard edit. Later edits filter this
                 ' copy, because Items then holds only the matches.
