@@ -194,7 +194,6 @@ Partial Public Class VisitorAppSetting
             ShopCommentTXT.EditValue = CompanySetting.ShopComment
             AddressShopTXT.EditValue = CompanySetting.ShopAddress
             WorkinTimeTXT.EditValue = CompanySetting.ShopWorkTime
-            Latitude = CompanySetting.ShopLat
             ' An empty stored coordinate becomes 0, and the map step below treats a zero
             ' coordinate as no saved location.
             Longitude = IIf(CompanySetting.ShopLong = "", 0, NullFilter(CompanySetting.ShopLong, "0"))
@@ -230,7 +229,7 @@ Partial Public Class VisitorAppSetting
                 GMC.Position = p
                 GMC.Zoom = 7
             End If
-            LogoImageBox.LoadAsync(CompanySetting.LogoURL)
+            If CompanySetting.LogoURL <> "" Then LogoImageBox.LoadAsync(CompanySetting.LogoURL)
             'GetWarehouse
             Dim dt As DataTable = GoodCls.WareHouseList(0, False)
             If dt IsNot Nothing Then
@@ -264,7 +263,7 @@ Partial Public Class VisitorAppSetting
             End If
 
         Catch ex As Exception
-
+            PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
     ''' <summary>
@@ -304,7 +303,7 @@ Partial Public Class VisitorAppSetting
         Dim p = New PointLatLng(GMC.FromLocalToLatLng(e.X, e.Y).Lat, GMC.FromLocalToLatLng(e.X, e.Y).Lng)
         Dim m = New GMarkerGoogle(p, GMarkerGoogleType.red_pushpin)
         Overlay.Markers.Add(m)
-        GMC.Overlays.Add(Overlay)
+        If Not GMC.Overlays.Contains(Overlay) Then GMC.Overlays.Add(Overlay)
         Latitude = p.Lat
         Longitude = p.Lng
     End Sub
@@ -358,7 +357,7 @@ Partial Public Class VisitorAppSetting
             MS.Company_SetData(comp)
             PelvaVel.MyMsg.MyMsgBox(My.Resources.DataSavedSuccessfully, MsgBoxStyle.OkOnly, "", Nothing, "")
         Catch ex As Exception
-
+            PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
 End Class
