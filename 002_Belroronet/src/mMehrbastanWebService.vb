@@ -238,6 +238,9 @@ Public Class RestWebService
         ' Saving with RawFormat keeps the image in the format the service returned.
         objBmp.Image.Save(stream, objBmp.Image.RawFormat)
         Dim imageBytes As Byte() = stream.ToArray()
+        objBmp.Image.Dispose()
+        objBmp.Dispose()
+        stream.Dispose()
         Using sqlComm As New PelvaVel.MySqlServer.CustomCommand("STPCreateQRcodeImages", Nothing, CommandType.StoredProcedure)
             sqlComm.BeginTrans()
             Try
