@@ -216,7 +216,7 @@ Public Class SMSsendCls
         Dim command As PelvaVel.MySqlServer.CustomCommand
         Dim ListResult As New List(Of String)
         Dim ListResult2 As New List(Of String)
-        Dim Str1 As Object = MySetting.SqlGetSetting("Style.CheckinSmsTxt", My.Resources.GhestinSMSdefaultTxt)
+        Dim Str1 As Object = MySetting.SqlGetSetting("Style.CheckinSmsTxt", My.Resources.CheckinSMSdefaultTxt)
         ' The day gap defaults to 3 when the setting is absent and is passed to the procedure as
         ' Day.
         Dim Day As Integer = MySetting.SqlGetSetting("Style.CheckSMSDayGap", 3, MySetting.SettingType.String)
