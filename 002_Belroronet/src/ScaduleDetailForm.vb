@@ -66,12 +66,10 @@ Public Class ScaduleDetailForm
         Dim Frm As New ScaduleDetailForm
         Try
             Try
-                ' Under late binding this assignment throws when the active MDI child is a form of
-                ' another type. Only then is an already open instance looked for and brought
-                ' forward.
-                Dim oldFrm As ScaduleDetailForm = AppVar.MainMIDIForm.ActiveMdiChild
-            Catch ex As Exception
-                Dim openFrm As ScaduleDetailForm = GDI.FindForm(My.Application.OpenForms, Frm)
+                ' When the active MDI child is not an instance of this form, an already open
+                ' instance is looked for; one found is brought forward.
+                Dim openFrm As ScaduleDetailForm = TryCast(AppVar.MainMIDIForm.ActiveMdiChild, ScaduleDetailForm)
+                If openFrm Is Nothing Then openFrm = GDI.FindForm(My.Application.OpenForms, Frm)
                 If openFrm IsNot Nothing Then
                     openFrm.WindowState = FormWindowState.Normal
                     openFrm.Show()
@@ -81,6 +79,7 @@ Public Class ScaduleDetailForm
                     Frm.Close()
                     Exit Sub
                 End If
+            Catch ex As Exception
             End Try
 
             ' The default grid layout is restored before the form is attached and shown.
