@@ -102,11 +102,10 @@ Public Class AccountsFrm
 
         Try
             Try
-                ' This cast throws when the active child is another form type; an already open
-                ' copy is then brought forward and the new one closed.
-                Dim activfrm As AccountsFrm = AppVar.MainMIDIForm.ActiveMdiChild
-            Catch ex As Exception
-                Dim TF As AccountsFrm = GDI.FindForm(My.Application.OpenForms, frm, False)
+                ' When the active child is not an AccountsFrm, open forms are searched; an already
+                ' open copy is then brought forward and the new one closed.
+                Dim TF As AccountsFrm = TryCast(AppVar.MainMIDIForm.ActiveMdiChild, AccountsFrm)
+                If TF Is Nothing Then TF = GDI.FindForm(My.Application.OpenForms, frm, False)
                 If TF IsNot Nothing Then
                     TF.WindowState = FormWindowState.Normal
                     TF.Show()
@@ -114,6 +113,7 @@ Public Class AccountsFrm
                     frm.Close()
                     Exit Sub
                 End If
+            Catch ex As Exception
             End Try
 
             frm.FillData()
