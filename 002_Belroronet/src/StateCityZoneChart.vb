@@ -50,17 +50,17 @@ Partial Public Class StateCityZoneChart
 
     Private Sub LoadData() Handles Me.RefreshData
         Dim panel = ShowProgressPanel()
-
-        ' Rows need the State, City or Zone and QTY fields the designer series bind to.
-        StateChart.DataSource = ChartsProvider.GetQuantityPersonOfState
-        StateChart.RefreshData()
-        CityChart.DataSource = ChartsProvider.GetQuantityPersonOfCity
-        CityChart.RefreshData()
-        ZoneChart.DataSource = ChartsProvider.GetQuantityPersonOfZone
-        ZoneChart.RefreshData()
-
-
-        CloseProgressPanel(panel)
+        Try
+            ' Rows need the State, City or Zone and QTY fields the designer series bind to.
+            StateChart.DataSource = ChartsProvider.GetQuantityPersonOfState
+            StateChart.RefreshData()
+            CityChart.DataSource = ChartsProvider.GetQuantityPersonOfCity
+            CityChart.RefreshData()
+            ZoneChart.DataSource = ChartsProvider.GetQuantityPersonOfZone
+            ZoneChart.RefreshData()
+        Finally
+            CloseProgressPanel(panel)
+        End Try
     End Sub
 
 
