@@ -84,7 +84,7 @@ Partial Public Class VisitorAppSetting
                         MS.CodeMNGUP_Update(DT, DongleCode)
                     End If
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "CodeMNGUP"))
                 End Try
             End If
 
@@ -127,7 +127,7 @@ Partial Public Class VisitorAppSetting
                         MS.Users_Update(DT, DongleCode)
                     End If
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "Users"))
                 End Try
             End If
 
@@ -140,7 +140,7 @@ Partial Public Class VisitorAppSetting
                     ' Sent even when the table is empty, unlike the blocks above.
                     MS.stockGroup1_Update(DT, DongleCode)
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "stockGroup1"))
                 End Try
             End If
 
@@ -152,7 +152,7 @@ Partial Public Class VisitorAppSetting
                     DT.TableName = "stockGroup2"
                     MS.stockGroup2_Update(DT, DongleCode)
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "stockGroup2"))
                 End Try
             End If
 
@@ -197,7 +197,7 @@ Partial Public Class VisitorAppSetting
                     DT.TableName = "PersonGroup1"
                     MS.PersonGroup1_Update(DT, DongleCode)
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "PersonGroup1"))
                 End Try
             End If
 
@@ -228,7 +228,7 @@ Partial Public Class VisitorAppSetting
                     DT.TableName = "VisitScadule"
                     MS.VisitScadule_Update(DT, DongleCode)
                 Catch ex As Exception
-                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, DT.TableName))
+                    SendDataErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "VisitScadule"))
                 End Try
             End If
 
