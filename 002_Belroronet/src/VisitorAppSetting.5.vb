@@ -26,7 +26,8 @@ Partial Public Class VisitorAppSetting
 
     ''' <summary>
     ''' With SendNotification = True this is a timer-driven run. LocationTimer is stopped for the
-    ''' whole run and restarted in Finally, including after the early exit for no connection.
+    ''' whole run and, when AutoUpdateLocationCHK is checked, restarted in Finally, including after
+    ''' the early exit for no connection.
     ''' ErrList is ByRef, so a caller can pass one list and collect errors from several runs.
     ''' </summary>
     Public Sub UpdatePerson(Optional SendNotification As Boolean = True, Optional ByRef ErrList As List(Of String) = Nothing)
@@ -73,7 +74,7 @@ Partial Public Class VisitorAppSetting
                     CodeMNGDWN_DeletedConfirm(dtQuery)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(DeletedCodeMNGDWN)))
             End Try
 
             Try
@@ -122,7 +123,7 @@ Partial Public Class VisitorAppSetting
                     Next
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(Person)))
             End Try
 
             ' Resends the remain rows in batches of 50. Both the first try and the retry use
@@ -160,7 +161,7 @@ Partial Public Class VisitorAppSetting
                     Next
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "PersonRemain"))
             End Try
 
             ' Zone and PersonComercial are sent as whole tables with no batching and no empty
@@ -171,7 +172,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.Zone_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(Zone)))
             End Try
 
             Try
@@ -180,7 +181,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.PersonCommercial_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "PersonComercial"))
             End Try
 
             ' Errors from every step are joined one per line after a leading newline and shown in
@@ -199,7 +200,7 @@ Partial Public Class VisitorAppSetting
         Catch ex As Exception
         Finally
             If SendNotification = True Then
-                LocationTimer.Enabled = True
+                LocationTimer.Enabled = AutoUpdateLocationCHK.Checked
             End If
         End Try
     End Sub
@@ -298,7 +299,7 @@ Partial Public Class VisitorAppSetting
                     MS.StockUpdateRemain(dtQuery, DongleCode)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(StockRemain)))
             End Try
 
             Try
@@ -311,7 +312,7 @@ Partial Public Class VisitorAppSetting
                     Stock_DeletedConfirm(dtQuery)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(StockDelete)))
             End Try
 
             Try
@@ -320,7 +321,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.stockGroup3_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(StockGroup3)))
             End Try
 
             Try
@@ -329,7 +330,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodColor_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodColod)))
             End Try
 
             Try
@@ -338,7 +339,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodSize_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodSize)))
             End Try
 
             Try
@@ -347,7 +348,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.WareHouse_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(WareHouse)))
             End Try
 
 
@@ -359,7 +360,7 @@ Partial Public Class VisitorAppSetting
                     MS.StockDetailRemain_Update(dtQuery, DongleCode)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "StockDetailRemain"))
             End Try
 
             Try
@@ -370,7 +371,7 @@ Partial Public Class VisitorAppSetting
                     MS.TypeOfSettlement_Update(dtQuery, DongleCode)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(TypeOfSettlement)))
             End Try
 
             Try
@@ -379,7 +380,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodsQuota_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodsQuota)))
             End Try
 
             Try
@@ -388,7 +389,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodsGroup1PersonAccount_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodGroup1Person)))
             End Try
 
             Try
@@ -397,7 +398,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodsGroup2PersonAccount_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodGroup2Person)))
             End Try
 
             Try
@@ -406,7 +407,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.Promotion_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodsPromotion)))
             End Try
 
             Try
@@ -415,7 +416,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.ShopWareHouse(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(ShopWareHouse)))
             End Try
 
 
