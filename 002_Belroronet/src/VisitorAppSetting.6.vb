@@ -312,7 +312,7 @@ Partial Public Class VisitorAppSetting
     End Sub
     ''' <summary>
     ''' SendNotification also means "called by the timer". Only then is GPSTimer paused, and Finally
-    ''' turns it back on, even after the early Exit Sub calls.
+    ''' turns it back on when its checkbox is checked, even after the early Exit Sub calls.
     ''' </summary>
     Public Sub GetGPSTracking(Optional ByVal SendNotification As Boolean = True)
         Try
@@ -358,7 +358,7 @@ Partial Public Class VisitorAppSetting
             End If
         Catch ex As Exception
         Finally
-            If SendNotification Then GPSTimer.Enabled = True
+            If SendNotification Then GPSTimer.Enabled = AutoUpdateGPSTrackingCHK.Checked
         End Try
 
     End Sub
@@ -410,7 +410,7 @@ Partial Public Class VisitorAppSetting
         Catch ex As Exception
 
         Finally
-            If SendNotification Then LocationTimer.Enabled = True
+            If SendNotification Then LocationTimer.Enabled = AutoUpdateLocationCHK.Checked
         End Try
     End Sub
     ''' <summary>
