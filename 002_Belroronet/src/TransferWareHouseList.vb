@@ -42,6 +42,8 @@ Public Class TransferWareHouseList
                 ' another form type or there is none. The catch then looks through all open
                 ' windows for one already showing the same grid info.
                 If Not Parent.GridLayoutManagerCTRL1.GridInfoObject.Id = GIM.Id Then Throw New Exception
+                Frm.Close()
+                Exit Sub
             Catch ex As Exception
                 Dim col As Collection = CType(Global.PelvaVel.GDI.FindForm(My.Application.OpenForms, Frm, True), Collection)
                 For Each CF As TransferWareHouseList In col
@@ -275,17 +277,24 @@ Public Class TransferWareHouseList
             ' The table is emptied first, so it holds only the serials selected now when
             ' PrintHavaleh is called.
             Dim Cmd As New CustomCommand("delete from InvoiceSerialForHavaleh ", Nothing, CommandType.Text, Nothing, False, False, 0)
-            Cmd.Execute(False)
+            Try
+                Cmd.Execute(False)
+            Finally
+                Cmd.Dispose()
+            End Try
             For i = 0 To MainGridView.GetSelectedRows.GetUpperBound(0)
                 ' A null serial becomes 0 and is skipped by the test below.
                 Dim TransferCode As Integer = CInt(DataTools.NullFilter(MainGridView.GetRowCellValue(MainGridView.GetSelectedRows(i), "TransferSerialNo"), 0))
                 If TransferCode > 0 Then
                     ' TransferCode is an Integer, so the SQL text holds only digits.
                     Cmd = New CustomCommand("insert into InvoiceSerialForHavaleh ([InvoiceSerial]) values(" & TransferCode.ToString & ")", Nothing, CommandType.Text, Nothing, False, False, 0)
-                    Cmd.Execute(True)
+                    Try
+                        Cmd.Execute(True)
+                    Finally
+                        Cmd.Dispose()
+                    End Try
                 End If
             Next
-            Cmd.Dispose()
             PrintHavalehAnbar.PrintHavaleh(Nothing)
         Catch ex As Exception
             Global.PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))

@@ -26,7 +26,8 @@ Partial Public Class VisitorAppSetting
 
     ''' <summary>
     ''' With SendNotification = True this is a timer-driven run. LocationTimer is stopped for the
-    ''' whole run and restarted in Finally, including after the early exit for no connection.
+    ''' whole run and, when AutoUpdateLocationCHK is checked, restarted in Finally, including after
+    ''' the early exit for no connection.
     ''' ErrList is ByRef, so a caller can pass one list and collect errors from several runs.
     ''' </summary>
     Public Sub UpdatePerson(Optional SendNotification As Boolean = True, Optional ByRef ErrList As List(Of String) = Nothing)
@@ -61,7 +62,7 @@ Partial Public Class VisitorAppSetting
                     CodeMNGDWN_UpdateConfirm(dtQuery)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(CodeMNGDWN)))
             End Try
 
             Try
@@ -73,7 +74,7 @@ Partial Public Class VisitorAppSetting
                     CodeMNGDWN_DeletedConfirm(dtQuery)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(DeletedCodeMNGDWN)))
             End Try
 
             Try
@@ -122,7 +123,7 @@ Partial Public Class VisitorAppSetting
                     Next
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(Person)))
             End Try
 
             ' Resends the remain rows in batches of 50. Both the first try and the retry use
@@ -160,7 +161,7 @@ Partial Public Class VisitorAppSetting
                     Next
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "PersonRemain"))
             End Try
 
             ' Zone and PersonComercial are sent as whole tables with no batching and no empty
@@ -171,7 +172,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.Zone_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(Zone)))
             End Try
 
             Try
@@ -180,7 +181,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.PersonCommercial_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "PersonComercial"))
             End Try
 
             ' Errors from every step are joined one per line after a leading newline and shown in
@@ -199,7 +200,7 @@ Partial Public Class VisitorAppSetting
         Catch ex As Exception
         Finally
             If SendNotification = True Then
-                LocationTimer.Enabled = True
+                LocationTimer.Enabled = AutoUpdateLocationCHK.Checked
             End If
         End Try
     End Sub
@@ -226,8 +227,8 @@ Partial Public Class VisitorAppSetting
     ''' </summary>
     Public Sub UpdateStock(Optional SendNotification As Boolean = True, Optional ByRef ErrList As List(Of String) = Nothing)
         Try
-            ' StockTimer is stopped while sending and restarted in Finally. This holds even on an
-            ' early exit or an exception.
+            ' StockTimer is stopped while sending and, when AutoStockUpdateCHK is checked, restarted
+            ' in Finally. This holds even on an early exit or an exception.
             If SendNotification = True Then
                 StockTimer.Enabled = False
             End If
@@ -244,10 +245,13 @@ Partial Public Class VisitorAppSetting
             Dim dt As DataTable
             Dim Status As String
 
-            ' This fetch has no Try of its own. If it throws, every later stock step is skipped
-            ' and no notification is sent.
-            dtQuery = Stock_GetAll()
-            dtQuery.TableName = NameOf(Stock)
+            ' If this fetch throws, the error is recorded and the stock batches are skipped.
+            Try
+                dtQuery = Stock_GetAll()
+                dtQuery.TableName = NameOf(Stock)
+            Catch ex As Exception
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(Stock)))
+            End Try
 
             If dtQuery IsNot Nothing AndAlso dtQuery.Rows.Count > 0 Then
                 Dim TotalCount = 0
@@ -273,8 +277,8 @@ Partial Public Class VisitorAppSetting
                         If Status = "1" Then
                             Stock_UpdateConfirm(dt)
                         Else
-                            Status = MS.Stock_Update_WithoutDeleteV3(dt, DongleCode, dt.Rows.Count, True)
                             Threading.Thread.Sleep(2000)
+                            Status = MS.Stock_Update_WithoutDeleteV3(dt, DongleCode, dt.Rows.Count, True)
                             If Status = "1" Then
                                 Stock_UpdateConfirm(dt)
                             Else
@@ -295,7 +299,7 @@ Partial Public Class VisitorAppSetting
                     MS.StockUpdateRemain(dtQuery, DongleCode)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(StockRemain)))
             End Try
 
             Try
@@ -308,7 +312,7 @@ Partial Public Class VisitorAppSetting
                     Stock_DeletedConfirm(dtQuery)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(StockDelete)))
             End Try
 
             Try
@@ -317,7 +321,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.stockGroup3_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(StockGroup3)))
             End Try
 
             Try
@@ -326,7 +330,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodColor_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodColod)))
             End Try
 
             Try
@@ -335,7 +339,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodSize_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodSize)))
             End Try
 
             Try
@@ -344,7 +348,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.WareHouse_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(WareHouse)))
             End Try
 
 
@@ -356,7 +360,7 @@ Partial Public Class VisitorAppSetting
                     MS.StockDetailRemain_Update(dtQuery, DongleCode)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, "StockDetailRemain"))
             End Try
 
             Try
@@ -367,7 +371,7 @@ Partial Public Class VisitorAppSetting
                     MS.TypeOfSettlement_Update(dtQuery, DongleCode)
                 End If
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(TypeOfSettlement)))
             End Try
 
             Try
@@ -376,7 +380,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodsQuota_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodsQuota)))
             End Try
 
             Try
@@ -385,7 +389,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodsGroup1PersonAccount_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodGroup1Person)))
             End Try
 
             Try
@@ -394,7 +398,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.GoodsGroup2PersonAccount_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodGroup2Person)))
             End Try
 
             Try
@@ -403,7 +407,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.Promotion_Update(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(GoodsPromotion)))
             End Try
 
             Try
@@ -412,7 +416,7 @@ Partial Public Class VisitorAppSetting
 
                 MS.ShopWareHouse(dtQuery, DongleCode)
             Catch ex As Exception
-                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, dtQuery.TableName))
+                ErrList.Add(String.Format(My.Resources.AndroidSendDataErr, NameOf(ShopWareHouse)))
             End Try
 
 
@@ -431,7 +435,7 @@ Partial Public Class VisitorAppSetting
         Catch ex As Exception
         Finally
             If SendNotification = True Then
-                StockTimer.Enabled = True
+                StockTimer.Enabled = AutoStockUpdateCHK.Checked
             End If
         End Try
     End Sub
@@ -448,7 +452,7 @@ Partial Public Class VisitorAppSetting
     End Sub
 
     ''' <summary>
-    ''' UpdateStock re-enables StockTimer in its Finally without reading this checkbox.
+    ''' UpdateStock re-enables StockTimer in its Finally only when this checkbox is checked.
     ''' </summary>
     Private Sub AutoStockUpdateCHK_CheckedChanged(sender As Object, e As EventArgs) Handles AutoStockUpdateCHK.CheckedChanged
         If AutoStockUpdateCHK.Checked Then
