@@ -38,8 +38,8 @@ Partial Public Class AccountCls
     End Class
 
     ''' <summary>
-    ''' Called after an account is created, edited or deleted and committed (AccountCls.2.vb
-    ''' raises AccountModified from them).
+    ''' Called after an account is created, edited or deleted and committed
+    ''' (AccountCls.ModifiedEvent.vb raises AccountModified from them).
     ''' </summary>
     Partial Private Sub Created()
     End Sub
