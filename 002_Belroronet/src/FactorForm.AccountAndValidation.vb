@@ -126,12 +126,12 @@ Partial Public Class FactorForm
             ' The stored percent is divided by 100. For example, 5 with a total of 2,000,000
             ' gives a cap of 100,000, so a row amount of 120,000 is reported.
             Dim Percent = InvoiceBenefitAndCost.GetPercent(row("SysCode")) / 100
-            Dim TotalAmount As Decimal = (Percent * Total)
+            Dim MaxAmount As Decimal = (Percent * Total)
             Dim rowAmount As Decimal = DataTools.NullFilter(row("Amount"), 0)
-            If Decimal.Compare(rowAmount, TotalAmount) > 0 Then
+            If Decimal.Compare(rowAmount, MaxAmount) > 0 Then
                 ' Every row over its cap is collected into one message before failing, not
                 ' just the first.
-                Msg &= String.Format(My.Resources.ValidateInvoiceCostErr, row("Title"), Format(TotalAmount, "c")) & Environment.NewLine
+                Msg &= String.Format(My.Resources.ValidateInvoiceCostErr, row("Title"), Format(MaxAmount, "c")) & Environment.NewLine
             End If
         Next
         If Not Msg = "" Then
@@ -201,12 +201,12 @@ Partial Public Class FactorForm
     ''' بررسی لازم نبودن کد تخفیف
     ''' </summary>
     Private Function IsValidateDiscountCard() As Boolean
-        Dim u As PersonAccount
+        Dim CustomerAccount As PersonAccount
         Try
-            u = New PersonAccount(AccountCode, 0L, False)
+            CustomerAccount = New PersonAccount(AccountCode, 0L, False)
             ' A customer of kind 4 cannot be saved while any amount is left without a discount
             ' card.
-            If (Invoice.InvoiceAmountNoDiscountCard > 0) And (u.PersonKind = 4) Then
+            If (Invoice.InvoiceAmountNoDiscountCard > 0) And (CustomerAccount.PersonKind = 4) Then
                 MyMsgBox(My.Resources.NoAllowToSaveForDiscountCard, MsgBoxStyle.OkOnly, "", Nothing, "")
                 Return False
             End If

@@ -67,16 +67,16 @@ Partial Public Class FactorForm
     Private Sub MainGridView_ValidatingEditor(ByVal sender As Object, ByVal e As BaseContainerValidateEditorEventArgs) Handles MainGridView.ValidatingEditor
         Try
 
-            Dim fowRow = MainGridView.GetFocusedDataRow()
+            Dim FocusedRow = MainGridView.GetFocusedDataRow()
             ' A value starting with "=" in the Fee column is read as the row total and divided by
             ' Quantity: "=1200" with Quantity 4 gives Fee 300. FormatCurrency rounds to the
             ' regional currency digits before the value is converted back.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "fee" Then
-                e.Value = CDbl(FormatCurrency((e.Value.ToString.ToString.Remove(0, 1) / fowRow("Quantity"))))
+                e.Value = CDbl(FormatCurrency((e.Value.ToString.ToString.Remove(0, 1) / FocusedRow("Quantity"))))
             End If
             ' The same rule for the Quantity column: the total is divided by Fee, with no currency rounding.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "quantity" Then
-                e.Value = CDec(e.Value.ToString.ToString.Remove(0, 1) / fowRow("Fee"))
+                e.Value = CDec(e.Value.ToString.ToString.Remove(0, 1) / FocusedRow("Fee"))
             End If
         Catch ex As Exception
 
@@ -117,38 +117,38 @@ Partial Public Class FactorForm
             ' The CultureInfo constructor throws when the sign name is not a known culture name.
             culture = New CultureInfo(SignName)
         End If
-        Dim feeCl As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("Fee")
+        Dim FeeCol As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("Fee")
         Dim TotalFeeCol As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("TotalFee")
-        Dim tablavCol As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("AvarezAmount")
+        Dim AvarezCol As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("AvarezAmount")
         Dim MalyatCol As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("MaliatAmount")
-        Dim DiscountAmount2 As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("DiscountAmount2")
-        Dim DiscountAmount As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("DiscountAmount")
+        Dim DiscountAmount2Col As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("DiscountAmount2")
+        Dim DiscountAmountCol As DevExpress.XtraGrid.Columns.GridColumn = MainGridView.Columns("DiscountAmount")
 
         ' With the Custom type, the CultureInfo below works as the format provider for these
         ' columns.
-        feeCl.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
-        feeCl.ColumnEdit.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
-        feeCl.ColumnEdit.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        FeeCol.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        FeeCol.ColumnEdit.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        FeeCol.ColumnEdit.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
 
         TotalFeeCol.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
-        tablavCol.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        AvarezCol.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
         MalyatCol.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
-        DiscountAmount2.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
-        DiscountAmount.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        DiscountAmount2Col.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        DiscountAmountCol.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
 
-        feeCl.DisplayFormat.Format = culture
-        feeCl.ColumnEdit.DisplayFormat.Format = culture
+        FeeCol.DisplayFormat.Format = culture
+        FeeCol.ColumnEdit.DisplayFormat.Format = culture
         ' Editing Fee uses no culture provider, so only its display follows the currency.
-        feeCl.ColumnEdit.EditFormat.Format = Nothing
+        FeeCol.ColumnEdit.EditFormat.Format = Nothing
         ' The input masks use the same culture, so typed prices follow what the grid shows.
         PriceCmbEditor.Mask.Culture = culture
         OtherPriceTxtEditor.Mask.Culture = culture
 
         TotalFeeCol.DisplayFormat.Format = culture
-        tablavCol.DisplayFormat.Format = culture
+        AvarezCol.DisplayFormat.Format = culture
         MalyatCol.DisplayFormat.Format = culture
-        DiscountAmount2.DisplayFormat.Format = culture
-        DiscountAmount.DisplayFormat.Format = culture
+        DiscountAmount2Col.DisplayFormat.Format = culture
+        DiscountAmountCol.DisplayFormat.Format = culture
     End Sub
 
     Private Sub POSBtn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles POSBtn.Click

@@ -44,32 +44,32 @@ Partial Public Class FactorForm
         End If
     End Sub
     Private Sub SerialCmbEditor_EditValueChanged(sender As Object, e As EventArgs)
-        Static sd As ComboBoxEdit = Nothing
-        Static mycollection As Collection = Nothing
+        Static SavedEditor As ComboBoxEdit = Nothing
+        Static SavedItems As Collection = Nothing
         Dim comboEditor As ComboBoxEdit = sender
         ' The cache belongs to one editor only, so when another serial editor raises this
         ' event the saved list is dropped and a new one is taken from that editor.
-        If sd IsNot Nothing And comboEditor IsNot sd Then
-            sd = Nothing
-            mycollection = Nothing
+        If SavedEditor IsNot Nothing And comboEditor IsNot SavedEditor Then
+            SavedEditor = Nothing
+            SavedItems = Nothing
         End If
         ' Until a list has been saved, only a value containing "*" starts filtering; plain
         ' typing leaves the items alone.
-        If sd Is Nothing And comboEditor.Properties.Items.Count = 0 Then Exit Sub
-        If sd Is Nothing AndAlso Convert.ToString(comboEditor.EditValue).Contains("*") = False Then Exit Sub
+        If SavedEditor Is Nothing And comboEditor.Properties.Items.Count = 0 Then Exit Sub
+        If SavedEditor Is Nothing AndAlso Convert.ToString(comboEditor.EditValue).Contains("*") = False Then Exit Sub
         Dim KeyWord As String = Convert.ToString(comboEditor.EditValue)
         If KeyWord.Contains("*") Then
             ' The full item list is saved only once per filtering session, so narrowing the
             ' pattern again filters the original list, not an already filtered one.
-            If sd Is Nothing Then
-                sd = comboEditor
-                mycollection = New Collection
+            If SavedEditor Is Nothing Then
+                SavedEditor = comboEditor
+                SavedItems = New Collection
                 For Each xitem In comboEditor.Properties.Items
-                    mycollection.Add(xitem)
+                    SavedItems.Add(xitem)
                 Next
             End If
             comboEditor.Properties.Items.Clear()
-            For Each xitem In mycollection
+            For Each xitem In SavedItems
                 ' Like with Option Compare Text is case-insensitive; "*" matches any run of
                 ' characters, "?" one character and "#" one digit, so "ab*" keeps every serial
                 ' starting with AB.
@@ -79,7 +79,7 @@ Partial Public Class FactorForm
             Next
         Else
             comboEditor.Properties.Items.Clear()
-            For Each xitem In mycollection
+            For Each xitem In SavedItems
                 comboEditor.Properties.Items.Add(xitem)
             Next
         End If
@@ -307,26 +307,26 @@ Partial Public Class FactorForm
             DR = MainGridView.GetDataRow(Handle)
         End If
         ' The Error column must hold a string; an empty string is the no-error state.
-        Dim du As String = DR("Error")
-        If du.Contains(ErrTxt) Then Exit Sub
-        du = du + ErrTxt
-        DR("Error") = du
+        Dim ErrorList As String = DR("Error")
+        If ErrorList.Contains(ErrTxt) Then Exit Sub
+        ErrorList = ErrorList + ErrTxt
+        DR("Error") = ErrorList
         ' RowError mirrors the text so the grid shows the row as having an error.
-        DR.RowError = du
+        DR.RowError = ErrorList
     End Sub
     Private Sub RemoveError(ErrTxt As String, Optional Handle As Integer = 0, Optional DR As DataRow = Nothing)
         ErrTxt = "<" & ErrTxt & ">"
         If DR Is Nothing Then
             DR = MainGridView.GetDataRow(Handle)
         End If
-        Dim du As String = DR("Error")
-        If du.Contains(ErrTxt) = False Then
+        Dim ErrorList As String = DR("Error")
+        If ErrorList.Contains(ErrTxt) = False Then
             Exit Sub
         End If
         ' Removes every copy of the delimited message from the list.
-        du = du.Replace(ErrTxt, "")
-        DR("Error") = du
-        DR.RowError = du
+        ErrorList = ErrorList.Replace(ErrTxt, "")
+        DR("Error") = ErrorList
+        DR.RowError = ErrorList
     End Sub
     Private Sub FillGoodInfo()
         Try

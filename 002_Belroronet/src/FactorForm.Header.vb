@@ -179,8 +179,8 @@ Partial Public Class FactorForm
     Private Sub VisitorCMB_EditValueChanged(sender As System.Object, e As System.EventArgs) Handles VisitorCMB.EditValueChanged
         Try
             If VisitorAccountCode > 0 Then
-                Dim PAN As New PersonAccount(VisitorAccountCode, 0L, True)
-                VisitorPerBox.EditValue = PAN.VisitorPer
+                Dim VisitorAccount As New PersonAccount(VisitorAccountCode, 0L, True)
+                VisitorPerBox.EditValue = VisitorAccount.VisitorPer
             Else
                 VisitorPerBox.EditValue = 0
             End If
@@ -197,9 +197,9 @@ Partial Public Class FactorForm
     Private Sub Visitor2CMB_EditValueChanged(sender As System.Object, e As System.EventArgs) Handles Visitor2CMB.EditValueChanged
         Try
             If VisitorAccountCode2 > 0 Then
-                Dim PAN As New PersonAccount(VisitorAccountCode2, 0L, True)
+                Dim VisitorAccount As New PersonAccount(VisitorAccountCode2, 0L, True)
                 ' The second visitor takes VisitorPerChanging, not VisitorPer.
-                Visitor2PerBox.EditValue = PAN.VisitorPerChanging
+                Visitor2PerBox.EditValue = VisitorAccount.VisitorPerChanging
             Else
                 Visitor2PerBox.EditValue = 0
             End If
@@ -229,19 +229,19 @@ Partial Public Class FactorForm
     ''' </summary>
     Sub KeepheaderItems()
         For Each Pan As Panel In AddvanceFlowPanel.Controls
-            Dim ho As New HeaderObjectItem
-            ho.Panel = Pan
-            ho.FirstControl = FirstControlOfAHeaderPanel(Pan)
+            Dim HeaderItem As New HeaderObjectItem
+            HeaderItem.Panel = Pan
+            HeaderItem.FirstControl = FirstControlOfAHeaderPanel(Pan)
             ' The panel name is the key that LoadControlsOrderInFlowPanel,
             ' SetFirstControlFocusAfterInvoiceSave and TopFieldsExistyControl use to find a field,
             ' so every header panel name must be unique.
-            AllHeaderField.Add(ho, Pan.Name)
+            AllHeaderField.Add(HeaderItem, Pan.Name)
         Next
         For Each Pan As Panel In ExpandedHeaderPanel.Controls
-            Dim ho As New HeaderObjectItem
-            ho.Panel = Pan
-            ho.FirstControl = FirstControlOfAHeaderPanel(Pan)
-            AllHeaderField.Add(ho, Pan.Name)
+            Dim HeaderItem As New HeaderObjectItem
+            HeaderItem.Panel = Pan
+            HeaderItem.FirstControl = FirstControlOfAHeaderPanel(Pan)
+            AllHeaderField.Add(HeaderItem, Pan.Name)
         Next
     End Sub
 
@@ -267,13 +267,13 @@ Partial Public Class FactorForm
     Public Sub LoadControlsOrderInFlowPanel()
         Try
 
-            Dim str As String
-            Dim expstr As String = Nothing
-            str = PelvaVel.MySetting.SqlGetSetting("Style.InvoiceTopField." & Invoice.Type.ToString, Nothing, Nothing, Nothing)
-            expstr = PelvaVel.MySetting.SqlGetSetting("Style.InvoiceTopFieldExpand." & Invoice.Type.ToString, Nothing, Nothing, Nothing)
+            Dim TopFields As String
+            Dim ExpandedFields As String = Nothing
+            TopFields = PelvaVel.MySetting.SqlGetSetting("Style.InvoiceTopField." & Invoice.Type.ToString, Nothing, Nothing, Nothing)
+            ExpandedFields = PelvaVel.MySetting.SqlGetSetting("Style.InvoiceTopFieldExpand." & Invoice.Type.ToString, Nothing, Nothing, Nothing)
             ' With no saved layout, the designer order stays and focus after save goes to the
             ' account box.
-            If str Is Nothing Then
+            If TopFields Is Nothing Then
                 SetTabindexesForInsideFlowPanel()
                 FirstControlFocusAfterInvoiceSave = AccountsCmb
                 Exit Sub
@@ -286,10 +286,10 @@ Partial Public Class FactorForm
             ExpandedHeaderPanel.Controls.Clear()
             ' A trailing ";" would leave an empty last item after Split and break the name and
             ' flag pairing.
-            If str.EndsWith(";") Then
-                str = str.TrimEnd(";")
+            If TopFields.EndsWith(";") Then
+                TopFields = TopFields.TrimEnd(";")
             End If
-            Dim Locations() As String = str.Split(";")
+            Dim Locations() As String = TopFields.Split(";")
             ' The saved setting holds pairs of "PanelName;TabStopFlag", so the loop steps by two
             ' and reads the flag at l + 1. An odd number of items throws here and ends in the
             ' Catch.
@@ -300,11 +300,11 @@ Partial Public Class FactorForm
                     AddvanceFlowPanel.Controls.Add(mypnl)
                 End If
             Next
-            If Not expstr Is Nothing Then
-                If expstr.EndsWith(";") Then
-                    expstr = expstr.TrimEnd(";")
+            If Not ExpandedFields Is Nothing Then
+                If ExpandedFields.EndsWith(";") Then
+                    ExpandedFields = ExpandedFields.TrimEnd(";")
                 End If
-                Dim Locationsexp() As String = expstr.Split(";")
+                Dim Locationsexp() As String = ExpandedFields.Split(";")
                 For l As Integer = 0 To Locationsexp.Length - 1
                     If AllHeaderField.Contains(Locationsexp(l)) Then
                         Dim mypnl As Panel = AllHeaderField(Locationsexp(l)).panel
@@ -317,7 +317,7 @@ Partial Public Class FactorForm
             ' a field missing from a saved layout still appears.
             If AddvanceFlowPanel.Controls.Count + ExpandedHeaderPanel.Controls.Count <> AllHeaderField.Count Then
                 For Each x As HeaderObjectItem In AllHeaderField
-                    If Not str.Contains(x.Panel.Name & ";") AndAlso Not ExpandedHeaderPanel.Controls.Contains(x.Panel) Then
+                    If Not TopFields.Contains(x.Panel.Name & ";") AndAlso Not ExpandedHeaderPanel.Controls.Contains(x.Panel) Then
                         ExpandedHeaderPanel.Controls.Add(x.Panel)
                         x.Tabstop = True
                     End If
@@ -406,18 +406,18 @@ Partial Public Class FactorForm
     End Sub
 
     Private Sub AccountsCmb_CloseUp(sender As System.Object, e As CloseUpEventArgs) Handles AccountsCmb.CloseUp
-        Dim ipcls As IPopupControl
-        ipcls = CType(sender, IPopupControl)
-        Dim form As PopupGridLookUpEditForm = ipcls.PopupWindow
+        Dim popupControl As IPopupControl
+        popupControl = CType(sender, IPopupControl)
+        Dim form As PopupGridLookUpEditForm = popupControl.PopupWindow
         ' The width the user left the popup at is kept and reapplied in AccountsCmb_Popup on the
         ' next open.
         AccountCmbPopupWidth = form.Width
     End Sub
 
     Private Sub AccountsCmb_Popup(sender As System.Object, e As System.EventArgs) Handles AccountsCmb.Popup
-        Dim ipcls As IPopupControl
-        ipcls = CType(sender, IPopupControl)
-        Dim form As PopupGridLookUpEditForm = ipcls.PopupWindow
+        Dim popupControl As IPopupControl
+        popupControl = CType(sender, IPopupControl)
+        Dim form As PopupGridLookUpEditForm = popupControl.PopupWindow
         form.Width = AccountCmbPopupWidth
     End Sub
 End Class

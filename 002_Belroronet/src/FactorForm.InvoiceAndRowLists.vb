@@ -179,7 +179,7 @@ Partial Public Class FactorForm
             Dim colname As String = ""
             ' The current account is saved before the data source is replaced and written back
             ' afterwards.
-            Dim Tmp As Integer = AccountCode
+            Dim SavedAccountCode As Integer = AccountCode
 
             AccountsCmb.Properties.DataSource = PersonAccount.AccountsList(forceload)
 
@@ -208,7 +208,7 @@ Partial Public Class FactorForm
             If Invoice.InvoiceSerial > 0 And IsFirstLoad Then
                 AccountCode = Invoice.FK_AccountSysCode
             Else
-                AccountCode = Tmp
+                AccountCode = SavedAccountCode
             End If
         Catch ex As Exception
             MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, MethodBase.GetCurrentMethod, ""))
@@ -363,7 +363,7 @@ Partial Public Class FactorForm
         Dim price(0) As ItemValues
         ' Static, so the buy-price policy and UsePos are read on the first call only and kept for
         ' the life of this form instance; changing either later has no effect here.
-        Static ko As Boolean = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_BuyPrice, True) And
+        Static OfferLastBuyFee As Boolean = CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Good_BuyPrice, True) And
                                               Not ProgramSetting.Invoice.UsePos
         Select Case Invoice.Type
             Case InvoiceCls.InvoiveTypeCST.Sell2, InvoiceCls.InvoiveTypeCST.FromSell
@@ -409,7 +409,7 @@ Partial Public Class FactorForm
                         price(4).DisplayValue = ProgramSetting.GoodsPrices.SalePrice5str & "=" & Format(_CurrentGood.SalePrice5, "c")
                     End If
                 End If
-                If ko Then
+                If OfferLastBuyFee Then
                     ' The last purchase fee is always appended after the highest sale-price slot
                     ' and is labelled with "0=" so it can be told apart from the numbered sale
                     ' prices.
@@ -469,8 +469,8 @@ Partial Public Class FactorForm
         ' Only the first row of an invoice can set the visitor from the good's group; a result of
         ' zero or less keeps the current visitor.
         If Invoice.InvoiceBody.Rows.Count = 1 Then
-            Dim vsysc As Integer = _CurrentGood.FindFirstVisitorHasGoodGroup
-            If vsysc > 0 Then VisitorAccountCode = vsysc
+            Dim VisitorCode As Integer = _CurrentGood.FindFirstVisitorHasGoodGroup
+            If VisitorCode > 0 Then VisitorAccountCode = VisitorCode
         End If
     End Sub
 
@@ -616,9 +616,9 @@ Partial Public Class FactorForm
             GoodCmbEditor.View.PopulateColumns()
             Try
                 ' The focus column is stored per form and invoice type, with Title as the default.
-                Dim gtitle As String = CStr(MySetting.SqlGetSetting("Interface." & Me.Name & Invoice.Type.ToString & "goodcmbfocusfield" _
+                Dim FocusField As String = CStr(MySetting.SqlGetSetting("Interface." & Me.Name & Invoice.Type.ToString & "goodcmbfocusfield" _
                                     , "Title", PelvaVel.MySetting.SettingType.General, Nothing))
-                Goodslc = New Customizer.GridLookUpEditRepositoryCustomizer(GoodCmbEditor, gtitle)
+                Goodslc = New Customizer.GridLookUpEditRepositoryCustomizer(GoodCmbEditor, FocusField)
                 Goodslc.LoadLayout("factorgoodcmbloockupgrid")
                 Goodslc.SetDefaultSettings()
 

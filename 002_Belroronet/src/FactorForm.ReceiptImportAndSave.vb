@@ -320,28 +320,28 @@ Partial Public Class FactorForm
         Try
             ' With no warehouses in the list there is nothing to split by.
             If CType(Me.DefaultWareHouseCMB.Properties.DataSource, DataTable).Rows.Count = 0 Then Exit Sub
-            Dim tempList As List(Of Object) = (From x In Me.Invoice.InvoiceBody Select x.Field(Of Object)("WareHouse")).Distinct.ToList
+            Dim WarehouseCodes As List(Of Object) = (From x In Me.Invoice.InvoiceBody Select x.Field(Of Object)("WareHouse")).Distinct.ToList
             ' With fewer than two distinct warehouse values there is nothing to split.
-            If tempList.Count < 2 Then
+            If WarehouseCodes.Count < 2 Then
                 Exit Sub
             End If
             Dim InvoiceBodyDic As New Dictionary(Of String, DataTable)
-            For Each WareHouse In tempList
-                If Me.WareHouse > 0 And Not tempList Is Nothing Then
-                    Dim df = Me.Invoice.InvoiceBody.Clone
+            For Each WareHouse In WarehouseCodes
+                If Me.WareHouse > 0 And Not WarehouseCodes Is Nothing Then
+                    Dim WarehouseRows = Me.Invoice.InvoiceBody.Clone
                     Dim x = From GoodRow As DataRow In Me.Invoice.InvoiceBody Where GoodRow.Field(Of Object)("WareHouse") = Me.WareHouse
                     For Each row In x
-                        df.ImportRow(row)
+                        WarehouseRows.ImportRow(row)
                     Next
-                    InvoiceBodyDic.Add(Me.WareHouse, df)
+                    InvoiceBodyDic.Add(Me.WareHouse, WarehouseRows)
                 End If
             Next
-            Dim flg = True
-            For Each WareHouse In tempList
-                If Me.WareHouse > 0 And Not tempList Is Nothing Then
+            Dim IsFirstGroup = True
+            For Each WareHouse In WarehouseCodes
+                If Me.WareHouse > 0 And Not WarehouseCodes Is Nothing Then
                     ' The first group replaces the lines in this form. Every later group opens as
                     ' a new invoice with the same account and date.
-                    If flg Then
+                    If IsFirstGroup Then
                         Dim dt As DataTable = InvoiceBodyDic(Me.WareHouse)
                         Me.Invoice.InvoiceBody.Rows.Clear()
                         For Each row As DataRow In dt.Rows
@@ -352,7 +352,7 @@ Partial Public Class FactorForm
                         Me.Invoice.InvoiceBody.AcceptChanges()
                         Me.MainGrid.Refresh()
                         MakeNewRow(True)
-                        flg = False
+                        IsFirstGroup = False
                     Else
                         Dim Invoice = New InvoiceCls(Me.Invoice.Type)
                         Invoice.FK_AccountSysCode = Me.AccountsCmb.EditValue
@@ -411,14 +411,14 @@ Partial Public Class FactorForm
                 ' The integer is tested as a Boolean, so the SMS goes only when the invoice has a
                 ' nonzero account.
                 If NewInvoice.FK_AccountSysCode Then
-                    Dim BadenNumberList = SMSsendCls.InvoiceSMS(NewInvoice)
+                    Dim BadNumberList = SMSsendCls.InvoiceSMS(NewInvoice)
                     ' Numbers returned by InvoiceSMS are listed one per line in a single warning.
-                    If BadenNumberList.Count > 0 Then
-                        Dim BadenNumberStr As String = String.Empty
-                        For Each i In BadenNumberList
-                            BadenNumberStr = String.Concat(BadenNumberStr, i.ToString, vbNewLine)
+                    If BadNumberList.Count > 0 Then
+                        Dim BadNumbers As String = String.Empty
+                        For Each i In BadNumberList
+                            BadNumbers = String.Concat(BadNumbers, i.ToString, vbNewLine)
                         Next
-                        MyMsgBox(String.Format(My.Resources.MobileNoProblem, BadenNumberStr), MsgBoxStyle.Exclamation, "", Nothing, "")
+                        MyMsgBox(String.Format(My.Resources.MobileNoProblem, BadNumbers), MsgBoxStyle.Exclamation, "", Nothing, "")
                     End If
                 End If
             End If

@@ -215,13 +215,13 @@ Partial Public Class FactorForm
                             ' "250" give a quantity of 1.25.
                             Case ProgramSetting.Invoice.BacodeDetection.Tarazoo
                                 Dim CodeStr As String = BARCodeValue.Substring(2, 5)
-                                Dim QuantityStr As Double = CDbl(BARCodeValue.Substring(7, 2)) + CDbl(BARCodeValue.Substring(9, 3)) / 1000
+                                Dim ScaleQuantity As Double = CDbl(BARCodeValue.Substring(7, 2)) + CDbl(BARCodeValue.Substring(9, 3)) / 1000
                                 If ProgramSetting.Invoice.TarazooBarcodeCodeType = ProgramSetting.Invoice.TarazooCodeType.CodeSystem Then
                                     CurrentGood = New GoodCls(CType(CodeStr, Integer))
                                 ElseIf ProgramSetting.Invoice.TarazooBarcodeCodeType = ProgramSetting.Invoice.TarazooCodeType.Barcode Then
                                     CurrentGood = New GoodCls("", CodeStr)
                                 End If
-                                MainGridView.SetRowCellValue(e.RowHandle, "Quantity", QuantityStr)
+                                MainGridView.SetRowCellValue(e.RowHandle, "Quantity", ScaleQuantity)
                                 If CurrentGooodCode > 0 Then
                                     AutoNewRow = True
                                     FillRow()
@@ -293,7 +293,7 @@ Partial Public Class FactorForm
             End If
             Dim DT As DataTable = CCmd.Fill
             CCmd.Dispose()
-            Dim rownocount As Integer = RowNO + 1
+            Dim NextRowNo As Integer = RowNO + 1
             If DT IsNot Nothing Then
 
                 For Each DR As DataRow In DT.Rows
@@ -353,7 +353,7 @@ Partial Public Class FactorForm
                     End If
                     NewRow("MaliatArzeshAfzoodeh") = 0
                     NewRow("Avarez") = 0
-                    NewRow("RowNo") = rownocount
+                    NewRow("RowNo") = NextRowNo
                     If Not NewRow("Visitor") Is DBNull.Value Then
                         VisitorRowCmbEditor_EditValueChanged()
                     End If
@@ -363,7 +363,7 @@ Partial Public Class FactorForm
                     Invoice.InvoiceBody.Rows.Add(NewRow)
                     NewRow.EndEdit()
                     NewRow.AcceptChanges()
-                    rownocount += 1
+                    NextRowNo += 1
                 Next
             End If
             Invoice.InvoiceBody.AcceptChanges()

@@ -24,13 +24,13 @@ Partial Public Class FactorForm
                     ' A row is never compared with itself, or every filled row would match and be
                     ' flagged.
                     If (R1 = R2) Then Continue For
-                    Dim sdr As DataRow = Invoice.InvoiceBody.Rows(R2)
+                    Dim OtherRow As DataRow = Invoice.InvoiceBody.Rows(R2)
 
                     ' Only the outer row must be filled; the inner row is matched on good code and
                     ' serial alone. When two rows match, each one is flagged on its own pass.
                     If (IsRowFilled(Nothing, dr) And
-                       RowGoodCode(Nothing, dr) = RowGoodCode(Nothing, sdr) And
-                       RowGoodSerial(Nothing, dr) = RowGoodSerial(Nothing, sdr)) Then
+                       RowGoodCode(Nothing, dr) = RowGoodCode(Nothing, OtherRow) And
+                       RowGoodSerial(Nothing, dr) = RowGoodSerial(Nothing, OtherRow)) Then
 
                         AddError(My.Resources.DuplicateGoodInFactorError, 0, dr)
                         ' Jumping past RemoveError keeps the flag that was just added. A row that
@@ -104,12 +104,12 @@ GoToNext:
             SetFormBounds(Me, RegName)
 
 
-            Dim FLOP As String = MySetting.SqlGetSetting("Style.InvoiceTabStop" & Invoice.Type.ToString, Nothing, SettingType.User)
+            Dim TabStopSetting As String = MySetting.SqlGetSetting("Style.InvoiceTabStop" & Invoice.Type.ToString, Nothing, SettingType.User)
 
-            If FLOP Is Nothing Then
+            If TabStopSetting Is Nothing Then
                 ' When the account field is inactive and no tab-stop setting is stored, an empty
                 ' string replaces Nothing.
-                If Not MySetting.SqlGetSetting("Style." & RegName & "AccountActive", True, SettingType.User, RegName & "AccountActive") Then FLOP = ""
+                If Not MySetting.SqlGetSetting("Style." & RegName & "AccountActive", True, SettingType.User, RegName & "AccountActive") Then TabStopSetting = ""
             End If
 
             KeepheaderItems()
@@ -460,12 +460,12 @@ GoToNext:
 
     Private Sub AccountRemainTXT_EditValueChanged(sender As Object, e As EventArgs) Handles AccountRemainTXT.TextChanged, AccountCheckRemainTxt.TextChanged, FactorTotalTXT.TextChanged
         Try
-            Dim m As Integer = 1
-            If Invoice.Type = InvoiceCls.InvoiveTypeCST.Buy Or Invoice.Type = InvoiceCls.InvoiveTypeCST.FromSell Then m = -1
+            Dim BalanceSign As Integer = 1
+            If Invoice.Type = InvoiceCls.InvoiveTypeCST.Buy Or Invoice.Type = InvoiceCls.InvoiveTypeCST.FromSell Then BalanceSign = -1
             ' Buy and FromSell invoices reduce the balance, and other types add to it. For
             ' example, a balance of 500 with an invoice total of 200 shows 700 on a sale and 300
             ' on a Buy.
-            RemainWithThisFactorTXT.Text = Format(CDec(AccountRemainTXT.Text) + CDec(FactorTotalTXT.Text) * m, "c")
+            RemainWithThisFactorTXT.Text = Format(CDec(AccountRemainTXT.Text) + CDec(FactorTotalTXT.Text) * BalanceSign, "c")
         Catch ex As Exception
             ' Non-numeric text in any of the three source boxes blanks the result rather than
             ' showing a stale figure.
