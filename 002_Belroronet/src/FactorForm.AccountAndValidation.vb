@@ -70,9 +70,8 @@ Partial Public Class FactorForm
     End Sub
 
     Public Sub RePrice()
-        ' Fee is taken from Choose below with index + 1. Index 0 maps to SalePrice1 and index
-        ' 4 to SalePrice5.
-        Dim index = GheimatCMB.SelectedIndex
+        ' Fee is taken from Choose below with the selected index + 1. Index 0 maps to SalePrice1
+        ' and index 4 to SalePrice5.
         Try
             Dim gc As GoodCls = Nothing
             For Each row As DataRow In Invoice.InvoiceBody.Rows

@@ -72,11 +72,11 @@ Partial Public Class FactorForm
             ' Quantity: "=1200" with Quantity 4 gives Fee 300. FormatCurrency rounds to the
             ' regional currency digits before the value is converted back.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "fee" Then
-                e.Value = CDbl(FormatCurrency((e.Value.ToString.ToString.Remove(0, 1) / FocusedRow("Quantity"))))
+                e.Value = CDbl(FormatCurrency((e.Value.ToString.Remove(0, 1) / FocusedRow("Quantity"))))
             End If
             ' The same rule for the Quantity column: the total is divided by Fee, with no currency rounding.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "quantity" Then
-                e.Value = CDec(e.Value.ToString.ToString.Remove(0, 1) / FocusedRow("Fee"))
+                e.Value = CDec(e.Value.ToString.Remove(0, 1) / FocusedRow("Fee"))
             End If
         Catch ex As Exception
 
@@ -269,9 +269,6 @@ Partial Public Class FactorForm
             ' The cost share is cut, not rounded, to four decimals: 50,000 over an invoice of
             ' 1,500,000 gives 0.033333, then 333.33, then 333, so 0.0333 is used. Because of the
             ' cut, the spread parts can add up to a bit less than CostAmount.
-            Dim ItemPercent As Single = CSng(InvoiceCostAmount / TotalInvoice * 10000)
-            Dim FixItemPercent As Single = Fix(ItemPercent)
-            Dim FixItemPercent2 As Single = FixItemPercent / 10000
             Dim DevideCost As Single = Fix(InvoiceCostAmount / TotalInvoice * 10000) / 10000
 
             Dim itemCostAmount As Decimal = 0

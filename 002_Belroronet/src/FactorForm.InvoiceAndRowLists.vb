@@ -325,9 +325,7 @@ Partial Public Class FactorForm
 
             SerialCmbEditor.Fill(Nothing, "title", "title")
         Else
-            Dim dt As DataTable = Nothing
-
-            dt = _CurrentGood.SerialNoList
+            Dim dt As DataTable = _CurrentGood.SerialNoList
 
             SerialCmbEditor.Fill(dt, "title", "title")
         End If
@@ -336,9 +334,7 @@ Partial Public Class FactorForm
         If Not CurrentGood.DateExpire Then
             DateExpireEditor.Fill(Nothing, "title", "title")
         Else
-            Dim dt As DataTable = Nothing
-
-            dt = _CurrentGood.DateExpireList
+            Dim dt As DataTable = _CurrentGood.DateExpireList
 
             DateExpireEditor.Fill(dt, "title", "title")
         End If
@@ -350,8 +346,7 @@ Partial Public Class FactorForm
 
 
     Private Sub FillCodeCmb()
-        Dim dt As DataTable = Nothing
-        dt = GoodCls.CodeList
+        Dim dt As DataTable = GoodCls.CodeList
         codecmbeditor.DataSource = dt
 
 

@@ -272,8 +272,7 @@ Partial Public Class FactorForm
         Dim SavedGoodCode As Integer = CurrentGooodCode
         Try
             For i As Integer = 0 To MainGridView.RowCount - 1
-                Dim PromotionCode As Object = Nothing
-                PromotionCode = NullFilter(MainGridView.GetRowCellValue(i, "PromotionGoodSysCode"), 0)
+                Dim PromotionCode As Object = NullFilter(MainGridView.GetRowCellValue(i, "PromotionGoodSysCode"), 0)
                 If PromotionCode = GoodSysCode Then
                     ' After a deletion the next row moves into slot i, so the index steps back to
                     ' check it.

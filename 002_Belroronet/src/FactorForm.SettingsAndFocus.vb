@@ -99,8 +99,6 @@ GoToNext:
             GoodCmbPopupWidth = MySetting.SqlGetSetting("Interface." & RegName & "GoodCmbWidth", Width * 0.4, SettingType.User)
 
             If GoodCmbPopupWidth < 200 Then GoodCmbPopupWidth = 400
-            Dim Tstop As String
-
             SetFormBounds(Me, RegName)
 
 
