@@ -203,9 +203,9 @@ Partial Public Class FactorForm
         Dim CustomerAccount As PersonAccount
         Try
             CustomerAccount = New PersonAccount(AccountCode, 0L, False)
-            ' A customer of kind 4 cannot be saved while any amount is left without a discount
-            ' card.
-            If (Invoice.InvoiceAmountNoDiscountCard > 0) And (CustomerAccount.PersonKind = 4) Then
+            ' A discount-card holder (kind CardBox) cannot be saved while any amount is left
+            ' without a discount card.
+            If (Invoice.InvoiceAmountNoDiscountCard > 0) And (CustomerAccount.PersonKind = BelroroSetting.ProgramEnums.TitleKind.CardBox) Then
                 MyMsgBox(My.Resources.NoAllowToSaveForDiscountCard, MsgBoxStyle.OkOnly, "", Nothing, "")
                 Return False
             End If

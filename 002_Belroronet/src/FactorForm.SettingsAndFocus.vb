@@ -390,8 +390,8 @@ GoToNext:
     End Sub
 
     Private Sub goodcmbeditor_keyup(sender As Object, e As KeyEventArgs) Handles GoodCmbEditor.KeyUp
-        ' This key restores the last selected good (when there is one) and reopens the popup.
-        If e.KeyValue = 45 Then
+        ' Insert restores the last selected good (when there is one) and reopens the popup.
+        If e.KeyValue = Keys.Insert Then
             Dim goodcmb As GridLookUpEdit = DirectCast(sender, GridLookUpEdit)
             If EV <> 0 Then goodcmb.EditValue = EV
             goodcmb.ShowPopup()
