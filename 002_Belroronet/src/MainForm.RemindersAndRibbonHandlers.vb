@@ -243,28 +243,29 @@ Partial Public Class MainForm
         UserDocSubItem.ClearLinks()
         ' Each line of the setting is one user document, tab separated. Field 0 is the source
         ' document code, field 1 the caption, and field 2 the full-copy flag.
-        Dim ss = CStr(SqlGetSetting("Program.UserDocDefine", "", SettingType.Program, "UserDocDefine")).Split(vbCrLf)
-        For Each [iS] In ss
-            If [iS] IsNot Nothing And [iS] <> "" Then
-                Dim mb As New BarButtonItem
-                Dim t = [iS].Split(vbTab)
-                mb.Caption = t(1)
-                mb.Name = t(1)
+        Dim docLines = CStr(SqlGetSetting("Program.UserDocDefine", "", SettingType.Program, "UserDocDefine")).Split(vbCrLf)
+        For Each docLine In docLines
+            If docLine IsNot Nothing And docLine <> "" Then
+                Dim docButton As New BarButtonItem
+                Dim fields = docLine.Split(vbTab)
+                docButton.Caption = fields(1)
+                docButton.Name = fields(1)
                 ' The whole line goes in Tag, so the click handler re-parses it instead of keeping
                 ' its own copy of the fields.
-                mb.Tag = [iS]
-                AddHandler mb.ItemClick, AddressOf UserDefinedDoc_Click
-                UserDocSubItem.ItemLinks.Add(mb)
+                docButton.Tag = docLine
+                AddHandler docButton.ItemClick, AddressOf UserDefinedDoc_Click
+                UserDocSubItem.ItemLinks.Add(docButton)
             End If
         Next
     End Sub
 
     Private Sub UserDefinedDoc_Click(sender As Object, e As ItemClickEventArgs)
-        ' ss(2) must be Boolean text such as "True" or "False"; CLng(ss(0)) needs a numeric code.
-        Dim ss() As String = e.Item.Tag.Split(ControlChars.Tab)
-        Dim oldDoc As New DocumentCls(CLng(ss(0)), 0)
+        ' fields(2) must be Boolean text such as "True" or "False"; CLng(fields(0)) needs a numeric
+        ' code.
+        Dim fields() As String = e.Item.Tag.Split(ControlChars.Tab)
+        Dim oldDoc As New DocumentCls(CLng(fields(0)), 0)
         Dim newDOc As New DocumentCls
-        Dim FullCopy As Boolean = ss(2)
+        Dim FullCopy As Boolean = fields(2)
         ' Validation happens before anything is copied. A rejected source document opens no form.
         If UserDefineDocManagerFrm.IsDocValidateForUserDefine(oldDoc, True) = False Then Exit Sub
         ' The comment is carried over only when the flag is False. The rows are always copied,
@@ -300,17 +301,17 @@ Partial Public Class MainForm
     Private Sub LogOutBBI_ItemClick(sender As Object, e As ItemClickEventArgs) Handles LogOutBBI.ItemClick
         ' Skin and palette are read before the login step so that the look in use before logout
         ' can be put back afterwards.
-        Dim s = DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName
-        Dim p = DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName
+        Dim skinName = DevExpress.LookAndFeel.UserLookAndFeel.Default.SkinName
+        Dim paletteName = DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName
         Me.Hide()
         LoginForm.LockLogin()
         Me.Show()
         ' Only "The Bezier" is restored with its SVG palette. Every other skin is restored by name
         ' alone.
-        If s = "The Bezier" Then
-            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(s, p)
+        If skinName = "The Bezier" Then
+            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(skinName, paletteName)
         Else
-            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(s)
+            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(skinName)
         End If
     End Sub
     Private Sub ExitBBI_ItemClick(sender As Object, e As ItemClickEventArgs) Handles ExitBBI.ItemClick
