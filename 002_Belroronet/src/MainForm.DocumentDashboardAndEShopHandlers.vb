@@ -18,18 +18,18 @@ Partial Public Class MainForm
         Try
             ' CInt throws on text that is not a whole number in Integer range, and the Catch below
             ' reports it. Zero is treated as no input and returns without opening anything.
-            Dim CodeInoutbox As Integer = CInt(MyInputBox(My.Resources.GoodCodeInputMsg, 0, 0, "f0", Nothing))
-            If CodeInoutbox = 0 Then Return
+            Dim EnteredCode As Integer = CInt(MyInputBox(My.Resources.GoodCodeInputMsg, 0, 0, "f0", Nothing))
+            If EnteredCode = 0 Then Return
             Dim good As GoodCls
             ' The sign of the code picks the constructor. A negative entry such as -125 builds the
             ' good from the string "125" with an empty second argument. A positive entry uses the
             ' Integer constructor.
-            If CodeInoutbox < 0 Then
+            If EnteredCode < 0 Then
                 ' Negating Integer.MinValue overflows, so that single input raises
                 ' OverflowException, which the Catch handles.
-                good = New GoodCls(CStr(-CodeInoutbox), "")
+                good = New GoodCls(CStr(-EnteredCode), "")
             Else
-                good = New GoodCls(CodeInoutbox)
+                good = New GoodCls(EnteredCode)
             End If
             ' The form is opened with SysCode from the loaded good, not with the number that was
             ' typed.
@@ -43,16 +43,16 @@ Partial Public Class MainForm
     Private Sub EditPersonBTN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles EditPersonBTN.ItemClick
 
         Try
-            Dim CodeInoutbox As Integer = CInt(MyInputBox(My.Resources.PersonCodeInputMsg, 0, 0, "f0", Nothing))
+            Dim EnteredCode As Integer = CInt(MyInputBox(My.Resources.PersonCodeInputMsg, 0, 0, "f0", Nothing))
             ' Zero means no input, as in EditGoodBTN.
-            If CodeInoutbox = 0 Then Return
+            If EnteredCode = 0 Then Return
             Dim person As PersonAccount
             ' A negative entry such as -40 passes 40 as the second, Long argument and 0 as the
             ' first. A positive entry passes the code as the first argument and 0L as the second.
-            If CodeInoutbox < 0 Then
-                person = New PersonAccount(0, CLng(-CodeInoutbox), False)
+            If EnteredCode < 0 Then
+                person = New PersonAccount(0, CLng(-EnteredCode), False)
             Else
-                person = New PersonAccount(CodeInoutbox, 0L, False)
+                person = New PersonAccount(EnteredCode, 0L, False)
             End If
             ' The form gets AccountCode from the loaded account, whichever argument was used to
             ' find it.

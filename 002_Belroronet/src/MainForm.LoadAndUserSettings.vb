@@ -268,15 +268,15 @@ Partial Public Class MainForm
         Static UserBackGroundBK As Image = Me.BackgroundImage
         Static UserBackGroundLayoutBK As Integer = Me.BackgroundImageLayout
         Try
-            Dim BackGravoundImage As String = MySetting.SqlGetSetting("Interface.BackGround", "", MySetting.SettingType.UserSetting, "BackGround")
-            If BackGravoundImage = "" Then
+            Dim ImagePath As String = MySetting.SqlGetSetting("Interface.BackGround", "", MySetting.SettingType.UserSetting, "BackGround")
+            If ImagePath = "" Then
                 Me.BackgroundImage = UserBackGroundBK
                 Me.BackgroundImageLayout = UserBackGroundLayoutBK
                 Exit Sub
             End If
             ' If the saved path no longer exists, the current background stays as it is.
-            If System.IO.File.Exists(BackGravoundImage) Then
-                Me.BackgroundImage = System.Drawing.Image.FromFile(BackGravoundImage)
+            If System.IO.File.Exists(ImagePath) Then
+                Me.BackgroundImage = System.Drawing.Image.FromFile(ImagePath)
                 Me.BackgroundImageLayout = MySetting.SqlGetSetting("Interface.BackGroundLayout", ImageLayout.Center, MySetting.SettingType.UserSetting, "BackGroundLayout")
             End If
         Catch ex As Exception
@@ -322,17 +322,17 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub WidowsM_DropDownOpening(sender As System.Object, e As System.EventArgs)
-        Dim MainWidowsMenu As ToolStripMenuItem
-        MainWidowsMenu = CType(sender, ToolStripMenuItem)
-        For Each Item As Object In MainWidowsMenu.DropDownItems
+    Private Sub WindowsM_DropDownOpening(sender As System.Object, e As System.EventArgs)
+        Dim WindowsMenu As ToolStripMenuItem
+        WindowsMenu = CType(sender, ToolStripMenuItem)
+        For Each Item As Object In WindowsMenu.DropDownItems
             If Item.Name = "_WindowList" Then
                 Dim i As Integer
                 ' This walks backwards from the last item down to the "_WindowList" separator,
                 ' inclusive, so each RemoveAt leaves the lower indexes unchanged. For example,
                 ' with 8 items and the separator at index 5, items 7, 6 and 5 are removed.
-                For i = MainWidowsMenu.DropDownItems.Count - 1 To MainWidowsMenu.DropDownItems.IndexOf(Item) Step -1
-                    MainWidowsMenu.DropDownItems.RemoveAt(i)
+                For i = WindowsMenu.DropDownItems.Count - 1 To WindowsMenu.DropDownItems.IndexOf(Item) Step -1
+                    WindowsMenu.DropDownItems.RemoveAt(i)
                 Next
                 ' Removing items changed the collection being enumerated, so the loop must stop
                 ' here; going on with For Each after RemoveAt would throw.
@@ -349,14 +349,14 @@ Partial Public Class MainForm
         ' This name is what the check above looks for, so the list built on the previous opening
         ' is removed before a new one is added. Both strings must stay the same.
         separator.Name = "_WindowList"
-        MainWidowsMenu.DropDownItems.Add(separator)
+        WindowsMenu.DropDownItems.Add(separator)
 
         For Each frm As Form In MyBase.MdiChildren
             Dim menuItem As ToolStripMenuItem
             menuItem = New ToolStripMenuItem(frm.Text, Nothing, AddressOf Me.WindowClick)
             menuItem.Tag = frm
             If Object.ReferenceEquals(Me.ActiveMdiChild, frm) Then menuItem.Checked = True
-            MainWidowsMenu.DropDownItems.Add(menuItem)
+            WindowsMenu.DropDownItems.Add(menuItem)
         Next
 
     End Sub
