@@ -98,8 +98,6 @@ Partial Public Class MainForm
         ' The user name goes into the path as stored. The password is sent only as the output of
         ' passwordEncryptSHA, never in plain form.
         URL = String.Format("http://www.vendor-portal.example/customer/login/customer_login/{0}/{1}", Username, sha.passwordEncryptSHA(Password))
-        Dim link As New LinkLabel
-        link.LinkVisited = True
         ' On .NET Framework, Process.Start with a URL opens it in the default browser.
         System.Diagnostics.Process.Start(URL)
     End Sub
@@ -219,8 +217,7 @@ Partial Public Class MainForm
             Dim child As IMDIChildWithDefaultRibbonPageWhenMerged = TryCast(XtraTabbedMdiManager1.SelectedPage.MdiChild, IMDIChildWithDefaultRibbonPageWhenMerged)
             ' Children that do not implement the interface leave the ribbon on its current page.
             If child IsNot Nothing Then
-                Dim rp As DevExpress.XtraBars.Ribbon.RibbonPage = child.DefaultRibbonPage()
-                MainRibbon.SelectPage(rp)
+                MainRibbon.SelectPage(child.DefaultRibbonPage())
             End If
         Catch ex As Exception
 
@@ -331,10 +328,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ValsaZoBTN_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ValsaZoBTN.ItemClick
-        Dim sha As New SHA1CLS()
         Dim Url As String = "https://product-site.example/"
-        Dim link As New LinkLabel
-        link.LinkVisited = True
         System.Diagnostics.Process.Start(Url)
     End Sub
 

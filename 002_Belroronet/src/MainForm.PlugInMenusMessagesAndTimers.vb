@@ -272,14 +272,9 @@ Partial Public Class MainForm
 
                                          ' The second Collect reclaims objects whose finalizers
                                          ' ran during WaitForPendingFinalizers.
-                                         Dim CollectAll = Sub()
-
-                                                              System.GC.Collect()
-                                                              System.GC.WaitForPendingFinalizers()
-                                                              System.GC.Collect()
-
-                                                          End Sub
-                                         CollectAll.Invoke()
+                                         System.GC.Collect()
+                                         System.GC.WaitForPendingFinalizers()
+                                         System.GC.Collect()
 
                                      End Sub
         NewTimer.Start()
