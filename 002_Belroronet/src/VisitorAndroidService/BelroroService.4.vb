@@ -1,8 +1,0 @@
-Namespace VisitorAndroidService
-
-    Partial Public Class BelroroService
-        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-
-    End Class
-
-End Namespace
