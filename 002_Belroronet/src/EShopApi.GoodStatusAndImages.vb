@@ -24,15 +24,15 @@ Partial Public Class EShopApi
                 ' .Result blocks until the POST completes. Because response is typed Object, the
                 ' Content read below is late-bound.
                 Dim response As Object = client.PostAsJsonAsync("Product/RemoveByAccountingId", RemoveGoodViemModel).Result
-                Dim resault = New ResultViewModel
-                resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                Dim result = New ResultViewModel
+                result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
                 ' A null body is taken as an empty reply and lands in Else. Under Option Compare
                 ' Text the title match ignores case.
-                If resault Is Nothing Then resault = New ResultViewModel
-                If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "PRODUCT_REMOVE_BY_ACCOUNTINGID_DONE" Then
+                If result Is Nothing Then result = New ResultViewModel
+                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_REMOVE_BY_ACCOUNTINGID_DONE" Then
                     Return True
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "RemoveGood", "", "", resault.statusCode, resault.statusTitle, resault.description, "", JsonConvert.SerializeObject(RemoveGoodViemModel), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "RemoveGood", "", "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(RemoveGoodViemModel), "")
                     Return False
                 End If
             End Using
@@ -59,13 +59,13 @@ Partial Public Class EShopApi
                 client.DefaultRequestHeaders.Add("Authorization", "Bearer " + tokenModel.token)
                 GoodChangeActiveStatusViemModel.AccountingId = goodSysCode
                 Dim response As Object = client.PostAsJsonAsync("Product/ChangeActiveStatusByAccountingId", GoodChangeActiveStatusViemModel).Result
-                Dim resault = New ResultViewModel
-                resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
-                If resault Is Nothing Then resault = New ResultViewModel
-                If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "PRODUCT_CHANGE_ACTIVE_STATUS_BY_ACCOUNTING_ID_DONE" Then
+                Dim result = New ResultViewModel
+                result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                If result Is Nothing Then result = New ResultViewModel
+                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_CHANGE_ACTIVE_STATUS_BY_ACCOUNTING_ID_DONE" Then
                     Return True
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "GoodChangeActiveStatus", "", "", resault.statusCode, resault.statusTitle, resault.description, "", JsonConvert.SerializeObject(GoodChangeActiveStatusViemModel), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "GoodChangeActiveStatus", "", "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(GoodChangeActiveStatusViemModel), "")
                     Return False
                 End If
             End Using
@@ -84,13 +84,13 @@ Partial Public Class EShopApi
                 client.BaseAddress = New Uri(baseUrl)
                 client.DefaultRequestHeaders.Add("Authorization", "Bearer " + tokenModel.token)
                 Dim response As Object = client.PostAsJsonAsync("Image", image).Result
-                Dim resault = New ResultViewModel
-                resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
-                If resault Is Nothing Then resault = New ResultViewModel
-                If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "IMAGE_ADD_DONE" Then
+                Dim result = New ResultViewModel
+                result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                If result Is Nothing Then result = New ResultViewModel
+                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "IMAGE_ADD_DONE" Then
                     Return True
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "AddImage", "", "", resault.statusCode, resault.statusTitle, resault.description, "", JsonConvert.SerializeObject(image), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "AddImage", "", "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(image), "")
                     Return False
                 End If
             End Using
@@ -106,13 +106,13 @@ Partial Public Class EShopApi
                 client.BaseAddress = New Uri(baseUrl)
                 client.DefaultRequestHeaders.Add("Authorization", "Bearer " + tokenModel.token)
                 Dim response As Object = client.PostAsJsonAsync("Image/Modify", image).Result
-                Dim resault = New ResultViewModel
-                resault = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
-                If resault Is Nothing Then resault = New ResultViewModel
-                If resault IsNot Nothing And resault.statusCode = 200 And resault.statusTitle = "IMAGE_ADD_DONE" Then
+                Dim result = New ResultViewModel
+                result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
+                If result Is Nothing Then result = New ResultViewModel
+                If result IsNot Nothing And result.statusCode = 200 And result.statusTitle = "IMAGE_ADD_DONE" Then
                     Return True
                 Else
-                    LogService.CreatLog(siteName, False, "EShopApi", "ModifyImage", "", "", resault.statusCode, resault.statusTitle, resault.description, "", JsonConvert.SerializeObject(image), "")
+                    LogService.CreatLog(siteName, False, "EShopApi", "ModifyImage", "", "", result.statusCode, result.statusTitle, result.description, "", JsonConvert.SerializeObject(image), "")
                     Return False
                 End If
             End Using

@@ -163,8 +163,6 @@ Partial Public Class EShopApi
     ''' and exceptions become False.
     ''' </summary>
     Public Async Function AddGoodImage(model As GoodsImageViewModel) As Task(Of Boolean) Implements IEShopApi.AddGoodImage
-        Dim json As String
-        json = Newtonsoft.Json.JsonConvert.SerializeObject(model)
         Try
             Using client = New HttpClient()
 

@@ -12,12 +12,12 @@ Partial Public Class EShopApi
     ''' </summary>
     Public Async Function AddGoodGroup3(goodGroup As GoodGroupViewModel) As Task(Of Boolean) Implements IEShopApi.AddGoodGroup3
         Try
-            Using HttoClient = New HttpClient()
-                HttoClient.BaseAddress = New Uri(baseUrl)
+            Using httpClient = New HttpClient()
+                httpClient.BaseAddress = New Uri(baseUrl)
                 ' The token is read on every call, so a token replaced in TokenModel applies to
                 ' the next request.
-                HttoClient.DefaultRequestHeaders.Add("Authorization", "Bearer " & TokenModel.token)
-                Dim response = HttoClient.PostAsJsonAsync("ProductGroup3", goodGroup).Result
+                httpClient.DefaultRequestHeaders.Add("Authorization", "Bearer " & TokenModel.token)
+                Dim response = httpClient.PostAsJsonAsync("ProductGroup3", goodGroup).Result
                 Dim result = New ResultViewModel()
                 result = JsonConvert.DeserializeObject(Of ResultViewModel)(Await response.Content.ReadAsStringAsync())
                 ' Success needs both status 200 and this exact title. Option Compare Text makes

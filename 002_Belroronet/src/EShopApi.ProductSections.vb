@@ -19,11 +19,10 @@ Partial Public Class EShopApi
 				' The token is read at call time, so tokenModel must be populated before any
 				' call.
 				client.DefaultRequestHeaders.Add("Authorization", "Bearer " & tokenModel.token)
-				Dim responseTask = client.PostAsJsonAsync("ContentValues/ChangeActiveStatus", statusModel).Result
-				' await response
+				Dim response = client.PostAsJsonAsync("ContentValues/ChangeActiveStatus", statusModel).Result
 				Dim result = New ResultViewModel()
-				Dim response = Await responseTask.Content.ReadAsStringAsync
-				result = JsonConvert.DeserializeObject(Of ResultViewModel)(response)
+				Dim responseText = Await response.Content.ReadAsStringAsync
+				result = JsonConvert.DeserializeObject(Of ResultViewModel)(responseText)
 				' Option Compare Text makes this title comparison case-insensitive. Success is
 				' judged from the JSON body alone: statusCode 200 plus the expected title.
 				If Not result Is Nothing AndAlso result.statusCode = 200 AndAlso result.statusTitle = "CONTENT_CHANGE_ACTIVE_STATUS_DONE" Then
@@ -58,9 +57,9 @@ Partial Public Class EShopApi
 			Using client = New HttpClient
 				client.BaseAddress = New Uri(baseUrl)
 				client.DefaultRequestHeaders.Add("Authorization", "Bearer " & tokenModel.token)
-				Dim responseTask As HttpResponseMessage = Await client.GetAsync("FrontSection")
-				Dim response = Await responseTask.Content.ReadAsStringAsync
-				res = JsonConvert.DeserializeObject(Of List(Of ProductSectionViewModel))(response)
+				Dim response As HttpResponseMessage = Await client.GetAsync("FrontSection")
+				Dim responseText = Await response.Content.ReadAsStringAsync
+				res = JsonConvert.DeserializeObject(Of List(Of ProductSectionViewModel))(responseText)
 			End Using
 			Return res
 		Catch ex As Exception
@@ -83,9 +82,9 @@ Partial Public Class EShopApi
 				client.DefaultRequestHeaders.Add("Authorization", "Bearer " & tokenModel.token)
 				' sectionKey is placed into the query string as given, so callers pass a key
 				' that needs no URL escaping. Page defaults to 1 and Count to 20.
-				Dim responseTask As HttpResponseMessage = Await client.GetAsync($"FrontSection/GetProduct?SectionKey={sectionKey}&Page={page}&Count={count}")
-				Dim response = Await responseTask.Content.ReadAsStringAsync
-				res = JsonConvert.DeserializeObject(Of List(Of ProductsOfSectionViewModel))(response)
+				Dim response As HttpResponseMessage = Await client.GetAsync($"FrontSection/GetProduct?SectionKey={sectionKey}&Page={page}&Count={count}")
+				Dim responseText = Await response.Content.ReadAsStringAsync
+				res = JsonConvert.DeserializeObject(Of List(Of ProductsOfSectionViewModel))(responseText)
 			End Using
 			Return res
 		Catch ex As Exception
@@ -104,11 +103,10 @@ Partial Public Class EShopApi
 			Using client = New HttpClient()
 				client.BaseAddress = New Uri(baseUrl)
 				client.DefaultRequestHeaders.Add("Authorization", "Bearer " & tokenModel.token)
-				Dim responseTask = client.PostAsJsonAsync("FrontSection/AddProductByAccountingId", model).Result
-				' await response
+				Dim response = client.PostAsJsonAsync("FrontSection/AddProductByAccountingId", model).Result
 				Dim result = New ResultViewModel()
-				Dim response = Await responseTask.Content.ReadAsStringAsync()
-				result = JsonConvert.DeserializeObject(Of ResultViewModel)(response)
+				Dim responseText = Await response.Content.ReadAsStringAsync()
+				result = JsonConvert.DeserializeObject(Of ResultViewModel)(responseText)
 				' The title is compared case-insensitively, as in SliderChangeActiveStatus.
 				If result Is Nothing Then result = New ResultViewModel
 				If Not result Is Nothing And result.statusCode = 200 And result.statusTitle = "PRODUCT_ADD_TO_SECTION_DONE" Then
@@ -134,11 +132,10 @@ Partial Public Class EShopApi
 			Using client = New HttpClient()
 				client.BaseAddress = New Uri(baseUrl)
 				client.DefaultRequestHeaders.Add("Authorization", "Bearer " & tokenModel.token)
-				Dim responseTask = client.PostAsJsonAsync("FrontSection/RemoveProduct", model).Result
-				' await response
+				Dim response = client.PostAsJsonAsync("FrontSection/RemoveProduct", model).Result
 				Dim result = New ResultViewModel()
-				Dim response = Await responseTask.Content.ReadAsStringAsync
-				result = JsonConvert.DeserializeObject(Of ResultViewModel)(response)
+				Dim responseText = Await response.Content.ReadAsStringAsync
+				result = JsonConvert.DeserializeObject(Of ResultViewModel)(responseText)
 				' The success title names removal by accounting id, matching what the service
 				' returns for this call.
 				If result Is Nothing Then result = New ResultViewModel

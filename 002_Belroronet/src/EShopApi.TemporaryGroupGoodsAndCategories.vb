@@ -39,11 +39,10 @@ Partial Public Class EShopApi : Implements IEShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim Obj As Exception = ex
             ' Code 0 with an empty title marks a local or transport failure, apart from failures
             ' the service reports itself.
-            LogService.CreatLog(siteName, False, "EShopApi", "RemoveGoodFromTemporaryGroup", "", "", 0, "", Obj.Message, "", JsonConvert.SerializeObject(data), "")
-            Throw Obj
+            LogService.CreatLog(siteName, False, "EShopApi", "RemoveGoodFromTemporaryGroup", "", "", 0, "", ex.Message, "", JsonConvert.SerializeObject(data), "")
+            Throw ex
         End Try
     End Function
     ''' <summary>
@@ -71,9 +70,8 @@ Partial Public Class EShopApi : Implements IEShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim Obj As Exception = ex
-            LogService.CreatLog(siteName, False, "EShopApi", "AddGoodToTemporaryGroup", "", "", 0, "", Obj.Message, "", JsonConvert.SerializeObject(data), "")
-            Throw Obj
+            LogService.CreatLog(siteName, False, "EShopApi", "AddGoodToTemporaryGroup", "", "", 0, "", ex.Message, "", JsonConvert.SerializeObject(data), "")
+            Throw ex
         End Try
     End Function
     ''' <summary>
@@ -102,9 +100,8 @@ Partial Public Class EShopApi : Implements IEShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim Obj As Exception = ex
-            LogService.CreatLog(siteName, False, "EShopApi", "CategoryChangeActiveStatus", "", "", 0, "", Obj.Message, "", JsonConvert.SerializeObject(data), "")
-            Throw Obj
+            LogService.CreatLog(siteName, False, "EShopApi", "CategoryChangeActiveStatus", "", "", 0, "", ex.Message, "", JsonConvert.SerializeObject(data), "")
+            Throw ex
         End Try
     End Function
     ''' <summary>
@@ -136,9 +133,8 @@ Partial Public Class EShopApi : Implements IEShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim Obj As Exception = ex
-            LogService.CreatLog(siteName, False, "EShopApi", "RemoveCategory", "", "", 0, "", Obj.Message, "", JsonConvert.SerializeObject(id), "")
-            Throw Obj
+            LogService.CreatLog(siteName, False, "EShopApi", "RemoveCategory", "", "", 0, "", ex.Message, "", JsonConvert.SerializeObject(id), "")
+            Throw ex
         End Try
     End Function
     ''' <summary>
@@ -158,10 +154,9 @@ Partial Public Class EShopApi : Implements IEShopApi
             End Using
             Return result
         Catch ex As Exception
-            Dim Obj As Exception = ex
             ' The good's code is not logged, so failures here carry only the exception message.
-            LogService.CreatLog(siteName, False, "EShopApi", "GetGoodGalleryById", "", "", 0, "", Obj.Message, "", "", "")
-            Throw Obj
+            LogService.CreatLog(siteName, False, "EShopApi", "GetGoodGalleryById", "", "", 0, "", ex.Message, "", "", "")
+            Throw ex
         End Try
     End Function
 

@@ -14,17 +14,16 @@ Partial Public Class EShopApi
                 ' replaced token applies to the next call.
                 Client.DefaultRequestHeaders.Add("Authorization", "Bearer " + tokenModel.token)
                 Dim response = Await Client.GetAsync(String.Format("TemporaryGroup?id={0}", id))
-                Dim conteent = Await response.Content.ReadAsStringAsync()
+                Dim content = Await response.Content.ReadAsStringAsync()
                 ' The HTTP status is not checked, so any body is deserialized. An empty body makes
                 ' DeserializeObject return Nothing in place of the empty model created above.
-                outPut = Newtonsoft.Json.JsonConvert.DeserializeObject(Of TemporaryGroupViewModel)(conteent)
+                outPut = Newtonsoft.Json.JsonConvert.DeserializeObject(Of TemporaryGroupViewModel)(content)
             End Using
             Return outPut
         Catch ex As Exception
-            Dim er1 = ex
             ' Exceptions are logged with code 0 and rethrown, so callers still see the failure.
-            LogService.CreatLog(siteName, False, "EShopApi", "GetTemporaryGroup", "", "", 0, "", er1.Message, "", id, "")
-            Throw er1
+            LogService.CreatLog(siteName, False, "EShopApi", "GetTemporaryGroup", "", "", 0, "", ex.Message, "", id, "")
+            Throw ex
         End Try
     End Function
 
@@ -50,9 +49,8 @@ Partial Public Class EShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim er1 = ex
-            LogService.CreatLog(siteName, False, "EShopApi", "RemoveTemporaryGroup", "", "", 0, "", er1.Message, "", Newtonsoft.Json.JsonConvert.SerializeObject(id), "")
-            Throw er1
+            LogService.CreatLog(siteName, False, "EShopApi", "RemoveTemporaryGroup", "", "", 0, "", ex.Message, "", Newtonsoft.Json.JsonConvert.SerializeObject(id), "")
+            Throw ex
         End Try
     End Function
 
@@ -80,9 +78,8 @@ Partial Public Class EShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim er1 = ex
-            LogService.CreatLog(siteName, False, "EShopApi", "ModifyTemporaryGroup", "", "", 0, "", er1.Message, "", Newtonsoft.Json.JsonConvert.SerializeObject(data), "")
-            Throw er1
+            LogService.CreatLog(siteName, False, "EShopApi", "ModifyTemporaryGroup", "", "", 0, "", ex.Message, "", Newtonsoft.Json.JsonConvert.SerializeObject(data), "")
+            Throw ex
         End Try
     End Function
 
@@ -107,9 +104,8 @@ Partial Public Class EShopApi
                 End If
             End Using
         Catch ex As Exception
-            Dim er1 = ex
-            LogService.CreatLog(siteName, False, "EShopApi", "TemporaryGroupChangeActiveStatus", "", "", 0, "", er1.Message, "", Newtonsoft.Json.JsonConvert.SerializeObject(statusModel), "")
-            Throw er1
+            LogService.CreatLog(siteName, False, "EShopApi", "TemporaryGroupChangeActiveStatus", "", "", 0, "", ex.Message, "", Newtonsoft.Json.JsonConvert.SerializeObject(statusModel), "")
+            Throw ex
         End Try
     End Function
 
@@ -120,15 +116,14 @@ Partial Public Class EShopApi
                 Client.BaseAddress = New Uri(baseUrl)
                 Client.DefaultRequestHeaders.Add("Authorization", "Bearer " + tokenModel.token)
                 Dim response = Await Client.GetAsync(String.Format("TemporaryGroupProduct?temporaryGroupId={0}", id))
-                Dim conteent = Await response.Content.ReadAsStringAsync()
-                result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of GoodOfTempGroupViewModel))(conteent)
+                Dim content = Await response.Content.ReadAsStringAsync()
+                result = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of GoodOfTempGroupViewModel))(content)
             End Using
             Return result
         Catch ex As Exception
-            Dim er1 = ex
             ' The group id is not passed to the log, so entries from this method cannot be traced
             ' to a group.
-            LogService.CreatLog(siteName, False, "EShopApi", "GetGoodListOfTemporaryGroup", "", "", 0, "", er1.Message, "", "", "")
+            LogService.CreatLog(siteName, False, "EShopApi", "GetGoodListOfTemporaryGroup", "", "", 0, "", ex.Message, "", "", "")
             ' Unlike the other calls, failures here are logged and swallowed. The caller gets an
             ' empty list if the failure came before deserialization.
             Return result

@@ -11,7 +11,6 @@ Partial Public Class EShopApi
     ''' </summary>
     Public Async Function SetAccountingCodeForUser(user As UserModifyViewModel) As Task(Of Boolean) Implements IEShopApi.SetAccountingCodeForUser
 
-        Dim paramObj As Object
         Try
             Using client = New HttpClient()
                 client.BaseAddress = New Uri(baseUrl)

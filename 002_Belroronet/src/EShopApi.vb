@@ -35,7 +35,6 @@ Partial Public Class EShopApi
                     .UserApiKey = apiKey,
                     .SecretKey = secretKey
                 }
-                Dim reqJson = JsonConvert.SerializeObject(tokenRequest)
                 Dim response = httpClient.PostAsJsonAsync(Of TokenRequestViewModel)("auth", tokenRequest).Result
                 Dim task = response.Content.ReadAsStringAsync()
                 task.Wait()
@@ -99,7 +98,6 @@ Partial Public Class EShopApi
     End Function
 
     Public Async Function UpdateDiscountCoupen(data As DiscountCoupenViewModel) As Task(Of Boolean) Implements IEShopApi.UpdateDiscountCoupen
-        Dim jsonData = JsonConvert.SerializeObject(data)
         Try
             Using httpClient = New HttpClient()
                 httpClient.BaseAddress = New Uri(baseUrl)
