@@ -18,7 +18,7 @@ Partial Public Class eShopSettingForm
     Private Async Sub AddSliderBtn_Click(sender As Object, e As EventArgs) Handles AddSliderBtn.Click
         ' The overlay opens before Try so that Finally closes it on every path, including a
         ' failed validation check or an exception.
-        Dim Loading = Belroro.net.Loading.Show(Me)
+        Dim overlay = Belroro.net.Loading.Show(Me)
         Try
             If IsValidSlider() Then
                 Dim model As New AddSliderViewModel
@@ -46,14 +46,14 @@ Partial Public Class eShopSettingForm
         Catch ex As Exception
             PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
-            Belroro.net.Loading.Close(Loading)
+            Belroro.net.Loading.Close(overlay)
         End Try
     End Sub
 
     '/////////////////Good Tab//////////////////////////////////////////
 
     Private Async Sub GoodButton_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles GoodButton.ButtonClick
-        Dim Loading = Belroro.net.Loading.Show(Me)
+        Dim overlay = Belroro.net.Loading.Show(Me)
         Try
             ' The editor value is late-bound; an empty value converts to 0 and is skipped, and
             ' non-numeric text throws into the Catch below.
@@ -85,25 +85,25 @@ Partial Public Class eShopSettingForm
         Catch ex As Exception
             PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
-            Belroro.net.Loading.Close(Loading)
+            Belroro.net.Loading.Close(overlay)
         End Try
     End Sub
 
     Public Async Sub ShowGoodGalleryForm(goodSysCode As Integer)
-        Dim Loading = Belroro.net.Loading.Show(Me)
+        Dim overlay = Belroro.net.Loading.Show(Me)
         Try
             Dim Result = Await eshopProductService.GetImageGallery(goodSysCode)
             eShopImageGoodGalleryForm.CustomeShow(goodSysCode, Result, eshopProductService)
         Catch ex As Exception
             PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
-            Belroro.net.Loading.Close(Loading)
+            Belroro.net.Loading.Close(overlay)
         End Try
     End Sub
 
     ' ////////////////////////////Category///////////////////
     Private Async Sub CategoriesButton_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles CategoriesButton.ButtonClick
-        Dim Loading = Belroro.net.Loading.Show(Me)
+        Dim overlay = Belroro.net.Loading.Show(Me)
         Try
             ' An empty editor value converts to "" and is skipped by the check below.
             Dim id = CStr(sender.EditValue)
@@ -132,7 +132,7 @@ Partial Public Class eShopSettingForm
         Catch ex As Exception
             PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
-            Belroro.net.Loading.Close(Loading)
+            Belroro.net.Loading.Close(overlay)
         End Try
     End Sub
 
@@ -140,14 +140,14 @@ Partial Public Class eShopSettingForm
     ''' This shows its own overlay and reports its own errors, because callers do not await it.
     ''' </summary>
     Public Async Sub ShowCategoryGalleryForm(id As Integer)
-        Dim Loading = Belroro.net.Loading.Show(Me)
+        Dim overlay = Belroro.net.Loading.Show(Me)
         Try
             Dim Result = Await eshopProductService.GetCategoryGallery(id)
             eShopImageCategoryGalleryForm.CustomeShow(id, Result, eshopProductService)
         Catch ex As Exception
             PelvaVel.MyMsg.MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         Finally
-            Belroro.net.Loading.Close(Loading)
+            Belroro.net.Loading.Close(overlay)
         End Try
     End Sub
 

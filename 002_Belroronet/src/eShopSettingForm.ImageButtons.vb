@@ -14,8 +14,8 @@ Partial Public Class eShopSettingForm
                 ' vbDefaultButton2 makes No the default button, so pressing Enter does not confirm
                 ' the delete.
                 If MyMsg.MyMsgBox(String.Format(My.Resources.eShop_Image_DeleteAlarm, deletedImageId), vbYesNo + vbDefaultButton2 + vbQuestion) = vbYes Then
-                    Dim ans As Boolean = Await eshopImageService.Delete(deletedImageId)
-                    If ans Then
+                    Dim deleted As Boolean = Await eshopImageService.Delete(deletedImageId)
+                    If deleted Then
                         MyMsg.MyMsgBox(My.Resources.SuccecfulAction)
                         GetImagesList()
                     Else
@@ -87,13 +87,13 @@ Partial Public Class eShopSettingForm
     End Sub
 
     Private Async Sub GetTemporaryGroupList()
-        Dim ans As List(Of TemporaryGroupViewModel) = Await eShopTempGroupService.GetList
-        For Each item As TemporaryGroupViewModel In ans
+        Dim groupList As List(Of TemporaryGroupViewModel) = Await eShopTempGroupService.GetList
+        For Each item As TemporaryGroupViewModel In groupList
             ' Copies the Id into operation so that a button editor bound to that column carries
             ' the row's Id as its EditValue, which the delete handler reads.
             item.operation = item.Id
         Next
-        TemporaryGroupGrid.DataSource = ans
+        TemporaryGroupGrid.DataSource = groupList
     End Sub
 
     Private Async Sub TemoraryGroupDeleteButton(sender As Object, e As ButtonPressedEventArgs)
@@ -102,8 +102,8 @@ Partial Public Class eShopSettingForm
             Dim deletedId As Integer = sender.EditValue
             If deletedId > 0 Then
                 If MyMsg.MyMsgBox(String.Format(My.Resources.eShop_TemporaryGroup_DeleteAlarm, deletedId), vbYesNo + vbDefaultButton2 + vbQuestion) = vbYes Then
-                    Dim ans As Boolean = Await eShopTempGroupService.Delete(deletedId)
-                    If ans Then
+                    Dim deleted As Boolean = Await eShopTempGroupService.Delete(deletedId)
+                    If deleted Then
                         MyMsg.MyMsgBox(My.Resources.SuccecfulAction)
                         ' GetTemporaryGroupList is an Async Sub, so this call returns at its first
                         ' Await. The Finally block closes the overlay before the grid is refilled,

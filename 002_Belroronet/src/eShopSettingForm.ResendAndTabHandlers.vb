@@ -47,7 +47,7 @@ Partial Public Class eShopSettingForm
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
         Finally
-            Loading.Close(CType(state, DevExpress.XtraSplashScreen.IOverlaySplashScreenHandle))
+            Loading.Close(state)
         End Try
     End Sub
     ''' <summary>
@@ -163,7 +163,7 @@ Select Fk_AccountSysCode,'Person','update',GETDATE(),'galneno' from PersonTBL wh
 
     Private Sub AutoSyncBGWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles AutoSyncBGWorker.DoWork
         Try
-            Dim state = service.Sync.GetAwaiter().GetResult()
+            service.Sync.GetAwaiter().GetResult()
         Catch ex As Exception
             Throw
         End Try

@@ -13,11 +13,11 @@ Partial Public Class eShopSettingForm
             Dim NewForm As New eShopSettingForm
 
             'Check if form is already open
-            Dim tmp As Form = PelvaVel.GDI.FindForm(My.Application.OpenForms, NewForm, False)
+            Dim openForm As Form = PelvaVel.GDI.FindForm(My.Application.OpenForms, NewForm, False)
             ' An instance is already open, so the new form is closed and the open one gets focus.
-            If tmp IsNot Nothing Then
+            If openForm IsNot Nothing Then
                 NewForm.Close()
-                tmp.Focus()
+                openForm.Focus()
                 Exit Function
             Else
                 NewForm.MdiParent = AppVar.MainMIDIForm
