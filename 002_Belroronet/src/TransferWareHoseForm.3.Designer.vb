@@ -1,5 +1,0 @@
-Partial Class TransferWareHoseForm
-    Inherits DevExpress.XtraEditors.XtraForm
-
-
-End Class
