@@ -55,12 +55,12 @@ Partial Public Class DistributionForm
         MainGridView.OptionsView.NewItemRowPosition = NewItemRowPosition.None
     End Sub
 
-    Private Sub FactorForm_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub DistributionForm_KeyDown(sender As Object, e As KeyEventArgs)
         ' Holds the Ctrl state from the most recent key down.
         ControlKeyPressed = e.Control
     End Sub
 
-    Private Sub FactorForm_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub DistributionForm_KeyUp(sender As Object, e As KeyEventArgs)
         Select Case e.KeyData
             ' KeyData must equal exactly Ctrl+Q, so adding Shift or Alt does not match.
             Case Keys.Q Or Keys.Control
@@ -152,7 +152,7 @@ Partial Public Class DistributionForm
         GridSetting()
     End Sub
 
-    Private Sub FactorForm_Shown(sender As Object, e As EventArgs)
+    Private Sub DistributionForm_Shown(sender As Object, e As EventArgs)
         ' If rows are already entered, focus goes to the grid; otherwise it goes to the header
         ' fields.
         If HasNotNullRow() Then
@@ -329,10 +329,10 @@ CheckNextRow:
             ' stores 250. In Quantity, "=1000" with Fee 250 stores 4. The fee's FormatCurrency with -1
             ' digits rounds to the regional currency decimals; the quantity is not rounded.
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "fee" Then
-                e.Value = CDbl(FormatCurrency(e.Value.ToString.ToString.Remove(0, 1) / drRow("Quantity"), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
+                e.Value = CDbl(FormatCurrency(e.Value.ToString.Remove(0, 1) / drRow("Quantity"), -1, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
             End If
             If e.Value.ToString.StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower = "quantity" Then
-                e.Value = CDec(e.Value.ToString.ToString.Remove(0, 1) / drRow("Fee"))
+                e.Value = CDec(e.Value.ToString.Remove(0, 1) / drRow("Fee"))
             End If
         Catch ex As Exception
         End Try
@@ -423,9 +423,9 @@ CheckNextRow:
         SaveMsgLBL.Caption = String.Format(My.Resources.DistributionSaveMsg, Distribution.DistributionSerial)
         CrateNewDistribution()
         '--------------- Print Part ----------------------
-        Dim tmp As New DistributionCls(OldDistributionSerialNo)
+        Dim SavedDistribution As New DistributionCls(OldDistributionSerialNo)
         If PrintActivateChk.Checked Then
-            PrintDistributionSystem.PrintDistribution(tmp, False, Nothing)
+            PrintDistributionSystem.PrintDistribution(SavedDistribution, False, Nothing)
         End If
         '------------------------------------------------
         If EditMode Then MyBase.Close() : Return
@@ -452,8 +452,7 @@ CheckNextRow:
 
     Private Sub FastPrintBTN_ItemClick(sender As Object, e As ItemClickEventArgs) Handles FastPrintBTN.ItemClick
         ' This reprints the last saved distribution, not the one on screen.
-        Dim tmp As New DistributionCls(OldDistributionSerialNo)
-        PrintDistributionSystem.PrintDistribution(tmp, False, Nothing)
+        PrintDistributionSystem.PrintDistribution(New DistributionCls(OldDistributionSerialNo), False, Nothing)
     End Sub
 
     Private Sub PrintSettingBTN_ItemClick(sender As Object, e As ItemClickEventArgs) Handles PrintSettingBTN.ItemClick
@@ -471,7 +470,7 @@ CheckNextRow:
         End Try
     End Sub
 
-    Private Sub TransferWareHoseForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub DistributionForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' When CheckExit returns False, the handler ends with no prompt and no settings save.
         If PublicTools.CheckExit(e, False) = False Then Exit Sub
         If HasNotNullRow() Then
