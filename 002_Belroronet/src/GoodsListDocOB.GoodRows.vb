@@ -197,12 +197,12 @@ Partial Public Class GoodsListDocOB
         MainGridView.PostEditor()
         Select Case Invoice.Type
             Case InvoiceCls.InvoiveTypeCST.Sell2
-                CurrentGood.GetPerAndFeeVisitorRow(1, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
+                CurrentGood.GetPerAndFeeVisitorRow(InvoiceCls.InvoiveTypeCST.Sell2, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
                 Row("VisitorFee") = CurrentGood.VisitorRowFee
                 ' The stored percent is a fraction: 5 becomes 0.05.
                 Row("VisitorPer") = CurrentGood.VisitorRowPer / 100
             Case InvoiceCls.InvoiveTypeCST.FromSell
-                CurrentGood.GetPerAndFeeVisitorRow(3, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
+                CurrentGood.GetPerAndFeeVisitorRow(InvoiceCls.InvoiveTypeCST.FromSell, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
                 Row("VisitorFee") = CurrentGood.VisitorRowFee
                 Row("VisitorPer") = CurrentGood.VisitorRowPer / 100
         End Select

@@ -101,7 +101,7 @@ Partial Public Class GoodsListDocOB
 
     Private Sub goodcmbeditor_keyup(sender As Object, e As KeyEventArgs) Handles GoodCmbEditor.KeyUp
         ' The Insert key re-selects the last chosen good, if there is one, and opens the list.
-        If e.KeyValue = 45 Then
+        If e.KeyValue = Keys.Insert Then
             Dim Editor As DevExpress.XtraEditors.GridLookUpEdit = CType(sender, DevExpress.XtraEditors.GridLookUpEdit)
             If EV <> 0 Then Editor.EditValue = EV
             Editor.ShowPopup()
@@ -149,9 +149,9 @@ Partial Public Class GoodsListDocOB
             ' divided by quantity: with quantity 4, "=1000" gives a fee of 250. The result goes
             ' through FormatCurrency, so it is rounded to the regional currency's decimal places.
             ' Any failure, such as a zero divisor, keeps the typed value.
-            If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "fee" Then e.Value = CDbl(FormatCurrency(e.Value.ToString().ToString().Remove(0, 1) / DR("Quantity")))
+            If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "fee" Then e.Value = CDbl(FormatCurrency(e.Value.ToString().Remove(0, 1) / DR("Quantity")))
             ' Same rule for quantity, with no currency rounding: "=1000" with a fee of 250 gives 4.
-            If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "quantity" Then e.Value = CDec(e.Value.ToString().ToString().Remove(0, 1) / DR("Fee"))
+            If e.Value.ToString().StartsWith("=") And MainGridView.FocusedColumn.FieldName.ToLower() = "quantity" Then e.Value = CDec(e.Value.ToString().Remove(0, 1) / DR("Fee"))
         Catch ex As Exception
         End Try
     End Sub
