@@ -57,7 +57,7 @@ Partial Public Class InventoryForm
             ElseIf comboboxSource Is Nothing AndAlso Not Convert.ToString(.EditValue).Contains("*") Then
                 Return
             End If
-            Dim str As String = CStr(Convert.ToString(.EditValue))
+            Dim str As String = Convert.ToString(.EditValue)
             If str.Contains("*") Then
                 ' The full list is copied only on the first wildcard edit. Later edits filter this
                 ' copy, because Items then holds only the matches.
@@ -87,8 +87,8 @@ Partial Public Class InventoryForm
         End With
     End Sub
     Private Sub ComboKeyPressed(s As Object, e As KeyPressEventArgs)
-        ' ChrW(27) is Escape. It closes the grid's open editor.
-        If e.KeyChar = ChrW(27) Then
+        ' Escape closes the grid's open editor.
+        If e.KeyChar = ChrW(Keys.Escape) Then
             MainGridView.FocusedColumn.View.HideEditor()
         End If
     End Sub
