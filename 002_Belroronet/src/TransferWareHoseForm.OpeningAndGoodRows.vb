@@ -151,8 +151,8 @@ Partial Public Class TransferWareHoseForm
     Private Sub ComboKeyPressed(s As Object, e As KeyPressEventArgs) Handles codecmbeditor.KeyPress, DateExpireEditor.KeyPress, ColorCmbEditor.KeyPress,
         SizeCmbEditor.KeyPress, SerialCmbEditor.KeyPress, WareHouseToCmbEditor.KeyPress, UnitCmbEditor.KeyPress, WareHouseFromCmbEditor.KeyPress
 
-        ' Char 27 is Escape; it closes the cell editor.
-        If e.KeyChar = ChrW(27) Then
+        ' Escape closes the cell editor.
+        If e.KeyChar = ChrW(Keys.Escape) Then
             MainGridView.FocusedColumn.View.HideEditor
         End If
     End Sub
