@@ -91,8 +91,8 @@ Partial Public Class WarehouseCountingFrm
     End Sub
 
     Private Sub ComboKeyPressed(s As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        ' Chr(27) is Escape, which closes the cell editor.
-        If e.KeyChar = Chr(27) Then
+        ' Escape closes the cell editor.
+        If e.KeyChar = Chr(Keys.Escape) Then
             MainGridView.FocusedColumn.View.HideEditor()
         End If
     End Sub
