@@ -6,7 +6,7 @@ Imports PelvaVel.MyMsg
 Partial Public Class VisitorAppSetting
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub AndroidUserForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub VisitorAppSetting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         GetUserAndroid()
         GetShopUser()

@@ -225,8 +225,7 @@ Partial Public Class VisitorAppSetting
             Else
                 ' Fallback centre used when no shop location is stored. Zoom 7 shows a wider area
                 ' than the zoom 17 used for a stored point.
-                Dim p = New PointLatLng(29.6655016, 52.3929307)
-                GMC.Position = p
+                GMC.Position = New PointLatLng(29.6655016, 52.3929307)
                 GMC.Zoom = 7
             End If
             If CompanySetting.LogoURL <> "" Then LogoImageBox.LoadAsync(CompanySetting.LogoURL)
@@ -275,8 +274,7 @@ Partial Public Class VisitorAppSetting
             ' The image is written in its own RawFormat, so the logo keeps the format it was
             ' loaded in.
             LogoImageBox.Image.Save(imageStream, LogoImageBox.Image.RawFormat)
-            Dim byteImage As Byte() = imageStream.ToArray()
-            Return byteImage
+            Return imageStream.ToArray()
         Else
             ' Returns Nothing when there is no logo, and that is what gets saved as ImgbyteArray.
             Return Nothing
