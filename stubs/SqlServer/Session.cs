@@ -229,7 +229,7 @@ namespace SqlServer
                 if (cfg.Trace) Console.WriteLine("rpc: " + (proc ?? "#" + procId) + " " + string.Join(", ", ps.Select(x => x.Name + (x.Output ? " out" : "") + "=" + (x.Rows != null ? x.Rows.Count + " rows" : TdsWriter.Text(x.Value)))));
                 if (procId == 10 || (proc != null && TSql.ProcName(proc) == "sp_executesql")) ExecuteSql(ps, w, more);
                 else if (proc != null) CallProcedure(proc, ps, w, more);
-                else { Error(w, 50000, "Procedure id " + procId + " is not supported by the stand-in."); w.Done(0xFE, TdsWriter.DoneError | (more ? 1 : 0), 0); }
+                else { Error(w, 50000, "Procedure id " + procId + " is not supported by the stand-in."); w.Done(0xFE, TdsWriter.DoneError | (more ? TdsWriter.DoneMore : 0), 0); }
             }
         }
 
@@ -287,7 +287,7 @@ namespace SqlServer
             bool done = false;
             bool ok = Guarded(w, () => done = work.TryBatch(tsql, n => args?.FirstOrDefault(a => a.Name.Equals(n, StringComparison.OrdinalIgnoreCase) || a.Bare.Equals(n.TrimStart('@'), StringComparison.OrdinalIgnoreCase))?.Value), tsql, null);
             if (ok && !done) return false;
-            if (inProc) { w.Byte(0x79); w.Int(0); w.Done(0xFE, (ok ? 0 : TdsWriter.DoneError) | (more ? 1 : 0), 0); }
+            if (inProc) { w.Byte(0x79); w.Int(0); w.Done(0xFE, (ok ? 0 : TdsWriter.DoneError) | (more ? TdsWriter.DoneMore : 0), 0); }
             else w.Done(0xFD, ok ? 0 : TdsWriter.DoneError, 0);
             return true;
         }
@@ -298,7 +298,7 @@ namespace SqlServer
             string sql = TSql.Translate(tsql);
             if (sql.Trim().Trim(';').Trim() == "")
             {
-                if (inProc) { w.Byte(0x79); w.Int(0); w.Done(0xFE, more ? 1 : 0, 0); } else w.Done(0xFD, 0, 0);
+                if (inProc) { w.Byte(0x79); w.Int(0); w.Done(0xFE, more ? TdsWriter.DoneMore : 0, 0); } else w.Done(0xFD, 0, 0);
                 return;
             }
             bool ok = Guarded(w, () =>
@@ -314,7 +314,7 @@ namespace SqlServer
                 w.Byte(0x79); w.Int(0);
                 int ord = 0;
                 foreach (var a in args ?? new List<Param>()) { if (a.Output) ReturnValue(w, ord, a, a.Value); ord++; }
-                w.Done(0xFE, (ok ? 0 : TdsWriter.DoneError) | (more ? 1 : 0), 0);
+                w.Done(0xFE, (ok ? 0 : TdsWriter.DoneError) | (more ? TdsWriter.DoneMore : 0), 0);
             }
             else w.Done(0xFD, ok ? 0 : TdsWriter.DoneError, 0);
         }
@@ -673,7 +673,7 @@ namespace SqlServer
             for (int i = 0; i < ps.Count; i++)
                 if (ps[i].Output)
                     ReturnValue(w, i, ps[i], outValues.TryGetValue(ps[i].Bare, out var v) ? v : (ok ? ps[i].Value : DBNull.Value));
-            w.Done(0xFE, (ok ? 0 : TdsWriter.DoneError) | (more ? 1 : 0), 0);
+            w.Done(0xFE, (ok ? 0 : TdsWriter.DoneError) | (more ? TdsWriter.DoneMore : 0), 0);
         }
 
         string ElementType(uint arrayOid)
