@@ -140,8 +140,7 @@ namespace SqlServer
                         bool positive = Byte() == 1;
                         var mag = Bytes(len - 1);
                         var m = new byte[16]; Buffer.BlockCopy(mag, 0, m, 0, Math.Min(16, mag.Length));
-                        var d = new decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), !positive, t.Scale);
-                        return d;
+                        return new decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), !positive, t.Scale);
                     }
                 case TdsType.DateN: { var x = Bytes(3); return new DateTime(1, 1, 1).AddDays(x[0] | x[1] << 8 | x[2] << 16); }
                 case TdsType.TimeN: { var x = Bytes(len); return TimeSpan.FromTicks(ScaledTicks(x, 0, len, t.Scale)); }
