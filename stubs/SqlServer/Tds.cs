@@ -235,7 +235,7 @@ namespace SqlServer
                 case TdsType.TimeN: case TdsType.DateTime2N: case TdsType.DateTimeOffsetN: Byte(t.Scale); break;
                 case TdsType.BigVarBinary: case TdsType.BigBinary: UShort(t.MaxLength); break;
                 case TdsType.BigVarChar: case TdsType.BigChar: case TdsType.NVarChar: case TdsType.NChar:
-                    UShort(t.MaxLength); Bytes(t.Collation ?? TdsServerTypes.Collation); break;
+                    UShort(t.MaxLength); Bytes(t.Collation ?? SqlServer.TypeInfo.DefaultCollation); break;
                 default: throw new NotSupportedException("cannot write TDS type 0x" + t.Type.ToString("X2"));
             }
         }
@@ -369,11 +369,6 @@ namespace SqlServer
                 default: return v.ToString();
             }
         }
-    }
-
-    static class TdsServerTypes
-    {
-        public static readonly byte[] Collation = TypeInfo.DefaultCollation;
     }
 
     /// <summary>Packet framing over one TCP connection.</summary>
