@@ -799,7 +799,7 @@ namespace SqlServer
 
         (int, string) MapError(Exception ex, string statement, string proc)
         {
-            if (ex is SqlError pe) return (pe.Number, pe.Message);
+            if (ex is SqlError sqlError) return (sqlError.Number, sqlError.Message);
             if (!(ex is PostgresException p)) return (50000, ex.Message);
             var msg = Regex.Match(p.MessageText ?? "", @"^Msg (\d+)[:,]\s*(.*)$", RegexOptions.Singleline);
             if (msg.Success) return (int.Parse(msg.Groups[1].Value), msg.Groups[2].Value);
