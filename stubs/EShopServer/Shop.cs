@@ -166,7 +166,7 @@ namespace EShopServer
         {
             ReadIfChanged();
             var p = r.Path.ToLowerInvariant();
-            if (p.StartsWith("files/")) return File_(p.Split('/'));
+            if (p.StartsWith("files/")) return ImageFile(p.Split('/'));
             if (!p.StartsWith("api/")) return Json(null, 404);
             p = p.Substring(4);
             if (p == "auth" && r.Method == "POST") return Auth(r.Read<TokenModel>());
@@ -404,7 +404,7 @@ namespace EShopServer
             return Json(new { token, isValid = true });
         }
 
-        Reply File_(string[] parts)
+        Reply ImageFile(string[] parts)
         {
             string base64 = null;
             if (parts.Length == 3 && int.TryParse(parts[2], out var id))
