@@ -47,10 +47,9 @@ public static class FormsWalk
             // a box shown while the form loads is answered, so the walk goes on
             for (int i = 0; i < 60 && !done; i++) { if (Drive.Message(0) is string m) { lines.Add("box: " + m); Drive.Answer(); } Drive.Pause(0.25); }
             if (!done) lines.Add("still opening after 15 s");
-            var found = lines;
-            if (found.Count == 0) continue;
+            if (lines.Count == 0) continue;
             bad++;
-            Drive.Say(t.Name + ": " + string.Join("; ", found.Take(12)) + (found.Count > 12 ? "; … " + found.Count : ""));
+            Drive.Say(t.Name + ": " + string.Join("; ", lines.Take(12)) + (lines.Count > 12 ? "; … " + lines.Count : ""));
         }
         Drive.Say(bad + " of " + types.Count + " forms and controls with a fault");
     }
