@@ -54,7 +54,7 @@ dotnet build stubs/SqlServer/SqlServer.csproj -nologo -v:q -p:BaseIntermediateOu
 built=stubs/SqlServer/bin/services/Debug/net48
 run=$root/obj/sqlserver
 pidfile=$run.pid
-# Running: the process the pid file names is this stand-in (a pid left from an ended session may be another's).
+# Running: the process the pid file names is this stand-in (a pid left from an earlier run may be another process's).
 running() { [ -f "$pidfile" ] && grep -q SqlServer.exe "/proc/$(cat "$pidfile")/cmdline" 2>/dev/null; }
 if running; then
   if ! diff -q "$built/SqlServer.exe" "$run/SqlServer.exe" >/dev/null 2>&1 || [ -n "$(find 002_Belroronet/Database -newer "$pidfile")" ]; then
