@@ -97,7 +97,7 @@ Namespace MySqlServer
 
 #Region "Parameters"
         Private Shared Function ParamName(ByVal Name As String) As String
-            Name = CStr(Name).Trim
+            Name = Name.Trim
             Return If(Name.StartsWith("@"), Name, "@" & Name)
         End Function
 
