@@ -12,18 +12,18 @@ Public Class BackupForm
             dlg.Filter = "Backup (*.Bak)|*.Bak"
             dlg.FileName = DateTime.Now.ToString("yyyy-MM-dd_HH-mm-ss") & ".MBK.Bak"
             If dlg.ShowDialog(Owner) <> DialogResult.OK Then Exit Sub
-            Dim obj As New PelvaVel.BelroroBackup(Cnn)
-            obj.Log_Path = dlg.FileName
-            obj.Log_UserID = UserID
-            obj.Log_UserName = UserName
+            Dim Backup As New PelvaVel.BelroroBackup(Cnn)
+            Backup.Log_Path = dlg.FileName
+            Backup.Log_UserID = UserID
+            Backup.Log_UserName = UserName
             Try
-                obj.Log_IsSuccess = obj.AutoBackup(dlg.FileName)
+                Backup.Log_IsSuccess = Backup.AutoBackup(dlg.FileName)
                 MyMsgBox(My.Resources.SuccecfulAction)
             Catch ex As Exception
-                obj.Log_Message = ex.Message
+                Backup.Log_Message = ex.Message
                 MyErrorMsgBox(ex, "", False, EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod(), ""))
             Finally
-                obj.CreateLog()
+                Backup.CreateLog()
             End Try
         End Using
     End Sub

@@ -231,13 +231,13 @@ Public Class DocRowCls
             Return _AmountStatus
         End Get
         Set(value As AmountStatusEnum)
-            Dim a As Decimal = _AmountIn + _AmountOut
+            Dim Total As Decimal = _AmountIn + _AmountOut
             _AmountStatus = value
             If value = AmountStatusEnum.AmountIn Then
-                _AmountIn = a
+                _AmountIn = Total
                 _AmountOut = 0
             Else
-                _AmountOut = a
+                _AmountOut = Total
                 _AmountIn = 0
             End If
         End Set
