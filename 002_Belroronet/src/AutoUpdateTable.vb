@@ -76,8 +76,7 @@ Public Class AutoUpdateTable
         Dim MyCmnd As New CustomCommand("[STPGetParameter]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
         Try
             MyCmnd.Parameters("@StpName", StpName)
-            Dim RtnDT = MyCmnd.Fill
-            Return RtnDT
+            Return MyCmnd.Fill
         Finally
             MyCmnd.Dispose()
         End Try

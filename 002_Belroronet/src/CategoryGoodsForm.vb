@@ -99,8 +99,7 @@ Public Class CategoryGoodsForm
         Dim seen As New HashSet(Of Integer)
         While p <> 0 AndAlso seen.Add(p)
             If p = id Then Return True
-            Dim g As New GoodsCatCLS(p)
-            p = g.PID
+            p = New GoodsCatCLS(p).PID
         End While
         Return False
     End Function

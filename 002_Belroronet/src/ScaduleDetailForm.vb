@@ -228,8 +228,7 @@ Public Class ScaduleDetailForm
                 ' MaxDate always comes from AppVar.TodayDate, and NotViwed is always False here.
                 cmd.Parameters("@userId", SendUser, "@Finished", Finished, "@NotViwed", False, "@MaxDate", AppVar.TodayDate _
                                , "@ReceiveUserID", ReceiveUser, "@All", All, "@Today", Today)
-                Dim dt As DataTable = cmd.Fill()
-                Return dt
+                Return cmd.Fill()
             Finally
                 cmd.Dispose()
             End Try
