@@ -265,8 +265,8 @@ Public Class BankDocRowCTRL
         ' error.
         Try
             If AccountCode > 0 Then
-                Dim dd As New AccountCls(BanksNameCMB.EditValue, 0, False)
-                BanksNameCMB.ToolTip = dd.Remain.ToString("c")
+                Dim Bank As New AccountCls(BanksNameCMB.EditValue, 0, False)
+                BanksNameCMB.ToolTip = Bank.Remain.ToString("c")
                 BanksNameCMB.ToolTipController.ShowHint(BanksNameCMB.ToolTip, BanksNameCMB.ToolTipTitle, BanksNameCMB, DevExpress.Utils.ToolTipLocation.TopRight)
             End If
         Catch ex As Exception

@@ -17,9 +17,9 @@ Public Class Convertors
         Try
             Dim bytes() As Byte = Convert.FromBase64String(base64String)
             ms = New MemoryStream(bytes)
-            Dim ss = Image.FromStream(ms)
+            Dim Img = Image.FromStream(ms)
             Threading.Thread.Sleep(1000)
-            Return ss
+            Return Img
         Catch ex As Exception
             Throw ex
         Finally

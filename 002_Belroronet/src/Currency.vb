@@ -77,9 +77,9 @@ Public Class Currency
             ' When no row comes back, nothing is cached, so the next call queries the database
             ' again.
             If Not cmd.Read() Then Return CultureInfo.CurrentCulture.Name
-            Dim z As String = cmd.Field("CultureName", CultureInfo.CurrentCulture.Name)
-            Cache.SetString("GetCurrencyName" & CultureSignID, z)
-            Return z
+            Dim CultureName As String = cmd.Field("CultureName", CultureInfo.CurrentCulture.Name)
+            Cache.SetString("GetCurrencyName" & CultureSignID, CultureName)
+            Return CultureName
         Catch exp As Exception
             Throw exp
         Finally
@@ -101,9 +101,9 @@ Public Class Currency
                 "CurrencyID", CultureSignID)
             ' When no row comes back, the main currency sign is returned and nothing is cached.
             If Not cmd.Read() Then Return MainCurrencySign
-            Dim z As String = cmd.Field("Name", MainCurrencySign)
-            Cache.SetString("GetCurrencySign" & CultureSignID, z)
-            Return z
+            Dim Sign As String = cmd.Field("Name", MainCurrencySign)
+            Cache.SetString("GetCurrencySign" & CultureSignID, Sign)
+            Return Sign
         Catch exp As Exception
             Throw exp
         Finally

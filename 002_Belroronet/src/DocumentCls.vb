@@ -1808,12 +1808,12 @@ Public Class DocumentCls
             Dim i As List(Of String) = SMSsendCls.DocSMS(Me)
 
             If i.Count > 0 Then
-                Dim bb As String = String.Empty
+                Dim Numbers As String = String.Empty
                 ' Each entry is converted to Integer here, so the list must hold numeric strings.
                 For Each rr As Integer In i
-                    bb &= rr.ToString & vbCrLf
+                    Numbers &= rr.ToString & vbCrLf
                 Next
-                MyMsg.MyMsgBox(String.Format(My.Resources.MobileNoProblem, bb), MsgBoxStyle.Exclamation)
+                MyMsg.MyMsgBox(String.Format(My.Resources.MobileNoProblem, Numbers), MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
             MyMsg.MyErrorMsgBox(ex, , False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod))
