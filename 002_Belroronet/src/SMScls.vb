@@ -295,8 +295,7 @@ Public Class SMSCls
         ' MobileNo may list several numbers separated by commas, for example two numbers give a
         ' two-element recipient array.
         Dim ReStr = Send.SendSms(UserName, Pass, MobileNo.Split(","), Sender, Msg, False, "", PanelCode, SmsCode)
-        Dim sss = SMSsendCls.getErrorMessage(ReStr)
-        Return sss
+        Return SMSsendCls.getErrorMessage(ReStr)
 
     End Function
 
