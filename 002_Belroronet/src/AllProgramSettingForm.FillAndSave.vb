@@ -343,7 +343,7 @@ Partial Public Class AllProgramSettingForm
 
   End Sub
 
-#If False Then ' repeat of AllProgramSettingForm.7.vb's UserGridObject, whose properties the grid binds
+#If False Then ' repeat of AllProgramSettingForm.LookupsAndTools.vb's UserGridObject, whose properties the grid binds
   ''' <summary>
   ''' This is a value type, so the For Each in SaveUserCash reads unboxed copies. UserName and
   ''' UserID are read-only views of the held user.
