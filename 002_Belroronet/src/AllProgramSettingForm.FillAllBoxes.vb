@@ -192,11 +192,11 @@ Partial Public Class AllProgramSettingForm
         SalePrice5strBox.EditValue = ProgramSetting.GoodsPrices.SalePrice5str
 
 
-        ' Despite its name, this is the current thread's culture. With no saved value, the
-        ' currency symbol depends on the machine's regional settings.
-        Dim enCultureInfo = Thread.CurrentThread.CurrentCulture
-        MainCurrencySignBox.Text = MySetting.SqlGetSetting("Style.MainCurrencySign", enCultureInfo.NumberFormat.CurrencySymbol, , "CurrencyUnit")
-        MainCurrencyNameBox.EditValue = MySetting.SqlGetSetting("Style.MainCurrencyName", enCultureInfo.NumberFormat.CurrencySymbol)
+        ' This is the current thread's culture. With no saved value, the currency symbol depends
+        ' on the machine's regional settings.
+        Dim Culture = Thread.CurrentThread.CurrentCulture
+        MainCurrencySignBox.Text = MySetting.SqlGetSetting("Style.MainCurrencySign", Culture.NumberFormat.CurrencySymbol, , "CurrencyUnit")
+        MainCurrencyNameBox.EditValue = MySetting.SqlGetSetting("Style.MainCurrencyName", Culture.NumberFormat.CurrencySymbol)
 
 
         SetCurrencySignDataSources()

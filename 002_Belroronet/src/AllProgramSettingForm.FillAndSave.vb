@@ -15,25 +15,25 @@ Partial Public Class AllProgramSettingForm
   Public Sub FillUserCmb()
     ' One user array fills all four receiver combos. Each combo is cleared first, so repeated
     ' calls do not duplicate names.
-    Dim dt() As UsermanagerCls.Users = UsermanagerCls.UsersTable(0, False, True)
+    Dim Users() As UsermanagerCls.Users = UsermanagerCls.UsersTable(0, False, True)
     ScdSaleReceiverCmb.properties.Items.Clear()
-    For Each row In dt
-      ScdSaleReceiverCmb.Properties.Items.Add(row.UName)
+    For Each User In Users
+      ScdSaleReceiverCmb.Properties.Items.Add(User.UName)
     Next
 
     ScdFollowSaleReceiverCmb.properties.Items.Clear()
-    For Each row In dt
-      ScdFollowSaleReceiverCmb.Properties.Items.Add(row.UName)
+    For Each User In Users
+      ScdFollowSaleReceiverCmb.Properties.Items.Add(User.UName)
     Next
 
     ScdMarjobeReceiverCmb.properties.Items.Clear()
-    For Each row In dt
-      ScdMarjobeReceiverCmb.Properties.Items.Add(row.UName)
+    For Each User In Users
+      ScdMarjobeReceiverCmb.Properties.Items.Add(User.UName)
     Next
 
     ScdFollowMarjobeReceiverCmb.properties.Items.Clear()
-    For Each row In dt
-      ScdFollowMarjobeReceiverCmb.Properties.Items.Add(row.UName)
+    For Each User In Users
+      ScdFollowMarjobeReceiverCmb.Properties.Items.Add(User.UName)
     Next
   End Sub
   Private Sub SetDBNameList()
@@ -43,12 +43,11 @@ Partial Public Class AllProgramSettingForm
     AU.ContinueWithError = True
   End Sub
 
-  Private Sub MainGrid_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles DBGridView.KeyUp
-    Dim view = sender
+  Private Sub DBGridView_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles DBGridView.KeyUp
     If e.KeyCode = Keys.Delete Then
       Try
-        ' view is late-bound, and any error from the delete is swallowed.
-        view.DeleteRow(view.FocusedRowHandle)
+        ' sender is late-bound, and any error from the delete is swallowed.
+        sender.DeleteRow(sender.FocusedRowHandle)
       Catch ex As Exception
 
       End Try
@@ -127,8 +126,7 @@ Partial Public Class AllProgramSettingForm
   End Sub
 
   Private Sub FillUsers()
-    Dim CashAcc = AccountCls.AccountsList(AccountCls.CSTAcountCode0.Cash, 0)
-    CashAccountsCmb.DataSource = CashAcc
+    CashAccountsCmb.DataSource = AccountCls.AccountsList(AccountCls.CSTAcountCode0.Cash, 0)
 
     Dim usersLst = New ArrayList
     For Each user In UsermanagerCls.UsersTable(0, False, False)

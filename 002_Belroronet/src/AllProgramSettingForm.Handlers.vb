@@ -29,10 +29,10 @@ Partial Public Class AllProgramSettingForm
 
             ' save it in user level
 
-            Dim Rate As String = CurBox.EditValue & ";" & PerBox.EditValue & ";" & FloatBox.EditValue
+            Dim Numbers As String = CurBox.EditValue & ";" & PerBox.EditValue & ";" & FloatBox.EditValue
             ' The three values are joined in a fixed order, so a reader must split them in the
             ' same order. For example, 0, 2 and 3 are stored as "0;2;3".
-            SqlSaveSetting("Style.NumberSetting", Rate, SettingType.Combine)
+            SqlSaveSetting("Style.NumberSetting", Numbers, SettingType.Combine)
 
             SqlSaveSetting("Program.BankAccountcode", BankAccountCode.ToString, SettingType.User)
             SqlSaveSetting("Program.CardTakhfifAccountcode", CatdTakhfifAccountCode.ToString, SettingType.Combine)
@@ -189,9 +189,8 @@ Partial Public Class AllProgramSettingForm
 
     End Sub
 
-    Private Sub ProgramSettingsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim FormName As String = MyBase.Name
-        PublicTools.SetFormBounds(Me, FormName)
+    Private Sub AllProgramSettingForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        PublicTools.SetFormBounds(Me, MyBase.Name)
         ' The grid is enabled only while UserCashChk is checked. The binding keeps them in step as
         ' the box is toggled.
         UserCashAccGridControl.DataBindings.Add("enabled", UserCashChk, "checked")

@@ -287,10 +287,9 @@ Partial Public Class AllProgramSettingForm
     End Sub
 
     Private Sub AllProgramSettingForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dim programName = Name
         'اندازه گیری موقعیت صفحه 
         If WindowState = FormWindowState.Normal _
-            Then MySetting.SqlSaveSetting("Interface." & programName & "Bound", MySetting.ConvertBoundToSrting(Bounds))
+            Then MySetting.SqlSaveSetting("Interface." & Name & "Bound", MySetting.ConvertBoundToSrting(Bounds))
     End Sub
 
     Private Sub btnFirstBackUpPath_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles btnFirstBackUpPath.ButtonClick
