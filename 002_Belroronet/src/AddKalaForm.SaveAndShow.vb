@@ -190,7 +190,7 @@ Partial Public Class AddKalaForm
                 End If
             Catch ex As Exception
             End Try
-            ' Resetting i2 here keeps the self-skip at 158 working. Without it, i2 would start at
+            ' Resetting i2 here keeps the self-skip above working. Without it, i2 would start at
             ' n+1 on the second pass, i would never equal i2 again, and every row would match
             ' itself as a duplicate.
             i2 = 0
@@ -353,31 +353,31 @@ Partial Public Class AddKalaForm
     ''' <summary>
     ''' Each update component receives its table through the ByRef argument just before it saves.
     ''' </summary>
-    Private Sub AU1_Beforeupdate(ByRef DT As System.Data.DataTable) Handles ColorAU.Beforeupdate
+    Private Sub ColorAU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles ColorAU.Beforeupdate
         DT = CType(Me.ColorGrid.DataSource, DataTable)
     End Sub
 
-    Private Sub AU2_Beforeupdate(ByRef DT As System.Data.DataTable) Handles SizeAU.Beforeupdate
+    Private Sub SizeAU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles SizeAU.Beforeupdate
         DT = CType(Me.SizeGrid.DataSource, DataTable)
     End Sub
 
-    Private Sub AU3_Beforeupdate(ByRef DT As System.Data.DataTable) Handles VisitorAU.Beforeupdate
+    Private Sub VisitorAU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles VisitorAU.Beforeupdate
         DT = CType(Me.VisitorGrid.DataSource, DataTable)
     End Sub
 
-    Private Sub AU4_Beforeupdate(ByRef DT As System.Data.DataTable) Handles GoodsAU.Beforeupdate
+    Private Sub GoodsAU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles GoodsAU.Beforeupdate
         DT = CType(Me.GoodsGrid.DataSource, DataTable)
     End Sub
 
-    Private Sub AU5_Beforeupdate(ByRef DT As System.Data.DataTable) Handles MoreBarcodeU.Beforeupdate
+    Private Sub MoreBarcodeU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles MoreBarcodeU.Beforeupdate
         DT = CType(Me.BarcodeGrid.DataSource, DataTable)
     End Sub
 
-    Private Sub AU6_Beforeupdate(ByRef DT As System.Data.DataTable) Handles WareHouseAU.Beforeupdate
+    Private Sub WareHouseAU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles WareHouseAU.Beforeupdate
         DT = CType(Me.WareHouseGrid.DataSource, DataTable)
     End Sub
 
-    Private Sub AU7_Beforeupdate(ByRef DT As System.Data.DataTable) Handles PromotionAU.Beforeupdate
+    Private Sub PromotionAU_Beforeupdate(ByRef DT As System.Data.DataTable) Handles PromotionAU.Beforeupdate
         DT = CType(Me.PromotionGrid.DataSource, DataTable)
     End Sub
 
@@ -409,7 +409,7 @@ Partial Public Class AddKalaForm
         Me.TypeCMb.Properties.ValueMember = "Code"
         ' Defaults the type to code 0 so the value read in CreateGood is never empty.
         If Me.TypeCMb.EditValue Is Nothing Then
-            Me.TypeCMb.EditValue = CInt(0)
+            Me.TypeCMb.EditValue = 0
         End If
     End Sub
 
