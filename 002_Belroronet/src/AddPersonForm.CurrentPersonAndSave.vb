@@ -230,7 +230,7 @@ Partial Public Class AddPersonForm
             CreditBOX.Focus()
             Exit Function
         End If
-        If DataTools.NullFilter(Me.PersonKindCMB.EditValue, 0) = 4 Then
+        If DataTools.NullFilter(Me.PersonKindCMB.EditValue, 0) = BelroroSetting.ProgramEnums.TitleKind.CardBox Then
             If CardNoTXT.Text.Trim = String.Empty Or CurrentPerson.IDCard1 = "" Or CurrentPerson.IDCard2 = "" Then
                 MyMsg.MyMsgBox(My.Resources.CardTakhfifError, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxRtlReading, Me.Text, Nothing, "")
                 Exit Function

@@ -33,15 +33,15 @@ Partial Public Class AddPersonForm
             comm.Parameters("@AccountSysCode", CurrentPerson.AccountCode)
             comm.Parameter("@No", "", 50, ParameterDirection.InputOutput)
             comm.Execute()
-            Dim st As String = comm.Parameter("@No")
-            If st.Length > 0 Then
+            Dim Mobile As String = comm.Parameter("@No")
+            If Mobile.Length > 0 Then
 
                 If SendWelComMsgCHK.Checked = True Then
-                    SMSCls.SendSMSWelcom(st, CurrentPerson.Title, CurrentPerson.AccountCode)
+                    SMSCls.SendSMSWelcom(Mobile, CurrentPerson.Title, CurrentPerson.AccountCode)
                 End If
 
                 If InsertToCustomerClubCHK.Checked = True Then
-                    SMSCls.InsertToCustomerClub(st, CurrentPerson.Title, CurrentPerson.AccountCode, BirthDayTXT.Text)
+                    SMSCls.InsertToCustomerClub(Mobile, CurrentPerson.Title, CurrentPerson.AccountCode, BirthDayTXT.Text)
                 End If
 
             End If
@@ -105,8 +105,7 @@ Partial Public Class AddPersonForm
 
     Private Sub LoadFormSetting()
         Try
-            Dim ThisFormName = MyBase.Name
-            PublicTools.SetFormBounds(Me, ThisFormName)
+            PublicTools.SetFormBounds(Me, MyBase.Name)
 
             FormLayout.RestoreFormLayoutFromDataBase(AddPersonLayout, Name)
 
@@ -177,11 +176,10 @@ Partial Public Class AddPersonForm
 
     Private Sub SaveFormSetting()
         Try
-            Dim ThisFormName = MyBase.Name
             ' Bounds are stored only in the Normal state, so maximized or minimized sizes never
             ' replace the saved ones.
             If WindowState = FormWindowState.Normal Then
-                MySetting.SqlSaveSetting("Interface." & ThisFormName & "Bound",
+                MySetting.SqlSaveSetting("Interface." & MyBase.Name & "Bound",
                                        MySetting.ConvertBoundToSrting(Bounds),
                                        MySetting.SettingType.Global)
             End If
@@ -196,7 +194,7 @@ Partial Public Class AddPersonForm
 
 #Region "Page Events"
 
-    Private Sub FactorForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub AddPersonForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SaveFormSetting()
         FormLayout.AddFormLayoutToDataBase(AddPersonLayout, Name)
     End Sub
@@ -205,7 +203,7 @@ Partial Public Class AddPersonForm
         LoadFormSetting()
     End Sub
 
-    Private Sub AddBankForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub AddPersonForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         NameBox.Focus()
     End Sub
 
@@ -227,13 +225,11 @@ Partial Public Class AddPersonForm
 
 #Region "Group"
     Private Sub SetGroupCMB()
-        Dim mtbl1 As DataTable = GoodCls.GroupList1
-        RepositoryItemGridGroup1.DataSource = mtbl1
+        RepositoryItemGridGroup1.DataSource = GoodCls.GroupList1
         RepositoryItemGridGroup1.ValueMember = "GroupId"
         RepositoryItemGridGroup1.DisplayMember = "GroupName"
 
-        Dim mtbl2 As DataTable = GoodCls.GroupList2
-        RepositoryItemGridGroup2.DataSource = mtbl2
+        RepositoryItemGridGroup2.DataSource = GoodCls.GroupList2
         RepositoryItemGridGroup2.ValueMember = "GroupId"
         RepositoryItemGridGroup2.DisplayMember = "GroupName"
 
@@ -389,10 +385,10 @@ Partial Public Class AddPersonForm
     ''' The adapter receives the grid's current table through the ByRef argument just before it
     ''' updates.
     ''' </summary>
-    Private Sub AU1_Beforeupdate(ByRef DT As DataTable) Handles Group1AU.Beforeupdate
+    Private Sub Group1AU_Beforeupdate(ByRef DT As DataTable) Handles Group1AU.Beforeupdate
         DT = DirectCast(Group1Grid.DataSource, DataTable)
     End Sub
-    Private Sub AU2_Beforeupdate(ByRef DT As DataTable) Handles Group2AU.Beforeupdate
+    Private Sub Group2AU_Beforeupdate(ByRef DT As DataTable) Handles Group2AU.Beforeupdate
         DT = DirectCast(Group2Grid.DataSource, DataTable)
     End Sub
 
@@ -434,8 +430,7 @@ Partial Public Class AddPersonForm
                 ' "+"-separated fields, and reading fewer than three fields throws an index error.
                 ' Any failure lands in the Catch, which clears the box and refocuses it.
                 Dim Card As String = CardNoTXT.EditValue.Substring(1, 28)
-                Dim MyArray(3) As String
-                MyArray = Card.Split("+"c)
+                Dim MyArray() As String = Card.Split("+"c)
                 CardNoTXT.EditValue = (ShaTool.PersianNumToEnglishNum(MyArray(0)))
                 If _CurrentPerson.AccountCode = 0 Then
                     CurrentPerson.IDCard1 = (ShaTool.PersianNumToEnglishNum(DataTools.NullFilter(MyArray(1), "")))
@@ -461,7 +456,7 @@ Partial Public Class AddPersonForm
         ValidCardTakhfifUser()
     End Sub
 
-    Private Sub gridView1_CustomRowCellEditForEditing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CustomRowCellEditEventArgs) Handles ActivityView.CustomRowCellEditForEditing
+    Private Sub ActivityView_CustomRowCellEditForEditing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CustomRowCellEditEventArgs) Handles ActivityView.CustomRowCellEditForEditing
         ' The trackbar editor is used only while ActivityPer is being edited. Display keeps the
         ' column's own editor.
         If e.Column Is colActivityPer Then
