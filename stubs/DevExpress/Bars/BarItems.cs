@@ -497,7 +497,7 @@ namespace DevExpress.XtraBars
         /// <summary>Builds the editor for the repository item, the way a grid cell does.</summary>
         void SetEditor(ToolStripControlHost h)
         {
-            Control c = edit != null ? edit.CreateEditor() : (Control)new DevExpress.XtraEditors.TextEdit();
+            Control c = edit != null ? edit.CreateEditor() : new DevExpress.XtraEditors.TextEdit();
             var panel = (Panel)h.Control;
             foreach (var old in panel.Controls.OfType<Control>().Where(x => !(x is Label)).ToList()) old.Dispose();
             c.Dock = DockStyle.Fill;

@@ -204,8 +204,7 @@ namespace DevExpress.XtraEditors
             if (!e.Handled && EnterMoveNextControl && e.KeyCode == Keys.Enter && e.Modifiers == Keys.None)
             {
                 e.Handled = true; e.SuppressKeyPress = true;
-                var form = FindForm();
-                (Parent ?? (Control)form)?.SelectNextControl(this, true, true, true, true);
+                (Parent ?? FindForm())?.SelectNextControl(this, true, true, true, true);
             }
         }
 

@@ -205,7 +205,7 @@ namespace DevExpress.XtraTab
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public DevExpress.Utils.DefaultBoolean ShowTabHeader { get => showTabHeader; set { showTabHeader = value; } }
         DevExpress.Utils.DefaultBoolean showTabHeader = DevExpress.Utils.DefaultBoolean.Default;
-        public DevExpress.XtraTab.TabHeaderLocation HeaderLocation { get => (TabHeaderLocation)(int)Alignment; set => Alignment = (TabAlignment)(int)value; }
+        public DevExpress.XtraTab.TabHeaderLocation HeaderLocation { get => (TabHeaderLocation)Alignment; set => Alignment = (TabAlignment)value; }
 
         protected override void OnControlAdded(ControlEventArgs e)
         {

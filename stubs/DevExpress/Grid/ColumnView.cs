@@ -91,7 +91,7 @@ namespace DevExpress.XtraGrid.Views.Base
         // ------------------------------------------------------------------ data
 
         /// <summary>The list the rows come from (for a DataTable or DataView: the view's own DataView).</summary>
-        public object DataSource => (object)ownView ?? list;
+        public object DataSource => ownView ?? list;
         internal IList DataList => list;
 
         internal override void OnGridControlChanged() { if (IsMainView) Bind(); }
