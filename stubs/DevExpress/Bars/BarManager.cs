@@ -167,9 +167,8 @@ namespace DevExpress.XtraBars.Commands
                 if (Gallery.ShowGroupCaption && !string.IsNullOrEmpty(g.Caption)) items.Add(new ToolStripLabel(g.Caption) { Font = new Font(Control.DefaultFont, FontStyle.Bold) });
                 foreach (var i in g.Items)
                 {
-                    var item = i;
                     var m = new ToolStripMenuItem(string.IsNullOrEmpty(i.Caption) ? i.Hint : i.Caption, i.ImageOptions.Image) { Available = i.Visible, Enabled = i.Enabled, Checked = i.Checked, ToolTipText = i.Description ?? i.Hint };
-                    m.Click += (s, e) => Gallery.PerformItemClick(item);
+                    m.Click += (s, e) => Gallery.PerformItemClick(i);
                     items.Add(m);
                 }
             }

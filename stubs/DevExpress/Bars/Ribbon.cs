@@ -322,9 +322,8 @@ namespace DevExpress.XtraBars.Ribbon
             }
             foreach (var p in pages)
             {
-                var page = p;
                 var tab = new ToolStripButton(p.Text) { Name = "Tab" + p.Name, Checked = p == selectedPage, Tag = p, Font = new Font(headerStrip.Font, p == selectedPage ? FontStyle.Bold : FontStyle.Regular) };
-                tab.Click += (s, e) => { SelectPage(page); if (Minimized) Minimized = false; };
+                tab.Click += (s, e) => { SelectPage(p); if (Minimized) Minimized = false; };
                 headerStrip.Items.Add(tab);
                 tab.Alignment = BarItem.StripAlignment(headerStrip, false);
             }
@@ -660,9 +659,8 @@ namespace DevExpress.XtraBars.Ribbon
             foreach (var item in Items)
             {
                 if (item is BackstageViewItemSeparator) { menu.Items.Add(new ToolStripSeparator { Available = item.Visible }); continue; }
-                var i = item;
                 var b = new ToolStripButton(item.Caption, item.ImageOptions.Image) { Name = item.Name, Available = item.Visible, Enabled = item.Enabled, Checked = item == selectedTab, TextImageRelation = TextImageRelation.ImageBeforeText };
-                b.Click += (s, e) => i.Press();
+                b.Click += (s, e) => item.Press();
                 menu.Items.Add(b);
             }
             menu.ResumeLayout();
@@ -803,9 +801,8 @@ namespace DevExpress.XtraBars.Ribbon
                 foreach (var g in Gallery.Groups)
                     foreach (var i in g.Items)
                     {
-                        var item = i;
                         var m = new ToolStripMenuItem(string.IsNullOrEmpty(i.Caption) ? i.Hint : i.Caption, i.ImageOptions.Image) { Available = i.Visible, Enabled = i.Enabled, Checked = i.Checked };
-                        m.Click += (s2, e2) => Gallery.PerformItemClick(item);
+                        m.Click += (s2, e2) => Gallery.PerformItemClick(i);
                         t.DropDownItems.Add(m);
                     }
             };

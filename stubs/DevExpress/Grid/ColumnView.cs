@@ -432,7 +432,7 @@ namespace DevExpress.XtraGrid.Views.Base
             set
             {
                 if (value == GridControl.AutoFilterRowHandle) { control?.FocusFilterRow(); return; }
-                if (value == GridControl.NewItemRowHandle) { var n = NewItemRow(); if (n != null) value = list.Count - 1; else { FocusNewItemPlaceholder(); return; } }
+                if (value == GridControl.NewItemRowHandle) { if (NewItemRow() != null) value = list.Count - 1; else { FocusNewItemPlaceholder(); return; } }
                 if (value < 0) { noFocusedRow = true; CheckFocusedRowChanged(); return; }
                 if (list == null || value >= list.Count) return;
                 noFocusedRow = false;

@@ -54,9 +54,7 @@ namespace DevExpress.XtraGrid
             {
                 if (v == null || v is DBNull) continue;
                 count++;
-                decimal d = 0;
-                bool isNum = RepositoryItemHelper.TryDecimal(v, out d);
-                if (isNum) sum += d; else numeric = false;
+                if (RepositoryItemHelper.TryDecimal(v, out decimal d)) sum += d; else numeric = false;
                 if (min == null || Compare(v, min) < 0) min = v;
                 if (max == null || Compare(v, max) > 0) max = v;
             }
