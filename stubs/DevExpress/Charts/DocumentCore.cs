@@ -311,7 +311,7 @@ namespace DevExpress.XtraPrinting.Native
             return sb.Append("}").ToString();
         }
 
-        static string X(string s) => WebUtility.HtmlEncode(s ?? "");
+        static string XmlText(string s) => WebUtility.HtmlEncode(s ?? "");
 
         static void Put(ZipWriter zip, string name, string text) => zip.Add(name, new UTF8Encoding(false).GetBytes(text));
 
@@ -342,7 +342,7 @@ namespace DevExpress.XtraPrinting.Native
                         foreach (var c in all[r])
                             sd.Append(double.TryParse(c, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out var d)
                                 ? "<c><v>" + d.ToString(System.Globalization.CultureInfo.InvariantCulture) + "</v></c>"
-                                : "<c t=\"inlineStr\"><is><t>" + X(c) + "</t></is></c>");
+                                : "<c t=\"inlineStr\"><is><t>" + XmlText(c) + "</t></is></c>");
                         sd.Append("</row>");
                     }
                     Put(zip, "xl/worksheets/sheet" + i + ".xml", "<?xml version=\"1.0\" encoding=\"UTF-8\"?><worksheet xmlns=\"http://schemas.openxmlformats.org/spreadsheetml/2006/main\"><sheetData>" + sd + "</sheetData></worksheet>");
@@ -358,7 +358,7 @@ namespace DevExpress.XtraPrinting.Native
         {
             if (File.Exists(path)) File.Delete(path);
             var body = new StringBuilder();
-            Action<string, bool> para = (s, bold) => body.Append("<w:p>" + (RightToLeft ? "<w:pPr><w:bidi/></w:pPr>" : "") + "<w:r>" + (bold ? "<w:rPr><w:b/></w:rPr>" : "") + "<w:t xml:space=\"preserve\">" + X(s) + "</w:t></w:r></w:p>");
+            Action<string, bool> para = (s, bold) => body.Append("<w:p>" + (RightToLeft ? "<w:pPr><w:bidi/></w:pPr>" : "") + "<w:r>" + (bold ? "<w:rPr><w:b/></w:rPr>" : "") + "<w:t xml:space=\"preserve\">" + XmlText(s) + "</w:t></w:r></w:p>");
             foreach (var t in AllTables())
             {
                 if (!string.IsNullOrEmpty(t.Caption)) para(t.Caption, true);

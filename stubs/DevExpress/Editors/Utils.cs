@@ -39,21 +39,21 @@ namespace DevExpress.Utils
     public class TextOptions
     {
         internal Action Changed;
-        HorzAlignment h; VertAlignment v; WordWrap w; Trimming t;
-        public HorzAlignment HAlignment { get => h; set { h = value; Changed?.Invoke(); } }
-        public VertAlignment VAlignment { get => v; set { v = value; Changed?.Invoke(); } }
-        public WordWrap WordWrap { get => w; set { w = value; Changed?.Invoke(); } }
-        public Trimming Trimming { get => t; set { t = value; Changed?.Invoke(); } }
+        HorzAlignment hAlignment; VertAlignment vAlignment; WordWrap wordWrap; Trimming trimming;
+        public HorzAlignment HAlignment { get => hAlignment; set { hAlignment = value; Changed?.Invoke(); } }
+        public VertAlignment VAlignment { get => vAlignment; set { vAlignment = value; Changed?.Invoke(); } }
+        public WordWrap WordWrap { get => wordWrap; set { wordWrap = value; Changed?.Invoke(); } }
+        public Trimming Trimming { get => trimming; set { trimming = value; Changed?.Invoke(); } }
 
         public ContentAlignment ToContentAlignment()
         {
-            int col = h == HorzAlignment.Center ? 1 : h == HorzAlignment.Far ? 2 : 0;
-            int row = v == VertAlignment.Top ? 0 : v == VertAlignment.Bottom ? 2 : 1;
+            int col = hAlignment == HorzAlignment.Center ? 1 : hAlignment == HorzAlignment.Far ? 2 : 0;
+            int row = vAlignment == VertAlignment.Top ? 0 : vAlignment == VertAlignment.Bottom ? 2 : 1;
             return (ContentAlignment)(1 << (row * 4 + col));
         }
 
         public HorizontalAlignment ToHorizontalAlignment() =>
-            h == HorzAlignment.Center ? HorizontalAlignment.Center : h == HorzAlignment.Far ? HorizontalAlignment.Right : HorizontalAlignment.Left;
+            hAlignment == HorzAlignment.Center ? HorizontalAlignment.Center : hAlignment == HorzAlignment.Far ? HorizontalAlignment.Right : HorizontalAlignment.Left;
     }
 
     /// <summary>Font, colours and text layout of a part of a control.</summary>
