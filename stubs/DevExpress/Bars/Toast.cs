@@ -79,11 +79,11 @@ namespace DevExpress.XtraBars.ToastNotifications
             form.Controls.Add(text); form.Controls.Add(pic);
             var area = Screen.PrimaryScreen.WorkingArea;
             form.Location = new Point(area.Right - form.Width - 8, area.Bottom - form.Height - 8);
-            bool activated = false;
-            text.Click += (s, e) => { activated = true; Activated?.Invoke(this, new ToastNotificationEventArgs(n.ID)); form.Close(); };
+            bool reported = false;
+            text.Click += (s, e) => { reported = true; Activated?.Invoke(this, new ToastNotificationEventArgs(n.ID)); form.Close(); };
             var timer = new Timer { Interval = 7000 };
-            timer.Tick += (s, e) => { timer.Stop(); if (!form.IsDisposed) { TimedOut?.Invoke(this, new ToastNotificationEventArgs(n.ID)); activated = true; form.Close(); } };
-            form.FormClosed += (s, e) => { timer.Dispose(); if (!activated) UserCancelled?.Invoke(this, new ToastNotificationEventArgs(n.ID)); };
+            timer.Tick += (s, e) => { timer.Stop(); if (!form.IsDisposed) { TimedOut?.Invoke(this, new ToastNotificationEventArgs(n.ID)); reported = true; form.Close(); } };
+            form.FormClosed += (s, e) => { timer.Dispose(); if (!reported) UserCancelled?.Invoke(this, new ToastNotificationEventArgs(n.ID)); };
             form.Show();
             timer.Start();
         }
