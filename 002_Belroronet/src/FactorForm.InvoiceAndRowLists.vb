@@ -299,13 +299,13 @@ Partial Public Class FactorForm
         MainGridView.PostEditor()
         Select Case Invoice.Type
             Case InvoiceCls.InvoiveTypeCST.Sell2
-                CurrentGood.GetPerAndFeeVisitorRow(1, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
+                CurrentGood.GetPerAndFeeVisitorRow(InvoiceCls.InvoiveTypeCST.Sell2, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
                 dr("VisitorFee") = CurrentGood.VisitorRowFee
                 ' The stored percent becomes a fraction, e.g. 12.5 is saved as 0.125. Invoice
                 ' types other than these two leave the fee and percent unchanged.
                 dr("VisitorPer") = CurrentGood.VisitorRowPer / 100
             Case InvoiceCls.InvoiveTypeCST.FromSell
-                CurrentGood.GetPerAndFeeVisitorRow(3, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
+                CurrentGood.GetPerAndFeeVisitorRow(InvoiceCls.InvoiveTypeCST.FromSell, CInt(MainGridView.GetFocusedRowCellValue("Visitor")))
                 dr("VisitorFee") = CurrentGood.VisitorRowFee
                 dr("VisitorPer") = CurrentGood.VisitorRowPer / 100
         End Select
