@@ -140,8 +140,7 @@ namespace SqlServer
                         bool positive = Byte() == 1;
                         var mag = Bytes(len - 1);
                         var m = new byte[16]; Buffer.BlockCopy(mag, 0, m, 0, Math.Min(16, mag.Length));
-                        var d = new decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), !positive, t.Scale);
-                        return d;
+                        return new decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), !positive, t.Scale);
                     }
                 case TdsType.DateN: { var x = Bytes(3); return new DateTime(1, 1, 1).AddDays(x[0] | x[1] << 8 | x[2] << 16); }
                 case TdsType.TimeN: { var x = Bytes(len); return TimeSpan.FromTicks(ScaledTicks(x, 0, len, t.Scale)); }
@@ -236,7 +235,7 @@ namespace SqlServer
                 case TdsType.TimeN: case TdsType.DateTime2N: case TdsType.DateTimeOffsetN: Byte(t.Scale); break;
                 case TdsType.BigVarBinary: case TdsType.BigBinary: UShort(t.MaxLength); break;
                 case TdsType.BigVarChar: case TdsType.BigChar: case TdsType.NVarChar: case TdsType.NChar:
-                    UShort(t.MaxLength); Bytes(t.Collation ?? TdsServerTypes.Collation); break;
+                    UShort(t.MaxLength); Bytes(t.Collation ?? SqlServer.TypeInfo.DefaultCollation); break;
                 default: throw new NotSupportedException("cannot write TDS type 0x" + t.Type.ToString("X2"));
             }
         }
@@ -370,11 +369,6 @@ namespace SqlServer
                 default: return v.ToString();
             }
         }
-    }
-
-    static class TdsServerTypes
-    {
-        public static readonly byte[] Collation = TypeInfo.DefaultCollation;
     }
 
     /// <summary>Packet framing over one TCP connection.</summary>

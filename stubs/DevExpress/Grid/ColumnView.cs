@@ -91,7 +91,7 @@ namespace DevExpress.XtraGrid.Views.Base
         // ------------------------------------------------------------------ data
 
         /// <summary>The list the rows come from (for a DataTable or DataView: the view's own DataView).</summary>
-        public object DataSource => (object)ownView ?? list;
+        public object DataSource => ownView ?? list;
         internal IList DataList => list;
 
         internal override void OnGridControlChanged() { if (IsMainView) Bind(); }
@@ -432,7 +432,7 @@ namespace DevExpress.XtraGrid.Views.Base
             set
             {
                 if (value == GridControl.AutoFilterRowHandle) { control?.FocusFilterRow(); return; }
-                if (value == GridControl.NewItemRowHandle) { var n = NewItemRow(); if (n != null) value = list.Count - 1; else { FocusNewItemPlaceholder(); return; } }
+                if (value == GridControl.NewItemRowHandle) { if (NewItemRow() != null) value = list.Count - 1; else { FocusNewItemPlaceholder(); return; } }
                 if (value < 0) { noFocusedRow = true; CheckFocusedRowChanged(); return; }
                 if (list == null || value >= list.Count) return;
                 noFocusedRow = false;
