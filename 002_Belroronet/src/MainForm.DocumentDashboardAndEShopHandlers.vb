@@ -95,9 +95,9 @@ Partial Public Class MainForm
         Dim Password As String = CStr(SqlGetSetting("Program.WebSitePass", "", MySetting.SettingType.User, Nothing))
         Dim URL As String
         Dim sha As New SHA1CLS()
-        ' The user name goes into the path as stored. The password is sent only as the output of
-        ' passwordEncryptSHA, never in plain form.
-        URL = String.Format("http://www.vendor-portal.example/customer/login/customer_login/{0}/{1}", Username, sha.passwordEncryptSHA(Password))
+        ' The user name goes into the path escaped, so a space, slash or # in it stays part of the
+        ' name. The password is sent only as the output of passwordEncryptSHA, never in plain form.
+        URL = String.Format("http://www.vendor-portal.example/customer/login/customer_login/{0}/{1}", Uri.EscapeDataString(Username), sha.passwordEncryptSHA(Password))
         ' On .NET Framework, Process.Start with a URL opens it in the default browser.
         System.Diagnostics.Process.Start(URL)
     End Sub
