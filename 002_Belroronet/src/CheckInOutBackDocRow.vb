@@ -75,6 +75,17 @@ Public Class CheckInOutBackDocRow
         CMD.Execute(True)
         CMD.Dispose()
     End Sub
+    ''' <summary>
+    ''' Gives the cheque back to the row it was paid back from (LinkRtnFrom), as that row's save
+    ''' writes it: its payee, its row and document, today's pass date.
+    ''' </summary>
+    Private Sub Me_BeforeRemove(CurrentCMD As MySqlServer.CustomCommand) Handles MyBase.BeforeDelete
+        Dim Spend As New DocRowCls(LinkRtnFrom, CurrentCMD)
+        Dim CMD As New MySqlServer.CustomCommand("[STPCheckInOutUpdate]", Nothing, CommandType.StoredProcedure, CurrentCMD)
+        CMD.Parameters("DocDetailCode", CheckIn.DetailCode, "PassDate", AppVar.TodayDate, "PassMiladiDate", AppVar.TodayMiladiDate, "LastDocDetail", LinkRtnFrom, "ToAccountSysCode", Spend.SeccondAccount, "LastDocCode", Spend.DocCode, "IsReject", CheckIn.IsReject, "RejectDate", CheckIn.RejectDate, "IsReturnToOwner", Spend.SeccondAccount = CheckIn.Belongto)
+        CMD.Execute(True)
+        CMD.Dispose()
+    End Sub
     Public Overrides Property AmountStatus As AmountStatusEnum
         Get
             ' Any outgoing amount makes the row invalid, so reading the status throws rather than

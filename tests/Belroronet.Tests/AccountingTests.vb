@@ -174,6 +174,36 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' Deleting that return row from its voucher leaves the cheque with the payee again, as the
+    ''' spending row put it, not in hand.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletedReturnRowLeavesTheChequeWithThePayee()
+        StartAccounting()
+        Dim Payee As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim DocIn As Integer = NewDoc(0), DocOut As Integer = NewDoc(0), DocBack As Integer = NewDoc(0)
+        Try
+            Dim Chk As New CheckInDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankName = "Mellat", .ACCNo = "D" & Serial}
+            Row(Chk, DocIn, 600D)
+            Dim Spend As DocRowCls = Row(New CheckInOutDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode}, DocOut, 600D)
+            Dim Back As New CheckInOutBackDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode, .LinkRtnFrom = Spend.DetailCode, .LinkRtnMain = Chk.DetailCode}
+            Row(Back, DocBack, 600D)
+            Assert.Equal(CheckInDocRow.Status.ReturnKharjCheck, New CheckInDocRow(Chk.DetailCode).StatusID)
+
+            Call New CheckInOutBackDocRow(Back.DetailCode).Remove(Nothing)
+            Dim Cheque As New CheckInDocRow(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.KharjCheck, Cheque.StatusID)
+            Assert.Equal(Payee.AccountCode, Cheque.ToAccountSysCode)
+            Assert.Equal(Spend.DetailCode, Cheque.LastDocDetail)
+            Assert.Equal(DocOut, Cheque.LastDocCode)
+        Finally
+            DeleteDocs(DocBack, DocOut, DocIn)
+            Payee.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A received cheque put in a bank (CheckInDocRow.CheckInToBank, as the received-cheque list's
     ''' menu calls it) is in the bank with its clearing voucher and on that bank's deposit slip,
     ''' whose grid info prints the slip's rows; taken back it is in hand without that voucher; put
