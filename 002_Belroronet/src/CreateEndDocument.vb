@@ -17,14 +17,15 @@ Public Class CreateEndDocument
     Public Overrides Sub Execute(fiscalYearObj As FiscalYearCls, CMD As PelvaVel.MySqlServer.CustomCommand)
         If fiscalYearObj.CloseKind = FiscalYearCls.CloseKindEnum.NotDeleteDoc Then
             ' No offset row is added here. Save throws unless AccountRemainList already sums to
-            ' zero. The voucher is dated with newYearInfo.EndDateShamsi.
+            ' zero. The voucher is dated with docDate, which the caller sets to the end of the year
+            ' being closed.
             createDoc = New CreateDocCls(ReverseRemain(fiscalYearObj.AccountRemainList), AppVar.YearId, fiscalYearObj.projetId,
                                          fiscalYearObj.projectName, 3, AppVar.YearName,
                                          String.Format(My.Resources.FinancialYear_EndDocHeaderComment, AppVar.YearName),
                                          String.Format(My.Resources.FinancialYear_EndDocDetailComment, AppVar.YearName),
                                          0,
                                          AppVar.ProfitAndLossSummaryAccountCode,
-                                         fiscalYearObj.newYearInfo.EndDateShamsi)
+                                         fiscalYearObj.docDate)
             createDoc.Save(CMD)
         End If
         If successor IsNot Nothing Then successor.Execute(fiscalYearObj, CMD)

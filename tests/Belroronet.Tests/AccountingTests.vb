@@ -314,6 +314,34 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' The closing voucher (the year closing window's closing-voucher button) is dated at the end of
+    ''' the year it closes, which that button puts in docDate, though the new year's dates are
+    ''' already filled in.
+    ''' </summary>
+    <Fact>
+    Public Sub ClosingVoucherIsDatedAtTheEndOfTheYearItCloses()
+        StartAccounting()
+        Dim Year As New FiscalYearCls("9999/99/99", AppVar.YearId, -1)
+        Year.AccountRemainList = New List(Of AccountRemain)
+        Year.newYearInfo = New FiscalYearInfoViewModel With {.Id = AppVar.YearId + 1, .Title = "next", .StartDateShamsi = LocalSets.MYDate.AddDayToShamsi(AppVar.EndYearDate, 1),
+            .EndDateShamsi = LocalSets.MYDate.AddDayToShamsi(AppVar.EndYearDate, 365)}
+        Year.docDate = AppVar.EndYearDate
+        Using Cmd As New CustomCommand("", Nothing, CommandType.StoredProcedure)
+            Cmd.BeginTrans()
+            Try
+                Dim Closing As New CreateEndDocument
+                Closing.Execute(Year, Cmd)
+                Using Read As New CustomCommand("select DocDate from DocTbl where SysCode = @C", Nothing, CommandType.Text, Cmd)
+                    Read.Parameters("@C", Closing.createDoc.docCode)
+                    Assert.Equal(AppVar.EndYearDate, CStr(Read.ExecuteScalar()))
+                End Using
+            Finally
+                Cmd.RollBack()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The simple receipt form takes a voucher of cheques and one person row, which it finds as row
     ''' type 0; a plain row out of the cheque account settles a cheque only when it links to one
     ''' (the bank voucher's rows do not).
