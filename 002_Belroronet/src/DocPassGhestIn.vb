@@ -389,9 +389,9 @@ Public Class DocPassGhestIn
                 BenefitDocRow.AmountOut = SurchargeAmounBox.EditValue
             End If
             If BenefitDocRow.OwnerDoc Is Nothing Then Document.AddRow(BenefitDocRow)
-            BenefitDocRow.Cur1Amount = CDec(CurrencyChangeBottonBankAmount.Cur1RepBox.EditValue)
-            BenefitDocRow.Cur2Amount = CDec(CurrencyChangeBottonBankAmount.Cur2RepBox.EditValue)
-            BenefitDocRow.Cur3Amount = CDec(CurrencyChangeBottonBankAmount.Cur3RepBox.EditValue)
+            BenefitDocRow.Cur1Amount = CDec(CurrencyChangeBottonCtrl1.Cur1RepBox.EditValue)
+            BenefitDocRow.Cur2Amount = CDec(CurrencyChangeBottonCtrl1.Cur2RepBox.EditValue)
+            BenefitDocRow.Cur3Amount = CDec(CurrencyChangeBottonCtrl1.Cur3RepBox.EditValue)
         End If
         ' Existing installment rows are marked Handled first. The loop below then adds a document
         ' row only for grid rows not yet tied to one.

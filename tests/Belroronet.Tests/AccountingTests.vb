@@ -146,6 +146,34 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' Settling instalments (DocPassGhestIn) with a surcharge and a bank payment whose currency
+    ''' amounts were entered: the surcharge row takes the currency amounts of its own box, not the
+    ''' bank payment's.
+    ''' </summary>
+    <Fact>
+    Public Sub InstalmentSurchargeRowDoesNotTakeTheBankCurrencyAmounts()
+        StartAccounting()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        Using Form As New DocPassGhestIn
+            Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Dim Control = Function(Name As String) GetType(DocPassGhestIn).GetProperty(Name, Flags).GetValue(Form)
+            GetType(DocPassGhestIn).GetMethod("MakeDatatable", Flags).Invoke(Form, Nothing)
+            Form.Document = New DocumentCls
+            CType(Control("BankAmountBox"), DevExpress.XtraEditors.TextEdit).EditValue = 1200D
+            CType(Control("SurchargeAmounBox"), DevExpress.XtraEditors.TextEdit).EditValue = 200D
+            Dim BankCurrency As Object = Control("CurrencyChangeBottonBankAmount")
+            For Each Box In {"Cur1RepBox", "Cur2RepBox", "Cur3RepBox"}
+                CType(GetType(CurrencyChangeBottonCtrl).GetProperty(Box, Flags).GetValue(BankCurrency), DevExpress.XtraBars.BarEditItem).EditValue = 12D
+            Next
+            GetType(DocPassGhestIn).GetMethod("SaveDocumentData", Flags).Invoke(Form, Nothing)
+
+            Dim Surcharge As DocRowCls = Form.Document.GetSpecialDocRow(DocRowCls.DocRowTypeCst.Benefit)
+            Assert.Equal(200D, Surcharge.AmountOut)
+            Assert.Equal({0D, 0D, 0D}, {Surcharge.Cur1Amount, Surcharge.Cur2Amount, Surcharge.Cur3Amount})
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Undoing a cheque's spend (DocTemplate.CheckInOutFromPerson's return row): the cheque has no
     ''' link again and can be spent again, and the undone spend keeps its return, so its undo is not
     ''' offered twice.
