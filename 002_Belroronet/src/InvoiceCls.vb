@@ -1228,7 +1228,7 @@ Public Class InvoiceCls
                            "@ServerInvoiceSerial", ServerInvoiceSerial, "@ServerTypeID", ServerTypeID, "Mobile", Mobile, "Address", Address,
                            "ShopToken", ShopToken, "ZipCode", ZipCode, "DeliverName", DeliverName, "StatusID", StatusID,
                            "StatusPromp", StatusPromp,
-                           "ShopID", ShopID, "Field1", Field1, "Field2", Field2, "Field3", Field3, "Field4", Field4, "Benefit", ProfitAmount - CostAmount,
+                           "ShopID", ShopID, "Field1", Field1, "Field2", Field2, "Field3", Field3, "Field4", Field4, "Benefit", ProfitAmount,
                            "ProjectID", ProjectID, "IsFirstRemain", IsFirstRemain, "YearId", yearId)
             ' With no signature, DBNull is sent so the image column stays empty.
             cmd.Parameter("Signature", IIf(Signature IsNot Nothing, Signature, DBNull.Value), SqlDbType.Image)
@@ -1260,7 +1260,7 @@ Public Class InvoiceCls
                            "DriversSysCode", DriversSysCode, "DistributorSysCode", DistributorSysCode, "SettlementSysCode", SettlementSysCode, "Visitor2per", Visitor2per,
                            "InvoiceNo", InvoiceNo, "VisitorSyscode", VisitorSyscode, "@RecievedDate", RecieveDate, "@DeliveredtDate", DeliverDate, "@paymentDate", PaymentDate, "@FollowDate", FollowDate,
                            "CurrencyID", CurrencyID, "CurRateDef", CurRateDef, "BaseRate", BaseRate, "BranchTelID", BranchTelID,
-                           "Mobile", Mobile, "Address", Address, "ZipCode", ZipCode, "DeliverName", DeliverName, "Field1", Field1, "Field2", Field2, "Field3", Field3, "Field4", Field4, "Benefit", ProfitAmount - CostAmount, "ProjectID", ProjectID)
+                           "Mobile", Mobile, "Address", Address, "ZipCode", ZipCode, "DeliverName", DeliverName, "Field1", Field1, "Field2", Field2, "Field3", Field3, "Field4", Field4, "Benefit", ProfitAmount, "ProjectID", ProjectID)
             cmd.Execute(True)
         Catch ex As Exception
             Throw New CustomException(My.Resources.EXCMakeHeader, ex)

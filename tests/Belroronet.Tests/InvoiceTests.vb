@@ -175,6 +175,26 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' The stored profit of an invoice with an extra cost: the rows' profit (2700, at no buying
+    ''' price) less the cost of 200 once, when saved and again when edited.
+    ''' </summary>
+    <Fact>
+    Public Sub StoredProfitTakesTheCostsOffOnce()
+        Dim Cost = CInt(Sql("insert into InvoiceCostTbl (Title, Sign) values (@T, 1) returning SysCode", "@T", "freight " & Guid.NewGuid().ToString("N")))
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        For Each R As DataRow In Inv.InvoiceCost.Rows
+            If CInt(R("SysCode")) = Cost Then R("Amount") = 200
+        Next
+        Save(Inv)
+        Assert.Equal(2500D, CDec(Sql("select Benefit from InvoiceTbl where InvoiceSerialNo = @S", "@S", Inv.InvoiceSerial)))
+        Dim Loaded As New InvoiceCls(Inv.InvoiceSerial, 0)
+        Save(Loaded)
+        Assert.Equal(2500D, CDec(Sql("select Benefit from InvoiceTbl where InvoiceSerialNo = @S", "@S", Inv.InvoiceSerial)))
+    End Sub
+
+    ''' <summary>
     ''' A customer's price list (PricingCls): saved with its rows, read back, and its prices made the
     ''' goods' sale prices (ViewPricing's re-pricing); then deleted.
     ''' </summary>
