@@ -425,24 +425,33 @@ Public Class MovadianInvoiceForm
             MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
         End Try
     End Sub
-    Private Sub ReSendBtn_Click(sender As Object, e As EventArgs) Handles ReSendBtn.Click
-        ' The splash handling is the same as in InqueryBtn_Click.
+    Private Async Sub ReSendBtn_Click(sender As Object, e As EventArgs) Handles ReSendBtn.Click
+        ' The splash handling is the same as in InqueryBtn_Click; the send and its messages are
+        ' those of SendInvoiceBtn_Click, on the rows selected in this tab.
         Dim SplashScreen = Loading.Show(Me)
         Try
             Try
-                If WaitingConfirmGridView.SelectedRowsCount = 0 Then
+                Dim reqCount = HasErrorGridView.SelectedRowsCount
+                If reqCount = 0 Then
                     MyErrorMsgBox(My.Resources.NoRowSelected, Nothing, "")
                     Exit Sub
                 End If
-                Dim TaxInvoiceService = New TaxInvoiceService(WaitingConfirmGridView)
-                Dim ErrCount = 0
-                Dim PendingCount = 0
-                Dim ConfirmCount = TaxInvoiceService.Inquiry(ErrCount, PendingCount)
-                Dim Msg As New Text.StringBuilder
-                If ErrCount > 0 Then Msg.Append(String.Format(My.Resources.Tax_InquiryError_Msg, ErrCount))
-                If ConfirmCount > 0 Then Msg.Append(String.Format(My.Resources.Tax_InquiryConfirm_Msg, ConfirmCount))
-                If PendingCount > 0 Then Msg.Append(String.Format(My.Resources.Tax_InquiryPending_Msg, PendingCount))
-                MyMsgBox(Msg.ToString, MsgBoxStyle.OkOnly, "", Nothing, "")
+                Dim TaxInvoiceService = New TaxInvoiceService(HasErrorGridView)
+                Dim doneCount = Await TaxInvoiceService.SendInvoices
+                Select Case doneCount
+                    Case reqCount
+                        MyMsgBox(My.Resources.Tax_SendInvoice_AllRowsSuccess, MsgBoxStyle.OkOnly, "", Nothing, "")
+                    Case -1
+                        MyErrorMsgBox(My.Resources.Tax_SendInvoice_AllRowshasError, Nothing, "")
+                    Case -2
+                        MyErrorMsgBox(My.Resources.Tax_SendInvoice_CanNotConnectToServer, Nothing, "")
+                    Case -3
+                        MyErrorMsgBox(My.Resources.Tax_SendInvoice_NotGetResponeFromServer, Nothing, "")
+                    Case -4
+                        MyErrorMsgBox(My.Resources.Tax_SendInvoice_ErrorWhileSaveReferencesId, Nothing, "")
+                    Case Else
+                        MyErrorMsgBox(String.Format(My.Resources.Tax_SendInvoice_SomeRowSuccessSomeRowError, doneCount, reqCount - doneCount), Nothing, "")
+                End Select
             Catch ex As Exception
                 MyErrorMsgBox(ex, "", False, PublicTools.EmailErrMsg(ex, System.Reflection.MethodBase.GetCurrentMethod, ""))
             End Try

@@ -140,8 +140,11 @@ Public Class TaxTests
         Sql("delete from InvoiceTbl where InvoiceSerialNo = @S", "@S", serial)
     End Sub
 
-    ''' <summary>A tab's grid holding this invoice's rows of the tab's list procedure, selected.</summary>
-    Private Shared Function Tab(stpName As String, serial As Integer) As GridView
+    ''' <summary>
+    ''' A tab's grid (a new one, or the form's View) holding this invoice's rows of the tab's list
+    ''' procedure, selected.
+    ''' </summary>
+    Private Shared Function Tab(stpName As String, serial As Integer, Optional View As GridView = Nothing) As GridView
         Dim Today = LocalSets.MYDate.MiladiToShamsi(Date.Today)
         Dim List = Proc(stpName, "@StartDate", Today, "@EndDate", Today)
         Dim Rows = List.Clone()
@@ -151,10 +154,12 @@ Public Class TaxTests
         Assert.NotEqual(0, Rows.Rows.Count)
         ' No Windows Forms message loop runs here to resume the send's awaits on.
         Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
-        Dim Grid As New GridControl
-        Dim View As New GridView(Grid)
-        Grid.MainView = View
-        Grid.DataSource = Rows
+        If View Is Nothing Then
+            Dim NewGrid As New GridControl
+            View = New GridView(NewGrid)
+            NewGrid.MainView = View
+        End If
+        View.GridControl.DataSource = Rows
         For i = 0 To Rows.Rows.Count - 1
             View.SelectRow(i)
         Next
@@ -234,6 +239,47 @@ Public Class TaxTests
             ' A correction needs a confirmed original, which this invoice has not.
             Assert.Equal(0, New TaxInvoiceService(Tab("Tax_ListInvoices", Serial), 1, 1, 1, 2, 1).PrepearInvoice(Err))
             Assert.Equal(1, Err)
+        Finally
+            Drop(Serial)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The error tab's resend button (MovadianInvoiceForm): a rejected invoice, its amounts
+    ''' mended, selected in that tab is sent again and waits for the authority's answer.
+    ''' </summary>
+    <Fact>
+    Public Async Function RejectedInvoiceIsResentFromTheErrorTab() As Threading.Tasks.Task
+        UseAdminAndSetting()
+        Dim Serial = NewSale()
+        Try
+            Dim Err = 0, ErrCount = 0, Pending = 0
+            Assert.Equal(1, New TaxInvoiceService(Tab("Tax_ListInvoices", Serial), 1, 1, 1, 1, 3).PrepearInvoice(Err))
+            Assert.Equal(1, Await New TaxInvoiceService(Tab("Tax_ListTaxInvoiceNotSend", Serial)).SendInvoices())
+            Assert.Equal(0, New TaxInvoiceService(Tab("Tax_ListTaxInvoiceWaiting", Serial)).Inquiry(ErrCount, Pending))
+            Assert.Equal(3, Status(Serial))
+            Dim Model = New TaxInvoiceService().GetTaxInvoice(CInt(Sql("select Id from TaxInvoices where InvoiceSerialNo = @S", "@S", Serial)))
+            Model.CashAmount = 1000
+            Model.PersonAmount = 1970
+            Assert.True(TaxInvoiceService.Update(Model))
+
+            ' Its message box is closed, so that the test fails instead of waiting.
+            Dim CloseBoxes As New Threading.Timer(Sub()
+                                                      For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                          Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                      Next
+                                                  End Sub, Nothing, 2000, 1000)
+            Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Using Frm As New MovadianInvoiceForm
+                Tab("Tax_ListTaxInvoiceHasError", Serial, CType(GetType(MovadianInvoiceForm).GetProperty("HasErrorGridView", Flags).GetValue(Frm), GridView))
+                GetType(MovadianInvoiceForm).GetMethod("ReSendBtn_Click", Flags).Invoke(Frm, {Nothing, EventArgs.Empty})
+                For i = 1 To 40
+                    If Status(Serial) = 2 Then Exit For
+                    Threading.Thread.Sleep(250)
+                Next
+            End Using
+            CloseBoxes.Dispose()
+            Assert.Equal(2, Status(Serial))
         Finally
             Drop(Serial)
         End Try
