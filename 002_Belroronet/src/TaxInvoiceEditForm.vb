@@ -231,6 +231,7 @@ Public Class TaxInvoiceEditForm
 
             If _iv Is Nothing Then
                 MyMsg.MyErrorMsgBox(My.Resources.Tax_IrTaxIdNotValidErr)
+                Return False
             End If
 
 
