@@ -140,10 +140,12 @@ Public Class DistributionCls
                 ' retry must create it again.
                 NewDistributionSerial = DistributionSerial
 
-                ' A positive serial edits the existing header. Zero or less creates a new one,
-                ' and the create step sets DistributionSerial from the procedure's return
+                ' A positive serial edits the existing header, and its old body rows are
+                ' deleted so that CreateDetail writes the body once. Zero or less creates a new
+                ' one, and the create step sets DistributionSerial from the procedure's return
                 ' value.
                 If DistributionSerial > 0 Then
+                    DeleteDetail(CMD)
                     EditDistributionHeader(CurrentCMD:=CMD)
                 Else
                     CreateDistributionHeader(CurrentCMD:=CMD)

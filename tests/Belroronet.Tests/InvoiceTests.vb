@@ -260,6 +260,30 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' A saved distribution list opened and saved again (DistributionForm's edit) keeps its one
+    ''' invoice once.
+    ''' </summary>
+    <Fact>
+    Public Sub EditedDistributionListKeepsItsInvoicesOnce()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Save(Inv)
+        Dim D As New DistributionCls
+        D.DistributionDate = Inv.InvoiceDate : D.DistributionMiladiDate = Date.Today
+        D.DistributionNo = D.NewDistributionNo()
+        Dim R As DataRow = D.DistributionBody.NewRow
+        R("InvoiceSerialCode") = Inv.InvoiceSerial : R("InvoiceCode") = Inv.InvoiceSerial : R("RowNo") = 1
+        D.DistributionBody.Rows.Add(R)
+        D.Save()
+
+        Dim Edited As New DistributionCls(D.DistributionSerial)
+        Edited.Comment = "edited"
+        Edited.Save()
+        Assert.Equal(1, New DistributionCls(D.DistributionSerial).DistributionBody.Rows.Count)
+    End Sub
+
+    ''' <summary>
     ''' Issuing a sale (FactorForm through InvoiceCls): the header and its row are
     ''' stored, read back with the same totals, listed among the sales, changed and deleted.
     ''' </summary>
