@@ -198,11 +198,11 @@ Public Class DistributionCls
     End Sub
 
     ''' <summary>
-    ''' Checks the Pricing_Delete policy before deleting. When CurrentCmd is passed, the delete
-    ''' joins that command's transaction.
+    ''' Checks the DistributionList_Delete policy before deleting. When CurrentCmd is passed, the
+    ''' delete joins that command's transaction.
     ''' </summary>
     Public Sub Delete(Optional CurrentCmd As CustomCommand = Nothing)
-        CheckPolicy(UsermanagerCls.PolicyEnum.Pricing_Delete)
+        CheckPolicy(UsermanagerCls.PolicyEnum.DistributionList_Delete)
         With New CustomCommand("STPDeleteDistribution", CurrentCMD:=CurrentCmd)
             .Parameters("SysCode", DistributionSerial)
             .Execute()

@@ -284,6 +284,30 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' A user whose group may delete distribution lists (and not price lists) deletes a list, as
+    ''' the list's menu offers it to that user.
+    ''' </summary>
+    <Fact>
+    Public Sub DistributionListIsDeletedByAUserAllowedToDeleteDistributionLists()
+        Dim D As New DistributionCls
+        D.DistributionDate = LocalSets.MYDate.MiladiToShamsi(Date.Today) : D.DistributionMiladiDate = Date.Today
+        D.DistributionNo = D.NewDistributionNo()
+        D.Save()
+        Dim Group = UsermanagerCls.AddGroup("G" & Guid.NewGuid().ToString("N").Substring(0, 12))
+        UsermanagerCls.AddPolicy(Group, {New UsermanagerCls.Policys With {.PolicyID = UsermanagerCls.PolicyEnum.DistributionList_Delete, .PolicyValue = 1}})
+        Dim Admin = AppVar.CurrentUser
+        AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = 0, .UserGroupId = Group}
+        UserLoginManager.FillPolicyTable()
+        Try
+            D.Delete()
+        Finally
+            AppVar.CurrentUser = Admin
+            UserLoginManager.FillPolicyTable()
+        End Try
+        Assert.Throws(Of MyObjects.CustomException)(Function() New DistributionCls(D.DistributionSerial))
+    End Sub
+
+    ''' <summary>
     ''' Issuing a sale (FactorForm through InvoiceCls): the header and its row are
     ''' stored, read back with the same totals, listed among the sales, changed and deleted.
     ''' </summary>
