@@ -175,6 +175,26 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
+    ''' The stored profit of an invoice with an extra cost: the rows' profit (2700, at no buying
+    ''' price) less the cost of 200 once, when saved and again when edited.
+    ''' </summary>
+    <Fact>
+    Public Sub StoredProfitTakesTheCostsOffOnce()
+        Dim Cost = CInt(Sql("insert into InvoiceCostTbl (Title, Sign) values (@T, 1) returning SysCode", "@T", "freight " & Guid.NewGuid().ToString("N")))
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        For Each R As DataRow In Inv.InvoiceCost.Rows
+            If CInt(R("SysCode")) = Cost Then R("Amount") = 200
+        Next
+        Save(Inv)
+        Assert.Equal(2500D, CDec(Sql("select Benefit from InvoiceTbl where InvoiceSerialNo = @S", "@S", Inv.InvoiceSerial)))
+        Dim Loaded As New InvoiceCls(Inv.InvoiceSerial, 0)
+        Save(Loaded)
+        Assert.Equal(2500D, CDec(Sql("select Benefit from InvoiceTbl where InvoiceSerialNo = @S", "@S", Inv.InvoiceSerial)))
+    End Sub
+
+    ''' <summary>
     ''' A customer's price list (PricingCls): saved with its rows, read back, and its prices made the
     ''' goods' sale prices (ViewPricing's re-pricing); then deleted.
     ''' </summary>
@@ -237,6 +257,54 @@ Public Class InvoiceTests
         Assert.Equal(2970D, CDec(Loaded.DistributionBody.Rows(0)("TotalAmount")))
         Assert.Equal(D.DistributionSerial, New InvoiceCls(Inv.InvoiceSerial, 0).DistributionSerial)
         Assert.DoesNotContain(DistributionCls.ListInvoiceForDistribution().Rows.Cast(Of DataRow), Function(x) CInt(x("InvoiceSerialNo")) = Inv.InvoiceSerial)
+    End Sub
+
+    ''' <summary>
+    ''' A saved distribution list opened and saved again (DistributionForm's edit) keeps its one
+    ''' invoice once.
+    ''' </summary>
+    <Fact>
+    Public Sub EditedDistributionListKeepsItsInvoicesOnce()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Save(Inv)
+        Dim D As New DistributionCls
+        D.DistributionDate = Inv.InvoiceDate : D.DistributionMiladiDate = Date.Today
+        D.DistributionNo = D.NewDistributionNo()
+        Dim R As DataRow = D.DistributionBody.NewRow
+        R("InvoiceSerialCode") = Inv.InvoiceSerial : R("InvoiceCode") = Inv.InvoiceSerial : R("RowNo") = 1
+        D.DistributionBody.Rows.Add(R)
+        D.Save()
+
+        Dim Edited As New DistributionCls(D.DistributionSerial)
+        Edited.Comment = "edited"
+        Edited.Save()
+        Assert.Equal(1, New DistributionCls(D.DistributionSerial).DistributionBody.Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' A user whose group may delete distribution lists (and not price lists) deletes a list, as
+    ''' the list's menu offers it to that user.
+    ''' </summary>
+    <Fact>
+    Public Sub DistributionListIsDeletedByAUserAllowedToDeleteDistributionLists()
+        Dim D As New DistributionCls
+        D.DistributionDate = LocalSets.MYDate.MiladiToShamsi(Date.Today) : D.DistributionMiladiDate = Date.Today
+        D.DistributionNo = D.NewDistributionNo()
+        D.Save()
+        Dim Group = UsermanagerCls.AddGroup("G" & Guid.NewGuid().ToString("N").Substring(0, 12))
+        UsermanagerCls.AddPolicy(Group, {New UsermanagerCls.Policys With {.PolicyID = UsermanagerCls.PolicyEnum.DistributionList_Delete, .PolicyValue = 1}})
+        Dim Admin = AppVar.CurrentUser
+        AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = 0, .UserGroupId = Group}
+        UserLoginManager.FillPolicyTable()
+        Try
+            D.Delete()
+        Finally
+            AppVar.CurrentUser = Admin
+            UserLoginManager.FillPolicyTable()
+        End Try
+        Assert.Throws(Of MyObjects.CustomException)(Function() New DistributionCls(D.DistributionSerial))
     End Sub
 
     ''' <summary>
