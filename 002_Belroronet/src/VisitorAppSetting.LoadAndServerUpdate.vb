@@ -290,7 +290,7 @@ Partial Public Class VisitorAppSetting
                             ' Web service proxies leave a value-type field out of the request
                             ' unless its Specified flag is True.
                             Doc.Fk_AccountSyscodeSpecified = True
-                            Doc.SysCode = -1
+                            Doc.SysCodeSpecified = True
                             DeleteArr.Add(Doc)
                         Next
                         ' Unlike the batches, this reply is not checked. Only an exception stops

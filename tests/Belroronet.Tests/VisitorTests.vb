@@ -44,6 +44,69 @@ Public Class VisitorTests
         Return DT.Rows.Cast(Of DataRow).Select(Function(R) CInt(R(Column))).ToList()
     End Function
 
+    Private Const Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+
+    ''' <summary>
+    ''' Points the program's service client at a local endpoint that answers every call with "ok"
+    ''' and keeps what it was sent, and closes the message boxes the window shows; Dispose puts the
+    ''' client back.
+    ''' </summary>
+    Private Class OkService
+        Implements IDisposable
+        Public ReadOnly Requests As New List(Of String)
+        Private ReadOnly Listener As New Net.HttpListener
+        Private ReadOnly OldUrl As String = Service.Url
+        Private ReadOnly OldCheck As String = Configuration.ConfigurationManager.AppSettings("InternetCheck.Url")
+        Private ReadOnly CloseBoxes As New Threading.Timer(Sub()
+                                                               For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                                   Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                               Next
+                                                           End Sub, Nothing, 2000, 1000)
+
+        Public Sub New()
+            Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            Probe.Start()
+            Dim Port = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
+            Probe.Stop()
+            Listener.Prefixes.Add($"http://127.0.0.1:{Port}/")
+            Listener.Start()
+            Dim Worker As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+            Worker.Start()
+            Service.Url = $"http://127.0.0.1:{Port}/BelroroService.svc"
+            ' The internet check reads its address from the settings, which the test host does not
+            ' load: this endpoint answers it too.
+            GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", Flags).SetValue(Configuration.ConfigurationManager.AppSettings, False)
+            Configuration.ConfigurationManager.AppSettings("InternetCheck.Url") = Service.Url
+        End Sub
+
+        Private Sub Serve()
+            While Listener.IsListening
+                Try
+                    Dim Ctx = Listener.GetContext()
+                    Dim Op = If(Ctx.Request.Headers("SOAPAction"), "").Trim(""""c).Split("/"c).Last()
+                    Using Reader As New IO.StreamReader(Ctx.Request.InputStream)
+                        SyncLock Requests
+                            Requests.Add(Reader.ReadToEnd())
+                        End SyncLock
+                    End Using
+                    Dim Bytes = Text.Encoding.UTF8.GetBytes($"<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><{Op}Response xmlns=""http://tempuri.org/""><{Op}Result>ok</{Op}Result></{Op}Response></s:Body></s:Envelope>")
+                    Ctx.Response.ContentType = "text/xml; charset=utf-8"
+                    Ctx.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
+                    Ctx.Response.Close()
+                Catch
+                    Exit While
+                End Try
+            End While
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            CloseBoxes.Dispose()
+            Service.Url = OldUrl
+            Configuration.ConfigurationManager.AppSettings("InternetCheck.Url") = OldCheck
+            Listener.Close()
+        End Sub
+    End Class
+
     ''' <summary>
     ''' Goods to the service: a new good is listed as changed, the service takes the block ("1"),
     ''' the confirmation clears it, and an edit lists it again.
@@ -130,6 +193,31 @@ Public Class VisitorTests
             Assert.Contains(Person, Codes(DT, "Fk_AccountSyscode"))
             DataProvider.PersonSaleHistory_DeleteConfirm(DT)
             Assert.DoesNotContain(Person, Codes(DataProvider.PersonSaleHistory_Delete(), "Fk_AccountSyscode"))
+        Finally
+            Scalar("delete from DocTbl where SysCode = @D", "D", Doc)
+            Scalar("delete from CodeMNGDWNTbl where AccountSysCode = @P", "P", Person)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A person's voucher row deleted here goes to the service's delete with its own code when the
+    ''' window sends the sale history.
+    ''' </summary>
+    <Fact>
+    Public Sub ADeletedVoucherRowIsSentToTheServiceWithItsCode()
+        Dim Person = NewPerson(5)
+        Dim Doc = CInt(Scalar("insert into DocTbl (DocDate) values ('1405/09/23') returning SysCode"))
+        Try
+            Dim Row = CInt(Scalar("insert into DocDetailTbl (FK_DocSysCode, FK_AccountSysCode, AmmountIn) values (@D, @P, 5000) returning SysCode", "D", Doc, "P", Person))
+            Scalar("delete from DocDetailTbl where SysCode = @R", "R", Row)
+            Using Ok As New OkService, Form As New VisitorAppSetting
+                For Each P In GetType(VisitorAppSetting).GetProperties(Flags).Where(Function(X) X.PropertyType Is GetType(DevExpress.XtraEditors.CheckEdit))
+                    CType(P.GetValue(Form), DevExpress.XtraEditors.CheckEdit).Checked = (P.Name = "chkSaleHistory")
+                Next
+                GetType(VisitorAppSetting).GetMethod("UpdateServerBTN_Click", Flags).Invoke(Form, {Nothing, EventArgs.Empty})
+                Dim Sent = Ok.Requests.Single(Function(R) R.Contains("<PersonDocDetail_Delete"))
+                Assert.Contains($"<SysCode>{Row}</SysCode><Fk_AccountSyscode>{Person}</Fk_AccountSyscode>", Sent)
+            End Using
         Finally
             Scalar("delete from DocTbl where SysCode = @D", "D", Doc)
             Scalar("delete from CodeMNGDWNTbl where AccountSysCode = @P", "P", Person)
