@@ -249,12 +249,13 @@ Partial Public Class VisitorAppSetting
     Private Sub GetInvoiceAndPerson()
         Try
             ' The timer is turned off first so that no further ticks start a second download while
-            ' this one runs.
+            ' this one runs, and on again afterwards while automatic download stays checked.
             InvoiceTimer.Enabled = False
             GetPerson()
             GetInvoice(False, True)
         Catch ex As Exception
-            InvoiceTimer.Enabled = True
+        Finally
+            InvoiceTimer.Enabled = AutoDownloadInvoiceAndPersonCHK.Checked
         End Try
     End Sub
 

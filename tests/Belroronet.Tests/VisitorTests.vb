@@ -225,6 +225,22 @@ Public Class VisitorTests
     End Sub
 
     ''' <summary>
+    ''' The automatic invoice download stops its timer while it runs and starts it again after a
+    ''' run that ends without an error escaping.
+    ''' </summary>
+    <Fact>
+    Public Sub TheAutomaticInvoiceDownloadRunsAgainAfterARun()
+        Using Ok As New OkService, Form As New VisitorAppSetting
+            Dim Timer = CType(GetType(VisitorAppSetting).GetProperty("InvoiceTimer", Flags).GetValue(Form), System.Timers.Timer)
+            Timer.Interval = 3600000
+            CType(GetType(VisitorAppSetting).GetProperty("AutoDownloadInvoiceAndPersonCHK", Flags).GetValue(Form), DevExpress.XtraEditors.CheckEdit).Checked = True
+            Assert.True(Timer.Enabled)
+            GetType(VisitorAppSetting).GetMethod("GetInvoiceAndPerson", Flags).Invoke(Form, Nothing)
+            Assert.True(Timer.Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Sale invoices to the service: a changed invoice goes with its rows and "ok" confirms it; a
     ''' deleted invoice waits to be deleted on the service until that is confirmed.
     ''' </summary>
