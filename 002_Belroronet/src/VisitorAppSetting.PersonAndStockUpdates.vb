@@ -105,15 +105,15 @@ Partial Public Class VisitorAppSetting
                         dt = _dt
                         dt.TableName = NameOf(Person)
                         ' A batch is confirmed only when the service answers "ok". Otherwise the
-                        ' method waits 2 seconds and resends the same batch through
-                        ' PersonUpdateRemain. If that also fails, the table name is added to
-                        ' ErrList and the loop moves on to the next batch.
+                        ' method waits 2 seconds and resends the same batch once. If that also
+                        ' fails, the table name is added to ErrList and the loop moves on to the
+                        ' next batch.
                         Status = MS.Person_Update_WithoutDeleteV2(dt, DongleCode)
                         If Status = "ok" Then
                             Person_UpdateConfirm(dt)
                         Else
                             Threading.Thread.Sleep(2000)
-                            Status = MS.PersonUpdateRemain(dt, DongleCode)
+                            Status = MS.Person_Update_WithoutDeleteV2(dt, DongleCode)
                             If Status = "ok" Then
                                 Person_UpdateConfirm(dt)
                             Else

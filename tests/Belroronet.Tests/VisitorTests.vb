@@ -48,8 +48,8 @@ Public Class VisitorTests
 
     ''' <summary>
     ''' Points the program's service client at a local endpoint that answers every call with "ok"
-    ''' and keeps what it was sent, and closes the message boxes the window shows; Dispose puts the
-    ''' client back.
+    ''' (the calls named in Refused with "0") and keeps what it was sent, and closes the message
+    ''' boxes the window shows; Dispose puts the client back.
     ''' </summary>
     Private Class OkService
         Implements IDisposable
@@ -63,7 +63,10 @@ Public Class VisitorTests
                                                                Next
                                                            End Sub, Nothing, 2000, 1000)
 
-        Public Sub New()
+        Private ReadOnly Refused As String()
+
+        Public Sub New(ParamArray Refused As String())
+            Me.Refused = Refused
             Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
             Probe.Start()
             Dim Port = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -89,7 +92,7 @@ Public Class VisitorTests
                             Requests.Add(Reader.ReadToEnd())
                         End SyncLock
                     End Using
-                    Dim Bytes = Text.Encoding.UTF8.GetBytes($"<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><{Op}Response xmlns=""http://tempuri.org/""><{Op}Result>ok</{Op}Result></{Op}Response></s:Body></s:Envelope>")
+                    Dim Bytes = Text.Encoding.UTF8.GetBytes($"<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><{Op}Response xmlns=""http://tempuri.org/""><{Op}Result>{If(Refused.Contains(Op), "0", "ok")}</{Op}Result></{Op}Response></s:Body></s:Envelope>")
                     Ctx.Response.ContentType = "text/xml; charset=utf-8"
                     Ctx.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
                     Ctx.Response.Close()
@@ -165,6 +168,25 @@ Public Class VisitorTests
         End Try
         ' The deleted account waits to be deleted on the service.
         Assert.Contains(Person, Codes(DataProvider.CodeMNGDWN_Deleted(), "AccountSysCode"))
+    End Sub
+
+    ''' <summary>
+    ''' A person batch the service refuses, on the first send and on the retry, stays waiting to be
+    ''' sent and is listed among the errors.
+    ''' </summary>
+    <Fact>
+    Public Sub APersonBatchTheServiceRefusesStaysWaiting()
+        Dim Person = NewPerson(5)
+        Try
+            Using Ok As New OkService("Person_Update_WithoutDeleteV2"), Form As New VisitorAppSetting
+                Dim Errors As New List(Of String)
+                Form.UpdatePerson(False, Errors)
+                Assert.NotEmpty(Errors)
+                Assert.Contains(Person, Codes(DataProvider.Person_GetAll(), "FK_AccountSysCode"))
+            End Using
+        Finally
+            Scalar("delete from CodeMNGDWNTbl where AccountSysCode = @P", "P", Person)
+        End Try
     End Sub
 
     ''' <summary>
