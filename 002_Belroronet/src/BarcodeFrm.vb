@@ -453,7 +453,7 @@ Ando:
 
     Private Sub SaveBtn_Click(sender As Object, e As EventArgs) Handles SaveBtn.Click
         Try
-            Save()
+            If Not Save() Then Exit Sub
             GridLayoutManagerCTRL1.RefreshData()
             MyMsgBox(My.Resources.DataSavedSuccessfully)
         Catch ex As Exception

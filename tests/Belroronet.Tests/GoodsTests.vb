@@ -603,6 +603,45 @@ Public Class GoodsTests
     End Sub
 
     ''' <summary>
+    ''' Saving the labels (BarcodeFrm's Save button) while the server refuses a row, here one whose
+    ''' good was deleted meanwhile: the error is shown and no success message follows it.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelsSaveRefusedByTheServerIsNotReportedAsSaved()
+        Dim Good As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Gone As GoodCls = NewGood(Guid.NewGuid().ToString("N"))
+        Dim Boxes As New List(Of String)
+        Try
+            Using F As New BarcodeFrm
+                DesignerMember(F, "GridLayoutManagerCTRL1").GridInfoObject = New GridInfosManager("Barcode").DefaultGridInfo
+                F.Show()
+                DesignerMember(F, "GridLayoutManagerCTRL1").RestoreDataSource()
+                Dim DT As DataTable = DesignerMember(F, "MainGrid").DataSource
+                DT.Rows(0)("GoodCode") = Good.SysCode : DT.Rows(0)("SysCode") = Good.SysCode : DT.Rows(0)("Quantity") = 1
+                DT.Rows(1)("GoodCode") = Gone.SysCode : DT.Rows(1)("SysCode") = Gone.SysCode : DT.Rows(1)("Quantity") = 1
+                Gone.Delete()
+                ' Each box is closed by its No or OK button, and its text kept.
+                Dim Tick As New Windows.Forms.Timer With {.Interval = 300}
+                AddHandler Tick.Tick, Sub()
+                                          For Each Box In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(B) B.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) IsNot Nothing).ToList
+                                              Boxes.Add(CStr(Box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
+                                              Box.Controls.OfType(Of Windows.Forms.Button).OrderBy(Function(B) B.Text.Replace("&", "") <> "No").First.PerformClick()
+                                          Next
+                                      End Sub
+                Tick.Start()
+                F.GetType.GetMethod("SaveBtn_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, {Nothing, EventArgs.Empty})
+                Tick.Dispose()
+                DT.RejectChanges()
+            End Using
+            Assert.Equal(1, Boxes.Count)
+            Assert.Equal(1, CInt(Scalar("select count(*) from BarcodeTbl where GoodCode = @G", "G", Good.SysCode)))
+        Finally
+            Run("delete from BarcodeTbl where GoodCode = @G", "G", Good.SysCode)
+            Good.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A warehouse count (WarehouseCountingFrm through WarehouseCountingCls): a count of 6 against a
     ''' booked remain of 5 keeps a row of 1 valued at the good's last purchase fee, the amount its
     ''' adjustment voucher row takes.
