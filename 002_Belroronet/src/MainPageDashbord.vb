@@ -78,7 +78,7 @@ Public Class MainPageDashbord
             CostTotalTL.Elements(0).Text = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage_CostCurrentMonth, True), Format(dt.Rows(4).Item(1), "#,###"), 0)
             CostTotalTL.Elements(1).Text = My.Resources.DshCostMonthTXT
             'BanksRemain
-            BanksRemainTI.Elements(0).Text = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage_SalseCurrentMonth, True), Format(dt.Rows(0).Item(1), "#,###"), 0)
+            BanksRemainTI.Elements(0).Text = IIf(CheckPolicy(UsermanagerCls.PolicyEnum.ManagerDashboard_Chart_CashAndBank, True), Format(dt.Rows(0).Item(1), "#,###"), 0)
             BanksRemainTI.Elements(1).Text = My.Resources.DshBankRemainTXT
             ' Frame indices follow the designer order. Only frame 2 has a second element.
             AnimationTile.Frames(2).Elements(0).Text = AppVar.LockInfo.HID.ToString

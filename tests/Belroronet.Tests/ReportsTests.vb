@@ -123,6 +123,39 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' The main dashboard (MainPageDashbord) of a user whose group may see this month's sales but
+    ''' not the cash and bank figures: the bank balance tile shows 0, not the banks' balance.
+    ''' </summary>
+    <Fact>
+    Public Sub DashboardBankTileFollowsTheCashAndBankPolicy()
+        NewDoc("1399/01/10", NewAccount(4, "bank"), 5000)
+        AppVar.TodayMiladiDate = Date.Today
+        AppVar.LockInfo = New LockCls
+        Dim Id = UsermanagerCls.AddGroup("group " & Guid.NewGuid().ToString("N"))
+        Try
+            Dim Pols = UsermanagerCls.PolicysTable(Id)
+            For Each Allowed In {UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage, UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage_SalseCurrentMonth}
+                Pols(Array.FindIndex(Pols, Function(p) p.PolicyID = Allowed)).PolicyValue = 1
+            Next
+            UsermanagerCls.AddPolicy(Id, Pols)
+            AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = Integer.MaxValue, .UserGroupId = Id}
+            UserLoginManager.FillPolicyTable()
+            Using F As New MainPageDashbord
+                F.Show()
+                Dim Tile = CType(F.GetType.GetProperty("BanksRemainTI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), DevExpress.XtraEditors.TileItem)
+                ' The tiles are filled when the tile values have come back.
+                Dim Until = Date.Now.AddSeconds(20)
+                Do While Tile.Elements(1).Text = "element2" AndAlso Date.Now < Until
+                    Windows.Forms.Application.DoEvents()
+                Loop
+                Assert.Equal("0", Tile.Elements(0).Text)
+            End Using
+        Finally
+            UsermanagerCls.RemoveAllPolicy(Id)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A dashboard made in the designer (DashboardDesignerCLS): created with its file, listed,
     ''' loaded back, renamed, saved again and deleted.
     ''' </summary>
