@@ -25,9 +25,9 @@ Public Class DashboardViewer
 
     Private Sub dashboardViewer1_ConfigureDataConnection(sender As Object, e As DashboardConfigureDataConnectionEventArgs) Handles DashboardViewer1.ConfigureDataConnection
 
-        If DashboardCLS.UseCurrentDatabase = True Then
+        ' A source that is not MS SQL, such as an extract, keeps its own connection.
+        If DashboardCLS.UseCurrentDatabase = True AndAlso TypeOf e.ConnectionParameters Is DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters Then
             Dim extractParams = TryCast(e.ConnectionParameters, ExtractDataSourceConnectionParameters)
-            ' Throws InvalidCastException when the dashboard's connection is not an MS SQL one.
             Dim cp = DirectCast(e.ConnectionParameters, DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters)
             cp.DatabaseName = DefaultConnection.DatabaseName
             ' Builds a named-instance address, e.g. computer "PC01" and server "SQLEXPRESS" give

@@ -191,6 +191,21 @@ Public Class ReportsTests
         Assert.Equal(0, New DashboardDesignerCLS(D.ID).ID)
     End Sub
 
+    ''' <summary>
+    ''' A stored dashboard on the current database (DashboardViewer) whose data source is not an MS
+    ''' SQL one, here an extract: the source keeps its own connection and the dashboard loads.
+    ''' </summary>
+    <Fact>
+    Public Sub DashboardOnTheCurrentDatabaseKeepsAnExtractSource()
+        Using Viewer As New DashboardViewer
+            Viewer.DashboardCLS = New DashboardDesignerCLS With {.UseCurrentDatabase = True}
+            Dim Extract As New DevExpress.DataAccess.ConnectionParameters.ExtractDataSourceConnectionParameters("sales.dat")
+            Dim E As New DevExpress.DashboardCommon.DashboardConfigureDataConnectionEventArgs("extract", "sales", Extract)
+            Viewer.GetType.GetMethod("dashboardViewer1_ConfigureDataConnection", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Viewer, {Nothing, E})
+            Assert.Same(Extract, E.ConnectionParameters)
+        End Using
+    End Sub
+
     Private Shared Function Viewed(ByVal SysCode As Integer, ByVal Receiver As Integer) As Boolean
         Return CBool(ScaduleDetailForm.List(0, False, Receiver).Select("SysCode = " & SysCode)(0)("Viwed"))
     End Function
