@@ -81,7 +81,6 @@ Partial Class GroupFilterForm
         'GroupLikePNL
         '
         resources.ApplyResources(Me.GroupLikePNL, "GroupLikePNL")
-        Me.GroupLikePNL.Controls.Add(Me.GroupLikeOpt)
         Me.GroupLikePNL.Controls.Add(Me.LikeBox)
         Me.GroupLikePNL.Controls.Add(Me.LikeCMB)
         Me.GroupLikePNL.Name = "GroupLikePNL"
@@ -146,6 +145,7 @@ Partial Class GroupFilterForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
         Me.Controls.Add(Me.GroupListOpt)
+        Me.Controls.Add(Me.GroupLikeOpt)
         Me.Controls.Add(Me.GroupLikePNL)
         Me.Controls.Add(Me.GroupListPNL)
         Me.Controls.Add(Me.TableLayoutPanel1)

@@ -522,6 +522,27 @@ Public Class GoodsTests
     End Function
 
     ''' <summary>
+    ''' The group filter (GroupFilterForm): choosing "like" while "list" is chosen leaves only "like"
+    ''' chosen with only its panel enabled, and "list" can be chosen back.
+    ''' </summary>
+    <Fact>
+    Public Sub GroupFilterTakesOneOptionAtATime()
+        Using F As New GroupFilterForm
+            F.Show()
+            Dim ListOpt As Windows.Forms.RadioButton = DesignerMember(F, "GroupListOpt")
+            Dim LikeOpt As Windows.Forms.RadioButton = DesignerMember(F, "GroupLikeOpt")
+            LikeOpt.PerformClick()
+            Assert.True(LikeOpt.Checked)
+            Assert.False(ListOpt.Checked)
+            Assert.False(DesignerMember(F, "GroupListPNL").Enabled)
+            ListOpt.PerformClick()
+            Assert.False(LikeOpt.Checked)
+            Assert.False(DesignerMember(F, "GroupLikePNL").Enabled)
+            Assert.True(LikeOpt.Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Serial numbers of a good's rows (SerialNoForm, as its CustomShow prepares it): the form
     ''' counts up to the last filled row and hands back only the filled serials, in order.
     ''' </summary>
