@@ -5,8 +5,10 @@ Imports PelvaVel.MySqlServer
 ''' <summary>
 ''' The manager's charts, the stored dashboards, the reminders between users and the parameters of
 ''' the data-driven reports (Belroronet) against the SQL Server stand-in, on the default connection
-''' that LocalSetting.inf of the test folder names.
+''' that LocalSetting.inf of the test folder names. A case here signs in a user of its own, so no
+''' other class runs beside them.
 ''' </summary>
+<Collection("ReportsTests")>
 Public Class ReportsTests
 
     Public Sub New()
@@ -132,28 +134,39 @@ Public Class ReportsTests
         AppVar.TodayMiladiDate = Date.Today
         AppVar.LockInfo = New LockCls
         Dim Id = UsermanagerCls.AddGroup("group " & Guid.NewGuid().ToString("N"))
+        Dim Context = Threading.SynchronizationContext.Current, Before = AppVar.CurrentUser
+        Dim User As New UsermanagerCls.Users With {.UID = Integer.MaxValue, .UserGroupId = Id}
         Try
             Dim Pols = UsermanagerCls.PolicysTable(Id)
             For Each Allowed In {UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage, UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage_SalseCurrentMonth}
                 Pols(Array.FindIndex(Pols, Function(p) p.PolicyID = Allowed)).PolicyValue = 1
             Next
             UsermanagerCls.AddPolicy(Id, Pols)
-            AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = Integer.MaxValue, .UserGroupId = Id}
+            AppVar.CurrentUser = User
             UserLoginManager.FillPolicyTable()
             Using F As New MainPageDashbord
-                F.Show()
+                ' The tiles are filled after an Await, here on a pool thread (a new form sets the
+                ' Windows Forms context, whose posts wait for a message loop).
+                Threading.SynchronizationContext.SetSynchronizationContext(New PoolContext)
+                F.GetType.GetMethod("LoadData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
                 Dim Tile = CType(F.GetType.GetProperty("BanksRemainTI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), DevExpress.XtraEditors.TileItem)
-                ' The tiles are filled when the tile values have come back.
                 Dim Until = Date.Now.AddSeconds(20)
                 Do While Tile.Elements(1).Text = "element2" AndAlso Date.Now < Until
-                    Windows.Forms.Application.DoEvents()
+                    Threading.Thread.Sleep(50)
                 Loop
                 Assert.Equal("0", Tile.Elements(0).Text)
             End Using
         Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(Context)
+            AppVar.CurrentUser = Before
             UsermanagerCls.RemoveAllPolicy(Id)
         End Try
     End Sub
+
+    ''' <summary>Runs what an Await hands back on a pool thread, as the base context does.</summary>
+    Private Class PoolContext
+        Inherits Threading.SynchronizationContext
+    End Class
 
     ''' <summary>
     ''' A dashboard made in the designer (DashboardDesignerCLS): created with its file, listed,
@@ -489,4 +502,8 @@ Public Class ReportsTests
             Assert.NotNull(Report.Report.Bands("Detail"))
         Next
     End Sub
+End Class
+
+<CollectionDefinition("ReportsTests", DisableParallelization:=True)>
+Public Class ReportsTestsCollection
 End Class
