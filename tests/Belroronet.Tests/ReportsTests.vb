@@ -5,8 +5,10 @@ Imports PelvaVel.MySqlServer
 ''' <summary>
 ''' The manager's charts, the stored dashboards, the reminders between users and the parameters of
 ''' the data-driven reports (Belroronet) against the SQL Server stand-in, on the default connection
-''' that LocalSetting.inf of the test folder names.
+''' that LocalSetting.inf of the test folder names. A case here signs in a user of its own, so no
+''' other class runs beside them.
 ''' </summary>
+<Collection("ReportsTests")>
 Public Class ReportsTests
 
     Public Sub New()
@@ -123,6 +125,50 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' The main dashboard (MainPageDashbord) of a user whose group may see this month's sales but
+    ''' not the cash and bank figures: the bank balance tile shows 0, not the banks' balance.
+    ''' </summary>
+    <Fact>
+    Public Sub DashboardBankTileFollowsTheCashAndBankPolicy()
+        NewDoc("1399/01/10", NewAccount(4, "bank"), 5000)
+        AppVar.TodayMiladiDate = Date.Today
+        AppVar.LockInfo = New LockCls
+        Dim Id = UsermanagerCls.AddGroup("group " & Guid.NewGuid().ToString("N"))
+        Dim Context = Threading.SynchronizationContext.Current, Before = AppVar.CurrentUser
+        Dim User As New UsermanagerCls.Users With {.UID = Integer.MaxValue, .UserGroupId = Id}
+        Try
+            Dim Pols = UsermanagerCls.PolicysTable(Id)
+            For Each Allowed In {UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage, UsermanagerCls.PolicyEnum.ManagerDashboard_MainPage_SalseCurrentMonth}
+                Pols(Array.FindIndex(Pols, Function(p) p.PolicyID = Allowed)).PolicyValue = 1
+            Next
+            UsermanagerCls.AddPolicy(Id, Pols)
+            AppVar.CurrentUser = User
+            UserLoginManager.FillPolicyTable()
+            Using F As New MainPageDashbord
+                ' The tiles are filled after an Await, here on a pool thread (a new form sets the
+                ' Windows Forms context, whose posts wait for a message loop).
+                Threading.SynchronizationContext.SetSynchronizationContext(New PoolContext)
+                F.GetType.GetMethod("LoadData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+                Dim Tile = CType(F.GetType.GetProperty("BanksRemainTI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), DevExpress.XtraEditors.TileItem)
+                Dim Until = Date.Now.AddSeconds(20)
+                Do While Tile.Elements(1).Text = "element2" AndAlso Date.Now < Until
+                    Threading.Thread.Sleep(50)
+                Loop
+                Assert.Equal("0", Tile.Elements(0).Text)
+            End Using
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(Context)
+            AppVar.CurrentUser = Before
+            UsermanagerCls.RemoveAllPolicy(Id)
+        End Try
+    End Sub
+
+    ''' <summary>Runs what an Await hands back on a pool thread, as the base context does.</summary>
+    Private Class PoolContext
+        Inherits Threading.SynchronizationContext
+    End Class
+
+    ''' <summary>
     ''' A dashboard made in the designer (DashboardDesignerCLS): created with its file, listed,
     ''' loaded back, renamed, saved again and deleted.
     ''' </summary>
@@ -156,6 +202,21 @@ Public Class ReportsTests
         Assert.Empty(DashboardDesignerCLS.List().Select("ID = " & D.ID))
         ' A dashboard no longer stored loads as a new one.
         Assert.Equal(0, New DashboardDesignerCLS(D.ID).ID)
+    End Sub
+
+    ''' <summary>
+    ''' A stored dashboard on the current database (DashboardViewer) whose data source is not an MS
+    ''' SQL one, here an extract: the source keeps its own connection and the dashboard loads.
+    ''' </summary>
+    <Fact>
+    Public Sub DashboardOnTheCurrentDatabaseKeepsAnExtractSource()
+        Using Viewer As New DashboardViewer
+            Viewer.DashboardCLS = New DashboardDesignerCLS With {.UseCurrentDatabase = True}
+            Dim Extract As New DevExpress.DataAccess.ConnectionParameters.ExtractDataSourceConnectionParameters("sales.dat")
+            Dim E As New DevExpress.DashboardCommon.DashboardConfigureDataConnectionEventArgs("extract", "sales", Extract)
+            Viewer.GetType.GetMethod("dashboardViewer1_ConfigureDataConnection", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Viewer, {Nothing, E})
+            Assert.Same(Extract, E.ConnectionParameters)
+        End Using
     End Sub
 
     Private Shared Function Viewed(ByVal SysCode As Integer, ByVal Receiver As Integer) As Boolean
@@ -441,4 +502,8 @@ Public Class ReportsTests
             Assert.NotNull(Report.Report.Bands("Detail"))
         Next
     End Sub
+End Class
+
+<CollectionDefinition("ReportsTests", DisableParallelization:=True)>
+Public Class ReportsTestsCollection
 End Class
