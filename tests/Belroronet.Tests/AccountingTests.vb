@@ -146,6 +146,34 @@ Public Class AccountingTests
     End Sub
 
     ''' <summary>
+    ''' Settling instalments (DocPassGhestIn) with a surcharge and a bank payment whose currency
+    ''' amounts were entered: the surcharge row takes the currency amounts of its own box, not the
+    ''' bank payment's.
+    ''' </summary>
+    <Fact>
+    Public Sub InstalmentSurchargeRowDoesNotTakeTheBankCurrencyAmounts()
+        StartAccounting()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        Using Form As New DocPassGhestIn
+            Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Dim Control = Function(Name As String) GetType(DocPassGhestIn).GetProperty(Name, Flags).GetValue(Form)
+            GetType(DocPassGhestIn).GetMethod("MakeDatatable", Flags).Invoke(Form, Nothing)
+            Form.Document = New DocumentCls
+            CType(Control("BankAmountBox"), DevExpress.XtraEditors.TextEdit).EditValue = 1200D
+            CType(Control("SurchargeAmounBox"), DevExpress.XtraEditors.TextEdit).EditValue = 200D
+            Dim BankCurrency As Object = Control("CurrencyChangeBottonBankAmount")
+            For Each Box In {"Cur1RepBox", "Cur2RepBox", "Cur3RepBox"}
+                CType(GetType(CurrencyChangeBottonCtrl).GetProperty(Box, Flags).GetValue(BankCurrency), DevExpress.XtraBars.BarEditItem).EditValue = 12D
+            Next
+            GetType(DocPassGhestIn).GetMethod("SaveDocumentData", Flags).Invoke(Form, Nothing)
+
+            Dim Surcharge As DocRowCls = Form.Document.GetSpecialDocRow(DocRowCls.DocRowTypeCst.Benefit)
+            Assert.Equal(200D, Surcharge.AmountOut)
+            Assert.Equal({0D, 0D, 0D}, {Surcharge.Cur1Amount, Surcharge.Cur2Amount, Surcharge.Cur3Amount})
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Undoing a cheque's spend (DocTemplate.CheckInOutFromPerson's return row): the cheque has no
     ''' link again and can be spent again, and the undone spend keeps its return, so its undo is not
     ''' offered twice.
@@ -167,6 +195,36 @@ Public Class AccountingTests
             Assert.NotEqual(0, New DocRowCls(Spend.DetailCode).LinkRtnTo)
             Dim Again As DocRowCls = Row(New CheckInOutDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode}, DocOut, 800D)
             Assert.Equal(Again.DetailCode, New CheckInDocRow(Chk.DetailCode).LinkedTo)
+        Finally
+            DeleteDocs(DocBack, DocOut, DocIn)
+            Payee.Delete()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Deleting that return row from its voucher leaves the cheque with the payee again, as the
+    ''' spending row put it, not in hand.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletedReturnRowLeavesTheChequeWithThePayee()
+        StartAccounting()
+        Dim Payee As AccountCls = NewAccount(AccountCls.CSTAcountCode0.Person)
+        Dim Serial As Long = CLng(Date.Now.Ticks Mod 1000000000L)
+        Dim DocIn As Integer = NewDoc(0), DocOut As Integer = NewDoc(0), DocBack As Integer = NewDoc(0)
+        Try
+            Dim Chk As New CheckInDocRow With {.SerialNo = Serial, .CheckDate = AppVar.StartYearDate, .BankName = "Mellat", .ACCNo = "D" & Serial}
+            Row(Chk, DocIn, 600D)
+            Dim Spend As DocRowCls = Row(New CheckInOutDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode}, DocOut, 600D)
+            Dim Back As New CheckInOutBackDocRow(New CheckInDocRow(Chk.DetailCode)) With {.SeccondAccount = Payee.AccountCode, .LinkRtnFrom = Spend.DetailCode, .LinkRtnMain = Chk.DetailCode}
+            Row(Back, DocBack, 600D)
+            Assert.Equal(CheckInDocRow.Status.ReturnKharjCheck, New CheckInDocRow(Chk.DetailCode).StatusID)
+
+            Call New CheckInOutBackDocRow(Back.DetailCode).Remove(Nothing)
+            Dim Cheque As New CheckInDocRow(Chk.DetailCode)
+            Assert.Equal(CheckInDocRow.Status.KharjCheck, Cheque.StatusID)
+            Assert.Equal(Payee.AccountCode, Cheque.ToAccountSysCode)
+            Assert.Equal(Spend.DetailCode, Cheque.LastDocDetail)
+            Assert.Equal(DocOut, Cheque.LastDocCode)
         Finally
             DeleteDocs(DocBack, DocOut, DocIn)
             Payee.Delete()
@@ -280,6 +338,34 @@ Public Class AccountingTests
             Assert.Equal(400D, CDec(CType(Control("SaveBenefitAmountBox"), DevExpress.XtraEditors.TextEdit).EditValue))
             Assert.Equal(600D, CDec(Partners.Rows(0)("Amount")))
             Assert.Equal(1000D, Year.PartnerBenefitList.Sum(Function(x) x.remain))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The closing voucher (the year closing window's closing-voucher button) is dated at the end of
+    ''' the year it closes, which that button puts in docDate, though the new year's dates are
+    ''' already filled in.
+    ''' </summary>
+    <Fact>
+    Public Sub ClosingVoucherIsDatedAtTheEndOfTheYearItCloses()
+        StartAccounting()
+        Dim Year As New FiscalYearCls("9999/99/99", AppVar.YearId, -1)
+        Year.AccountRemainList = New List(Of AccountRemain)
+        Year.newYearInfo = New FiscalYearInfoViewModel With {.Id = AppVar.YearId + 1, .Title = "next", .StartDateShamsi = LocalSets.MYDate.AddDayToShamsi(AppVar.EndYearDate, 1),
+            .EndDateShamsi = LocalSets.MYDate.AddDayToShamsi(AppVar.EndYearDate, 365)}
+        Year.docDate = AppVar.EndYearDate
+        Using Cmd As New CustomCommand("", Nothing, CommandType.StoredProcedure)
+            Cmd.BeginTrans()
+            Try
+                Dim Closing As New CreateEndDocument
+                Closing.Execute(Year, Cmd)
+                Using Read As New CustomCommand("select DocDate from DocTbl where SysCode = @C", Nothing, CommandType.Text, Cmd)
+                    Read.Parameters("@C", Closing.createDoc.docCode)
+                    Assert.Equal(AppVar.EndYearDate, CStr(Read.ExecuteScalar()))
+                End Using
+            Finally
+                Cmd.RollBack()
+            End Try
         End Using
     End Sub
 
