@@ -382,11 +382,12 @@ Public Class MapForm
     Private Sub ZoneCMB_TextChanged(sender As Object, e As EventArgs) Handles ZoneCMB.TextChanged
         Try
             ZonePolygonLstBox.Items.Clear()
+            ZoneOverlay.Clear()
             If ZoneCMB.EditValue IsNot Nothing Then
                 Dim Cmd = New CustomCommand("[StpGetPolygonOfZone]", Nothing, CommandType.StoredProcedure, Nothing, False, False, 0)
                 Cmd.Parameters("ID", ZoneCMB.EditValue)
-                ' When the procedure returns no row, the method leaves with the list cleared and
-                ' edit mode unchanged.
+                ' When the procedure returns no row, the method leaves with the list and map cleared
+                ' and edit mode unchanged.
                 If Not Cmd.Read Then
                     Cmd.Dispose()
                     Exit Sub

@@ -376,4 +376,27 @@ Public Class VisitorTests
             Scalar("delete from ZoneTBL where ID = @Z", "Z", Zone)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Choosing another zone on the map after saving one shows the chosen zone's points alone.
+    ''' </summary>
+    <Fact>
+    Public Sub AnotherZoneShowsWithoutTheSavedOne()
+        Dim Zones = {"29.1 52.1,29.2 52.2,29.3 52.1", "30.1 53.1,30.2 53.2,30.3 53.1"}.Select(Function(P) CInt(Scalar("insert into ZoneTBL (Zone, PolygonStr) values (@Z, @P) returning ID", "Z", "zone " & Guid.NewGuid().ToString("N"), "P", P))).ToList()
+        Try
+            Using Map As New MapForm
+                GetType(MapForm).GetMethod("FillZone", Flags).Invoke(Map, Nothing)
+                Dim Combo = GetType(MapForm).GetProperty("ZoneCMB", Flags).GetValue(Map)
+                Combo.EditValue = Zones(0)
+                GetType(MapForm).GetMethod("SaveZoneBTN_Click", Flags).Invoke(Map, {Nothing, EventArgs.Empty})
+                Combo.EditValue = Zones(1)
+                Assert.Equal(3, Map.ZoneOverlay.Markers.Count)
+                Assert.Empty(Map.ZoneOverlay.Polygons)
+            End Using
+        Finally
+            For Each Zone In Zones
+                Scalar("delete from ZoneTBL where ID = @Z", "Z", Zone)
+            Next
+        End Try
+    End Sub
 End Class
