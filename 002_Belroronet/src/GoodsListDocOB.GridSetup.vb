@@ -180,7 +180,7 @@ Partial Public Class GoodsListDocOB
                 Case "visitorfee"
                     If AppVar.LockInfo.CheckFeature(LockCls.Feature.Visitors) Then
                         Col.ColumnEdit = PriceTXtEditor
-                        DisPerTextEditor.Mask.EditMask = "c"
+                        PriceTXtEditor.Mask.EditMask = "c"
                     Else
                         Col.Visible = False
                         Col.OptionsColumn.ShowInCustomizationForm = False
@@ -188,10 +188,10 @@ Partial Public Class GoodsListDocOB
 
                 Case "discountfee"
                     Col.ColumnEdit = PriceTXtEditor
-                    DisPerTextEditor.Mask.EditMask = "c"
+                    PriceTXtEditor.Mask.EditMask = "c"
                 Case "cost"
                     Col.ColumnEdit = PriceTXtEditor
-                    DisPerTextEditor.Mask.EditMask = "c"
+                    PriceTXtEditor.Mask.EditMask = "c"
                 Case "maliatarzeshafzoodeh"
                     Col.ColumnEdit = DisPerTextEditor
                     DisPerTextEditor.Mask.EditMask = Col.DisplayFormat.FormatString

@@ -212,4 +212,23 @@ Public Class OpeningBalanceTests
             LocalSets.MYDate.MiladiDate = WasMiladi
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The goods list of the opening balance (GoodsListDocOB): the discount percent column edits as
+    ''' a percent, not with the currency mask of the amount columns after it in the layout.
+    ''' </summary>
+    <Fact>
+    Public Sub DiscountPercentOfTheGoodsListDoesNotEditAsCurrency()
+        AccountingTests.StartAccounting()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        If AppVar.MainMIDIForm Is Nothing Then AppVar.MainMIDIForm = New MainForm
+        Using Window As New System.Windows.Forms.Form, List As New GoodsListDocOB
+            Window.Controls.Add(List)
+            Window.Show()
+            List.SetData(0, "", OpeningBalanceCls.GetPartners(), LeadAccountsCls.MoeinAccountsListByLevel0(3))
+            Dim View As DevExpress.XtraGrid.Views.Grid.GridView = GetType(GoodsListDocOB).GetProperty("MainGridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(List)
+            Assert.NotEqual("c", CType(View.Columns("DiscountPercent").ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemTextEdit).Mask.EditMask)
+        End Using
+    End Sub
 End Class
