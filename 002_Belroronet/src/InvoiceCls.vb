@@ -30,6 +30,7 @@ Public Class InvoiceCls
     Public SysDate As Date
     Public WithEvents InvoiceBody As DataTable
     Public WithEvents InvoiceCost As DataTable
+    Private HiddenCost As DataTable
     Public DeliverDate As String = ""
     Public RecieveDate As String = ""
     Public PaymentDate As String = ""
@@ -330,12 +331,15 @@ Public Class InvoiceCls
         cmd.Parameters("InvoiceSerial", Me.InvoiceSerial)
         Dim tmpDT As DataTable = cmd.Fill()
         Me.InvoiceCost = tmpDT
+        HiddenCost = tmpDT.Clone
         If tmpDT.Rows.Count <> 0 Then
             For i As Integer = 0 To InvoiceCost.Rows.Count - 1
                 ' The permission for each cost type is the base policy value plus that cost's
                 ' syscode. Rows the user may not see are dropped before AcceptChanges, so they are
-                ' missing from CostAmount and from the rows saved back.
+                ' missing from the cost grid; HiddenCost keeps them, so they still count in
+                ' CostAmount and are saved back.
                 If CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Access_BenefitAndCost + InvoiceCost.Rows(i)("syscode"), True) = False Then
+                    HiddenCost.ImportRow(InvoiceCost.Rows(i))
                     InvoiceCost.Rows(i).Delete()
                 End If
             Next
@@ -1283,7 +1287,7 @@ Public Class InvoiceCls
     Private Sub CreateCostDetail(ByVal CurrentCMD As CustomCommand)
         Try
             Dim DR As DataRow
-            For Each DR In InvoiceCost.Rows
+            For Each DR In InvoiceCost.Rows.Cast(Of DataRow).Concat(HiddenCost.Rows.Cast(Of DataRow))
                 ' Cost rows with a zero or null Amount are not stored.
                 If NullFilter(DR("Amount"), 0) <> 0 Then CreateACostRowDetail(DR, CurrentCMD)
             Next
@@ -1526,7 +1530,7 @@ Public Class InvoiceCls
     Public ReadOnly Property CostAmount As Decimal
         Get
             Dim Total As Decimal = 0
-            For Each DR As DataRow In InvoiceCost.Rows
+            For Each DR As DataRow In InvoiceCost.Rows.Cast(Of DataRow).Concat(HiddenCost.Rows.Cast(Of DataRow))
                 ' Each cost counts with its Sign, +1 or -1 (InvoiceCostMinesList lists the -1
                 ' ones). Example: Amount 200 with Sign 1 and Amount 50 with Sign -1 give 150.
                 Total += NullFilter(DR("Amount"), 0) * DR("Sign")

@@ -684,4 +684,41 @@ Public Class InvoiceTests
             Assert.Equal(0, CInt(Sql("select count(*) from DiscountTransactionTBL where FK_SerialInvoiceNo = @S", "@S", Sale().InvoiceSerial)))
         End Using
     End Sub
+
+    ''' <summary>As a user whose group holds every policy but the one given, runs a job, then the Admin again.</summary>
+    Private Shared Sub AsUserWithout(ByVal Policy As Integer, ByVal Job As Action)
+        Dim Group = UsermanagerCls.AddGroup("G" & Guid.NewGuid().ToString("N").Substring(0, 12))
+        Sql("insert into GroupPolicys (GroupId, PolicyID, PolicyValue) select @G, PolicyID, 1 from Policys where PolicyID <> @P", "@G", Group, "@P", Policy)
+        Dim Admin = AppVar.CurrentUser
+        AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = 0, .UserGroupId = Group}
+        UserLoginManager.FillPolicyTable()
+        Try
+            Job()
+        Finally
+            AppVar.CurrentUser = Admin
+            UserLoginManager.FillPolicyTable()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A user without a cost kind's policy (the base policy plus the kind's code) edits and saves an
+    ''' invoice holding 200 of that kind: the cost is not shown to the user but stays stored and counted.
+    ''' </summary>
+    <Fact>
+    Public Sub CostHiddenFromTheUserIsKeptWhenTheUserSaves()
+        Dim Cost = CInt(Sql("insert into InvoiceCostTbl (Title, Sign) values (@T, 1) returning SysCode", "@T", "freight " & Guid.NewGuid().ToString("N")))
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Inv.InvoiceCost.Select("SysCode = " & Cost).Single()("Amount") = 200
+        Save(Inv)
+        AsUserWithout(UsermanagerCls.PolicyEnum.Anbar_Access_BenefitAndCost + Cost,
+                      Sub()
+                          Dim Edited As New InvoiceCls(Inv.InvoiceSerial, 0)
+                          Assert.Empty(Edited.InvoiceCost.Select("SysCode = " & Cost))
+                          Save(Edited)
+                      End Sub)
+        Assert.Equal(200D, CDec(Sql("select sum(Amount) from InvoiceCostDetailTbl where FK_FactorSerialNo = @S", "@S", Inv.InvoiceSerial)))
+        Assert.Equal(2970D + 200D, New InvoiceCls(Inv.InvoiceSerial, 0).TotalAmount)
+    End Sub
 End Class
