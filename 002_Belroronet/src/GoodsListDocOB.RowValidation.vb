@@ -142,7 +142,7 @@ Partial Public Class GoodsListDocOB
             End If
 
             If Not PublicTools.CheckPolicy(PolicyEnum.Anbar_Access_DiscountFee, True) Then
-                If NullFilter(e.Row.Item("DiscountFee"), 0) > CurrentGood.DiscountPer Then
+                If NullFilter(e.Row.Item("DiscountFee"), 0) > CurrentGood.DiscountPer * NullFilter(e.Row.Item("SubTotalFee"), 0) Then
                     AddError(My.Resources.DiscountFeeNotValidErr, 0, e.Row.row)
                 Else
                     RemoveError(My.Resources.DiscountFeeNotValidErr, 0, e.Row.row)

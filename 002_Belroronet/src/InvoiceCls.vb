@@ -1080,7 +1080,7 @@ Public Class InvoiceCls
             End If
 
             If CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Access_DiscountFee, True) = False Then
-                If NullFilter(dr("DiscountFee"), 0) > CurrentGood.DiscountPer Then AddError(My.Resources.DiscountFeeNotValidErr, 0, dr) Else RemoveError(My.Resources.DiscountFeeNotValidErr, 0, dr)
+                If NullFilter(dr("DiscountFee"), 0) > CurrentGood.DiscountPer * NullFilter(dr("SubTotalFee"), 0) Then AddError(My.Resources.DiscountFeeNotValidErr, 0, dr) Else RemoveError(My.Resources.DiscountFeeNotValidErr, 0, dr)
             End If
             If Me.Type = InvoiveTypeCST.Sell2 Then
                 If CheckPolicy(UsermanagerCls.PolicyEnum.Anbar_Access_ChangePrice, True) = False Then

@@ -721,4 +721,19 @@ Public Class InvoiceTests
         Assert.Equal(200D, CDec(Sql("select sum(Amount) from InvoiceCostDetailTbl where FK_FactorSerialNo = @S", "@S", Inv.InvoiceSerial)))
         Assert.Equal(2970D + 200D, New InvoiceCls(Inv.InvoiceSerial, 0).TotalAmount)
     End Sub
+
+    ''' <summary>
+    ''' A user without the discount-amount policy sells 3 at 1000 with a discount amount of 50 on a good
+    ''' whose discount cap is 10%: 50 is within 10% of the row's 3000, so the sale is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub DiscountAmountWithinTheGoodsCapIsSaved()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Sql("update StockTbl set DiscontPer = 0.1 where GoodSysCode = @G", "@G", Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Inv.InvoiceBody.Rows(0)("DiscountFee") = 50
+        AsUserWithout(UsermanagerCls.PolicyEnum.Anbar_Access_DiscountFee, Sub() Save(Inv))
+        Assert.True(Inv.InvoiceSerial > 0)
+    End Sub
 End Class
