@@ -949,7 +949,9 @@ Public Class InvoiceCls
 
         Dim CurrentGood As New GoodInfoForValaidationModel
         For Each dr As DataRow In InvoiceBody.Rows
-            CurrentGood = goodList.Where(Function(x) x.GoodSysCode = dr("GoodSysCode")).FirstOrDefault
+            ' Each row takes its own copy of the good's entry, so narrowing its Remain below leaves
+            ' goodList as it is for the rows after it.
+            CurrentGood = ConvertRemainDetailToList(remainTbl).Where(Function(x) x.GoodSysCode = dr("GoodSysCode")).FirstOrDefault
             If CurrentGood IsNot Nothing Then
                 Try
                     ' Remain is narrowed to the exact warehouse, serial, expiry, size and color of

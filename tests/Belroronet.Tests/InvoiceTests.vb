@@ -736,4 +736,35 @@ Public Class InvoiceTests
         AsUserWithout(UsermanagerCls.PolicyEnum.Anbar_Access_DiscountFee, Sub() Save(Inv))
         Assert.True(Inv.InvoiceSerial > 0)
     End Sub
+
+    ''' <summary>
+    ''' A sale of one good in two colours with the stock check on: 10 of colour 0 and 1 of colour 7 in
+    ''' stock, a row of each colour within its own stock is saved, whichever colour's row comes first.
+    ''' </summary>
+    <Fact>
+    Public Sub RowsOfOneGoodInTwoColoursReadTheirOwnStock()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Buy = NewInvoice(InvoiceCls.InvoiveTypeCST.Buy, Account, Good)
+        Buy.InvoiceBody.Rows(0)("Quantity") = 10
+        Buy.InvoiceBody.ImportRow(Buy.InvoiceBody.Rows(0))
+        Buy.InvoiceBody.Rows(1)("Quantity") = 1 : Buy.InvoiceBody.Rows(1)("Color") = 7
+        Buy.Amani = True
+        Save(Buy)
+        Dim Sale = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Sale.InvoiceBody.ImportRow(Sale.InvoiceBody.Rows(0))
+        Sale.InvoiceBody.Rows(0)("Quantity") = 1 : Sale.InvoiceBody.Rows(0)("Color") = 7
+        Dim Check As Boolean = ProgramSetting.Invoice.Sell.ErrorForStockAvailability
+        ProgramSetting.Invoice.Sell.ErrorForStockAvailability = True
+        Try
+            Save(Sale)
+            Sale.InvoiceBody.ImportRow(Sale.InvoiceBody.Rows(0))
+            Sale.InvoiceBody.Rows.RemoveAt(0)
+            Save(Sale)
+        Finally
+            ProgramSetting.Invoice.Sell.ErrorForStockAvailability = Check
+        End Try
+    End Sub
 End Class
