@@ -684,4 +684,87 @@ Public Class InvoiceTests
             Assert.Equal(0, CInt(Sql("select count(*) from DiscountTransactionTBL where FK_SerialInvoiceNo = @S", "@S", Sale().InvoiceSerial)))
         End Using
     End Sub
+
+    ''' <summary>As a user whose group holds every policy but the one given, runs a job, then the Admin again.</summary>
+    Private Shared Sub AsUserWithout(ByVal Policy As Integer, ByVal Job As Action)
+        Dim Group = UsermanagerCls.AddGroup("G" & Guid.NewGuid().ToString("N").Substring(0, 12))
+        Sql("insert into GroupPolicys (GroupId, PolicyID, PolicyValue) select @G, PolicyID, 1 from Policys where PolicyID <> @P", "@G", Group, "@P", Policy)
+        Dim Admin = AppVar.CurrentUser
+        AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = 0, .UserGroupId = Group}
+        UserLoginManager.FillPolicyTable()
+        Try
+            Job()
+        Finally
+            AppVar.CurrentUser = Admin
+            UserLoginManager.FillPolicyTable()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A user without a cost kind's policy (the base policy plus the kind's code) edits and saves an
+    ''' invoice holding 200 of that kind: the cost is not shown to the user but stays stored and counted.
+    ''' </summary>
+    <Fact>
+    Public Sub CostHiddenFromTheUserIsKeptWhenTheUserSaves()
+        Dim Cost = CInt(Sql("insert into InvoiceCostTbl (Title, Sign) values (@T, 1) returning SysCode", "@T", "freight " & Guid.NewGuid().ToString("N")))
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Inv.InvoiceCost.Select("SysCode = " & Cost).Single()("Amount") = 200
+        Save(Inv)
+        AsUserWithout(UsermanagerCls.PolicyEnum.Anbar_Access_BenefitAndCost + Cost,
+                      Sub()
+                          Dim Edited As New InvoiceCls(Inv.InvoiceSerial, 0)
+                          Assert.Empty(Edited.InvoiceCost.Select("SysCode = " & Cost))
+                          Save(Edited)
+                      End Sub)
+        Assert.Equal(200D, CDec(Sql("select sum(Amount) from InvoiceCostDetailTbl where FK_FactorSerialNo = @S", "@S", Inv.InvoiceSerial)))
+        Assert.Equal(2970D + 200D, New InvoiceCls(Inv.InvoiceSerial, 0).TotalAmount)
+    End Sub
+
+    ''' <summary>
+    ''' A user without the discount-amount policy sells 3 at 1000 with a discount amount of 50 on a good
+    ''' whose discount cap is 10%: 50 is within 10% of the row's 3000, so the sale is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub DiscountAmountWithinTheGoodsCapIsSaved()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Sql("update StockTbl set DiscontPer = 0.1 where GoodSysCode = @G", "@G", Good)
+        Dim Inv = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Inv.InvoiceBody.Rows(0)("DiscountFee") = 50
+        AsUserWithout(UsermanagerCls.PolicyEnum.Anbar_Access_DiscountFee, Sub() Save(Inv))
+        Assert.True(Inv.InvoiceSerial > 0)
+    End Sub
+
+    ''' <summary>
+    ''' A sale of one good in two colours with the stock check on: 10 of colour 0 and 1 of colour 7 in
+    ''' stock, a row of each colour within its own stock is saved, whichever colour's row comes first.
+    ''' </summary>
+    <Fact>
+    Public Sub RowsOfOneGoodInTwoColoursReadTheirOwnStock()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim Buy = NewInvoice(InvoiceCls.InvoiveTypeCST.Buy, Account, Good)
+        Buy.InvoiceBody.Rows(0)("Quantity") = 10
+        Buy.InvoiceBody.ImportRow(Buy.InvoiceBody.Rows(0))
+        Buy.InvoiceBody.Rows(1)("Quantity") = 1 : Buy.InvoiceBody.Rows(1)("Color") = 7
+        Buy.Amani = True
+        Save(Buy)
+        Dim Sale = NewInvoice(InvoiceCls.InvoiveTypeCST.Sell2, Account, Good)
+        Sale.InvoiceBody.ImportRow(Sale.InvoiceBody.Rows(0))
+        Sale.InvoiceBody.Rows(0)("Quantity") = 1 : Sale.InvoiceBody.Rows(0)("Color") = 7
+        Dim Check As Boolean = ProgramSetting.Invoice.Sell.ErrorForStockAvailability
+        ProgramSetting.Invoice.Sell.ErrorForStockAvailability = True
+        Try
+            Save(Sale)
+            Sale.InvoiceBody.ImportRow(Sale.InvoiceBody.Rows(0))
+            Sale.InvoiceBody.Rows.RemoveAt(0)
+            Save(Sale)
+        Finally
+            ProgramSetting.Invoice.Sell.ErrorForStockAvailability = Check
+        End Try
+    End Sub
 End Class
