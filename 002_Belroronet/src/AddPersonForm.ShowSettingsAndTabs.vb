@@ -317,8 +317,8 @@ Partial Public Class AddPersonForm
         For Each dr As DataRow In dt.Rows
             If dr.RowState <> DataRowState.Deleted Then
                 ' FK_TelBookID holds one of two keys: a saved contact ID (a key of BranchContact),
-                ' or the grid row handle a contact made in this dialog was stored under (a key of
-                ' NewBranchContact). Null becomes -1.
+                ' or the temporary negative ID a contact made in this dialog was stored under (a
+                ' key of NewBranchContact). Null becomes -1.
                 Dim Cid As Integer = DataTools.NullFilter(dr!FK_TelBookID, -1)
                 Dim cc As ContactCLS
                 If BranchContact.ContainsKey(Cid) Then
@@ -327,8 +327,7 @@ Partial Public Class AddPersonForm
                 ElseIf NewBranchContact.ContainsKey(Cid) Then
                     cc = NewBranchContact.Item(Cid)
                     cc.AddContact()
-                    ' After AddContact, the temporary row-handle key is replaced with the real
-                    ' contact ID.
+                    ' After AddContact, the temporary key is replaced with the real contact ID.
                     dr!FK_TelBookID = cc.ContactID
                     dr!FK_AccountSysCode = CurrentPerson.AccountCode
                 Else
@@ -472,35 +471,37 @@ Partial Public Class AddPersonForm
 
         Dim rowindex As Integer = BranchView.FocusedRowHandle
         Dim CurrentRow As DataRow = BranchView.GetDataRow(rowindex)
+        If CurrentRow Is Nothing Then Exit Sub
         Dim ContactID As Integer = DataTools.NullFilter(CurrentRow("FK_TelBookID"), -1)
         Dim Contact As ContactCLS
         Dim IsNewContact As Boolean = False
         If ContactID = -1 Then
 
-            ' A new contact is keyed by the focused row handle until it is saved.
+            ' A new contact is keyed by a temporary negative ID until it is saved.
             Contact = New ContactCLS(0, True)
-            ' پیدا کردن شناسه جدید برای کانتکت که به همان تعداد رکورد انتخابی باشد 
-            NewBranchContact.Add(rowindex, Contact)
+            ' پیدا کردن شناسه موقت جدید برای کانتکت که با شناسه هیچ کانتکت ذخیره شده یکی نباشد
+            ContactID = -2 - NewBranchContact.Count
+            NewBranchContact.Add(ContactID, Contact)
             Contact.Name = NameBox.Text
             Contact.Company = CurrentRow("BranchName")
             IsNewContact = True
             ' If GetContact returns the same instance, the entry is dropped and the row keeps no
-            ' contact. Otherwise the row handle is written as a temporary FK_TelBookID.
-            NewBranchContact(rowindex) = ContactCLS.GetContact(Contact)
-            If ReferenceEquals(NewBranchContact(rowindex), Contact) And IsNewContact Then
-                NewBranchContact.Remove(rowindex)
+            ' contact. Otherwise the temporary ID is written as the row's FK_TelBookID.
+            NewBranchContact(ContactID) = ContactCLS.GetContact(Contact)
+            If ReferenceEquals(NewBranchContact(ContactID), Contact) And IsNewContact Then
+                NewBranchContact.Remove(ContactID)
 
             Else
-                CurrentRow("FK_TelBookID") = rowindex
+                CurrentRow("FK_TelBookID") = ContactID
             End If
         ElseIf BranchContact.ContainsKey(ContactID) Then
 
             Contact = New ContactCLS(ContactID, True)
             BranchContact(ContactID) = ContactCLS.GetContact(Contact)
-        ElseIf NewBranchContact.ContainsKey(rowindex) Then
+        ElseIf NewBranchContact.ContainsKey(ContactID) Then
 
-            Contact = NewBranchContact(rowindex)
-            NewBranchContact(rowindex) = ContactCLS.GetContact(Contact)
+            Contact = NewBranchContact(ContactID)
+            NewBranchContact(ContactID) = ContactCLS.GetContact(Contact)
         End If
 
         PelvaVel.myTools.VisualTools.NextFocus(Me, SabtBtn)

@@ -489,4 +489,49 @@ Public Class PersonsTests
             Scalar("delete from CodeMNGUPTbl where Title = @T", "T", Title)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Branch contacts (AddPersonForm): the contact button on an empty branch list does nothing, and
+    ''' two persons added one after the other in the window each keep their branch's new contact.
+    ''' </summary>
+    <Fact>
+    Public Sub BranchContactsAreSavedWithTheirOwnBranches()
+        Dim Title As String = "B" & Guid.NewGuid().ToString("N")
+        Dim Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ' The contact dialog the button opens is named after the branch and confirmed.
+        Dim Tick As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler Tick.Tick, Sub()
+                                  For Each C In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(W) W.GetType().Name = "AddContactForm" AndAlso W.Visible).ToList()
+                                      CType(C.GetType().GetProperty("NameBox", Flags).GetValue(C), DevExpress.XtraEditors.BaseEdit).EditValue = CType(C.GetType().GetProperty("CompanyBox", Flags).GetValue(C), Windows.Forms.Control).Text
+                                      CType(C.GetType().GetProperty("AddBtn", Flags).GetValue(C), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                                  Next
+                              End Sub
+        Tick.Start()
+        Try
+            Using F As New AddPersonForm
+                Dim Member = Function(M As String) GetType(AddPersonForm).GetProperty(M, Flags).GetValue(F)
+                Dim Click = Sub(M As String) GetType(AddPersonForm).GetMethod(M, Flags).Invoke(F, {Nothing, EventArgs.Empty})
+                F.CurrentPerson = New PersonAccount
+                Click("BranchContactBTN_Click")
+                For Each N In {"1", "2"}
+                    CType(Member("NameBox"), DevExpress.XtraEditors.BaseEdit).EditValue = Title & N
+                    Dim DT = CType(CType(Member("BranchGrid"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+                    Dim R As DataRow = DT.NewRow()
+                    R("BranchName") = Title & N
+                    DT.Rows.Add(R)
+                    CType(Member("BranchView"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = 0
+                    Click("BranchContactBTN_Click")
+                    Click("SabtBtn_Click")
+                Next
+            End Using
+            Assert.Equal(2, CInt(Scalar("select count(*) from PersonBranchTbl b join TelBook t on t.ID = b.FK_TelBookID where t.Name = b.BranchName and t.Name like @T", "T", Title & "%")))
+        Finally
+            Tick.Dispose()
+            For Each Code In {Scalar("select AccountSysCode from CodeMNGDWNTbl where Title = @T", "T", Title & "1"), Scalar("select AccountSysCode from CodeMNGDWNTbl where Title = @T", "T", Title & "2")}
+                If Code IsNot Nothing Then Call New PersonAccount(CInt(Code), 0L, False).Delete()
+            Next
+            Scalar("delete from TelBook where Name like @T", "T", Title & "%")
+        End Try
+    End Sub
 End Class
