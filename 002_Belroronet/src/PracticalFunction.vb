@@ -60,7 +60,7 @@ Public Class PracticalFunction
     End Function
 
     Public Shared Sub DisposeAllDevExpressControls(ByVal parent As Control)
-        For Each ctrl As Control In parent.Controls
+        For Each ctrl As Control In parent.Controls.Cast(Of Control)().ToArray()
             If TypeOf ctrl Is DevExpress.XtraEditors.BaseControl Then
                 CType(ctrl, DevExpress.XtraEditors.BaseControl).Dispose()
             End If
