@@ -48,8 +48,6 @@ Public Class TaxInvoiceEditForm
             InNoBox.EditValue = _inv.InNo
             InvoiceUidBox.EditValue = _inv.InvoiceUid
             RefrenceIdBox.EditValue = _inv.RefrenceId
-            CashAmountBox.EditValue = _inv.CashAmount
-            PersonAmountBox.EditValue = _inv.PersonAmount
             IrTaxIdBox.EditValue = _inv.IrTaxId
             ' A zero id means not set. It becomes DBNull, so the lookup shows its empty NullText
             ' instead of an id with no matching row.
@@ -59,6 +57,9 @@ Public Class TaxInvoiceEditForm
             InvoiceSettlementIdCmb.EditValue = IIf(_inv.InvoiceSettlementId = 0, DBNull.Value, _inv.InvoiceSettlementId)
             InvoiceStatusCmb.EditValue = IIf(_inv.InvoiceStatus = 0, DBNull.Value, _inv.InvoiceStatus)
             SettingIdCmb.EditValue = IIf(_inv.SettingId = 0, DBNull.Value, _inv.SettingId)
+            ' After the settlement: its EditValueChanged zeroes both amounts for settlement 3.
+            CashAmountBox.EditValue = _inv.CashAmount
+            PersonAmountBox.EditValue = _inv.PersonAmount
 
             ' Only settlement 3 lets the user type both amounts. Settlements 1 and 2 fill them
             ' from the total in InvoiceSettlementIdCmb_EditValueChanged.

@@ -245,6 +245,37 @@ Public Class TaxTests
     End Function
 
     ''' <summary>
+    ''' The not-sent tab's edit button (TaxInvoiceEditForm.CustomShow) on a cash-and-credit invoice
+    ''' shows the split stored with it.
+    ''' </summary>
+    <Fact>
+    Public Sub EditFormShowsTheStoredCashAndCredit()
+        UseAdminAndSetting()
+        UserLoginManager.ReadDefaultUsersAndGroups()
+        PublicTools.SetCalture()
+        Dim Serial = NewSale()
+        Try
+            Dim Id = CInt(Sql("insert into TaxInvoices (InvoiceSerialNo, Fk_TaxInvoiceSettlementId, InvoiceUid, CashAmount, PersonAmount) values (@S, 3, @U, 1000, 1970) returning Id", "@S", Serial, "@U", "u" & Serial))
+            Dim Shown = ""
+            Dim Box = Function(F As Windows.Forms.Form, Name As String) CType(F.GetType().GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), DevExpress.XtraEditors.BaseEdit).EditValue
+            ' Reads the shown amounts and closes what opened (an error box too), so the test never waits.
+            Dim Tick As New Threading.Timer(Sub()
+                                                For Each F In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).ToList()
+                                                    F.BeginInvoke(New Action(Sub()
+                                                                                 If TypeOf F Is TaxInvoiceEditForm Then Shown = $"{CDec(Box(F, "CashAmountBox")):0}+{CDec(Box(F, "PersonAmountBox")):0}"
+                                                                                 F.Close()
+                                                                             End Sub))
+                                                Next
+                                            End Sub, Nothing, 1000, 1000)
+            TaxInvoiceEditForm.CustomShow(Id)
+            Tick.Dispose()
+            Assert.Equal("1000+1970", Shown)
+        Finally
+            Drop(Serial)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The error tab's resend button (MovadianInvoiceForm): a rejected invoice, its amounts
     ''' mended, selected in that tab is sent again and waits for the authority's answer.
     ''' </summary>
