@@ -188,6 +188,10 @@ Public Class POS
             End Select
 
         Catch ex As Exception
+            ' The call threw, so no result came back: the record below gets the error and the
+            ' time of the attempt instead.
+            AsanPaymentResult = New PosInterface.PaymentResult With {.ErrorCode = -1, .ErrorMsg = ex.Message, .DateTime = Date.Now}
+            SamanKishResult = New SSP1126.PcPos.Infrastructure.PosResult With {.ResponseCode = -1, .ResponseDescription = ex.Message, .CreatedDateTime = Date.Now}
             Return False
         Finally
 
