@@ -13,7 +13,7 @@ Public Class ManiBon
     Public SaveTransaction As Boolean = False
     Private _Ratio As Decimal
     Private _AuthoriztionCode As String = MySetting.SqlGetSetting("Program.CRMAutorizeCode", "", MySetting.SettingType.Server, Nothing)
-    Private _CostCode As Integer = MySetting.SqlGetSetting("Program.CostFactor", "", MySetting.SettingType.Server, Nothing)
+    Private _CostCode As Integer = MySetting.SqlGetSetting("Program.CostFactor", "0", MySetting.SettingType.Server, Nothing)
     Public UseCredit As Boolean
     Public Property CostCode As Integer
         Get

@@ -684,4 +684,34 @@ Public Class InvoiceTests
             Assert.Equal(0, CInt(Sql("select count(*) from DiscountTransactionTBL where FK_SerialInvoiceNo = @S", "@S", Sale().InvoiceSerial)))
         End Using
     End Sub
+
+    ''' <summary>Runs Job while the message boxes it shows are closed, so that a case fails instead of waiting.</summary>
+    Private Shared Sub WithBoxesClosed(ByVal Job As Action)
+        Using Closer As New Threading.Timer(Sub()
+                                                For Each Box In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(F) F.GetType().Name.Contains("MessageBox")).ToList()
+                                                    Box.BeginInvoke(New Action(AddressOf Box.Close))
+                                                Next
+                                            End Sub, Nothing, 3000, 1000)
+            Job()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A database whose settings lack the loyalty card's cost (Program.CostFactor) opens the sale window
+    ''' with its card client, which then names no cost.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleWindowOpensWithoutTheCardCostSetting()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        MySetting.SqlDeleteSetting("Program.CostFactor", MySetting.SettingType.Server)
+        Try
+            WithBoxesClosed(Sub() FactorForm.CustomShow(InvoiceCls.InvoiveTypeCST.Sell2, Nothing))
+            Using Form As FactorForm = System.Windows.Forms.Application.OpenForms.OfType(Of FactorForm).Last
+                Assert.Equal(0, Form.CRM.CostCode)
+            End Using
+        Finally
+            MySetting.SqlSaveSetting("Program.CostFactor", "0", MySetting.SettingType.Server)
+        End Try
+    End Sub
 End Class
