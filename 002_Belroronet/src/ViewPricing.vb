@@ -86,7 +86,7 @@ Public Class ViewPricing
     Private Sub ViewFactorForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainGridLayoutManagerCTRL.RestoreDefaultLayout()
         MainGridLayoutManagerCTRL.RestoreDataSource()
-        تغییرToolStripMenuItem1.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.TransferWareHouse_Edit, True)
+        تغییرToolStripMenuItem1.Visible = CheckPolicy(UsermanagerCls.PolicyEnum.Pricing_Edit, True)
 
     End Sub
 

@@ -714,4 +714,35 @@ Public Class InvoiceTests
             MySetting.SqlSaveSetting("Program.CostFactor", "0", MySetting.SettingType.Server)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A user whose group may see and change price lists (and nothing of warehouse transfers) is offered
+    ''' the change item in a price list's view (ViewPricing).
+    ''' </summary>
+    <Fact>
+    Public Sub PriceListViewOffersChangeToAUserAllowedToChangePriceLists()
+        If AppVar.LockInfo Is Nothing Then AppVar.LockInfo = New LockCls
+        ProgramSetting.LoadUserSetting()
+        Dim Account, Good As Integer
+        NewCustomerAndGood(Account, Good)
+        Dim P As New PricingCls With {.AccountSysCode = Account, .PricingDate = LocalSets.MYDate.MiladiToShamsi(Date.Today), .PricingMiladiDate = Date.Today}
+        P.PricingNo = P.NewPricingNo()
+        P.Save()
+        Dim Group = UsermanagerCls.AddGroup("G" & Guid.NewGuid().ToString("N").Substring(0, 12))
+        UsermanagerCls.AddPolicy(Group, {New UsermanagerCls.Policys With {.PolicyID = UsermanagerCls.PolicyEnum.Pricing, .PolicyValue = 1},
+                                         New UsermanagerCls.Policys With {.PolicyID = UsermanagerCls.PolicyEnum.Pricing_Edit, .PolicyValue = 1}})
+        Dim Admin = AppVar.CurrentUser
+        AppVar.CurrentUser = New UsermanagerCls.Users With {.UID = 0, .UserGroupId = Group}
+        UserLoginManager.FillPolicyTable()
+        Try
+            WithBoxesClosed(Sub() ViewPricing.CustomShow(P.PricingSerial))
+            Using View As ViewPricing = System.Windows.Forms.Application.OpenForms.OfType(Of ViewPricing).Last
+                Dim Change = GetType(ViewPricing).GetProperty("تغییرToolStripMenuItem1", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(View)
+                Assert.True(CType(Change, System.Windows.Forms.ToolStripMenuItem).Available)
+            End Using
+        Finally
+            AppVar.CurrentUser = Admin
+            UserLoginManager.FillPolicyTable()
+        End Try
+    End Sub
 End Class
